@@ -1,0 +1,52 @@
+Partial Class SDKMainForm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnuChooseFavoriteForm As System.Windows.Forms.MenuItem
+    Friend WithEvents cmSendOutLook As System.Windows.Forms.ContextMenu
+    Public WithEvents mnuSendAsActInk As System.Windows.Forms.MenuItem
+    Public WithEvents mnuSendAsPDF As System.Windows.Forms.MenuItem
+    Public WithEvents mnuSendAsImage As System.Windows.Forms.MenuItem
+    Public WithEvents btnAppendPage As System.Windows.Forms.Button
+    Friend WithEvents cmFavoriteForms As System.Windows.Forms.ContextMenu
+    Friend WithEvents mnuAddFavoriteForm As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPasswordProtect As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLockPage As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuUnlockPage As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLockAllPages As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem30 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDesignerPassword As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem37 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDesignerLockPage As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDesignerUnLockPage As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuScriptLockPage As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuScriptUnLockPage As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuUnLockAllPages As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem38 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem35 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem36 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem39 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEncrypt As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDataValidationWizard As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuMergePhotos As System.Windows.Forms.MenuItem
+    Friend WithEvents Splitter7 As System.Windows.Forms.Splitter
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents PanelFileSystem As System.Windows.Forms.Panel
+    Friend WithEvents SplitterFileSystem As System.Windows.Forms.Splitter
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents tvFolders As System.Windows.Forms.TreeView
+    Friend WithEvents tvTemplates As System.Windows.Forms.TreeView
+    Friend WithEvents SmallIcons As System.Windows.Forms.ImageList
+    Friend WithEvents mnuShowAllFiles As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuShowFavoriteTree As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem40 As System.Windows.Forms.MenuItem
+    Public WithEvents mnuSelectTemplateDirectory As System.Windows.Forms.MenuItem
+    Public WithEvents mnuSelectFolderDirectory As System.Windows.Forms.MenuItem
+    Friend WithEvents CMFileSystem As System.Windows.Forms.ContextMenu
+    Friend WithEvents mnuRenameFileSystem As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDeleteFileSystem As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCopyFileSystem As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPasteFileSystem As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuNewFolderFileSystem As System.Windows.Forms.MenuItem
+    Friend WithEvents CMFileSystem2 As System.Windows.Forms.ContextMenu
+    Friend WithEvents mnuRename2 As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,62 @@
+Partial Class Toolbox6
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbAll As System.Windows.Forms.RadioButton
+    Friend WithEvents lblCursorLocation As System.Windows.Forms.Label
+    Friend WithEvents lblControlName As System.Windows.Forms.Label
+    Friend WithEvents PanelLines As System.Windows.Forms.Panel
+    Friend WithEvents gbShapes As System.Windows.Forms.GroupBox
+    Friend WithEvents chkAutoFillToLines As System.Windows.Forms.CheckBox
+    Friend WithEvents rbRoundRect As System.Windows.Forms.RadioButton
+    Friend WithEvents btnMakeBorder As System.Windows.Forms.Button
+    Friend WithEvents rbStar As System.Windows.Forms.RadioButton
+    Friend WithEvents rbOval As System.Windows.Forms.RadioButton
+    Friend WithEvents chkPolygon As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPolyLine As System.Windows.Forms.RadioButton
+    Friend WithEvents chkFillShape As System.Windows.Forms.CheckBox
+    Friend WithEvents PanelHorizontalLines As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtXCoordinateLeft As System.Windows.Forms.TextBox
+    Friend WithEvents rbHLineCursorLeft As System.Windows.Forms.RadioButton
+    Friend WithEvents rbHLineXLeft As System.Windows.Forms.RadioButton
+    Friend WithEvents rbHLineSnapLeft As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents chkSnapToRightLine As System.Windows.Forms.CheckBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtXCoordinateRight As System.Windows.Forms.TextBox
+    Friend WithEvents rbHLineXRight As System.Windows.Forms.RadioButton
+    Friend WithEvents rbHLineSnapRight As System.Windows.Forms.RadioButton
+    Friend WithEvents gbLineLocation As System.Windows.Forms.GroupBox
+    Friend WithEvents btnUpdateY2 As System.Windows.Forms.Button
+    Friend WithEvents txtLineY2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents btnHLineX2 As System.Windows.Forms.Button
+    Friend WithEvents btnHLineY As System.Windows.Forms.Button
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents txtLineX As System.Windows.Forms.TextBox
+    Friend WithEvents txtLineX2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents txtLineY As System.Windows.Forms.TextBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents btnHLineX As System.Windows.Forms.Button
+    Friend WithEvents rbVLine As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDiagonalLine As System.Windows.Forms.RadioButton
+    Friend WithEvents rbHLine As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Toolbox6
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class Toolbox6
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkEnableExport As System.Windows.Forms.CheckBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents chk3D As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl3D As System.Windows.Forms.Label
+    Friend WithEvents zoomPercent As System.Windows.Forms.NumericUpDown
+    Friend WithEvents gbButton2 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbPlus As System.Windows.Forms.RadioButton
+    Friend WithEvents rbLabel As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAsterisk As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMinus As System.Windows.Forms.RadioButton
+    Friend WithEvents rbX As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSquare As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDiamond As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDownTriangle As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUpTriangle As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCircle As System.Windows.Forms.RadioButton
+    Friend WithEvents chkTiledBackground As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents gbAutoFormat As System.Windows.Forms.GroupBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents txtSpecialText As System.Windows.Forms.TextBox
+    Friend WithEvents chkColor As System.Windows.Forms.CheckBox
+    Friend WithEvents chkBold As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSpecialColor As System.Windows.Forms.Label
+    Friend WithEvents GBTime As System.Windows.Forms.GroupBox
+    Friend WithEvents rb24Hour As System.Windows.Forms.RadioButton
+    Friend WithEvents rb12Hour As System.Windows.Forms.RadioButton
+    Friend WithEvents rb24HourColon As System.Windows.Forms.RadioButton
+    Friend WithEvents chkNow As System.Windows.Forms.CheckBox
+    Friend WithEvents txtLearningFilter As System.Windows.Forms.TextBox
+    Friend WithEvents lblLearnFieldFilter As System.Windows.Forms.Label
+    Friend WithEvents chkLearning As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLearningAlphabetize As System.Windows.Forms.CheckBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents chkJoinCaptions As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCoerce As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDisableShortcuts As System.Windows.Forms.CheckBox
+    Friend WithEvents btnConvert As System.Windows.Forms.Button
+    Friend WithEvents rbBarCodeViewCode As System.Windows.Forms.RadioButton
+    Friend WithEvents rbBarCodeViewText As System.Windows.Forms.RadioButton
+    Friend WithEvents rbFitText As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+End Class

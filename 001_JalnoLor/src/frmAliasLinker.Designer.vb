@@ -1,0 +1,2 @@
+Friend Class frmAliasLinker
+End Class

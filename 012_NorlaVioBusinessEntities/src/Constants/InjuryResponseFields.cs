@@ -1,0 +1,14 @@
+using BrideRa.BusinessTier.BusinessEntities.Constants;
+
+namespace NorlaVio.BusinessEntities.Constants
+{
+	/// <summary>
+	/// Implicit values 0 to 2 in declared order; append new fields only.
+	/// </summary>
+	public enum InjuryResponseFields
+	{
+        ID,
+        Description,
+        IsActive
+	}
+}
