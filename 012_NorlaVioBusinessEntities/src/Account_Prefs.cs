@@ -1,7 +1,6 @@
 using BrideRa.BusinessTier.BusinessEntities;
 using System.Data.Common;
 
-using BrideRa.DBTier.Base;
 
 namespace NorlaVio.BusinessEntities
 {

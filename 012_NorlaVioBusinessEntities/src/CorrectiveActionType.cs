@@ -2,7 +2,6 @@ using System;
 using BrideRa.BusinessTier.BusinessEntities;
 using System.Data.Common;
 
-using BrideRa.DBTier.Base;
 
 /// <summary>
 /// Describes the CorrectiveActionType which is the corrective action taken for a Non Conformance

@@ -2,7 +2,6 @@ using System;
 using BrideRa.BusinessTier.BusinessEntities;
 using System.Data.Common;
 
-using BrideRa.DBTier.Base;
 
 namespace NorlaVio.BusinessEntities
 {

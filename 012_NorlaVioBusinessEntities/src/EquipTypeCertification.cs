@@ -3,9 +3,7 @@ namespace NorlaVio.BusinessEntities
     using System;
     using BrideRa.BusinessTier;
     using BrideRa.BusinessTier.BusinessEntities;
-    using BrideRa.Data;
     using NorlaVio.BusinessEntities;
-    using BrideRa.BusinessTier.Security;
 
     /// <summary>
     /// Joins an equipment type to a certification that operators need for it; one row per pair.

@@ -3,9 +3,7 @@ namespace NorlaVio.BusinessEntities
     using System;
     using BrideRa.BusinessTier;
     using BrideRa.BusinessTier.BusinessEntities;
-    using BrideRa.Data;
     using NorlaVio.BusinessEntities;
-    using BrideRa.BusinessTier.Security;
 
     /// <summary>
     /// One scheduled or completed service on a piece of equipment, with links to its job, purchase

@@ -3,9 +3,7 @@ namespace NorlaVio.BusinessEntities
     using System;
     using BrideRa.BusinessTier;
     using BrideRa.BusinessTier.BusinessEntities;
-    using BrideRa.Data;
     using NorlaVio.BusinessEntities;
-    using BrideRa.BusinessTier.Security;
 
     /// <summary>
     /// One stock item used on a service, joined by ServiceID and StockItemID.

@@ -3,9 +3,7 @@ namespace NorlaVio.BusinessEntities
     using System;
     using BrideRa.BusinessTier;
     using BrideRa.BusinessTier.BusinessEntities;
-    using BrideRa.Data;
     using NorlaVio.BusinessEntities;
-    using BrideRa.BusinessTier.Security;
 
     /// <summary>
     /// A reusable service definition, keyed by equipment (EquipID) or equipment type (EquipType),

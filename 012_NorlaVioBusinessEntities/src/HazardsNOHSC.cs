@@ -3,10 +3,8 @@ namespace NorlaVio.BusinessEntities
     using System;
     using BrideRa.BusinessTier;
     using BrideRa.BusinessTier.BusinessEntities;
-    using BrideRa.Data;
     using System.Drawing;
     using NorlaVio.BusinessEntities;
-    using BrideRa.BusinessTier.Security;
 
     /// <summary>
     /// A hazard symbol with its display styling.

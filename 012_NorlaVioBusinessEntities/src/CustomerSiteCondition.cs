@@ -1,0 +1,26 @@
+using System;
+using BrideRa.BusinessTier.BusinessEntities;
+
+namespace NorlaVio.BusinessEntities
+{
+    /// <summary>
+    /// Customer Site Condition record.
+    /// </summary>
+    public class CustomerSiteCondition : BusinessEntity
+    {
+        private int _ID;
+        private String _Description = String.Empty;
+
+        public int ID
+        {
+            get { return _ID; }
+            set { _ID = value; }
+        }
+
+        public String Description
+        {
+            get { return _Description; }
+            set { _Description = value; }
+        }
+    }
+}
