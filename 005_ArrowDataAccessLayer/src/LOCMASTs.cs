@@ -2,6 +2,7 @@ using System;
 using System.Collections.Generic;
 using System.Data;
 using Arrow.BusinessEntities;
+using Constants = Arrow.BusinessEntities.Constants;
 
 namespace Arrow.DataAccessLayer
 {
