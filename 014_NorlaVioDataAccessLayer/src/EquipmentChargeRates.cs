@@ -1,7 +1,6 @@
 using System;
 using System.Data;
 using NorlaVio.BusinessEntities;
-using Constants = NorlaVio.BusinessEntities.Constants;
 
 namespace NorlaVio.DataAccessLayer
 {

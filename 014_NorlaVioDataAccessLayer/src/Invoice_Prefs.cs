@@ -1,7 +1,6 @@
 using System.Collections.Generic;
 using System.Data;
 using BusinessEntities = NorlaVio.BusinessEntities;
-using Constants = NorlaVio.BusinessEntities.Constants;
 
 namespace NorlaVio.DataAccessLayer
 {

@@ -1,7 +1,6 @@
 using System;
 using System.Data;
 using System.Data.SqlClient;
-using Constants = NorlaVio.BusinessEntities.Constants;
 using Entities = NorlaVio.BusinessEntities;
 using Components = NorlaVio.DataAccessLayer;
 using System.Collections.Generic;
