@@ -466,6 +466,11 @@ namespace NorlaVio
             this.automaticUpdater1.ClosingAborted += new System.EventHandler(this.automaticUpdater_ClosingAborted);
             this.automaticUpdater1.ReadyToBeInstalled += new System.EventHandler(this.automaticUpdater_ReadyToBeInstalled);
             this.automaticUpdater1.UpdateAvailable += new System.EventHandler(this.automaticUpdater_UpdateAvailable);
+            this.automaticUpdater1.CheckingFailed += this.automaticUpdater_CheckingFailed;
+            this.automaticUpdater1.BeforeChecking += this.automaticUpdater_BeforeChecking;
+            this.automaticUpdater1.BeforeDownloading += this.automaticUpdater_BeforeDownloading;
+            this.automaticUpdater1.UpToDate += this.automaticUpdater_UpToDate;
+            this.automaticUpdater1.DownloadingOrExtractingFailed += this.automaticUpdater_DownloadingOrExtractingFailed;
             // 
             // picLogo
             // 

@@ -471,6 +471,7 @@ namespace NorlaVio
             this.btnPreStartVehicleSummary.Caption = "PreStart Summary - Vehicles";
             this.btnPreStartVehicleSummary.Id = 180;
             this.btnPreStartVehicleSummary.Name = "btnPreStartVehicleSummary";
+            this.btnPreStartVehicleSummary.ItemClick += new DevExpress.XtraBars.ItemClickEventHandler(this.btnPreStartEquipSummary_ItemClick);
             //
             // barButtonItem4
             //

@@ -191,9 +191,8 @@ namespace NorlaVio
         }
 
         /// <summary>
-        /// Asks the user to confirm, then repeats the same logout steps as FormClosing: lowering
-        /// the login count, clearing the preference objects and auditing. After that it ends the
-        /// application.
+        /// Asks the user to confirm, clears the preference objects and ends the application.
+        /// Application.Exit raises FormClosing, which lowers the login count and audits the logout.
         /// </summary>
         private void Exit()
         {
@@ -202,12 +201,10 @@ namespace NorlaVio
                 == DialogResult.Yes)
             {
 
-                NorlaVio_Sys.UpdateLoginCount(false);
                 NorlaVioSys = null;
                 NorlaVioPrefs = null;
                 CommsPrefs = null;
                 automaticUpdater = null;
-                Utils.UpdateAudit("Logged out", GlobalVars.gintUserID);
                 Application.Exit();
             }
         }

@@ -513,7 +513,7 @@ namespace NorlaVio
             }
         }
 
-        private void mnuBrowseLicenses_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
+        private void mnuLicenses_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             // Licences and training are both gated by EMPLOYEE_TRAINING.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.EMPLOYEE_TRAINING) ||
