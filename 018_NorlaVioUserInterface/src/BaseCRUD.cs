@@ -13,6 +13,15 @@ namespace NorlaVio.UserInterface
 		#region "Members"
 
 		protected int recordId;
+		// The editors read and write the record id under these names; each is recordId.
+		protected int u { get { return recordId; } set { recordId = value; } }
+		protected int recordID { get { return recordId; } set { recordId = value; } }
+		protected int RecordID { get { return recordId; } set { recordId = value; } }
+		protected int id { get { return recordId; } set { recordId = value; } }
+		protected int ID { get { return recordId; } set { recordId = value; } }
+		protected int intID { get { return recordId; } set { recordId = value; } }
+		protected int u_ID { get { return recordId; } set { recordId = value; } }
+		protected int KeyFieldValue { get { return recordId; } set { recordId = value; } }
 		protected BusinessEntities.Constants.Permissions readPermission = BusinessEntities.Constants.Permissions.Details;
 		protected BusinessEntities.Constants.Permissions editPermission = BusinessEntities.Constants.Permissions.Update;
 		protected BusinessEntities.Constants.Permissions delPermission = BusinessEntities.Constants.Permissions.Delete;

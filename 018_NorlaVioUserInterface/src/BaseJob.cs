@@ -202,7 +202,7 @@ namespace NorlaVio.UserInterface
         /// The designer's component container. Components added to it are disposed with it.
         /// </summary>
         private System.ComponentModel.IContainer components;
-        private DevExpress.XtraEditors.MemoEdit memoAddress;
+        protected DevExpress.XtraEditors.MemoEdit memoAddress;
         private DevExpress.XtraTab.XtraTabPage xtraTabJobNotes;
         private System.Windows.Forms.Label label15;
         private DevExpress.XtraTab.XtraTabPage xTabJobHistory;
