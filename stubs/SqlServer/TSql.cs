@@ -91,7 +91,8 @@ namespace SqlServerStandIn
 		}
 
 		/// <summary>The schema script's forms: int IDENTITY(1,1) NOT NULL PRIMARY KEY becomes SQLite's rowid key, and
-		/// type lengths words (decimal(18, 4) becomes decimal_18_4) because SQLite's reader drops a declared type's brackets.</summary>
+		/// type lengths words (decimal(18, 4) becomes decimal_18_4) because SQLite's reader drops a declared type's brackets;
+		/// text compares case-insensitively, as under SQL Server's default collation.</summary>
 		public static string TranslateDdl(string statement)
 		{
 			var sb = new StringBuilder();
@@ -100,7 +101,8 @@ namespace SqlServerStandIn
 				if (!s.Code) { sb.Append(s.Text); continue; }
 				string t = Regex.Replace(s.Text, @"\b(?:big)?int\s+IDENTITY\s*\(\s*\d+\s*,\s*\d+\s*\)(?:\s+NOT\s+NULL)?\s+PRIMARY\s+KEY", "INTEGER PRIMARY KEY AUTOINCREMENT", RegexOptions.IgnoreCase);
 				sb.Append(Regex.Replace(t, @"\b(n?varchar|n?char|varbinary|binary|decimal|numeric|float)\s*\(\s*(\d+|max)\s*(?:,\s*(\d+)\s*)?\)",
-					m => m.Groups[1].Value + "_" + m.Groups[2].Value + (m.Groups[3].Success ? "_" + m.Groups[3].Value : ""), RegexOptions.IgnoreCase));
+					m => m.Groups[1].Value + "_" + m.Groups[2].Value + (m.Groups[3].Success ? "_" + m.Groups[3].Value : "")
+						+ (m.Groups[1].Value.ToLowerInvariant().EndsWith("char") ? " COLLATE NOCASE" : ""), RegexOptions.IgnoreCase));
 			}
 			return Translate(sb.ToString(), null, null);
 		}

@@ -1758,7 +1758,8 @@ CREATE TABLE [Operations_Prefs] (
 	[DisplayServices] bit NULL,
 	[DisplaySOPs] bit NULL,
 	[UpdateUser] int NULL,
-	[Updated] datetime NULL
+	[Updated] datetime NULL,
+	[EQPCheckServiceRequirements] bit NULL
 )
 GO
 
@@ -2106,7 +2107,8 @@ CREATE TABLE [Project_Prefs] (
 	[ComplexCalculations] bit NULL,
 	[UseProjectStores] bit NULL,
 	[UpdateUser] nvarchar(255) NULL,
-	[Updated] datetime NULL
+	[Updated] datetime NULL,
+	[GetAssetsFromProjectCharges] bit NULL
 )
 GO
 
@@ -3055,6 +3057,85 @@ CREATE TABLE [Web_Sys] (
 )
 GO
 
+-- CustomerSiteConditions (NorlaVio)
+CREATE TABLE [CustomerSiteConditions] (
+	[ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+	[Description] nvarchar(max) NULL
+)
+GO
+
+-- CustomerTypes (NorlaVio)
+CREATE TABLE [CustomerTypes] (
+	[ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+	[Description] nvarchar(max) NULL
+)
+GO
+
+-- DailyShiftReports (NorlaVio)
+CREATE TABLE [DailyShiftReports] (
+	[ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+	[ReportDate] datetime NULL,
+	[ReportSection] int NULL,
+	[Department] int NULL,
+	[Shift] int NULL,
+	[Crew] nvarchar(255) NULL,
+	[Activity] nvarchar(255) NULL,
+	[SubActivty] nvarchar(255) NULL,
+	[Actual] decimal(18, 4) NULL,
+	[Target] decimal(18, 4) NULL
+)
+GO
+
+-- DailyStockpileReports (NorlaVio)
+CREATE TABLE [DailyStockpileReports] (
+	[ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+	[ReportDate] datetime NULL,
+	[Activity] nvarchar(255) NULL,
+	[Stockpile] nvarchar(255) NULL,
+	[Amount] int NULL
+)
+GO
+
+-- PreStarts (NorlaVio)
+CREATE TABLE [PreStarts] (
+	[ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+	[EquipmentID] int NULL,
+	[AssetTypeID] int NULL,
+	[PreStartDate] datetime NULL,
+	[Operator] int NULL,
+	[FormNum] nvarchar(255) NULL,
+	[EquipHours] decimal(18, 4) NULL,
+	[EquipKlms] decimal(18, 4) NULL,
+	[FuelUsed] decimal(18, 4) NULL,
+	[ProjectID] int NULL,
+	[JobID] int NULL,
+	[Notes] nvarchar(max) NULL
+)
+GO
+
+-- ProductCategorys (NorlaVio)
+CREATE TABLE [ProductCategorys] (
+	[ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+	[ParentID] int NULL,
+	[WebID] int NULL,
+	[Description] nvarchar(max) NULL,
+	[Name] nvarchar(255) NULL,
+	[Display] bit NULL,
+	[DisplayWeb] bit NULL,
+	[CategoryPic] varbinary(max) NULL
+)
+GO
+
+-- Tips (NorlaVio)
+CREATE TABLE [Tips] (
+	[ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+	[Active] bit NULL,
+	[Shown] bit NULL,
+	[Title] nvarchar(255) NULL,
+	[Details] nvarchar(max) NULL
+)
+GO
+
 -- Settings rows (ID 1), from the entities' defaults
 
 INSERT INTO [Account_Prefs] ([Active], [UseArrow], [UseMYOB], [UseQuicken], [UseXero], [FlagExportedAsPaid], [Licenses], [EnforceCreditHold])
@@ -3101,16 +3182,16 @@ INSERT INTO [NorlaVio_Sys] ([SystemName], [Company], [TradingAs], [ABN], [Custom
 VALUES (NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 0)
 GO
 
-INSERT INTO [Operations_Prefs] ([Organisation], [TradingAs], [LastTimesheetNum], [LastTimesheetDate], [TimesheetPrefix], [AutoTimesheetNum], [AutoTimesheetEmail], [TimesheetEveryChange], [TimesheetClientNotif], [TimesheetCustNotif], [TimesheetSuperNotif], [TimesheetNotificationEmails], [TimesheetForm], [ShiftHours], [ShiftMaxHours], [OrdinaryHours], [OverTime1], [OverTime2], [OverTimePaid], [LastPrestartNum], [LastPrestartDate], [PrestartPrefix], [AutoPrestartNum], [AutoPrestartEmail], [PrestartEveryChange], [PrestartClientNotif], [PrestartCustNotif], [PrestartSuperNotif], [PrestartNotificationEmails], [PrestartForm], [LastIncidentNum], [LastIncidentDate], [IncidentPrefix], [AutoIncidentNum], [AutoIncidentEmail], [IncidentEveryChange], [IncidentClientNotif], [IncidentCustNotif], [IncidentSuperNotif], [IncidentNotificationEmails], [IncidentForm], [DisplayATM], [DisplayInspections], [DisplayCertifications], [DisplayLicenses], [DisplayProjects], [DisplaySafety], [DisplayServices], [DisplaySOPs], [UpdateUser], [Updated])
-VALUES (0, '', '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, 0.0, 0.0, 0.0, 0.0, 0.0, 0, '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, NULL)
+INSERT INTO [Operations_Prefs] ([Organisation], [TradingAs], [LastTimesheetNum], [LastTimesheetDate], [TimesheetPrefix], [AutoTimesheetNum], [AutoTimesheetEmail], [TimesheetEveryChange], [TimesheetClientNotif], [TimesheetCustNotif], [TimesheetSuperNotif], [TimesheetNotificationEmails], [TimesheetForm], [ShiftHours], [ShiftMaxHours], [OrdinaryHours], [OverTime1], [OverTime2], [OverTimePaid], [LastPrestartNum], [LastPrestartDate], [PrestartPrefix], [AutoPrestartNum], [AutoPrestartEmail], [PrestartEveryChange], [PrestartClientNotif], [PrestartCustNotif], [PrestartSuperNotif], [PrestartNotificationEmails], [PrestartForm], [LastIncidentNum], [LastIncidentDate], [IncidentPrefix], [AutoIncidentNum], [AutoIncidentEmail], [IncidentEveryChange], [IncidentClientNotif], [IncidentCustNotif], [IncidentSuperNotif], [IncidentNotificationEmails], [IncidentForm], [DisplayATM], [DisplayInspections], [DisplayCertifications], [DisplayLicenses], [DisplayProjects], [DisplaySafety], [DisplayServices], [DisplaySOPs], [UpdateUser], [Updated], [EQPCheckServiceRequirements])
+VALUES (0, '', '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, 0.0, 0.0, 0.0, 0.0, 0.0, 0, '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, NULL, 0)
 GO
 
 INSERT INTO [Phone_Prefs] ([AutoEmail], [EmailToCustomer], [EmailToReferred], [EnforceQA], [NotificationEmails])
 VALUES (0, 0, 0, 0, '')
 GO
 
-INSERT INTO [Project_Prefs] ([TradingAs], [LastProjectNum], [LastProjectDate], [ProjectPrefix], [AutoProjectNum], [AutoEmail], [EveryChange], [ClientNotif], [CustNotif], [SuperNotif], [NotificationEmails], [ProjectConditions], [ProjectForm], [ComplexCalculations], [UseProjectStores], [UpdateUser], [Updated])
-VALUES ('', '', NULL, '', 0, 0, 0, 0, 0, 0, '', '', 0, 0, 0, '', NULL)
+INSERT INTO [Project_Prefs] ([TradingAs], [LastProjectNum], [LastProjectDate], [ProjectPrefix], [AutoProjectNum], [AutoEmail], [EveryChange], [ClientNotif], [CustNotif], [SuperNotif], [NotificationEmails], [ProjectConditions], [ProjectForm], [ComplexCalculations], [UseProjectStores], [UpdateUser], [Updated], [GetAssetsFromProjectCharges])
+VALUES ('', '', NULL, '', 0, 0, 0, 0, 0, 0, '', '', 0, 0, 0, '', NULL, 0)
 GO
 
 INSERT INTO [Quote_Prefs] ([Organisation], [LastQuoteNum], [LastQuoteDate], [QuotePrefix], [AutoQuoteNum], [AutoQuoteEmail], [QuoteEveryChange], [QuoteCustNotif], [QuoteSuperNotif], [QuoteNotificationEmails], [QuoteForm], [DefaultAdminPercentage], [DefaultMarginPercentage], [MarginOnCOGSOnly])
