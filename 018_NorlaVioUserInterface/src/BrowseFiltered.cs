@@ -115,7 +115,7 @@ namespace NorlaVio.UserInterface
 
         protected override IList Find()
         {
-            return BLL.Tasks.FindBy(jobTasks ? TaskFields.JobID : TaskFields.ProjectID, ">", 0);
+            return BLL.Tasks.FindBy(jobTasks ? TaskFields.JobID : TaskFields.ProjectID, ">", (object)0);
         }
 
         protected override Form CreateEditor(int id)
@@ -151,9 +151,9 @@ namespace NorlaVio.UserInterface
             {
                 case "A":
                 case "EQUIPMENT":
-                    return BLL.Certifications.FindBy(CertificationFields.AssetID, ">", 0);
+                    return BLL.Certifications.FindBy(CertificationFields.AssetID, ">", (object)0);
                 case "E":
-                    return BLL.Certifications.FindBy(CertificationFields.EmployeeID, ">", 0);
+                    return BLL.Certifications.FindBy(CertificationFields.EmployeeID, ">", (object)0);
                 default:
                     return BLL.Certifications.Find();
             }

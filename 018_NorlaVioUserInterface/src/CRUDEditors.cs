@@ -273,7 +273,7 @@ namespace NorlaVio.UserInterface
         }
     }
 
-    /// <summary>One activity line of a timesheet; the total time and distance are worked out on save.</summary>
+    /// <summary>One activity line of a timesheet.</summary>
     public class CRUDTimeSheetActivity : CRUDRecord<BE.TimeSheetActivity>
     {
         private readonly BaseCRUD callingForm;
@@ -320,13 +320,6 @@ namespace NorlaVio.UserInterface
             AddField("DistanceStart");
             AddField("DistanceEnd");
             AddField("Cost");
-        }
-
-        protected override void GetDataFromControls()
-        {
-            base.GetDataFromControls();
-            Record.TotalTime = Record.TimeEnd > Record.TimeStart ? (Record.TimeEnd - Record.TimeStart).TotalHours : 0;
-            Record.TotalDistance = Record.DistanceEnd - Record.DistanceStart;
         }
 
         protected override void Save()

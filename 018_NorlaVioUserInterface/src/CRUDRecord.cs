@@ -38,6 +38,9 @@ namespace NorlaVio.UserInterface
 
         private T record;
 
+        /// <summary>The entity's key property.</summary>
+        protected string keyProperty = "ID";
+
         /// <summary>Applied to a new record before it is shown, e.g. the owner the caller passed.</summary>
         protected Action<T> Defaults;
 
@@ -72,7 +75,7 @@ namespace NorlaVio.UserInterface
 
         protected int RecordID
         {
-            get { return Convert.ToInt32(typeof(T).GetProperty("ID").GetValue(Record, null)); }
+            get { return Convert.ToInt32(typeof(T).GetProperty(keyProperty).GetValue(Record, null)); }
         }
 
         #region Building the form
