@@ -105,6 +105,7 @@ namespace NorlaVio.BusinessEntities
       private bool _DisplaySafety;
       private bool _DisplayServices;
       private bool _DisplaySOPs;
+      private bool _EQPCheckServiceRequirements;
       /// <summary>
       /// UpdateUser defaults to 0 and Updated to DateTime.MinValue until a caller records a change;
       /// neither is set automatically by this class.
@@ -372,6 +373,12 @@ namespace NorlaVio.BusinessEntities
       {
          get { return _DisplaySOPs; }
          set { _DisplaySOPs = value; }
+      }
+
+      public bool EQPCheckServiceRequirements
+      {
+         get { return _EQPCheckServiceRequirements; }
+         set { _EQPCheckServiceRequirements = value; }
       }
       public int UpdateUser
       {

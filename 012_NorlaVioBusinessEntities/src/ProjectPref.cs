@@ -39,6 +39,7 @@ namespace NorlaVio.BusinessEntities
         private int _ProjectForm = 0;
         private bool _ComplexCalculations = false;
         private bool _UseProjectStores = false;
+        private bool _GetAssetsFromProjectCharges = false;
         /// <summary>
         /// UpdateUser and Updated are plain fields; nothing here sets them automatically on change.
         /// </summary>
@@ -129,6 +130,12 @@ namespace NorlaVio.BusinessEntities
         {
             get { return _UseProjectStores; }
             set { _UseProjectStores = value; }
+        }
+
+        public bool GetAssetsFromProjectCharges
+        {
+            get { return _GetAssetsFromProjectCharges; }
+            set { _GetAssetsFromProjectCharges = value; }
         }
         public string UpdateUser
         {

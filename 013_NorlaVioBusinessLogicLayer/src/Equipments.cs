@@ -219,7 +219,7 @@ namespace NorlaVio.BusinessLogicLayer
             else
             {
                 // Every timesheet booked against this asset is scanned.
-                List<TimeSheet> timesheets = TimeSheets.FindBy(norlavio.Constants.TimeSheetFields.EquipID, intID);
+                List<TimeSheet> timesheets = TimeSheets.FindBy(norlavio.Constants.TimeSheetFields.EquipmentUsedID, intID);
                 // Loop through each TimeSheet, find the value of the Hr by multiplying hours with Asset charge
                 foreach (TimeSheet myTimesheet in timesheets)
                 {
@@ -344,7 +344,7 @@ namespace NorlaVio.BusinessLogicLayer
 
             // Cost Totals can be worked out by walking through the Jobs and Purchase Orders
             decimal decInvoiceTotal = 0.0M;
-            List<Job> theJobs = Jobs.FindBy(norlavio.Constants.JobFields.EquipID, intID);
+            List<Job> theJobs = Jobs.FindBy(norlavio.Constants.JobFields.SerialNum, intID);
             foreach (Job theJob in theJobs)
             {
                 // decInvoiceTotal is handed in by ref and added after each call. The cost
@@ -355,7 +355,7 @@ namespace NorlaVio.BusinessLogicLayer
 
             // Only purchase orders with JobID 0 are walked here. Orders tied to a job are left to
             // the job totals above.
-            List<PurchaseOrder> thePOs = PurchaseOrders.FindBy(norlavio.Constants.PurchaseOrderFields.EquipID, "=", intID, norlavio.Constants.PurchaseOrderFields.JobID, "=", 0);
+            List<PurchaseOrder> thePOs = PurchaseOrders.FindBy(norlavio.Constants.PurchaseOrderFields.EquipmentID, "=", intID, norlavio.Constants.PurchaseOrderFields.JobID, "=", 0);
             List<SupplierInvoice> theAPs;
             List<SupplierInvoiceItem> theAPItems;
             StockItem myStock;
@@ -425,19 +425,19 @@ namespace NorlaVio.BusinessLogicLayer
                             newJob.ClientID = 0;
 
                             // We need to find the "PST" job type
-                            List<JobType> jobtypes = JobTypes.FindBy(norlavio.Constants.JobTypeFields.Code, "PST");
+                            List<JobType> jobtypes = JobTypes.FindBy(norlavio.Constants.JobTypeFields.TypeCode, "PST");
                             // Takes the first match. If no "PST" job type, "Normal" response or
                             // "!!!" status exists, indexing the empty list throws.
                             newJob.JobType = jobtypes[0].ID;
 
                             // We need to find the "Normal" Job response
-                            List<JobResponse> theRespTable = JobResponses.FindBy(norlavio.Constants.JobResponseFields.Description, "Normal");
+                            List<JobResponse> theRespTable = JobResponses.FindBy(norlavio.Constants.JobResponseFields.ResponseName, "Normal");
                             newJob.Response = theRespTable[0].ID;
 
                             // Our Raised status code
                             string strRaisedStatus = "!!!";
                             // We need to find the "Raised" Job Status
-                            List<norlavio.JobStatuses> theStatusTable = JobStatuses.FindBy(norlavio.Constants.JobStatusesFields.Code, strRaisedStatus);
+                            List<norlavio.JobStatuses> theStatusTable = JobStatuses.FindBy(norlavio.Constants.JobStatusesFields.StatusCode, strRaisedStatus);
                             newJob.JobStatus = theStatusTable[0].ID;
 
                             // The job is saved before its parts are built, because each part takes
@@ -464,9 +464,9 @@ namespace NorlaVio.BusinessLogicLayer
 
 
                                         // Takes the first serial for the stock item whose
-                                        // remaining amount is not zero. With none, the part is
+                                        // used amount is zero. With none, the part is
                                         // saved without a serial.
-                                        List<StockSerial> serials = StockSerials.FindBy(norlavio.Constants.StockSerialFields.StockItemID, "=", theStock.ID, norlavio.Constants.StockSerialFields.AmountRemaining, "!=", 0);
+                                        List<StockSerial> serials = StockSerials.FindBy(norlavio.Constants.StockSerialFields.StockItemID, "=", theStock.ID, norlavio.Constants.StockSerialFields.AmountUsed, "=", 0);
                                         if (serials.Count > 0)
                                         {
                                             StockSerial serial = serials[0];
@@ -610,7 +610,7 @@ namespace NorlaVio.BusinessLogicLayer
             int nTotalDays = 0;
 
             // Records come sorted by pre-start date. Only the first and last entries are used.
-            List<PreStart> myPreStarts = PreStarts.FindBy(norlavio.Constants.PreStartFields.EquipID, assetID, norlavio.Constants.PreStartFields.PreStartDate);
+            List<PreStart> myPreStarts = PreStarts.FindBy(norlavio.Constants.PreStartFields.EquipmentID, assetID, norlavio.Constants.PreStartFields.PreStartDate);
             if (myPreStarts.Count > 0)
             {
                 int nCount = myPreStarts.Count;
@@ -739,7 +739,7 @@ namespace NorlaVio.BusinessLogicLayer
                     {
                         // With no equipment type, the preference's default cycle is used. This
                         // path has no comparison against ServiceDate.
-                        dtServiceDate = asset.LastServiced.AddDays(Convert.ToInt32(Equipment_Prefs.GetField(norlavio.Constants.Equipment_PrefFields.NewServiceCycleDays)));
+                        dtServiceDate = asset.LastServiced.AddDays(Convert.ToInt32(Equipment_Prefs.GetField(norlavio.Constants.Equipment_PrefFields.DefaultServiceInterval)));
                     }
                 }
                 eType = null;

@@ -88,7 +88,7 @@ namespace NorlaVio.BusinessLogicLayer
 		{
 			int nID = 0;
 
-			List<NorlaVio.BusinessEntities.JobCauses> l = JobCauses.FindBy(Constants.JobCauseFields.JobCause, (object)sCause);
+			List<NorlaVio.BusinessEntities.JobCauses> l = JobCauses.FindBy(Constants.JobCauseFields.Description, (object)sCause);
 			if (l.Count > 0)
 			{
 				// If several rows match, the first one in the order the data layer returns wins.

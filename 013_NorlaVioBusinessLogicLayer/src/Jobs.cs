@@ -102,10 +102,10 @@ namespace NorlaVio.BusinessLogicLayer
             List<PurchaseOrder> colPO = PurchaseOrders.FindBy(PurchaseOrderFields.JobID, intID);
             foreach (PurchaseOrder po in colPO)
             {
-                List<SupplierInvoice> colSI = SupplierInvoices.FindBy(SupplierInvoiceFields.PurchOrderID, po.ID);
+                List<SupplierInvoice> colSI = SupplierInvoices.FindBy(SupplierInvoiceFields.PurchaseOrderID, po.ID);
                 foreach (SupplierInvoice si in colSI)
                 {
-                    List<SupplierInvoiceItem> colSII = SupplierInvoiceItems.FindBy(SupplierInvoiceItemFields.SupplierInvoiceID, si.ID);
+                    List<SupplierInvoiceItem> colSII = SupplierInvoiceItems.FindBy(SupplierInvoiceItemFields.InvoiceID, si.ID);
                     // The tally is rebuilt for each supplier invoice, with one row per invoice
                     // item plus one spare row. Column 0 holds the stock item ID and column 1 holds
                     // the quantity delivered.

@@ -42,8 +42,7 @@ namespace NorlaVio.BusinessLogicLayer
 		}
 
 		/// <summary>
-		/// Saves one market type. An existing ID is updated and any other ID goes through Upsert.
-		/// Unlike the other Save methods, Upsert here takes the value without ref.
+		/// Saves one market type. An existing ID is updated and any other ID goes through Insert.
 		/// </summary>
 		public static bool Save(ref MarketType markettype)
 		{
@@ -56,7 +55,7 @@ namespace NorlaVio.BusinessLogicLayer
             }
             else
             {
-                result = NorlaVio.DataAccessLayer.MarketTypes.Upsert(markettype);
+                result = NorlaVio.DataAccessLayer.MarketTypes.Insert(ref markettype);
             }
 			return result;
 		}

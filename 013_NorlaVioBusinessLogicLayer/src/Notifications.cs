@@ -314,8 +314,8 @@ namespace NorlaVio.BusinessLogicLayer
                 //attempt to send the message via the internet
                 System.Net.Mail.SmtpClient SMTPSend = new System.Net.Mail.SmtpClient();
 
-                SMTPSend.Host = Comms_Prefs.GetField(Constants.Comms_PrefFields.EmailServer).ToString();
-                senderALias = Comms_Prefs.GetField(Constants.Comms_PrefFields.EmailFrom).ToString();
+                SMTPSend.Host = Comms_Prefs.GetField(Constants.Comms_PrefFields.SMTPServer).ToString();
+                senderALias = Comms_Prefs.GetField(Constants.Comms_PrefFields.SenderEmail).ToString();
 
                 System.Net.Mail.MailAddress from = new System.Net.Mail.MailAddress(senderALias, "NorlaVio");
                 System.Net.Mail.MailMessage SingleMailMessage = new System.Net.Mail.MailMessage();
@@ -342,9 +342,9 @@ namespace NorlaVio.BusinessLogicLayer
                 SingleMailMessage.Body = email.Message;
 
                 //Add in BCC for Email Option
-                if (!string.IsNullOrEmpty(Comms_Prefs.GetField(Constants.Comms_PrefFields.EmailBCC).ToString()))
+                if (!string.IsNullOrEmpty(Comms_Prefs.GetField(Constants.Comms_PrefFields.BCCEmail).ToString()))
                 {
-                    SingleMailMessage.Bcc.Add(Comms_Prefs.GetField(Constants.Comms_PrefFields.EmailBCC).ToString());
+                    SingleMailMessage.Bcc.Add(Comms_Prefs.GetField(Constants.Comms_PrefFields.BCCEmail).ToString());
                 }
 
                 //if we have an attachment

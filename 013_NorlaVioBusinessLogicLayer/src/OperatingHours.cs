@@ -35,7 +35,7 @@ namespace NorlaVio.BusinessLogicLayer {
 		}
 		/// <summary>
 		/// Updates when a row with this ID already exists, otherwise upserts. The caller's variable
-		/// is passed by ref, so Upsert may replace it.
+		/// is passed by ref, so Insert may replace it.
 		/// </summary>
 		public static bool Save(ref OperatingHour operatinghour) {
 			var i = false;
@@ -45,7 +45,7 @@ namespace NorlaVio.BusinessLogicLayer {
 				i = NorlaVio.DataAccessLayer.OperatingHours.Update(operatinghour);
 			} else
                 {
-				i = NorlaVio.DataAccessLayer.OperatingHours.Upsert(ref operatinghour);
+				i = NorlaVio.DataAccessLayer.OperatingHours.Insert(ref operatinghour);
 				}
 			return i;
 		}

@@ -41,7 +41,7 @@ namespace NorlaVio.BusinessLogicLayer {
             {
                 // Passed by ref so the data layer can reassign the caller's header, for example
                 // after an insert.
-                i = NorlaVio.DataAccessLayer.OperatingHoursHeaders.Upsert(ref operatinghoursheader);
+                i = NorlaVio.DataAccessLayer.OperatingHoursHeaders.Insert(ref operatinghoursheader);
 				}
 			return i;
 		}

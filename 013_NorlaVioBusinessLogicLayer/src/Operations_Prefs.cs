@@ -228,6 +228,9 @@ namespace NorlaVio.BusinessLogicLayer
                 case Constants.Operations_PrefsFields.DisplaySOPs:
                     retval = oper_pref.DisplaySOPs;
                     break;
+                case Constants.Operations_PrefsFields.EQPCheckServiceRequirements:
+                    retval = oper_pref.EQPCheckServiceRequirements;
+                    break;
                 case Constants.Operations_PrefsFields.UpdateUser:
                     retval = oper_pref.UpdateUser;
                     break;

@@ -28,7 +28,7 @@ namespace NorlaVio.BusinessLogicLayer {
 			return NorlaVio.DataAccessLayer.Opportunitys.SelectBy(fieldName, operatorType, value, sortField);
 		}
 		/// <summary>
-		/// Chooses between Update and Upsert by looking up the ID first. The lookup and the write
+		/// Chooses between Update and Insert by looking up the ID first. The lookup and the write
 		/// are two separate calls.
 		/// </summary>
 		public static bool Save(ref Opportunity opportunity) {
@@ -40,7 +40,7 @@ namespace NorlaVio.BusinessLogicLayer {
 			else
             {
                 // By ref, so any object the data layer assigns comes back to the caller.
-                i = NorlaVio.DataAccessLayer.Opportunitys.Upsert(ref opportunity);
+                i = NorlaVio.DataAccessLayer.Opportunitys.Insert(ref opportunity);
 				}
 			return i;
 		}

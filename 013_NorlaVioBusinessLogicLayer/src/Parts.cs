@@ -27,7 +27,7 @@ namespace NorlaVio.BusinessLogicLayer {
 			return NorlaVio.DataAccessLayer.Parts.SelectBy(fieldName, operatorType, value, sortField);
 		}
 		/// <summary>
-		/// An existing ID leads to Update, anything else to Upsert by ref. The returned bool comes
+		/// An existing ID leads to Update, anything else to Insert by ref. The returned bool comes
 		/// straight from the data layer.
 		/// </summary>
 		public static bool Save(ref Part part) {
@@ -38,7 +38,7 @@ namespace NorlaVio.BusinessLogicLayer {
 			}
 			else
             {
-                i = NorlaVio.DataAccessLayer.Parts.Upsert(ref part);
+                i = NorlaVio.DataAccessLayer.Parts.Insert(ref part);
 				}
 			return i;
 		}

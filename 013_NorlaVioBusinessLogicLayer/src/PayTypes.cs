@@ -78,7 +78,7 @@ namespace NorlaVio.BusinessLogicLayer
             }
             else
             {
-                i = NorlaVio.DataAccessLayer.PayTypes.Upsert(ref paytype);
+                i = NorlaVio.DataAccessLayer.PayTypes.Insert(ref paytype);
             }
             return i;
         }
@@ -107,7 +107,7 @@ namespace NorlaVio.BusinessLogicLayer
             // Any field not listed here leaves the result as null.
             switch (fieldName)
             {
-                case PayTypeFields.Id:
+                case PayTypeFields.ID:
                     returnValue = item.ID;
                     break;
                 case PayTypeFields.Description:

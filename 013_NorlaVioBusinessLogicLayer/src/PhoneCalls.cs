@@ -71,7 +71,7 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Looks up the ID first, then chooses between Update and Upsert by ref. The call is
+        /// Looks up the ID first, then chooses between Update and Insert by ref. The call is
         /// updated only when a row is found.
         /// </summary>
         public static bool Save(ref PhoneCall phonecalls)
@@ -83,7 +83,7 @@ namespace NorlaVio.BusinessLogicLayer
             }
             else
             {
-                i = NorlaVio.DataAccessLayer.PhoneCalls.Upsert(ref phonecalls);
+                i = NorlaVio.DataAccessLayer.PhoneCalls.Insert(ref phonecalls);
             }
             return i;
         }
@@ -113,7 +113,7 @@ namespace NorlaVio.BusinessLogicLayer
             // needs its own case here.
             switch (fieldName)
             {
-                case PhoneCallsFields.Id:
+                case PhoneCallsFields.ID:
                     returnValue = item.ID;
                     break;
                 case PhoneCallsFields.CallDate:
@@ -147,7 +147,7 @@ namespace NorlaVio.BusinessLogicLayer
                     returnValue = item.CallNotes;
                     break;
                 // The enum member is JobId, while the entity property is JobID.
-                case PhoneCallsFields.JobId:
+                case PhoneCallsFields.JobID:
                     returnValue = item.JobID;
                     break;
             }

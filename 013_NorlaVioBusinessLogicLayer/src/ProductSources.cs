@@ -41,7 +41,7 @@ namespace NorlaVio.BusinessLogicLayer
 		}
 
 		/// <summary>
-		/// Chooses Update when the ID already exists and Upsert by ref otherwise. Returns the data
+		/// Chooses Update when the ID already exists and Insert by ref otherwise. Returns the data
 		/// layer's success flag unchanged.
 		/// </summary>
 		public static bool Save(ref ProductSource productsource)
@@ -53,7 +53,7 @@ namespace NorlaVio.BusinessLogicLayer
             }
             else
             {
-                result = NorlaVio.DataAccessLayer.ProductSources.Upsert(ref productsource);
+                result = NorlaVio.DataAccessLayer.ProductSources.Insert(ref productsource);
             }
 			return result;
 		}

@@ -41,7 +41,7 @@ namespace NorlaVio.BusinessLogicLayer
 		}
 
 		/// <summary>
-		/// An existing ID leads to Update and any other ID to Upsert by ref. The lookup and the
+		/// An existing ID leads to Update and any other ID to Insert by ref. The lookup and the
 		/// write are separate calls.
 		/// </summary>
 		public static bool Save(ref ProductType producttype)
@@ -53,7 +53,7 @@ namespace NorlaVio.BusinessLogicLayer
             }
             else
             {
-                result = NorlaVio.DataAccessLayer.ProductTypes.Upsert(ref producttype);
+                result = NorlaVio.DataAccessLayer.ProductTypes.Insert(ref producttype);
             }
 			return result;
 		}

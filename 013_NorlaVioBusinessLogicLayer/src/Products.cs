@@ -53,7 +53,7 @@ namespace NorlaVio.BusinessLogicLayer
             }
             else
             {
-                result = NorlaVio.DataAccessLayer.Products.Upsert(ref product);
+                result = NorlaVio.DataAccessLayer.Products.Insert(ref product);
             }
 			return result;
 		}

@@ -94,7 +94,7 @@ namespace NorlaVio.BusinessLogicLayer
                 // ActivityID is looked up as a project charge rate ID, and the rate's name is used
                 // to find the matching rate on the target project.
                 ProjectChargeRate rateorig = ProjectChargeRates.FindByID(formula.ActivityID);
-                List<ProjectChargeRate> ratenew = ProjectChargeRates.FindBy(ProjectChargeRateFields.ProjectID, "=", CopyTo, ProjectChargeRateFields.Name, "=", rateorig.RateName);
+                List<ProjectChargeRate> ratenew = ProjectChargeRates.FindBy(ProjectChargeRateFields.ProjectID, "=", CopyTo, ProjectChargeRateFields.RateName, "=", rateorig.RateName);
                 // With no rate of that name on the target project, the formula keeps the source
                 // project's ActivityID.
                 if (ratenew.Count > 0)

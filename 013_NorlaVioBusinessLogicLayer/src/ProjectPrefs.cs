@@ -184,6 +184,9 @@ namespace NorlaVio.BusinessLogicLayer
                 case ProjectPrefFields.UseProjectStores:
                     result = pref.UseProjectStores;
                     break;
+                case ProjectPrefFields.GetAssetsFromProjectCharges:
+                    result = pref.GetAssetsFromProjectCharges;
+                    break;
 
                 case ProjectPrefFields.UpdateUser:
                     result = pref.UpdateUser;

@@ -160,7 +160,7 @@ namespace NorlaVio.BusinessLogicLayer
                     List<TimeSheetActivity> tsActivities = TimeSheetActivitys.FindBy(TimeSheetActivityFields.TimeSheetID, t.ID);
                     List<ProjectFormulae> projForms = ProjectFormulaes.FindBy(ProjectFormulaeFields.ProjectID, intID);
 
-                    if (Convert.ToBoolean(ProjectPrefs.GetField(ProjectPrefFields.UseFormulas)))
+                    if (Convert.ToBoolean(ProjectPrefs.GetField(ProjectPrefFields.ComplexCalculations)))
                     {
                         if (tsActivities.Count > 0 && projForms.Count > 0)
                         {
@@ -220,7 +220,7 @@ namespace NorlaVio.BusinessLogicLayer
                                                 fieldName = fieldName.Substring(1, fieldName.Length - 2);
 
                                                 //Send to ProjectChargeRates
-                                                pcrs = ProjectChargeRates.FindBy(ProjectChargeRateFields.ActivityName, fieldName);
+                                                pcrs = ProjectChargeRates.FindBy(ProjectChargeRateFields.RateName, fieldName);
 
                                                 if (pcrs.Count > 0)
                                                 {
@@ -301,7 +301,7 @@ namespace NorlaVio.BusinessLogicLayer
                                                 fieldName = fieldName.Substring(1, fieldName.Length - 2);
 
                                                 //Send to ProjectChargeRates
-                                                pcrs = ProjectChargeRates.FindBy(ProjectChargeRateFields.ActivityName, fieldName);
+                                                pcrs = ProjectChargeRates.FindBy(ProjectChargeRateFields.RateName, fieldName);
 
                                                 if (pcrs.Count > 0)
                                                 {
@@ -447,7 +447,7 @@ namespace NorlaVio.BusinessLogicLayer
 
                 foreach (SupplierInvoice siObj in stInvs)
                 {
-                    List<SupplierInvoiceItem> stInvIts = SupplierInvoiceItems.FindBy(SupplierInvoiceItemFields.StockInvoiceID, siObj.ID);
+                    List<SupplierInvoiceItem> stInvIts = SupplierInvoiceItems.FindBy(SupplierInvoiceItemFields.InvoiceID, siObj.ID);
 
                     foreach (SupplierInvoiceItem siiObj in stInvIts)
                     {
@@ -518,7 +518,7 @@ namespace NorlaVio.BusinessLogicLayer
         {
             decimal decTotal = 0;
 
-            List<TimeSheetActivity> tsas = TimeSheetActivitys.FindBy(TimeSheetActivityFields.ChargeItemID, equipID);
+            List<TimeSheetActivity> tsas = TimeSheetActivitys.FindBy(TimeSheetActivityFields.EquipmentID, equipID);
 
             if (tsas.Count > 0)
             {
@@ -568,7 +568,7 @@ namespace NorlaVio.BusinessLogicLayer
         private static decimal CalculateEmployeeLabourCharges(int empID, int projLabourRate, decimal hoursWorked, ref decimal decLabourTotal)
         {
 
-            List<EmployeeChargeRate> empRates = EmployeeChargeRates.Find();
+            List<BusinessEntities.EmployeeChargeRate> empRates = EmployeeChargeRates.Find();
 
             Employee chargedEmp = Employees.FindByID(empID);
 

@@ -1,7 +1,6 @@
 using System;
 using System.Collections.Generic;
 using System.Xml.Serialization;
-using NorlaVio.BusinessEntities.Constants.Delegates;
 using NorlaVio.BusinessEntities.Constants;
 using NorlaVio.BusinessEntities;
 using DAL = NorlaVio.DataAccessLayer;

@@ -150,8 +150,8 @@ namespace NorlaVio.BusinessLogicLayer
                 case Constants.WAP_SysFields.TimesheetImportFolder:
                     result = wap_sy.TimesheetImportFolder;
                     break;
-                case Constants.WAP_SysFields.AssetImportFolder:
-                    result = wap_sy.JobImportFolder;
+                case Constants.WAP_SysFields.JobAdjustImportFolder:
+                    result = wap_sy.JobAdjustImportFolder;
                     break;
                 case Constants.WAP_SysFields.OtherImportFolder:
                     result = wap_sy.OtherImportFolder;

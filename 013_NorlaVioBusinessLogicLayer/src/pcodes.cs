@@ -42,7 +42,7 @@ namespace NorlaVio.BusinessLogicLayer
 
 		/// <summary>
 		/// Looks up by ID first, then updates an existing row or upserts a new one. The ref lets
-		/// Upsert reassign the caller's value.
+		/// Insert reassign the caller's value.
 		/// </summary>
 		public static bool Save(ref pcode pcode)
 		{
@@ -53,7 +53,7 @@ namespace NorlaVio.BusinessLogicLayer
             }
             else
             {
-                result = NorlaVio.DataAccessLayer.pcodes.Upsert(ref pcode);
+                result = NorlaVio.DataAccessLayer.pcodes.Insert(ref pcode);
             }
 			return result;
 		}

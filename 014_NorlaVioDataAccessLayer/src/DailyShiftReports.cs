@@ -121,6 +121,25 @@ namespace NorlaVio.DataAccessLayer
 			return LoadObjects(dailyshiftreports);
 		}
 
+		public static List<DailyShiftReport> SelectBy(DailyShiftReportFields fieldName1, object value1, DailyShiftReportFields fieldName2, object value2)
+		{	
+			List<DailyShiftReport> dailyshiftreports = new List<DailyShiftReport>();
+			using (IDbConnection conn = DataConnection.Connection())
+			{
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " = @value1 AND " + fieldName2.ToString() + " = @value2";
+				IDbCommand comm = DataConnection.Command(conn, sql);
+				AddParameter(comm, "@value1", value1);
+				AddParameter(comm, "@value2", value2);
+				conn.Open();
+				IDataReader reader = comm.ExecuteReader();
+				while (reader.Read()) 
+				{
+					dailyshiftreports.Add(ToObject(reader));
+				}
+			}
+			return LoadObjects(dailyshiftreports);
+		}
+
 		public static List<DailyShiftReport> SelectBy(DailyShiftReportFields fieldName1, string operatorType1, object value1, DailyShiftReportFields fieldName2, string operatorType2, object value2)
 		{	
 			List<DailyShiftReport> dailyshiftreports = new List<DailyShiftReport>();

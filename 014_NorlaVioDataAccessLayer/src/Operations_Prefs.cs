@@ -77,6 +77,7 @@ namespace NorlaVio.DataAccessLayer
         private static string _DisplaySafety = "DisplaySafety";
         private static string _DisplayServices = "DisplayServices";
         private static string _DisplaySOPs = "DisplaySOPs";
+        private static string _EQPCheckServiceRequirements = "EQPCheckServiceRequirements";
 
         private static string _UpdateUser = "UpdateUser";
         private static string _Updated = "Updated";
@@ -467,6 +468,7 @@ namespace NorlaVio.DataAccessLayer
                              + _DisplayCertifications + ", " 
                              + _DisplayLicenses + ", " 
                              + _DisplaySOPs + ", "
+                             + _EQPCheckServiceRequirements + ", "
                              + _DisplayATM + ", "
                              + _DisplaySafety + ", "
                              + _DisplayProjects + ", "
@@ -476,7 +478,7 @@ namespace NorlaVio.DataAccessLayer
                                 VALUES (@Organisation, @TradingAs, @LastTimesheetNum, @LastTimesheetDate, @TimesheetPrefix, @AutoTimesheetNum, @AutoTimesheetEmail, @TimesheetEveryChange, @TimesheetClientNotif, @TimesheetCustNotif, @TimesheetSuperNotif, @TimesheetNotificationEmails, @TimesheetForm, 
                                 @ShiftHours, @ShiftMaxHours, @OrdinaryHours, @OverTime1, @OverTime2, @OverTimePaid, @LastPrestartNum, @LastPrestartDate, @PrestartPrefix, @AutoPrestartNum, @AutoPrestartEmail, @PrestartEveryChange, @PrestartClientNotif, @PrestartCustNotif, @PrestartSuperNotif, @PrestartNotificationEmails, @PrestartForm, 
                                 @LastIncidentNum, @LastIncidentDate, @IncidentPrefix, @AutoIncidentNum, @AutoIncidentEmail, @IncidentEveryChange, @IncidentClientNotif, @IncidentCustNotif, @IncidentSuperNotif, @IncidentNotificationEmails, @IncidentForm,
-                                @DisplayInspections, @DisplayCertifications, @DisplayLicenses, @DisplaySOPs, @DisplayATM, @DisplaySafety, @DisplayProjects, @DisplayServices, @UpdateUser, @Updated)"
+                                @DisplayInspections, @DisplayCertifications, @DisplayLicenses, @DisplaySOPs, @EQPCheckServiceRequirements, @DisplayATM, @DisplaySafety, @DisplayProjects, @DisplayServices, @UpdateUser, @Updated)"
                                 + @" SET @ID = SCOPE_IDENTITY();";
 
                 IDbCommand cmd = DataConnection.Command(conn, query);
@@ -526,6 +528,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd,"DisplayCertifications",operations_prefs.DisplayCertifications);
                 AddParameter(cmd,"DisplayLicenses",operations_prefs.DisplayLicenses);
                 AddParameter(cmd,"DisplaySOPs",operations_prefs.DisplaySOPs);
+                AddParameter(cmd,"EQPCheckServiceRequirements",operations_prefs.EQPCheckServiceRequirements);
                 AddParameter(cmd,"DisplayATM",operations_prefs.DisplayATM);
                 AddParameter(cmd,"DisplaySafety",operations_prefs.DisplaySafety);
                 AddParameter(cmd,"DisplayProjects",operations_prefs.DisplayProjects);
@@ -618,6 +621,7 @@ namespace NorlaVio.DataAccessLayer
                              + _DisplayCertifications + "=@DisplayCertifications, " 
                              + _DisplayLicenses + "=@DisplayLicenses, " 
                              + _DisplaySOPs + "=@DisplaySOPs, " 
+                             + _EQPCheckServiceRequirements + "=@EQPCheckServiceRequirements, " 
                              + _DisplayATM + "=@DisplayATM, " 
                              + _DisplaySafety + "=@DisplaySafety, " 
                              + _DisplayProjects + "=@DisplayProjects, " 
@@ -676,6 +680,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd,"DisplayCertifications",operations_prefs.DisplayCertifications);
                 AddParameter(cmd,"DisplayLicenses",operations_prefs.DisplayLicenses);
                 AddParameter(cmd,"DisplaySOPs",operations_prefs.DisplaySOPs);
+                AddParameter(cmd,"EQPCheckServiceRequirements",operations_prefs.EQPCheckServiceRequirements);
                 AddParameter(cmd,"DisplayATM",operations_prefs.DisplayATM);
                 AddParameter(cmd,"DisplaySafety",operations_prefs.DisplaySafety);
                 AddParameter(cmd,"DisplayProjects",operations_prefs.DisplayProjects);
@@ -853,6 +858,8 @@ namespace NorlaVio.DataAccessLayer
 				operations_prefs.DisplayLicenses = bool.Parse(reader[_DisplayLicenses].ToString());
             if (reader[_DisplaySOPs] != DBNull.Value)
                 operations_prefs.DisplaySOPs = bool.Parse(reader[_DisplaySOPs].ToString());
+            if (reader[_EQPCheckServiceRequirements] != DBNull.Value)
+                operations_prefs.EQPCheckServiceRequirements = bool.Parse(reader[_EQPCheckServiceRequirements].ToString());
             if (reader[_DisplayATM] != DBNull.Value)
                 operations_prefs.DisplayATM = bool.Parse(reader[_DisplayATM].ToString());
             if (reader[_DisplaySafety] != DBNull.Value)

@@ -123,6 +123,25 @@ namespace NorlaVio.DataAccessLayer
 			return LoadObjects(prestarts);
 		}
 
+		public static List<PreStart> SelectBy(PreStartFields fieldName1, object value1, PreStartFields fieldName2, object value2)
+		{	
+			List<PreStart> prestarts = new List<PreStart>();
+			using (IDbConnection conn = DataConnection.Connection())
+			{
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " = @value1 AND " + fieldName2.ToString() + " = @value2";
+				IDbCommand comm = DataConnection.Command(conn, sql);
+				AddParameter(comm, "@value1", value1);
+				AddParameter(comm, "@value2", value2);
+				conn.Open();
+				IDataReader reader = comm.ExecuteReader();
+				while (reader.Read()) 
+				{
+					prestarts.Add(ToObject(reader));
+				}
+			}
+			return LoadObjects(prestarts);
+		}
+
 		public static List<PreStart> SelectBy(PreStartFields fieldName1, string operatorType1, object value1, PreStartFields fieldName2, string operatorType2, object value2)
 		{	
 			List<PreStart> prestarts = new List<PreStart>();

@@ -25,6 +25,7 @@ namespace NorlaVio.DataAccessLayer
         private static string _ProjectForm = "ProjectForm";
         private static string _ComplexCalculations = "ComplexCalculations";
         private static string _UseProjectStores = "UseProjectStores";
+        private static string _GetAssetsFromProjectCharges = "GetAssetsFromProjectCharges";
         private static string _UpdateUser = "UpdateUser";
         private static string _Updated = "Updated";
 
@@ -284,8 +285,9 @@ namespace NorlaVio.DataAccessLayer
                       _ProjectForm + ", " +
                       _ComplexCalculations + ", " +
                       _UseProjectStores + ", " +
+                      _GetAssetsFromProjectCharges + ", " +
                       _UpdateUser + ", " +
-                      _Updated + ") VALUES (@TradingAs, @LastProjectNum, @LastProjectDate, @ProjectPrefix, @AutoProjectNum, @AutoEmail, @EveryChange, @ClientNotif, @CustNotif, @SuperNotif, @NotificationEmails, @ProjectConditions, @ProjectForm, @ComplexCalculations, @UseProjectStores, @UpdateUser, @Updated) SET @ID = SCOPE_IDENTITY();";
+                      _Updated + ") VALUES (@TradingAs, @LastProjectNum, @LastProjectDate, @ProjectPrefix, @AutoProjectNum, @AutoEmail, @EveryChange, @ClientNotif, @CustNotif, @SuperNotif, @NotificationEmails, @ProjectConditions, @ProjectForm, @ComplexCalculations, @UseProjectStores, @GetAssetsFromProjectCharges, @UpdateUser, @Updated) SET @ID = SCOPE_IDENTITY();";
                 IDbCommand cmd = DataConnection.Command(conn, commandText);
 
                 AddParameter(cmd, "TradingAs", projectpref.TradingAs);
@@ -303,6 +305,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd, "ProjectForm", projectpref.ProjectForm);
                 AddParameter(cmd, "ComplexCalculations", projectpref.ComplexCalculations);
                 AddParameter(cmd, "UseProjectStores", projectpref.UseProjectStores);
+                AddParameter(cmd, "GetAssetsFromProjectCharges", projectpref.GetAssetsFromProjectCharges);
                 AddParameter(cmd, "UpdateUser", projectpref.UpdateUser);
                 AddParameter(cmd, "Updated", projectpref.Updated);
                 // Added with a null value and Output direction so the batch can hand the new
@@ -344,6 +347,7 @@ namespace NorlaVio.DataAccessLayer
                         _ProjectForm + "=@ProjectForm, " +
                         _ComplexCalculations + "=@ComplexCalculations, " +
                         _UseProjectStores + "=@UseProjectStores, " +
+                        _GetAssetsFromProjectCharges + "=@GetAssetsFromProjectCharges, " +
                         _UpdateUser + "=@UpdateUser, " +
                         _Updated + "=@Updated WHERE " + _ID + "=@ID";
 
@@ -367,6 +371,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd, "ProjectForm", projectpref.ProjectForm);
                 AddParameter(cmd, "ComplexCalculations", projectpref.ComplexCalculations);
                 AddParameter(cmd, "UseProjectStores", projectpref.UseProjectStores);
+                AddParameter(cmd, "GetAssetsFromProjectCharges", projectpref.GetAssetsFromProjectCharges);
                 AddParameter(cmd, "UpdateUser", projectpref.UpdateUser);
                 AddParameter(cmd, "Updated", projectpref.Updated);
 
@@ -423,6 +428,7 @@ namespace NorlaVio.DataAccessLayer
             if (reader[_ProjectForm] != DBNull.Value) { projectpref.ProjectForm = int.Parse(reader[_ProjectForm].ToString()); }
             if (reader[_ComplexCalculations] != DBNull.Value) { projectpref.ComplexCalculations = bool.Parse(reader[_ComplexCalculations].ToString()); }
             if (reader[_UseProjectStores] != DBNull.Value) { projectpref.UseProjectStores = bool.Parse(reader[_UseProjectStores].ToString()); }
+            if (reader[_GetAssetsFromProjectCharges] != DBNull.Value) { projectpref.GetAssetsFromProjectCharges = bool.Parse(reader[_GetAssetsFromProjectCharges].ToString()); }
             if (reader[_UpdateUser] != DBNull.Value) { projectpref.UpdateUser = reader[_UpdateUser].ToString(); }
             if (reader[_Updated] != DBNull.Value) { projectpref.Updated = DateTime.Parse(reader[_Updated].ToString()); }
 

@@ -116,6 +116,25 @@ namespace NorlaVio.DataAccessLayer
 			return LoadObjects(tips);
 		}
 
+		public static List<Tip> SelectBy(TipFields fieldName1, object value1, TipFields fieldName2, object value2)
+		{	
+			List<Tip> tips = new List<Tip>();
+			using (IDbConnection conn = DataConnection.Connection())
+			{
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " = @value1 AND " + fieldName2.ToString() + " = @value2";
+				IDbCommand comm = DataConnection.Command(conn, sql);
+				AddParameter(comm, "@value1", value1);
+				AddParameter(comm, "@value2", value2);
+				conn.Open();
+				IDataReader reader = comm.ExecuteReader();
+				while (reader.Read()) 
+				{
+					tips.Add(ToObject(reader));
+				}
+			}
+			return LoadObjects(tips);
+		}
+
 		public static List<Tip> SelectBy(TipFields fieldName1, string operatorType1, object value1, TipFields fieldName2, string operatorType2, object value2)
 		{	
 			List<Tip> tips = new List<Tip>();

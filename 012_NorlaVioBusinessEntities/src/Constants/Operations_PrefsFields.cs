@@ -60,6 +60,7 @@ namespace NorlaVio.BusinessEntities.Constants
         DisplaySafety,
         DisplayServices,
         DisplaySOPs,
+        EQPCheckServiceRequirements,
         UpdateUser,
         Updated
 	}

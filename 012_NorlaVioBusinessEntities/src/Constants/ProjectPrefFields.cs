@@ -24,6 +24,7 @@ namespace NorlaVio.BusinessEntities.Constants
 		ProjectForm,
         ComplexCalculations,
         UseProjectStores,
+        GetAssetsFromProjectCharges,
 		UpdateUser,
 		Updated
 	}
