@@ -8,7 +8,7 @@ namespace NorlaVio.Presentation.PL
 {
     /// <summary>
     /// Builds employee view profiles with role, crew, department, timesheets and their hour total,
-    /// approved tasks, licences and training.
+    /// tasks, licences and training.
     /// </summary>
     public class EmployeeProfile
     {
@@ -47,15 +47,14 @@ namespace NorlaVio.Presentation.PL
                     objProfile.timesheetHours += objTimesheet.HoursWorked;
                 }
 
-                // Tasks are matched on ApprovedByEmployeeID, so these are tasks this employee
-                // approved, not tasks assigned to them.
-                List<NorlaVio.BusinessEntities.Task> objTasks = NorlaVio.BusinessLogicLayer.Tasks.FindBy(TaskFields.ApprovedByEmployeeID, objItem.ID);
+                // Tasks are matched on EmpID, the employee the task is assigned to.
+                List<NorlaVio.BusinessEntities.Task> objTasks = NorlaVio.BusinessLogicLayer.Tasks.FindBy(TaskFields.EmpID, objItem.ID);
                 objProfile.tasks = objTasks;
 
-                List<NorlaVio.BusinessEntities.Licenses> objLicenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(LicensesFields.EmployeeID, objItem.ID);
+                List<NorlaVio.BusinessEntities.Licenses> objLicenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(LicensesFields.EmpID, objItem.ID);
                 objProfile.licenses = objLicenses;
 
-                List<NorlaVio.BusinessEntities.Training> objTrainings = NorlaVio.BusinessLogicLayer.Trainings.FindBy(TrainingFields.EmployeeID, objItem.ID);
+                List<NorlaVio.BusinessEntities.Training> objTrainings = NorlaVio.BusinessLogicLayer.Trainings.FindBy(TrainingFields.EmpID, objItem.ID);
                 objProfile.training = objTrainings;
             }
             return objProfile;
@@ -102,13 +101,13 @@ namespace NorlaVio.Presentation.PL
                 }
 
                 // Tasks, licences and training are not limited by the date range.
-                List<NorlaVio.BusinessEntities.Task> objTasks = NorlaVio.BusinessLogicLayer.Tasks.FindBy(TaskFields.ApprovedByEmployeeID, objItem.ID);
+                List<NorlaVio.BusinessEntities.Task> objTasks = NorlaVio.BusinessLogicLayer.Tasks.FindBy(TaskFields.EmpID, objItem.ID);
                 objProfile.tasks = objTasks;
 
-                List<NorlaVio.BusinessEntities.Licenses> objLicenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(LicensesFields.EmployeeID, objItem.ID);
+                List<NorlaVio.BusinessEntities.Licenses> objLicenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(LicensesFields.EmpID, objItem.ID);
                 objProfile.licenses = objLicenses;
 
-                List<NorlaVio.BusinessEntities.Training> objTrainings = NorlaVio.BusinessLogicLayer.Trainings.FindBy(TrainingFields.EmployeeID, objItem.ID);
+                List<NorlaVio.BusinessEntities.Training> objTrainings = NorlaVio.BusinessLogicLayer.Trainings.FindBy(TrainingFields.EmpID, objItem.ID);
                 objProfile.training = objTrainings;
             }
             return objProfile;

@@ -25,8 +25,8 @@ namespace NorlaVio.Presentation.PL
         public static List<NorlaVio.Presentation.PE.EmployeeRoster> GetEmployeeRosters(string rosterName)
         {
             // get off shift
-            List<Shift> shifts = Shifts.FindBy(ShiftFields.ShiftType, "Off");
-            // When no shift of type "Off" exists, a new blank Shift stands in, and its default ID
+            List<Shift> shifts = Shifts.FindBy(ShiftFields.ShiftName, "Off");
+            // When no shift named "Off" exists, a new blank Shift stands in, and its default ID
             // is passed to the start and end date lookups.
             Shift offShift = new Shift();
             if (shifts.Count != 0) offShift = shifts[0];
@@ -68,7 +68,7 @@ namespace NorlaVio.Presentation.PL
 
                 // bookings
                 List<ATMBooking> atmBookings = ATMBookings.FindBy(ATMBookingFields.EmployeeID, "=", Employee.ID,
-                    ATMBookingFields.RosterName, "=", rosterName);
+                    ATMBookingFields.Roster, "=", rosterName);
 
                 // Type is compared case-sensitively against fixed strings, and only the first
                 // match of each type supplies the ID, or 0 when there is none.

@@ -39,13 +39,13 @@ namespace NorlaVio.Presentation.PL
                 NorlaVio.BusinessEntities.EquipStatu objEquipStatus = NorlaVio.BusinessLogicLayer.EquipStatus.FindByID(objItem.EquipStatus);
                 objProfile.equipStatus = objEquipStatus;
 
-                List<NorlaVio.BusinessEntities.EquipCertification> Certifications = NorlaVio.BusinessLogicLayer.EquipCertifications.FindBy(EquipCertificationFields.EquipmentID, objItem.ID);
+                List<NorlaVio.BusinessEntities.EquipCertification> Certifications = NorlaVio.BusinessLogicLayer.EquipCertifications.FindBy(EquipCertificationFields.EquipID, objItem.ID);
                 objProfile.certifications = Certifications;
 
-                List<NorlaVio.BusinessEntities.EquipmentService> Services = NorlaVio.BusinessLogicLayer.EquipmentServices.FindBy(EquipmentServiceFields.EquipmentID, objItem.ID);
+                List<NorlaVio.BusinessEntities.EquipmentService> Services = NorlaVio.BusinessLogicLayer.EquipmentServices.FindBy(EquipmentServiceFields.EquipID, objItem.ID);
                 objProfile.equipServices = Services;
 
-                List<NorlaVio.BusinessEntities.Job> Jobs = NorlaVio.BusinessLogicLayer.Jobs.FindBy(BusinessEntities.Constants.JobFields.EquipmentID, objItem.ID);
+                List<NorlaVio.BusinessEntities.Job> Jobs = NorlaVio.BusinessLogicLayer.Jobs.FindBy(BusinessEntities.Constants.JobFields.SerialNum, objItem.ID);
                 objProfile.equipJobs = Jobs;
 
                 List<NorlaVio.BusinessEntities.PreStart> PreStarts = NorlaVio.BusinessLogicLayer.PreStarts.FindBy(BusinessEntities.Constants.PreStartFields.EquipmentID, objItem.ID);
@@ -86,7 +86,7 @@ namespace NorlaVio.Presentation.PL
 
         /// <summary>
         /// Same as FindByID(int), but timesheets are limited to FormDate from startDate to endDate
-        /// inclusive, and pre-starts to FDate on or after startDate.
+        /// inclusive, and pre-starts to PreStartDate on or after startDate.
         /// </summary>
         public static NorlaVio.Presentation.PE.EquipmentProfile FindByID(int nID,DateTime startDate,DateTime endDate)
         {
@@ -109,19 +109,19 @@ namespace NorlaVio.Presentation.PL
                 NorlaVio.BusinessEntities.EquipStatu objEquipStatus = NorlaVio.BusinessLogicLayer.EquipStatus.FindByID(objItem.EquipStatus);
                 objProfile.equipStatus = objEquipStatus;
 
-                List<NorlaVio.BusinessEntities.EquipCertification> Certifications = NorlaVio.BusinessLogicLayer.EquipCertifications.FindBy(EquipCertificationFields.EquipmentID, objItem.ID);
+                List<NorlaVio.BusinessEntities.EquipCertification> Certifications = NorlaVio.BusinessLogicLayer.EquipCertifications.FindBy(EquipCertificationFields.EquipID, objItem.ID);
                 objProfile.certifications = Certifications;
 
-                List<NorlaVio.BusinessEntities.EquipmentService> Services = NorlaVio.BusinessLogicLayer.EquipmentServices.FindBy(EquipmentServiceFields.EquipmentID, objItem.ID);
+                List<NorlaVio.BusinessEntities.EquipmentService> Services = NorlaVio.BusinessLogicLayer.EquipmentServices.FindBy(EquipmentServiceFields.EquipID, objItem.ID);
                 objProfile.equipServices = Services;
 
-                List<NorlaVio.BusinessEntities.Job> Jobs = NorlaVio.BusinessLogicLayer.Jobs.FindBy(JobFields.EquipmentID, objItem.ID);
+                List<NorlaVio.BusinessEntities.Job> Jobs = NorlaVio.BusinessLogicLayer.Jobs.FindBy(JobFields.SerialNum, objItem.ID);
                 objProfile.equipJobs = Jobs;
 
                 // Pre-starts have no upper date bound, so records after endDate are still
                 // included.
                 List<NorlaVio.BusinessEntities.PreStart> PreStarts = NorlaVio.BusinessLogicLayer.PreStarts.FindBy(PreStartFields.EquipmentID,"=",objItem.ID,
-                    "AND",PreStartFields.FDate,">=",startDate);
+                    "AND",PreStartFields.PreStartDate,">=",startDate);
                 objProfile.preStarts = PreStarts;
 
                 List<NorlaVio.BusinessEntities.TimeSheet> Timesheets = NorlaVio.BusinessLogicLayer.TimeSheets.FindBy(TimeSheetFields.EquipmentUsedID,"=",objItem.ID,"AND",

@@ -205,7 +205,7 @@ namespace NorlaVio.Presentation.PL
 
                   // Invoices are requested ordered by invoice number, and the first one is
                   // reported as the latest.
-                  List<InvoiceHeader> invs = BusinessLogicLayer.InvoiceHeaders.FindBy(Constants.InvoiceHeaderFields.JobID, p.ID, Constants.InvoiceHeaderFields.InvoiceNum);
+                  List<InvoiceHeader> invs = BusinessLogicLayer.InvoiceHeaders.FindBy(Constants.InvoiceHeaderFields.ProjectID, p.ID, Constants.InvoiceHeaderFields.InvoiceNum);
                   foreach (InvoiceHeader ih in invs)
                   {
                       nChargeToDateInvoicesInc += (ih.InvTotal);

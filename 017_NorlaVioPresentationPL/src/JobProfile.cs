@@ -62,7 +62,7 @@ namespace NorlaVio.Presentation.PL
                 BusinessEntities.ChargeType csType = ChargeTypes.FindByID(job.Charge);
                 pesJob.JobCharge = csType;
                 #region LIST ASSIGNED PARTS
-                List<BusinessEntities.Part> lstParts = Parts.FindBy(Constants.PartFields.JobId, job.ID);
+                List<BusinessEntities.Part> lstParts = Parts.FindBy(Constants.PartFields.JobID, job.ID);
                 pesJob.Parts = new List<PE.PartProfile>();
                 foreach (BusinessEntities.Part pt in lstParts)
                 {
@@ -91,7 +91,7 @@ namespace NorlaVio.Presentation.PL
 	            #endregion
 
                 #region LIST PURCHASE ORDERS
-                List<PurchaseOrder> pos = PurchaseOrders.FindBy(Constants.PurchaseOrderFields.JobId, job.ID);
+                List<PurchaseOrder> pos = PurchaseOrders.FindBy(Constants.PurchaseOrderFields.JobID, job.ID);
                 pesJob.PurchaseOrders = new List<PE.PurchaseOrderProfile>();
                 foreach (PurchaseOrder po in pos)
                 {

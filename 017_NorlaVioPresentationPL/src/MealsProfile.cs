@@ -75,13 +75,13 @@ namespace NorlaVio.Presentation.PL
             pesBooking.Crew = crew.Name;
 
             // find all EMP in CREW
-            List<Employee> emps = Employees.FindBy(Constants.EmployeeFields.CrewID, crewID);
+            List<Employee> emps = Employees.FindBy(Constants.EmployeeFields.Crew, crewID);
 
             List<PE.ATMBookingProfile> lstMeals = new List<PE.ATMBookingProfile>();
 
             foreach (Employee emp in emps)
             {
-                List<ATMBooking> bookings = BusinessLogicLayer.ATMBookings.FindBy(Constants.ATMBookingFields.Type, "=", "Meals", Constants.ATMBookingFields.PersonID, "=", emp.ID, Constants.ATMBookingFields.FromDate, ">=", start, Constants.ATMBookingFields.ToDate, "<=", end);
+                List<ATMBooking> bookings = BusinessLogicLayer.ATMBookings.FindBy(Constants.ATMBookingFields.Type, "=", "Meals", Constants.ATMBookingFields.EmployeeID, "=", emp.ID, Constants.ATMBookingFields.FromDate, ">=", start, Constants.ATMBookingFields.ToDate, "<=", end);
                 foreach (ATMBooking book in bookings)
                 {
                     if (book.FromDate != book.ToDate)
@@ -131,7 +131,7 @@ namespace NorlaVio.Presentation.PL
             {
                 // An employee assigned to the project more than once has their bookings listed
                 // once per assignment.
-                List<ATMBooking> bookings = BusinessLogicLayer.ATMBookings.FindBy(Constants.ATMBookingFields.Type, "=", "Meals", Constants.ATMBookingFields.PersonID, "=", emp.EmpID, Constants.ATMBookingFields.FromDate, ">=", start, Constants.ATMBookingFields.ToDate, "<=", end);
+                List<ATMBooking> bookings = BusinessLogicLayer.ATMBookings.FindBy(Constants.ATMBookingFields.Type, "=", "Meals", Constants.ATMBookingFields.EmployeeID, "=", emp.EmpID, Constants.ATMBookingFields.FromDate, ">=", start, Constants.ATMBookingFields.ToDate, "<=", end);
                 foreach (ATMBooking book in bookings)
                 {
                    
@@ -165,7 +165,7 @@ namespace NorlaVio.Presentation.PL
 
             foreach (ProjectEmployee emp in pemps)
             {
-                List<ATMBooking> bookings = BusinessLogicLayer.ATMBookings.FindBy(Constants.ATMBookingFields.Type, "=", "Meals", Constants.ATMBookingFields.PersonID, "=", emp.EmpID);
+                List<ATMBooking> bookings = BusinessLogicLayer.ATMBookings.FindBy(Constants.ATMBookingFields.Type, "=", "Meals", Constants.ATMBookingFields.EmployeeID, "=", emp.EmpID);
                 foreach (ATMBooking book in bookings)
                 {
 

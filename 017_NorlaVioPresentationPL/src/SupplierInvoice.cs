@@ -54,7 +54,7 @@ namespace NorlaVio.Presentation.PL
             }
 
             // Get the serials
-            List<StockSerial> oStockSerials = StockSerials.FindBy(StockSerialFields.InvoiceID, nID);
+            List<StockSerial> oStockSerials = StockSerials.FindBy(StockSerialFields.SupplierInvoiceID, nID);
             itemProfile.Serials = oStockSerials;
 
             // Get the stock types for use later

@@ -50,7 +50,7 @@ namespace NorlaVio.Presentation.PL
         public static List<NorlaVio.Presentation.PE.TimeSheetActivityProfile> Find(DateTime startDate, DateTime endDate)
         {
             List<NorlaVio.Presentation.PE.TimeSheetActivityProfile> TimeSheetActivityProfiles = new List<NorlaVio.Presentation.PE.TimeSheetActivityProfile>();
-            List<TimeSheetActivity> TimeSheetActivities = TimeSheetActivitys.FindBy(TimeSheetActivityFields.StartTime, ">=", startDate, TimeSheetActivityFields.EndTime, "<=", endDate);
+            List<TimeSheetActivity> TimeSheetActivities = TimeSheetActivitys.FindBy(TimeSheetActivityFields.TimeStart, ">=", startDate, TimeSheetActivityFields.TimeEnd, "<=", endDate);
             foreach (TimeSheetActivity TimeSheetActivity in TimeSheetActivities)
             {
                 NorlaVio.Presentation.PE.TimeSheetActivityProfile TimeSheetActivityProfile = FindByID(TimeSheetActivity.ID);

@@ -157,8 +157,8 @@ namespace NorlaVio.Presentation.PL {
 		/// </summary>
 		public static List<NorlaVio.Presentation.PE.TimeSheetProfile> Find(DateTime startDate, DateTime endDate) {
 			List<NorlaVio.Presentation.PE.TimeSheetProfile> list = new List<NorlaVio.Presentation.PE.TimeSheetProfile>();
-			List<TimeSheet> tss = TimeSheets.FindBy(TimeSheetFields.DatePerformed, ">=", startDate, 
-				TimeSheetFields.DatePerformed, "<=", endDate);
+			List<TimeSheet> tss = TimeSheets.FindBy(TimeSheetFields.FormDate, ">=", startDate, 
+				TimeSheetFields.FormDate, "<=", endDate);
 
 			foreach (TimeSheet ts in tss) {
 				NorlaVio.Presentation.PE.TimeSheetProfile profile = FindByID(ts.ID);

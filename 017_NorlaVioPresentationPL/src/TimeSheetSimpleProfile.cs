@@ -58,8 +58,8 @@ namespace NorlaVio.Presentation.PL {
 		/// </summary>
 		public static List<NorlaVio.Presentation.PE.TimeSheetSimpleProfile> Find(DateTime startDate, DateTime endDate) {
 			List<NorlaVio.Presentation.PE.TimeSheetSimpleProfile> list = new List<NorlaVio.Presentation.PE.TimeSheetSimpleProfile>();
-			List<TimeSheet> tss = TimeSheets.FindBy(TimeSheetFields.DatePerformed, ">=", startDate, 
-				TimeSheetFields.DatePerformed, "<=", endDate);
+			List<TimeSheet> tss = TimeSheets.FindBy(TimeSheetFields.FormDate, ">=", startDate, 
+				TimeSheetFields.FormDate, "<=", endDate);
 
 			foreach (TimeSheet ts in tss) {
 				NorlaVio.Presentation.PE.TimeSheetSimpleProfile profile = FindByID(ts.ID);
