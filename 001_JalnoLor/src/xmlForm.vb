@@ -59,6 +59,7 @@ Partial Public Class xmlForm
     Public PictureLoaded As Boolean
     Public JustSearchedForData As Boolean
     Public NoNeedToProcessOtherPages As Boolean
+    Public CopyFromLastPage As Boolean = True
     Public DoingReco As Boolean
     Public PrintingBottomHalf As Boolean
     Public HighestStrokeToShow As Integer
@@ -259,6 +260,12 @@ Partial Public Class xmlForm
         SigInk = New Microsoft.Ink.Ink
         Dim dn As XmlNode = pg.SelectSingleNode("Data")
         If dn IsNot Nothing Then ApplyDataNode(dn)
+        ' Empty fields marked CopyData take their value from the page before.
+        If CopyFromLastPage AndAlso iPage > 1 Then
+            For k As Integer = 0 To UBound(aFillText)
+                If aFillText(k).CopyData AndAlso Len(aFillText(k).sText) = 0 Then aFillText(k).sText = EFromPage(k, iPage - 1)
+            Next
+        End If
         FindCaptionAreas()
         m_CurrentIndex = -1
         m_Loading = False
