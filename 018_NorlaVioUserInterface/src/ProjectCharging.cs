@@ -5,7 +5,6 @@ using DevExpress.XtraReports.UI;
 using System.Drawing;
 using NorlaVio.UserInterface;
 using NorlaVio.BusinessLogicLayer;
-using NorlaVio.Presentation.PL;
 using NorlaVio.Presentation.PE;
 using NorlaVio.BusinessEntities;
 using Excel = Microsoft.Office.Interop.Excel;
