@@ -1,10 +1,8 @@
 using System.Windows.Forms;
-using BrideRa.BusinessTier.DBAccess;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.UserInterface;
 using DevExpress.XtraEditors;
 using NorlaVio.BusinessEntities;
-using AutomaticUpdater;
 using DevExpress.XtraBars;
 
 

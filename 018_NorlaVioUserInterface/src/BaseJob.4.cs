@@ -22,7 +22,6 @@ using DevExpress.XtraNavBar;
 
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
-using NorlaVio.UserInterface.Classes;
 using UpdateTablets;
 
 namespace NorlaVio.UserInterface

@@ -14,10 +14,7 @@ using DevExpress.XtraScheduler.Exchange;
 using DevExpress.XtraScheduler.VCalendarSerializer;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
-using NorlaVio.Reporting;
-using NorlaVio.FaultManagement;
 using BrideRa.BusinessTier.BusinessLogicLayer;
-using BrideRa.BusinessTier.BusinessEntities;
 using DevExpress.XtraRichEdit.Commands;
 using DevExpress.XtraRichEdit.API.Native;
 using DevExpress.XtraRichEdit;
@@ -26,8 +23,6 @@ using DevExpress.XtraBars;
 using DevExpress.XtraRichEdit.API.Native.Implementation;
 using DevExpress.XtraRichEdit.Export;
 using DevExpress.Utils;
-using Assistalk;
-using MapPoints = NorlaVio.Reporting.MapPoints;
 using StockItem = NorlaVio.BusinessEntities.StockItem;
 using System.Xml.Serialization;
 
@@ -106,8 +101,8 @@ namespace NorlaVio.UserInterface
         List<Customer> clients = new List<Customer>();
         List<Employee> employees = new List<Employee>();
         List<Equipment> equips = new List<Equipment>();
-        List<JobStatuses> jobstatus = new List<JobStatuses>();
-        List<JobCauses> jobCauses = new List<JobCauses>();
+        List<BusinessEntities.JobStatuses> jobstatus = new List<BusinessEntities.JobStatuses>();
+        List<BusinessEntities.JobCauses> jobCauses = new List<BusinessEntities.JobCauses>();
         List<JobResponse> jobResponses = new List<JobResponse>();
         List<JobSource> jobSources = new List<JobSource>();
         List<JobType> jobTypes = new List<JobType>();
@@ -119,7 +114,7 @@ namespace NorlaVio.UserInterface
         List<ChargeType> chargeTypes = new List<ChargeType>();
         List<Satisfaction> satisfactions = new List<Satisfaction>();
         List<InvoiceHeader> invoices = new List<InvoiceHeader>();
-        List<DocManagement> docs = new List<DocManagement>();
+        List<BusinessEntities.DocManagement> docs = new List<BusinessEntities.DocManagement>();
         List<Part> parts = new List<Part>();
         List<Vehicle> vehicles = new List<Vehicle>();
         List<Location> locations = new List<Location>();
@@ -146,7 +141,7 @@ namespace NorlaVio.UserInterface
         List<DocType> docTypes = new List<DocType>();
         List<DocCategory> docCategories = new List<DocCategory>();
         List<DocGroup> docGroups = new List<DocGroup>();
-        List<SWMS> swms = new List<SWMS>();
+        List<BusinessEntities.SWMS> swms = new List<BusinessEntities.SWMS>();
 
         /// <summary>
         /// Null until assigned. Every use must check it first.
@@ -203,6 +198,11 @@ namespace NorlaVio.UserInterface
         /// </summary>
         private System.ComponentModel.IContainer components;
         protected DevExpress.XtraEditors.MemoEdit memoAddress;
+        // The job form export names the date the job came in "requested"; the repeat-work and
+        // internal-job flags have no control on the job forms, so they export empty.
+        private DevExpress.XtraEditors.DateEdit dteRequested { get { return dteJobIn; } }
+        private readonly DevExpress.XtraEditors.CheckEdit btnRepeat = new DevExpress.XtraEditors.CheckEdit();
+        private readonly DevExpress.XtraEditors.CheckEdit btnInternal = new DevExpress.XtraEditors.CheckEdit();
         private DevExpress.XtraTab.XtraTabPage xtraTabJobNotes;
         private System.Windows.Forms.Label label15;
         private DevExpress.XtraTab.XtraTabPage xTabJobHistory;

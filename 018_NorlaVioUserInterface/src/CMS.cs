@@ -10,7 +10,6 @@ using Microsoft.Office.Interop.Excel;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using Application = Microsoft.Office.Interop.Excel.Application;
-using Constants = NorlaVio.BusinessEntities.Constants;
 
 namespace NorlaVio.UserInterface
 {

@@ -7,17 +7,14 @@ using NorlaVio.Presentation.PE;
 using NorlaVio.Presentation.PL;
 using DevExpress.XtraEditors;
 using DevExpress.XtraGrid.Views.Grid;
-using NorlaVio.UserInterface.Reports;
 using DevExpress.XtraReports.UI;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using DevExpress.XtraGrid.Views.Layout;
-using JalnoLor_SDK;
 using BrideRa.BusinessTier.BusinessLogicLayer;
 using BrideRa.BusinessTier.BusinessEntities;
 using DevExpress.XtraRichEdit;
 using DevExpress.Dashboard.Service;
-using GMap.NET.WindowsForms;
 using UpdateTablets;
 
 

@@ -16,8 +16,6 @@ namespace NorlaVio.UserInterface
     using DevExpress.XtraReports.UI;
     using DevExpress.XtraScheduler;
     using DevExpress.XtraTab;
-    using GMap.NET;
-    using GMap.NET.WindowsForms.Markers;
     using NorlaVio.BusinessEntities;
     using NorlaVio.BusinessLogicLayer;
     using NorlaVio.Presentation.PE;
@@ -82,11 +80,11 @@ namespace NorlaVio.UserInterface
         private List<CustomerCategory> categories;
         private List<MarketType> marketTypes;
         private List<GLAccount> glCodes;
-        private List<JobStatuses> jobStatus;
+        private List<BusinessEntities.JobStatuses> jobStatus;
         private List<JobType> jobTypes;
         private List<EquipStatu> equipStatus;
         private List<Activity> activities;
-        private List<DocManagement> docs;
+        private List<BusinessEntities.DocManagement> docs;
         private List<InvoiceHeader> invoices;
         private List<Opportunity> opportunities;
         private List<Contact> contacts;
@@ -448,6 +446,11 @@ namespace NorlaVio.UserInterface
         #endregion
 
         #region Constructors
+
+        public CRUDCustomer()
+        {
+            InitializeComponent();
+        }
 
         /// <summary>
         /// Stores the customer id only. Loading happens in the Load handler, after the designer

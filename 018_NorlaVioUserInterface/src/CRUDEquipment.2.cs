@@ -16,6 +16,11 @@ namespace NorlaVio.UserInterface
         /// </summary>
         public Equipment Equipment { get { return _Equipment ?? (_Equipment = new Equipment()); } set { _Equipment = value; } }
 
+        public CRUDEquipment()
+        {
+            InitializeComponent();
+        }
+
         /// <summary>
         /// Constructor with ID
         /// </summary>

@@ -15,11 +15,9 @@ using DevExpress.XtraGrid.Views.Grid;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.BusinessEntities;
 using DevExpress.XtraMap.Drawing;
-using NorlaVio.BusinessEntities.Enums;
 using DevExpress.XtraTreeList.Columns;
 using DevExpress.XtraTreeList.Nodes;
 using System.IO;
-using NorlaVio.Utilities;
 
 namespace NorlaVio.UserInterface
 {

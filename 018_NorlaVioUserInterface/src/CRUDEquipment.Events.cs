@@ -11,8 +11,6 @@ using DevExpress.XtraGrid.Views.Base;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.UserInterface.Maps;
-using NorlaVio.UserInterface.Reports;
-using NorlaVio.UserInterface.Restraints;
 
 
 namespace NorlaVio.UserInterface

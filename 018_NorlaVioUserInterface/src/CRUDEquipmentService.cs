@@ -18,6 +18,10 @@ namespace NorlaVio.UserInterface
     /// </summary>
     public class CRUDEquipmentService : BaseCRUD
     {
+        // The designer code below names the base form's bar manager and tool bar barManager1 and bar1.
+        private DevExpress.XtraBars.BarManager barManager1 { get { return barManager; } }
+        private DevExpress.XtraBars.Bar bar1 { get { return barTools; } }
+
         /// <summary>
         /// Backing field for the lazily created EquipmentService property. It is replaced by
         /// RefreshData, so code must go through the property.

@@ -10,7 +10,6 @@ using DevExpress.XtraEditors.Repository;
 
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
-using Constants = NorlaVio.BusinessEntities.Constants;
 
 namespace NorlaVio.UserInterface
 {

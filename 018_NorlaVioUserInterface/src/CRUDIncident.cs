@@ -6,7 +6,6 @@ using System.Collections.Generic;
 using NorlaVio.BusinessEntities;
 using NorlaVio.DataAccessLayer;
 using NorlaVio.BusinessLogicLayer;
-using NorlaVio.Reports;
 using DevExpress.XtraEditors;
 using DevExpress.Printing.ExportHelpers;
 using System.Data.SqlClient;

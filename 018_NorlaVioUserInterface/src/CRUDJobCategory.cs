@@ -5,7 +5,6 @@ using System.Drawing;
 using System.Windows.Forms;
 
 using NorlaVio.BusinessEntities;
-using NorlaVio.UserInterface.NorlaVio.UserInterface.PL;
 
 using DevExpress.XtraBars;
 using DevExpress.XtraWizard;

@@ -7,7 +7,6 @@ using DevExpress.XtraGrid;
 using DevExpress.XtraGrid.Views.Grid;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
-using NorlaVio.Presentation.BusinessCode;
 
 namespace NorlaVio.UserInterface
 {

@@ -12,8 +12,6 @@ using DevExpress.XtraMap;
 using DevExpress.XtraMap.Native;
 
 using System.IO;
-using GMap.NET.WindowsForms.Markers;
-using GMap.NET.WindowsForms;
 using System.Data.SqlClient;
 using DevExpress.XtraPrinting;
 using DevExpress.XtraEditors;

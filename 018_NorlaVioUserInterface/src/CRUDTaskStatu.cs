@@ -4,7 +4,6 @@ using System.Drawing;
 using System.Windows.Forms;
 
 using NorlaVio.BusinessLogicLayer;
-using NorlaVio.UserInterface.LookUps;
 
 namespace NorlaVio.UserInterface
 {

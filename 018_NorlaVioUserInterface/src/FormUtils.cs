@@ -4,7 +4,6 @@ using System.Windows.Forms;
 using DevExpress.XtraReports.UI;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.BusinessEntities;
-using Constants = NorlaVio.BusinessEntities.Constants;
 using DevExpress.XtraGrid;
 using System.IO;
 using DevExpress.Utils;

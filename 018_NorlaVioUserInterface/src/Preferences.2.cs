@@ -3,17 +3,13 @@ using System.Collections.Generic;
 
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
-using NorlaVio.Data;
 using System.Net.Mail;
-using BF = Arrow.BusinessLogic.BusinessFunctions;
 
 using System.Windows.Forms;
 using DevExpress.XtraTreeList;
 using DevExpress.XtraTreeList.Nodes;
 using DevExpress.XtraGrid.Views.Grid;
 using DevExpress.XtraTreeList.Repository;
-using QED.Core.Generic;
-using QED.UI.Generic;
 
 namespace NorlaVio.UserInterface
 {

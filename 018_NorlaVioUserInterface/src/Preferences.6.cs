@@ -10,7 +10,6 @@ using DevExpress.XtraGrid.Views.Grid;
 using DevExpress.XtraScheduler;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.BusinessEntities;
-using NorlaVio.UserInterface.Reports;
 
 namespace NorlaVio.UserInterface
 {
@@ -608,10 +607,6 @@ namespace NorlaVio.UserInterface
             XtraMessageBox.Show("Geo data for " + updated + " assets updated", "Process finished");
         }
 
-        private void txtMarkerImage_ButtonClick(object sender, ButtonPressedEventArgs e)
-        {
-
-        }
     }
 
 }

@@ -2,10 +2,8 @@ using System;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Windows.Forms;
-using NorlaVio.Attachements.FileAttachements;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
-using NorlaVio.Presentation.PE.FileAssociation;
 
 
 namespace NorlaVio.UserInterface
@@ -18,21 +16,21 @@ namespace NorlaVio.UserInterface
         private Comms_Pref commPrefs;
         private JalnoLor_Sy AISys;
         private Job_Pref jobPrefs;
-        private WAP_Sys WAPsys;
+        private BusinessEntities.WAP_Sys WAPsys;
         private StockControl_Pref stockPrefs;
         private Equipment_Pref equipPrefs;
         private Invoice_Pref invPrefs;
         private ProjectPref projectPrefs;
-        private Operations_Prefs operationPrefs;
-        private Account_Prefs accountingPrefs;
-        private Map_Prefs MapPrefs;
+        private BusinessEntities.Operations_Prefs operationPrefs;
+        private BusinessEntities.Account_Prefs accountingPrefs;
+        private BusinessEntities.Map_Prefs MapPrefs;
         private Phone_Pref phonePrefs;
-        private Doc_Prefs docPrefs;
-        private Customer_Prefs customerPrefs;
+        private BusinessEntities.Doc_Prefs docPrefs;
+        private BusinessEntities.Customer_Prefs customerPrefs;
         private Quote_Pref quotePrefs;
 
-        List<JobStatuses> jobStatuses;
-        List<ProjectStatus> projectStatuses;
+        List<BusinessEntities.JobStatuses> jobStatuses;
+        List<BusinessEntities.ProjectStatus> projectStatuses;
         List<Tip> tips;
         List<StockItemType> stockTypes;
         List<GLAccount> glAccounts;
@@ -651,118 +649,11 @@ namespace NorlaVio.UserInterface
         {
 
 
-            SystemLogic SysLogic = new SystemLogic();
-            Sys = new NorlaVio_Sy();
-            Sys = SysLogic.GetHeader();
-            bsSys.DataSource = Sys;
-
-            Prefs = new NorlaVio_Pref();
-            Prefs = SysLogic.GetPrefs();
-
-            commPrefs = new Comms_Pref();
-            commPrefs = SysLogic.GetCommsPrefs();
-
-            Management_Repporting_Logic managementRepportingLogic = new Management_Repporting_Logic();
-            AISys = new JalnoLor_Sy();
-            AISys = managementRepportingLogic.FetchJalnoLorSys();
-            bsAISys.DataSource = AISys;
-
-            jobPrefs = new Job_Pref();
-            JobsLogic JobsLogic = new JobsLogic();
-            jobPrefs = JobsLogic.GetJobPrefs();
-
-            WAPsys = new WAP_Sys();
-            WAPsys = managementRepportingLogic.GetWAPsys();
-            bsWAPSys.DataSource = WAPsys;
-
+            RefreshData();
 
             // The fixed choices offered for the service base are 40, 80 and 160.
             BindingList<double> serviceBases = new BindingList<double>() { 40.0, 80.0, 160.0 };
             cbServiceBase.Properties.Items.AddRange(serviceBases);
-
-            stockPrefs = new StockControl_Pref();
-            stockPrefs = SysLogic.GetStockPrefs();
-            JobStatusLogic jobStatusLogic = new JobStatusLogic();
-            jobStatuses = jobStatusLogic.GetAllObjects();
-            StockItemTypeLogic stockItemTypeLogic = new StockItemTypeLogic();
-            stockTypes = stockItemTypeLogic.GetAllObjects();
-            GLAccountsLogic glAccountsLogic = new GLAccountsLogic();
-            glAccounts = glAccountsLogic.GetAllObjects();
-
-            bsJobStatus.DataSource = jobStatuses;
-            bsStockTypes.DataSource = stockTypes;
-            bsGLCodes.DataSource = glAccounts;
-
-            // The status lookup uses the same list object as bsJobStatus, so both see the same
-            // entries.
-            xcbNewJobStatus.Properties.DataSource = jobStatuses;
-
-            // All four stock lookups share one list instance. A change made to that list shows up
-            // in every one of them.
-            xcbStock1.Properties.DataSource = stockTypes;
-            xcbStock2.Properties.DataSource = stockTypes;
-            xcbStock3.Properties.DataSource = stockTypes;
-            xcbStock4.Properties.DataSource = stockTypes;
-
-
-            bsPrefs.DataSource = Prefs;
-            bsComms.DataSource = commPrefs;
-            bsJobPrefs.DataSource = jobPrefs;
-            bsStockPrefs.DataSource = stockPrefs;
-
-            ManagementLogic ManagementLogic = new ManagementLogic();
-            tips = ManagementLogic.GetTips();
-            bsTips.DataSource = tips;
-
-            equipPrefs = new Equipment_Pref();
-            EquipmentLogic equipLogic = new EquipmentLogic();
-            equipPrefs = equipLogic.GetEquipPrefs();
-            bsEquipPrefs.DataSource = equipPrefs;
-
-            invPrefs = new Invoice_Pref();
-            InvoiceLogic InvLogic = new InvoiceLogic();
-            invPrefs = InvLogic.GetInvoicePrefs();
-            bsInvPrefs.DataSource = invPrefs;
-
-            projectPrefs = new ProjectPref();
-            BusinessLogicLayer.ProjectLogic ProjectLogic = new BusinessLogicLayer.ProjectLogic();
-            projectPrefs = ProjectLogic.GetProjectPrefs();
-            bsProjectPrefs.DataSource = projectPrefs;
-
-            ProjectStatusLogic projectStatusLogic = new ProjectStatusLogic();
-            projectStatuses = projectStatusLogic.GetAllObjects();
-            bsProjectStatus.DataSource = projectStatuses;
-
-            operationPrefs = new Operations_Prefs();
-            RoundsLogic roundsLogic = new RoundsLogic();
-            operationPrefs = roundsLogic.FetchOperationsPrefs();
-            bsOpPrefs.DataSource = operationPrefs;
-
-            accountingPrefs = new Account_Prefs();
-            MemorialAccountLogic memorialAccountLogic = new MemorialAccountLogic();
-            accountingPrefs = memorialAccountLogic.FetchAccountsPrefs();
-
-            MapPrefs = new Map_Prefs();
-            MapsLogic mapsLogic = new MapsLogic();
-            MapPrefs = mapsLogic.FetchPrefs();
-
-            phonePrefs = new Phone_Pref();
-            CallsLogic callsLogic = new CallsLogic();
-            phonePrefs = callsLogic.GetPhonePrefs();
-
-            docPrefs = new Doc_Prefs();
-            DocumentsLogic docsLogic = new DocumentsLogic();
-            docPrefs = docsLogic.GetDocPrefs();
-
-            customerPrefs = new Customer_Prefs();
-            CustomerLogic customerLogic = new CustomerLogic();
-            customerPrefs = customerLogic.FetchCustomerPrefs();
-
-            quotePrefs = new Quote_Pref();
-            QuoteLogic quoteLogic = new QuoteLogic();
-            quotePrefs = quoteLogic.FetchQuotePrefs();
-            bsQuotePrefs.DataSource = quotePrefs;
-
 
             // The bonus skins must be registered before SkinManager.Default.Skins is enumerated,
             // otherwise they are left out of the skin list.
@@ -780,9 +671,7 @@ namespace NorlaVio.UserInterface
 
 
             cbSkin.Properties.Items.AddRange(skins);
-            // Map providers are offered by enum member name, so renaming a MapProviderType member
-            // changes the text that is stored.
-            cbMapProvider.Properties.Items.AddRange(Enum.GetNames(typeof(MapProviderType)));
+            BindDataToControls();
 
             // Keys.Escape matches neither branch of HandleFormStateChanges, so nothing changes
             // here and the form opens with the enabled states set in the designer.
@@ -890,97 +779,14 @@ namespace NorlaVio.UserInterface
 
         private void btnSave_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            SystemLogic SysLogic = new SystemLogic();
-            EquipmentLogic EquipLogic = new EquipmentLogic();
-            Management_Repporting_Logic managementRepportingLogic = new Management_Repporting_Logic();
-            InvoiceLogic InvLogic = new InvoiceLogic();
-            BusinessLogicLayer.ProjectLogic ProjectLogic = new BusinessLogicLayer.ProjectLogic();
-            QuoteLogic quoteLogic = new QuoteLogic();
-            // Read each edited object back from its binding source. Each source was given a single
-            // object as its DataSource, so Current is that same object with the bound controls'
-            // edits applied.
-            Sys = (NorlaVio_Sy)bsSys.Current;
-            Prefs = (NorlaVio_Pref)bsPrefs.Current;
-            commPrefs = (Comms_Pref)bsComms.Current;
-            AISys = (JalnoLor_Sy)bsAISys.Current;
-            jobPrefs = (Job_Pref)bsJobPrefs.Current;
-            stockPrefs = (StockControl_Pref)bsStockPrefs.Current;
-            equipPrefs = (Equipment_Pref)bsEquipPrefs.Current;
-            invPrefs = (Invoice_Pref)bsInvPrefs.Current;
-            WAPsys =(WAP_Sys) bsWAPSys.Current;
-            projectPrefs = (ProjectPref)bsProjectPrefs.Current;
-            operationPrefs = (Operations_Prefs)bsOpPrefs.Current;
-            quotePrefs = (Quote_Pref)bsQuotePrefs.Current;
-
+            GetDataFromControls();
             //pass the skin through
             try { quotePrefs.SkinName = ((Skin)cbSkin.EditValue).SkinName; }
             catch { quotePrefs.SkinName = "DevExpress Style"; }
-
-
-            // Writes happen in this order and nothing here catches failures. If any update throws,
-            // the later updates, the Session refresh and the switch back to view mode are all
-            // skipped, and the form stays in edit mode.
-            SysLogic.UpdateHeader(Sys); //the header is shared by different dbs and apps, this is handled through interfaces
-            SysLogic.UpdatePrefs(Prefs);
-            SysLogic.UpdateCommsPrefs(commPrefs);
-            managementRepportingLogic.UpdateJalnoLorSys(AISys);
-            SysLogic.UpdateJobPrefs(jobPrefs);
-            managementRepportingLogic.UpdateWAPsys(WAPsys);
-            SysLogic.UpdateStockPrefs(stockPrefs);
-            EquipLogic.UpdatePrefs(equipPrefs);
-            InvLogic.UpdateInvPrefs(invPrefs);
-            ProjectLogic.UpdatePrefs(projectPrefs);
-            Operations_Logic oLogic = new Operations_Logic();
-            oLogic.UpdateOPPrefs(operationPrefs);
-            quoteLogic.UpdateQuotePrefs(quotePrefs);
-
-            // The tip list is saved as a whole range. Rows deleted on the grid were already
-            // removed in the business layer by btnDeleteTip_Click, not here.
-            ManagementLogic ManagementLogic = new ManagementLogic();
-            ManagementLogic.AddUpdateTipRange(tips);
-
-            // The accounting, map, phone, document and customer preference objects are not
-            // assigned to a binding source in this file. They are written back as they were loaded
-            // in Preferences_Load.
-            MemorialAccountLogic memorialAccountLogic = new MemorialAccountLogic();
-            memorialAccountLogic.UpdateAccountPref(accountingPrefs);
-
-            // The status, stock type and GL lists are the same instances the lookups and binding
-            // sources were given at load time, so any edits made through them are included here.
-            JobsLogic JobLogic = new JobsLogic();
-            JobLogic.UpdateJobStatusRange(jobStatuses);
-
-            StockItemTypeLogic stockItemTypeLogic = new StockItemTypeLogic();
-            stockItemTypeLogic.UpdateStockItemTypeRange(stockTypes);
-
-            GLAccountsLogic glAccountsLogic = new GLAccountsLogic();
-            glAccountsLogic.UpdateGlCodeRange(glAccounts);
-
-            ProjectStatusLogic projectStatusLogic = new ProjectStatusLogic();
-            projectStatusLogic.UpdateProjectStatusRange(projectStatuses);
-
-            MapsLogic MapsLogic = new MapsLogic();
-            MapsLogic.UpdatePrefs(MapPrefs);
-
-            CallsLogic callsLogic = new CallsLogic();
-            callsLogic.UpdatePhonePrefs(phonePrefs);
-
-            DocumentsLogic docsLogic = new DocumentsLogic();
-            docsLogic.UpdateDocPrefs(docPrefs);
-
-            CustomerLogic customerLogic = new CustomerLogic();
-            customerLogic.UpdateCustomerPrefs(customerPrefs);
-
+            SaveData();
 
             //store the system name
             Session.SystemName = Sys.SystemName;
-            Session.RegistrationCode = Sys.RegistrationCode;
-
-            //force the app and db versions down
-            Session.AppVersion = Prefs.AppVersion;
-            Session.DBVersion = Sys.DatabaseVersion;
-            Session.Build = Prefs.AppBuild;
-
 
             //turn on the edit button, and turn off the save button
             btnEdit.Enabled = true;
@@ -989,33 +795,6 @@ namespace NorlaVio.UserInterface
             // F6 puts the form back into view mode: the groups are disabled and the Edit/Save
             // buttons are swapped back.
             HandleFormStateChanges(Keys.F6);
-
-            // The main form is reached through Session and is assumed to be set by the time
-            // preferences can be saved.
-            NorlaVio.Presentation.PL.Mainform MAin=Session.CurrentMainForm;
-
-            // The four production labels on the main form follow UseQuantifiers right away, so no
-            // restart is needed for them.
-            if (equipPrefs.UseQuantifiers)
-            {
-
-                MAin.uxlblProductionQuantity.Visible = true;
-                MAin.uxlblProductionNotes.Visible = true;
-                MAin.uxlblProductionQuantityKey.Visible = true;
-                MAin.uxlblProductionNotesKey.Visible = true;
-
-
-            }
-            else
-            {
-
-                MAin.uxlblProductionQuantity.Visible = false;
-                MAin.uxlblProductionNotes.Visible = false;
-                MAin.uxlblProductionQuantityKey.Visible = false;
-                MAin.uxlblProductionNotesKey.Visible = false;
-
-
-            }
         }
 
         /// <summary>
@@ -1128,80 +907,6 @@ namespace NorlaVio.UserInterface
 
             }));
         }
-
-        private void btnSetLatLongs_Click(object sender, EventArgs e)
-        {
-
-            DialogResult result = MessageBox.Show("NOTE: Selecting Yes will set the appropriate GPS coordiantes for every customer (if enabled) , jobsite (if enabled), and asset (if enabled). This will over-write the current values. This process is irreversible.\n\nAre you sure you wish to continue?",
-                  "Geo Location of Customers and Assets!",
-                 MessageBoxButtons.YesNo,
-                 MessageBoxIcon.Warning);
-
-            // MapsLogic.ForceLatLongUpdate overwrites stored coordinates for every enabled record
-            // type, and it runs only after an explicit Yes.
-            if (result == System.Windows.Forms.DialogResult.Yes) MapsLogic.ForceLatLongUpdate();
-
-
-        }
-
-        private void btnDeleteTip_Click(object sender, EventArgs e)
-        {
-
-            Invoke(new Action(() =>
-            {
-                // If no rows are selected, neither branch runs and nothing is deleted.
-                if (this.gvw.GetSelectedRows().Length == 1)
-                {
-
-                    if (System.Windows.Forms.MessageBox.Show("Are you sure you want to delete the selected tip?", "Delete?", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) == System.Windows.Forms.DialogResult.Yes)
-                    {
-                        // The focused tip is captured before the row is removed, because the focus
-                        // moves to another row once the delete happens.
-                        Tip selectedTip = (Tip)gvw.GetFocusedRow();
-                        this.gvw.DeleteSelectedRows();
-                        this.gvw.RefreshData();
-                        // The grid row is removed first and the business-layer delete runs
-                        // afterwards. If that call throws, the row has already left the grid.
-                        new ManagementLogic().DeleteSelectedTip(selectedTip, ManagementLogic.DELETE_ONE);
-                    }
-                }
-                else if (gvw.GetSelectedRows().Length > 1)
-                {
-
-                    if (System.Windows.Forms.MessageBox.Show("Are you sure you want to delete the selected tips?", "Delete?", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) == System.Windows.Forms.DialogResult.Yes)
-                    {
-                        // The selected row handles are resolved to Tip objects before deleting,
-                        // because the handles shift once rows are removed.
-                        int[] selectedRows = gvw.GetSelectedRows();
-                        List<Tip> selectedTips = new List<Tip>();
-
-                        for (int ind = 0; ind < selectedRows.Length; ind++)
-                        {
-                            selectedTips.Add((Tip)gvw.GetRow(selectedRows[ind]));
-                        }
-                        gvw.DeleteSelectedRows();
-                        gvw.RefreshData();
-                        new ManagementLogic().DeleteMultipleTips(selectedTips);
-                    }
-                }
-            }));
-
-        }
-
-        private void btnAddTip_Click(object sender, EventArgs e)
-        {
-
-            Invoke(new Action(() =>
-            {
-
-                // The new row appears on the grid and is persisted only when Save writes the tip
-                // range.
-                this.gvw.AddNewRow();
-            }));
-
-        }
-
-
 
         #region objects for managing the skins
 

@@ -9,13 +9,10 @@ using DevExpress.XtraBars;
 using DevExpress.XtraWizard;
 
 
-using NorlaVio.Main;
 
 
 
-using NorlaVio.Utilities;
 using NorlaVio.BusinessEntities;
-using NorlaVio.DataManager;
 
 using NorlaVio.UserInterface;
 
@@ -27,7 +24,6 @@ using DevExpress.XtraGrid.Views.Layout;
 using DevExpress.XtraGrid.Views.Grid.ViewInfo;
 using DevExpress.XtraTreeList;
 using DevExpress.XtraEditors.Repository;
-using Active_UserInterface;
 
 namespace NorlaVio
 {

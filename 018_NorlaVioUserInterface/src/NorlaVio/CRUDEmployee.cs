@@ -354,7 +354,7 @@ namespace NorlaVio{
         private BindingSource bsInjuryResponse;
         private BindingSource bsBodyParts;
         private List<Training> Training;
-        private List<Licenses> Licenses;
+        private List<BusinessEntities.Licenses> Licenses;
         private List<Crew> crews;
         private List<Department> departments;
         private List<Supplier> suppliers;
@@ -368,7 +368,7 @@ namespace NorlaVio{
         private List<Job> jobs;
         private List<Equipment> equipment;
         private List<TimeSheet> timesheets;
-        private List<DocManagement> docs;
+        private List<BusinessEntities.DocManagement> docs;
         private List<Project> projects;
         private List<DocType> docTypes;
         private List<DocCategory> docCategories;
@@ -376,7 +376,7 @@ namespace NorlaVio{
         private List<Roster> rosters;
         private List<Shift> shifts;
         private List<Notification> notifications;
-        private List<Incident> incidents;
+        private List<BusinessEntities.Incident> incidents;
         private List<IncidentCategory> incidentCats;
         private List<IncidentStatus> incidentStatus;
         private List<IncidentType> incidentTypes;
