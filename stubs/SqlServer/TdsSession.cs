@@ -68,6 +68,7 @@ namespace SqlServerStandIn
 		SqliteConnection db;
 		int packetSize = 4096;
 		byte packetId;
+		string database = "NorlaVio";
 
 		public TdsSession(TcpClient client)
 		{
@@ -166,7 +167,7 @@ namespace SqlServerStandIn
 		{
 			var w = new Tds();
 			// option, offset and length (big-endian) of VERSION, ENCRYPTION, INSTOPT, THREADID, MARS, then the data
-			byte[][] options = { new byte[] { 11, 0, 0x0B, 0xB8, 0, 0 }, new byte[] { 2 /* ENCRYPT_NOT_SUP */ }, new byte[] { 0 }, new byte[4], new byte[] { 0 } };
+			byte[][] options = { new byte[] { 9, 0, 0x0B, 0xB8, 0, 0 }, new byte[] { 2 /* ENCRYPT_NOT_SUP */ }, new byte[] { 0 }, new byte[4], new byte[] { 0 } };
 			int offset = options.Length * 5 + 1;
 			for (int i = 0; i < options.Length; i++)
 			{
@@ -183,8 +184,8 @@ namespace SqlServerStandIn
 		void Login(byte[] m)
 		{
 			int requested = BitConverter.ToInt32(m, 8);
-			string database = Encoding.Unicode.GetString(m, BitConverter.ToUInt16(m, 68), BitConverter.ToUInt16(m, 70) * 2);
-			if (database.Length == 0) database = "NorlaVio";
+			string name = Encoding.Unicode.GetString(m, BitConverter.ToUInt16(m, 68), BitConverter.ToUInt16(m, 70) * 2);
+			if (name.Length > 0) database = name;
 			var w = new Tds();
 			w.Token(0xE3, t => { t.U8(1); t.BVarChar(database); t.BVarChar("master"); });
 			w.Token(0xE3, t => { t.U8(7); t.U8(5); t.Bytes(Collation); t.U8(0); });
@@ -193,7 +194,8 @@ namespace SqlServerStandIn
 				t.U8(1);
 				t.Bytes(new byte[] { 0x74, 0x00, 0x00, 0x04 });
 				t.BVarChar("Microsoft SQL Server");
-				t.Bytes(new byte[] { 11, 0, 0x0B, 0xB8 });
+				// version 9.00: SqlClient's GetSchema("Databases") then sends its plain query on master..sysdatabases
+				t.Bytes(new byte[] { 9, 0, 0x0B, 0xB8 });
 			});
 			int size = requested >= 512 && requested <= 32767 ? requested : packetSize;
 			w.Token(0xE3, t => { t.U8(4); t.BVarChar(size.ToString()); t.BVarChar(packetSize.ToString()); });
@@ -256,7 +258,8 @@ namespace SqlServerStandIn
 					if (System.Text.RegularExpressions.Regex.IsMatch(statement, @"^\s*SET\s+\w+\s+(ON|OFF)\s*$", System.Text.RegularExpressions.RegexOptions.IgnoreCase))
 						continue;
 					var names = new List<string>();
-					string text = TSql.Translate(statement, n => Find(parameters, n).Value is string, names);
+					string text = TSql.Translate(System.Text.RegularExpressions.Regex.Replace(statement, @"\bmaster\.\.sysdatabases\b",
+						"(SELECT '" + database.Replace("'", "''") + "' AS name, 1 AS dbid, NULL AS crdate)", System.Text.RegularExpressions.RegexOptions.IgnoreCase), n => Find(parameters, n).Value is string, names);
 					using (var cmd = new SqliteCommand(text, db))
 					{
 						foreach (string n in names)
