@@ -66,10 +66,17 @@ namespace NorlaVio.BusinessEntities
 		}
 		
 		private int _DaysNoPreStart = 0;
+		private int _NewItemDays = 0;
 		public int DaysNoPreStart
 		{
 			get { return _DaysNoPreStart;}
 			set { _DaysNoPreStart= value; }
+		}
+
+		public int NewItemDays
+		{
+			get { return _NewItemDays;}
+			set { _NewItemDays= value; }
 		}
 		
 		private Boolean _AutomaticUpdates = false;
@@ -108,10 +115,31 @@ namespace NorlaVio.BusinessEntities
 		}
 		
 		private Boolean _EnforceServices = false;
+		private Boolean _UseNotificationService = false;
+		private Boolean _CTFromEq = false;
+		private Boolean _AssignUserClient = false;
 		public Boolean EnforceServices
 		{
 			get { return _EnforceServices;}
 			set { _EnforceServices= value; }
+		}
+
+		public Boolean UseNotificationService
+		{
+			get { return _UseNotificationService;}
+			set { _UseNotificationService= value; }
+		}
+
+		public Boolean CTFromEq
+		{
+			get { return _CTFromEq;}
+			set { _CTFromEq= value; }
+		}
+
+		public Boolean AssignUserClient
+		{
+			get { return _AssignUserClient;}
+			set { _AssignUserClient= value; }
 		}
 		
 		private Boolean _UseMetrics = false;

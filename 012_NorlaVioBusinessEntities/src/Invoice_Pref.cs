@@ -26,6 +26,8 @@ namespace NorlaVio.BusinessEntities
         private bool _Tax;
         private decimal _TaxRate;
         private bool _ExportedAsPaid;
+        private bool _CancelCreditHold;
+        private bool _AllowOpenCreditOverride;
         private string _InvoiceDisclaimer;
         private string _ReceiptMessage;
 
@@ -78,6 +80,18 @@ namespace NorlaVio.BusinessEntities
         {
             get { return _ExportedAsPaid; }
             set { _ExportedAsPaid = value; }
+        }
+
+        public bool CancelCreditHold
+        {
+            get { return _CancelCreditHold; }
+            set { _CancelCreditHold = value; }
+        }
+
+        public bool AllowOpenCreditOverride
+        {
+            get { return _AllowOpenCreditOverride; }
+            set { _AllowOpenCreditOverride = value; }
         }
         public string InvoiceDisclaimer
         {

@@ -58,6 +58,8 @@ namespace NorlaVio.BusinessEntities
         private string _UpdateUser;
         private DateTime _Updated;
         private bool _UnifyInspectionJobs;
+        private bool _ShowThresholdOnly;
+        private bool _ShowAllPartsOrdering;
         /// <summary>
         /// NewJobStatus is an int reference to a status; 0 is both the default and an ordinary
         /// value.
@@ -221,6 +223,18 @@ namespace NorlaVio.BusinessEntities
         {
             get { return _UnifyInspectionJobs; }
             set { _UnifyInspectionJobs = value; }
+        }
+
+        public bool ShowThresholdOnly
+        {
+            get { return _ShowThresholdOnly; }
+            set { _ShowThresholdOnly = value; }
+        }
+
+        public bool ShowAllPartsOrdering
+        {
+            get { return _ShowAllPartsOrdering; }
+            set { _ShowAllPartsOrdering = value; }
         }
         public int NewJobStatus
         {

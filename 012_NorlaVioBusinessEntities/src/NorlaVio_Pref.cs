@@ -15,6 +15,7 @@ namespace NorlaVio.BusinessEntities
         private string _TradingAs;
         private bool _AutoEdit;
         private bool _AutoConfirm;
+        private bool _CloseAfterSaving;
         private bool _AutoEmail;
         private bool _EnforceQA;
         private bool _SimpleJob;
@@ -67,6 +68,12 @@ namespace NorlaVio.BusinessEntities
         {
             get { return _AutoConfirm; }
             set { _AutoConfirm = value; }
+        }
+
+        public bool CloseAfterSaving
+        {
+            get { return _CloseAfterSaving; }
+            set { _CloseAfterSaving = value; }
         }
         public bool AutoEmail
         {

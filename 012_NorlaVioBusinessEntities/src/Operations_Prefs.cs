@@ -46,6 +46,7 @@ namespace NorlaVio.BusinessEntities
       /// starts empty.
       /// </summary>
       private string _TimesheetNotificationEmails = string.Empty;
+      private string _CertAlertsAddress = string.Empty;
       private int _TimesheetForm;
       /// <summary>
       /// The hour thresholds are decimal so fractional hours such as 7.6 are kept exactly; all
@@ -184,6 +185,12 @@ namespace NorlaVio.BusinessEntities
       {
          get { return _TimesheetNotificationEmails; }
          set { _TimesheetNotificationEmails = value; }
+      }
+
+      public string CertAlertsAddress
+      {
+         get { return _CertAlertsAddress; }
+         set { _CertAlertsAddress = value; }
       }
       public int TimesheetForm
       {

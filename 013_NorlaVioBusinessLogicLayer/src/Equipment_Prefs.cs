@@ -210,6 +210,9 @@ namespace NorlaVio.BusinessLogicLayer
 				case Equipment_PrefFields.DaysNoPreStart:
 					returnValue = cSettings.DaysNoPreStart;
 					break;
+				case Equipment_PrefFields.NewItemDays:
+					returnValue = cSettings.NewItemDays;
+					break;
 				case Equipment_PrefFields.AutomaticUpdates:
 					returnValue = cSettings.AutomaticUpdates;
 					break;
@@ -227,6 +230,15 @@ namespace NorlaVio.BusinessLogicLayer
 					break;
 				case Equipment_PrefFields.EnforceServices:
 					returnValue = cSettings.EnforceServices;
+					break;
+				case Equipment_PrefFields.UseNotificationService:
+					returnValue = cSettings.UseNotificationService;
+					break;
+				case Equipment_PrefFields.CTFromEq:
+					returnValue = cSettings.CTFromEq;
+					break;
+				case Equipment_PrefFields.AssignUserClient:
+					returnValue = cSettings.AssignUserClient;
 					break;
 				case Equipment_PrefFields.UseMetrics:
 					returnValue = cSettings.UseMetrics;

@@ -147,6 +147,12 @@ namespace NorlaVio.BusinessLogicLayer
                 case Constants.Invoice_PrefFields.ExportedAsPaid:
                     objReturn = p.ExportedAsPaid;
                     break;
+                case Constants.Invoice_PrefFields.CancelCreditHold:
+                    objReturn = p.CancelCreditHold;
+                    break;
+                case Constants.Invoice_PrefFields.AllowOpenCreditOverride:
+                    objReturn = p.AllowOpenCreditOverride;
+                    break;
                 case Constants.Invoice_PrefFields.InvoiceDisclaimer:
                     objReturn = p.InvoiceDisclaimer;
                     break;

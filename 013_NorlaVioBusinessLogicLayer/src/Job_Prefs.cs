@@ -207,6 +207,12 @@ namespace NorlaVio.BusinessLogicLayer
                 case Job_PrefFields.UnifyInspectionJobs:
                     oVal = jp.UnifyInspectionJobs;
                     break;
+                case Job_PrefFields.ShowThresholdOnly:
+                    oVal = jp.ShowThresholdOnly;
+                    break;
+                case Job_PrefFields.ShowAllPartsOrdering:
+                    oVal = jp.ShowAllPartsOrdering;
+                    break;
                 case Job_PrefFields.NewJobStatus:
                     oVal = jp.NewJobStatus;
                     break;

@@ -113,6 +113,9 @@ namespace NorlaVio.BusinessLogicLayer
                 case Constants.NorlaVio_PrefFields.AutoConfirm:
                     result = norlavio.AutoConfirm;
                     break;
+                case Constants.NorlaVio_PrefFields.CloseAfterSaving:
+                    result = norlavio.CloseAfterSaving;
+                    break;
                 case Constants.NorlaVio_PrefFields.AutoEmail:
                     result = norlavio.AutoEmail;
                     break;

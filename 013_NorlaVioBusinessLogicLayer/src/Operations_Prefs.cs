@@ -153,6 +153,9 @@ namespace NorlaVio.BusinessLogicLayer
                 case Constants.Operations_PrefsFields.TimesheetNotificationEmails:
                     retval = oper_pref.TimesheetNotificationEmails;
                     break;
+                case Constants.Operations_PrefsFields.CertAlertsAddress:
+                    retval = oper_pref.CertAlertsAddress;
+                    break;
                 case Constants.Operations_PrefsFields.TimesheetForm:
                     retval = oper_pref.TimesheetForm;
                     break;

@@ -20,12 +20,16 @@ namespace NorlaVio.DataAccessLayer
         private static readonly string _LastEquipContactDate = "LastEquipContactDate";
         private static readonly string _DaysNoContact = "DaysNoContact";
         private static readonly string _DaysNoPreStart = "DaysNoPreStart";
+        private static readonly string _NewItemDays = "NewItemDays";
         private static readonly string _AutomaticUpdates = "AutomaticUpdates";
         private static readonly string _RoundHours = "RoundHours";
         private static readonly string _LocationSpecific = "LocationSpecific";
         private static readonly string _SingleCustomer = "SingleCustomer";
         private static readonly string _EnforceCertification = "EnforceCertification";
         private static readonly string _EnforceServices = "EnforceServices";
+        private static readonly string _UseNotificationService = "UseNotificationService";
+        private static readonly string _CTFromEq = "CTFromEq";
+        private static readonly string _AssignUserClient = "AssignUserClient";
         private static readonly string _UseMetrics = "UseMetrics";
         private static readonly string _ServiceBase = "ServiceBase";
         private static readonly string _CRUDForm = "CRUDForm";
@@ -225,8 +229,8 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string commandStr = "INSERT INTO " + _tableName + " (" +
-                _TradingAs + ", " + _LastPlantID + ", " + _PlantPrefix + ", " + _LastEquipContactDate + ", " + _DaysNoContact + ", " + _DaysNoPreStart + ", " + _AutomaticUpdates + ", " + _RoundHours + ", " + _LocationSpecific + ", " + _SingleCustomer + ", " + _EnforceCertification + ", " + _EnforceServices + ", " + _UseMetrics + ", " + _ServiceBase + ", " + _CRUDForm + ", " + _DefaultServiceInterval + ", " + _DefaultTab + ", " + _UpdateUser + ", " + _Updated +
-                ") VALUES (@TradingAs, @LastPlantID, @PlantPrefix, @LastEquipContactDate, @DaysNoContact, @DaysNoPreStart, @AutomaticUpdates, @RoundHours, @LocationSpecific, @SingleCustomer, @EnforceCertification, @EnforceServices, @UseMetrics, @ServiceBase, @CRUDForm, @DefaultServiceInterval, @DefaultTab, @UpdateUser, @Updated) SET @ID = SCOPE_IDENTITY();";
+                _TradingAs + ", " + _LastPlantID + ", " + _PlantPrefix + ", " + _LastEquipContactDate + ", " + _DaysNoContact + ", " + _DaysNoPreStart + ", " + _NewItemDays + ", " + _AutomaticUpdates + ", " + _RoundHours + ", " + _LocationSpecific + ", " + _SingleCustomer + ", " + _EnforceCertification + ", " + _EnforceServices + ", " + _UseNotificationService + ", " + _CTFromEq + ", " + _AssignUserClient + ", " + _UseMetrics + ", " + _ServiceBase + ", " + _CRUDForm + ", " + _DefaultServiceInterval + ", " + _DefaultTab + ", " + _UpdateUser + ", " + _Updated +
+                ") VALUES (@TradingAs, @LastPlantID, @PlantPrefix, @LastEquipContactDate, @DaysNoContact, @DaysNoPreStart, @NewItemDays, @AutomaticUpdates, @RoundHours, @LocationSpecific, @SingleCustomer, @EnforceCertification, @EnforceServices, @UseNotificationService, @CTFromEq, @AssignUserClient, @UseMetrics, @ServiceBase, @CRUDForm, @DefaultServiceInterval, @DefaultTab, @UpdateUser, @Updated) SET @ID = SCOPE_IDENTITY();";
 
                 IDbCommand command = DataConnection.Command(connection, commandStr);
                 AddParameter(command, "TradingAs", equipment_pref.TradingAs);
@@ -235,12 +239,16 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(command, "LastEquipContactDate", equipment_pref.LastEquipContactDate);
                 AddParameter(command, "DaysNoContact", equipment_pref.DaysNoContact);
                 AddParameter(command, "DaysNoPreStart", equipment_pref.DaysNoPreStart);
+                AddParameter(command, "NewItemDays", equipment_pref.NewItemDays);
                 AddParameter(command, "AutomaticUpdates", equipment_pref.AutomaticUpdates);
                 AddParameter(command, "RoundHours", equipment_pref.RoundHours);
                 AddParameter(command, "LocationSpecific", equipment_pref.LocationSpecific);
                 AddParameter(command, "SingleCustomer", equipment_pref.SingleCustomer);
                 AddParameter(command, "EnforceCertification", equipment_pref.EnforceCertification);
                 AddParameter(command, "EnforceServices", equipment_pref.EnforceServices);
+                AddParameter(command, "UseNotificationService", equipment_pref.UseNotificationService);
+                AddParameter(command, "CTFromEq", equipment_pref.CTFromEq);
+                AddParameter(command, "AssignUserClient", equipment_pref.AssignUserClient);
                 AddParameter(command, "UseMetrics", equipment_pref.UseMetrics);
                 AddParameter(command, "ServiceBase", equipment_pref.ServiceBase);
                 AddParameter(command, "CRUDForm", equipment_pref.CRUDForm);
@@ -288,7 +296,7 @@ namespace NorlaVio.DataAccessLayer
                 // Every column except ID is overwritten, so properties the caller left unset are
                 // written as they stand on the object.
                 string commandStr = "UPDATE " + _tableName + " SET " +
-                    _TradingAs + "=@TradingAs, " + _LastPlantID + "=@LastPlantID, " + _PlantPrefix + "=@PlantPrefix, " + _LastEquipContactDate + "=@LastEquipContactDate, " + _DaysNoContact + "=@DaysNoContact, " + _DaysNoPreStart + "=@DaysNoPreStart, " + _AutomaticUpdates + "=@AutomaticUpdates, " + _RoundHours + "=@RoundHours, " + _LocationSpecific + "=@LocationSpecific, " + _SingleCustomer + "=@SingleCustomer, " + _EnforceCertification + "=@EnforceCertification, " + _EnforceServices + "=@EnforceServices, " + _UseMetrics + "=@UseMetrics, " + _ServiceBase + "=@ServiceBase, " + _CRUDForm + "=@CRUDForm, " + _DefaultServiceInterval + "=@DefaultServiceInterval, " + _DefaultTab + "=@DefaultTab, " + _UpdateUser + "=@UpdateUser, " + _Updated + "=@Updated WHERE " + _ID + "=@ID";
+                    _TradingAs + "=@TradingAs, " + _LastPlantID + "=@LastPlantID, " + _PlantPrefix + "=@PlantPrefix, " + _LastEquipContactDate + "=@LastEquipContactDate, " + _DaysNoContact + "=@DaysNoContact, " + _DaysNoPreStart + "=@DaysNoPreStart, " + _NewItemDays + "=@NewItemDays, " + _AutomaticUpdates + "=@AutomaticUpdates, " + _RoundHours + "=@RoundHours, " + _LocationSpecific + "=@LocationSpecific, " + _SingleCustomer + "=@SingleCustomer, " + _EnforceCertification + "=@EnforceCertification, " + _EnforceServices + "=@EnforceServices, " + _UseNotificationService + "=@UseNotificationService, " + _CTFromEq + "=@CTFromEq, " + _AssignUserClient + "=@AssignUserClient, " + _UseMetrics + "=@UseMetrics, " + _ServiceBase + "=@ServiceBase, " + _CRUDForm + "=@CRUDForm, " + _DefaultServiceInterval + "=@DefaultServiceInterval, " + _DefaultTab + "=@DefaultTab, " + _UpdateUser + "=@UpdateUser, " + _Updated + "=@Updated WHERE " + _ID + "=@ID";
 
                 IDbCommand command = DataConnection.Command(connection, commandStr);
                 // Only the row whose ID equals this value is changed. An ID with no matching row
@@ -300,12 +308,16 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(command, "LastEquipContactDate", equipment_pref.LastEquipContactDate);
                 AddParameter(command, "DaysNoContact", equipment_pref.DaysNoContact);
                 AddParameter(command, "DaysNoPreStart", equipment_pref.DaysNoPreStart);
+                AddParameter(command, "NewItemDays", equipment_pref.NewItemDays);
                 AddParameter(command, "AutomaticUpdates", equipment_pref.AutomaticUpdates);
                 AddParameter(command, "RoundHours", equipment_pref.RoundHours);
                 AddParameter(command, "LocationSpecific", equipment_pref.LocationSpecific);
                 AddParameter(command, "SingleCustomer", equipment_pref.SingleCustomer);
                 AddParameter(command, "EnforceCertification", equipment_pref.EnforceCertification);
                 AddParameter(command, "EnforceServices", equipment_pref.EnforceServices);
+                AddParameter(command, "UseNotificationService", equipment_pref.UseNotificationService);
+                AddParameter(command, "CTFromEq", equipment_pref.CTFromEq);
+                AddParameter(command, "AssignUserClient", equipment_pref.AssignUserClient);
                 AddParameter(command, "UseMetrics", equipment_pref.UseMetrics);
                 AddParameter(command, "ServiceBase", equipment_pref.ServiceBase);
                 AddParameter(command, "CRUDForm", equipment_pref.CRUDForm);
@@ -390,6 +402,8 @@ namespace NorlaVio.DataAccessLayer
                 equipment_pref.DaysNoContact = int.Parse(reader[_DaysNoContact].ToString());
             if (reader[_DaysNoPreStart] != System.DBNull.Value)
                 equipment_pref.DaysNoPreStart = int.Parse(reader[_DaysNoPreStart].ToString());
+            if (reader[_NewItemDays] != System.DBNull.Value)
+                equipment_pref.NewItemDays = int.Parse(reader[_NewItemDays].ToString());
             // bool.Parse accepts the "True"/"False" text that a Boolean column value gives from
             // ToString. A numeric text such as "1" would throw.
             if (reader[_AutomaticUpdates] != System.DBNull.Value)
@@ -404,6 +418,12 @@ namespace NorlaVio.DataAccessLayer
                 equipment_pref.EnforceCertification = bool.Parse(reader[_EnforceCertification].ToString());
             if (reader[_EnforceServices] != System.DBNull.Value)
                 equipment_pref.EnforceServices = bool.Parse(reader[_EnforceServices].ToString());
+            if (reader[_UseNotificationService] != System.DBNull.Value)
+                equipment_pref.UseNotificationService = bool.Parse(reader[_UseNotificationService].ToString());
+            if (reader[_CTFromEq] != System.DBNull.Value)
+                equipment_pref.CTFromEq = bool.Parse(reader[_CTFromEq].ToString());
+            if (reader[_AssignUserClient] != System.DBNull.Value)
+                equipment_pref.AssignUserClient = bool.Parse(reader[_AssignUserClient].ToString());
             if (reader[_UseMetrics] != System.DBNull.Value)
                 equipment_pref.UseMetrics = bool.Parse(reader[_UseMetrics].ToString());
             // These integer columns are read back through their text form. A value outside the

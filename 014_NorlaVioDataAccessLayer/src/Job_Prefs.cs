@@ -59,6 +59,8 @@ namespace NorlaVio.DataAccessLayer
         private static string _UpdateUser = "UpdateUser";
         private static string _Updated = "Updated";
         private static string _UnifyInspectionJobs = "UnifyInspectionJobs";
+        private static string _ShowThresholdOnly = "ShowThresholdOnly";
+        private static string _ShowAllPartsOrdering = "ShowAllPartsOrdering";
         private static string _NewJobStatus = "NewJobStatus";
         private static string _EnforcePartsPOs = "EnforcePartsPOs";
         private static string _CheckPartStocks = "CheckPartStocks";
@@ -291,6 +293,8 @@ namespace NorlaVio.DataAccessLayer
                     + Job_Prefs._UpdateUser + ", "
                     + Job_Prefs._Updated + ", "
                     + Job_Prefs._UnifyInspectionJobs + ", "
+                    + Job_Prefs._ShowThresholdOnly + ", "
+                    + Job_Prefs._ShowAllPartsOrdering + ", "
                     + Job_Prefs._NewJobStatus + ", "
                     + Job_Prefs._EnforcePartsPOs + ", "
                     + Job_Prefs._CheckPartStocks + ", "
@@ -326,6 +330,8 @@ namespace NorlaVio.DataAccessLayer
                     + "@UpdateUser, "
                     + "@Updated, "
                     + "@UnifyInspectionJobs, "
+                    + "@ShowThresholdOnly, "
+                    + "@ShowAllPartsOrdering, "
                     + "@NewJobStatus, "
                     + "@EnforcePartsPOs, "
                     + "@CheckPartStocks, "
@@ -368,6 +374,8 @@ namespace NorlaVio.DataAccessLayer
                     AddParameter(cmd, "UpdateUser", job_pref.UpdateUser);
                     AddParameter(cmd, "Updated", job_pref.Updated);
                     AddParameter(cmd, "UnifyInspectionJobs", job_pref.UnifyInspectionJobs);
+                    AddParameter(cmd, "ShowThresholdOnly", job_pref.ShowThresholdOnly);
+                    AddParameter(cmd, "ShowAllPartsOrdering", job_pref.ShowAllPartsOrdering);
                     AddParameter(cmd, "NewJobStatus", job_pref.NewJobStatus);
                     AddParameter(cmd, "EnforcePartsPOs", job_pref.EnforcePartsPOs);
                     AddParameter(cmd, "CheckPartStocks", job_pref.CheckPartStocks);
@@ -440,6 +448,8 @@ namespace NorlaVio.DataAccessLayer
                     + Job_Prefs._UpdateUser + "=@UpdateUser, "
                     + Job_Prefs._Updated + "=@Updated, "
                     + Job_Prefs._UnifyInspectionJobs + "=@UnifyInspectionJobs, "
+                    + Job_Prefs._ShowThresholdOnly + "=@ShowThresholdOnly, "
+                    + Job_Prefs._ShowAllPartsOrdering + "=@ShowAllPartsOrdering, "
                     + Job_Prefs._NewJobStatus + "=@NewJobStatus, "
                     + Job_Prefs._EnforcePartsPOs + "=@EnforcePartsPOs, "
                     + Job_Prefs._CheckPartStocks + "=@CheckPartStocks, "
@@ -484,6 +494,8 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd, "UpdateUser", job_pref.UpdateUser);
                 AddParameter(cmd, "Updated", job_pref.Updated);
                 AddParameter(cmd, "UnifyInspectionJobs", job_pref.UnifyInspectionJobs);
+                AddParameter(cmd, "ShowThresholdOnly", job_pref.ShowThresholdOnly);
+                AddParameter(cmd, "ShowAllPartsOrdering", job_pref.ShowAllPartsOrdering);
                 AddParameter(cmd, "NewJobStatus", job_pref.NewJobStatus);
                 AddParameter(cmd, "EnforcePartsPOs", job_pref.EnforcePartsPOs);
                 AddParameter(cmd, "CheckPartStocks", job_pref.CheckPartStocks);
@@ -603,6 +615,10 @@ namespace NorlaVio.DataAccessLayer
 				job_pref.Updated = DateTime.Parse(reader[_Updated].ToString());
 			if(reader[_UnifyInspectionJobs] != System.DBNull.Value)
 				job_pref.UnifyInspectionJobs = bool.Parse(reader[_UnifyInspectionJobs].ToString());
+			if(reader[_ShowThresholdOnly] != System.DBNull.Value)
+				job_pref.ShowThresholdOnly = bool.Parse(reader[_ShowThresholdOnly].ToString());
+			if(reader[_ShowAllPartsOrdering] != System.DBNull.Value)
+				job_pref.ShowAllPartsOrdering = bool.Parse(reader[_ShowAllPartsOrdering].ToString());
 			if(reader[_NewJobStatus] != System.DBNull.Value)
 				job_pref.NewJobStatus = int.Parse(reader[_NewJobStatus].ToString());
 			// CheckPartStocks is read before EnforcePartsPOs here, the reverse of the declaration

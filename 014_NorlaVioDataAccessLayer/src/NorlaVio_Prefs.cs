@@ -18,6 +18,7 @@ namespace NorlaVio.DataAccessLayer
     private static string _TradingAs = "TradingAs";
     private static string _AutoEdit = "AutoEdit";
     private static string _AutoConfirm = "AutoConfirm";
+    private static string _CloseAfterSaving = "CloseAfterSaving";
     private static string _AutoEmail = "AutoEmail";
     private static string _EnforceQA = "EnforceQA";
     private static string _SimpleJob = "SimpleJob";
@@ -184,11 +185,12 @@ namespace NorlaVio.DataAccessLayer
         // Column list and VALUES list must stay in the same order, one parameter per column. ID is
         // left out because the database assigns it; SCOPE_IDENTITY() picks up the identity made by
         // this statement in this scope and hands it back through the @ID output parameter.
-        string commandText = "INSERT INTO " + NorlaVio_Prefs._tableName + " (" + NorlaVio_Prefs._TradingAs + ", " + NorlaVio_Prefs._AutoEdit + ", " + NorlaVio_Prefs._AutoConfirm + ", " + NorlaVio_Prefs._AutoEmail + ", " + NorlaVio_Prefs._EnforceQA + ", " + NorlaVio_Prefs._SimpleJob + ", " + NorlaVio_Prefs._AppLaunch + ", " + NorlaVio_Prefs._ShowTips + ", " + NorlaVio_Prefs._StartJobs + ", " + NorlaVio_Prefs._StartDiary + ", " + NorlaVio_Prefs._SaveLayouts + ", " + NorlaVio_Prefs._UserLayouts + ", " + NorlaVio_Prefs._GSTRate + ", " + NorlaVio_Prefs._ManagerRpt + ", " + NorlaVio_Prefs._MgrRptFreq + ", " + NorlaVio_Prefs._DestFax + ", " + NorlaVio_Prefs._DestEmail + ", " + NorlaVio_Prefs._RptPath + ", " + NorlaVio_Prefs._BackupPath + ", " + NorlaVio_Prefs._MDFPath + ", " + NorlaVio_Prefs._SQLExpress + ") VALUES (@TradingAs, @AutoEdit, @AutoConfirm, @AutoEmail, @EnforceQA, @SimpleJob, @AppLaunch, @ShowTips, @StartJobs, @StartDiary, @SaveLayouts, @UserLayouts, @GSTRate, @ManagerRpt, @MgrRptFreq, @DestFax, @DestEmail, @RptPath, @BackupPath, @MDFPath, @SQLExpress) SET @ID = SCOPE_IDENTITY();";
+        string commandText = "INSERT INTO " + NorlaVio_Prefs._tableName + " (" + NorlaVio_Prefs._TradingAs + ", " + NorlaVio_Prefs._AutoEdit + ", " + NorlaVio_Prefs._AutoConfirm + ", " + NorlaVio_Prefs._CloseAfterSaving + ", " + NorlaVio_Prefs._AutoEmail + ", " + NorlaVio_Prefs._EnforceQA + ", " + NorlaVio_Prefs._SimpleJob + ", " + NorlaVio_Prefs._AppLaunch + ", " + NorlaVio_Prefs._ShowTips + ", " + NorlaVio_Prefs._StartJobs + ", " + NorlaVio_Prefs._StartDiary + ", " + NorlaVio_Prefs._SaveLayouts + ", " + NorlaVio_Prefs._UserLayouts + ", " + NorlaVio_Prefs._GSTRate + ", " + NorlaVio_Prefs._ManagerRpt + ", " + NorlaVio_Prefs._MgrRptFreq + ", " + NorlaVio_Prefs._DestFax + ", " + NorlaVio_Prefs._DestEmail + ", " + NorlaVio_Prefs._RptPath + ", " + NorlaVio_Prefs._BackupPath + ", " + NorlaVio_Prefs._MDFPath + ", " + NorlaVio_Prefs._SQLExpress + ") VALUES (@TradingAs, @AutoEdit, @AutoConfirm, @CloseAfterSaving, @AutoEmail, @EnforceQA, @SimpleJob, @AppLaunch, @ShowTips, @StartJobs, @StartDiary, @SaveLayouts, @UserLayouts, @GSTRate, @ManagerRpt, @MgrRptFreq, @DestFax, @DestEmail, @RptPath, @BackupPath, @MDFPath, @SQLExpress) SET @ID = SCOPE_IDENTITY();";
         IDbCommand command = DataConnection.Command(connection, commandText);
         DataAccessObject.AddParameter(command, "TradingAs", norlavio_pref.TradingAs);
         DataAccessObject.AddParameter(command, "AutoEdit", norlavio_pref.AutoEdit);
         DataAccessObject.AddParameter(command, "AutoConfirm", norlavio_pref.AutoConfirm);
+        DataAccessObject.AddParameter(command, "CloseAfterSaving", norlavio_pref.CloseAfterSaving);
         DataAccessObject.AddParameter(command, "AutoEmail", norlavio_pref.AutoEmail);
         DataAccessObject.AddParameter(command, "EnforceQA", norlavio_pref.EnforceQA);
         DataAccessObject.AddParameter(command, "SimpleJob", norlavio_pref.SimpleJob);
@@ -231,7 +233,7 @@ namespace NorlaVio.DataAccessLayer
       Int32 rowAffected = 0;
       using (IDbConnection connection = DataConnection.Connection())
       {
-        string commandText = "UPDATE " + NorlaVio_Prefs._tableName + " SET " + NorlaVio_Prefs._TradingAs + "=@TradingAs, " + NorlaVio_Prefs._AutoEdit + "=@AutoEdit, " + NorlaVio_Prefs._AutoConfirm + "=@AutoConfirm, " + NorlaVio_Prefs._AutoEmail + "=@AutoEmail, " + NorlaVio_Prefs._EnforceQA + "=@EnforceQA, " + NorlaVio_Prefs._SimpleJob + "=@SimpleJob, " + NorlaVio_Prefs._AppLaunch + "=@AppLaunch, " + NorlaVio_Prefs._ShowTips + "=@ShowTips, " + NorlaVio_Prefs._StartJobs + "=@StartJobs, " + NorlaVio_Prefs._StartDiary + "=@StartDiary, " + NorlaVio_Prefs._SaveLayouts + "=@SaveLayouts, " + NorlaVio_Prefs._UserLayouts + "=@UserLayouts, " + NorlaVio_Prefs._GSTRate + "=@GSTRate, " + NorlaVio_Prefs._ManagerRpt + "=@ManagerRpt, " + NorlaVio_Prefs._MgrRptFreq + "=@MgrRptFreq, " + NorlaVio_Prefs._DestFax + "=@DestFax, " + NorlaVio_Prefs._DestEmail + "=@DestEmail, " + NorlaVio_Prefs._RptPath + "=@RptPath, " + NorlaVio_Prefs._BackupPath + "=@BackupPath, " + NorlaVio_Prefs._MDFPath + "=@MDFPath, " + NorlaVio_Prefs._SQLExpress + "=@SQLExpress WHERE " + NorlaVio_Prefs._ID + "=@ID";
+        string commandText = "UPDATE " + NorlaVio_Prefs._tableName + " SET " + NorlaVio_Prefs._TradingAs + "=@TradingAs, " + NorlaVio_Prefs._AutoEdit + "=@AutoEdit, " + NorlaVio_Prefs._AutoConfirm + "=@AutoConfirm, " + NorlaVio_Prefs._CloseAfterSaving + "=@CloseAfterSaving, " + NorlaVio_Prefs._AutoEmail + "=@AutoEmail, " + NorlaVio_Prefs._EnforceQA + "=@EnforceQA, " + NorlaVio_Prefs._SimpleJob + "=@SimpleJob, " + NorlaVio_Prefs._AppLaunch + "=@AppLaunch, " + NorlaVio_Prefs._ShowTips + "=@ShowTips, " + NorlaVio_Prefs._StartJobs + "=@StartJobs, " + NorlaVio_Prefs._StartDiary + "=@StartDiary, " + NorlaVio_Prefs._SaveLayouts + "=@SaveLayouts, " + NorlaVio_Prefs._UserLayouts + "=@UserLayouts, " + NorlaVio_Prefs._GSTRate + "=@GSTRate, " + NorlaVio_Prefs._ManagerRpt + "=@ManagerRpt, " + NorlaVio_Prefs._MgrRptFreq + "=@MgrRptFreq, " + NorlaVio_Prefs._DestFax + "=@DestFax, " + NorlaVio_Prefs._DestEmail + "=@DestEmail, " + NorlaVio_Prefs._RptPath + "=@RptPath, " + NorlaVio_Prefs._BackupPath + "=@BackupPath, " + NorlaVio_Prefs._MDFPath + "=@MDFPath, " + NorlaVio_Prefs._SQLExpress + "=@SQLExpress WHERE " + NorlaVio_Prefs._ID + "=@ID";
         IDbCommand command = DataConnection.Command(connection, commandText);
         // Parameters are added in a different order from the SET list; they are matched by name,
         // so the order here does not matter.
@@ -239,6 +241,7 @@ namespace NorlaVio.DataAccessLayer
         DataAccessObject.AddParameter(command, "TradingAs", norlavio_pref.TradingAs);
         DataAccessObject.AddParameter(command, "AutoEdit", norlavio_pref.AutoEdit);
         DataAccessObject.AddParameter(command, "AutoConfirm", norlavio_pref.AutoConfirm);
+        DataAccessObject.AddParameter(command, "CloseAfterSaving", norlavio_pref.CloseAfterSaving);
         DataAccessObject.AddParameter(command, "AutoEmail", norlavio_pref.AutoEmail);
         DataAccessObject.AddParameter(command, "EnforceQA", norlavio_pref.EnforceQA);
         DataAccessObject.AddParameter(command, "SimpleJob", norlavio_pref.SimpleJob);
@@ -301,6 +304,8 @@ namespace NorlaVio.DataAccessLayer
 
       if (reader[NorlaVio_Prefs._AutoConfirm] != System.DBNull.Value)
         norlavio_pref.AutoConfirm = Boolean.Parse(reader[NorlaVio_Prefs._AutoConfirm].ToString());
+      if (reader[NorlaVio_Prefs._CloseAfterSaving] != System.DBNull.Value)
+        norlavio_pref.CloseAfterSaving = Boolean.Parse(reader[NorlaVio_Prefs._CloseAfterSaving].ToString());
 
       if (reader[NorlaVio_Prefs._AutoEmail] != System.DBNull.Value)
         norlavio_pref.AutoEmail = Boolean.Parse(reader[NorlaVio_Prefs._AutoEmail].ToString());

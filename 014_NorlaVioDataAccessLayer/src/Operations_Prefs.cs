@@ -37,6 +37,7 @@ namespace NorlaVio.DataAccessLayer
         private static string _TimesheetCustNotif = "TimesheetCustNotif";
         private static string _TimesheetSuperNotif = "TimesheetSuperNotif";
         private static string _TimesheetNotificationEmails = "TimesheetNotificationEmails";
+        private static string _CertAlertsAddress = "CertAlertsAddress";
         private static string _TimesheetForm = "TimesheetForm";
         private static string _ShiftHours = "ShiftHours";
         private static string _ShiftMaxHours = "ShiftMaxHours";
@@ -435,6 +436,7 @@ namespace NorlaVio.DataAccessLayer
                              + _TimesheetCustNotif + ", " 
                              + _TimesheetSuperNotif + ", " 
                              + _TimesheetNotificationEmails + ", " 
+                             + _CertAlertsAddress + ", " 
                              + _TimesheetForm + ", " 
                              + _ShiftHours + ", " 
                              + _ShiftMaxHours + ", " 
@@ -475,7 +477,7 @@ namespace NorlaVio.DataAccessLayer
                              + _DisplayServices + ", "
                              + _UpdateUser + ", "
                              + _Updated + @") 
-                                VALUES (@Organisation, @TradingAs, @LastTimesheetNum, @LastTimesheetDate, @TimesheetPrefix, @AutoTimesheetNum, @AutoTimesheetEmail, @TimesheetEveryChange, @TimesheetClientNotif, @TimesheetCustNotif, @TimesheetSuperNotif, @TimesheetNotificationEmails, @TimesheetForm, 
+                                VALUES (@Organisation, @TradingAs, @LastTimesheetNum, @LastTimesheetDate, @TimesheetPrefix, @AutoTimesheetNum, @AutoTimesheetEmail, @TimesheetEveryChange, @TimesheetClientNotif, @TimesheetCustNotif, @TimesheetSuperNotif, @TimesheetNotificationEmails, @CertAlertsAddress, @TimesheetForm, 
                                 @ShiftHours, @ShiftMaxHours, @OrdinaryHours, @OverTime1, @OverTime2, @OverTimePaid, @LastPrestartNum, @LastPrestartDate, @PrestartPrefix, @AutoPrestartNum, @AutoPrestartEmail, @PrestartEveryChange, @PrestartClientNotif, @PrestartCustNotif, @PrestartSuperNotif, @PrestartNotificationEmails, @PrestartForm, 
                                 @LastIncidentNum, @LastIncidentDate, @IncidentPrefix, @AutoIncidentNum, @AutoIncidentEmail, @IncidentEveryChange, @IncidentClientNotif, @IncidentCustNotif, @IncidentSuperNotif, @IncidentNotificationEmails, @IncidentForm,
                                 @DisplayInspections, @DisplayCertifications, @DisplayLicenses, @DisplaySOPs, @EQPCheckServiceRequirements, @DisplayATM, @DisplaySafety, @DisplayProjects, @DisplayServices, @UpdateUser, @Updated)"
@@ -495,6 +497,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd,"TimesheetCustNotif",operations_prefs.TimesheetCustNotif);
                 AddParameter(cmd,"TimesheetSuperNotif",operations_prefs.TimesheetSuperNotif);
                 AddParameter(cmd,"TimesheetNotificationEmails",operations_prefs.TimesheetNotificationEmails);
+                AddParameter(cmd,"CertAlertsAddress",operations_prefs.CertAlertsAddress);
                 AddParameter(cmd,"TimesheetForm",operations_prefs.TimesheetForm);
                 AddParameter(cmd,"ShiftHours",operations_prefs.ShiftHours);
                 AddParameter(cmd,"ShiftMaxHours",operations_prefs.ShiftMaxHours);
@@ -588,6 +591,7 @@ namespace NorlaVio.DataAccessLayer
                              + _TimesheetCustNotif + "=@TimesheetCustNotif, " 
                              + _TimesheetSuperNotif + "=@TimesheetSuperNotif, " 
                              + _TimesheetNotificationEmails + "=@TimesheetNotificationEmails, " 
+                             + _CertAlertsAddress + "=@CertAlertsAddress, " 
                              + _TimesheetForm + "=@TimesheetForm, " 
                              + _ShiftHours + "=@ShiftHours, " 
                              + _ShiftMaxHours + "=@ShiftMaxHours, " 
@@ -647,6 +651,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd,"TimesheetCustNotif",operations_prefs.TimesheetCustNotif);
                 AddParameter(cmd,"TimesheetSuperNotif",operations_prefs.TimesheetSuperNotif);
                 AddParameter(cmd,"TimesheetNotificationEmails",operations_prefs.TimesheetNotificationEmails);
+                AddParameter(cmd,"CertAlertsAddress",operations_prefs.CertAlertsAddress);
                 AddParameter(cmd,"TimesheetForm",operations_prefs.TimesheetForm);
                 AddParameter(cmd,"ShiftHours",operations_prefs.ShiftHours);
                 AddParameter(cmd,"ShiftMaxHours",operations_prefs.ShiftMaxHours);
@@ -792,6 +797,8 @@ namespace NorlaVio.DataAccessLayer
 				operations_prefs.TimesheetSuperNotif = bool.Parse(reader[_TimesheetSuperNotif].ToString());
             if (reader[_TimesheetNotificationEmails] != DBNull.Value)
 				operations_prefs.TimesheetNotificationEmails = reader[_TimesheetNotificationEmails].ToString();
+            if (reader[_CertAlertsAddress] != DBNull.Value)
+				operations_prefs.CertAlertsAddress = reader[_CertAlertsAddress].ToString();
             if (reader[_TimesheetForm] != DBNull.Value)
 				operations_prefs.TimesheetForm = int.Parse(reader[_TimesheetForm].ToString());
             if (reader[_ShiftHours] != DBNull.Value)

@@ -18,6 +18,8 @@ namespace NorlaVio.BusinessEntities.Constants
         Tax,
         TaxRate,
         ExportedAsPaid,
+        CancelCreditHold,
+        AllowOpenCreditOverride,
         InvoiceDisclaimer,
         ReceiptMessage,
         EnforceCreditHold

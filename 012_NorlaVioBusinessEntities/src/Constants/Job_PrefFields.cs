@@ -41,6 +41,8 @@ namespace NorlaVio.BusinessEntities.Constants
 		/// </summary>
 		Updated,
         UnifyInspectionJobs,
+        ShowThresholdOnly,
+        ShowAllPartsOrdering,
         NewJobStatus,
         EnforcePartsPOs,
         CheckPartStocks,

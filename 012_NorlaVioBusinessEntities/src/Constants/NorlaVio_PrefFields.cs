@@ -10,6 +10,7 @@ namespace NorlaVio.BusinessEntities.Constants
         TradingAs,
         AutoEdit,
         AutoConfirm,
+        CloseAfterSaving,
         AutoEmail,
         EnforceQA,
         SimpleJob,

@@ -23,6 +23,7 @@ namespace NorlaVio.BusinessEntities.Constants
         TimesheetCustNotif,
         TimesheetSuperNotif,
         TimesheetNotificationEmails,
+        CertAlertsAddress,
         TimesheetForm,
         ShiftHours,
         ShiftMaxHours,
