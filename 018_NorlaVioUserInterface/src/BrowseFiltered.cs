@@ -191,7 +191,6 @@ namespace NorlaVio.UserInterface
             this.dateTo = dateTo;
             this.bookingType = bookingType;
             this.roster = roster;
-            this.Owner = owner;
             SetLookup("EmployeeID", BLL.Employees.Find(), "AKA");
         }
 

@@ -118,6 +118,13 @@ namespace NorlaVio.UserInterface
         public BrowseCustomerCategories()
             : base("Customer Categories", "Customer Category", BLL.CustomerCategories.Find, BLL.CustomerCategories.FindByID, BLL.CustomerCategories.Save, BLL.CustomerCategories.Delete, "Description", "CustomerType")
         {
+            SetLookup("CustomerType", BLL.CustomerTypes.Find(), "Description");
+        }
+
+        protected override Form CreateEditor(int id)
+        {
+            return new CRUDLookup<BE.CustomerCategory>("Customer Category", id, BLL.CustomerCategories.FindByID, BLL.CustomerCategories.Save, BLL.CustomerCategories.Delete, "Description")
+                .WithLookup("CustomerType", "Customer Type", BLL.CustomerTypes.Find(), "Description");
         }
     }
 
@@ -163,6 +170,13 @@ namespace NorlaVio.UserInterface
         public BrowseDocCategorys()
             : base("Document Categories", "Document Category", BLL.DocCategorys.Find, BLL.DocCategorys.FindByID, BLL.DocCategorys.Save, BLL.DocCategorys.Delete, "Description", "DocType")
         {
+            SetLookup("DocType", BLL.DocTypes.Find(), "Description");
+        }
+
+        protected override Form CreateEditor(int id)
+        {
+            return new CRUDLookup<BE.DocCategory>("Document Category", id, BLL.DocCategorys.FindByID, BLL.DocCategorys.Save, BLL.DocCategorys.Delete, "Description")
+                .WithLookup("DocType", "Document Type", BLL.DocTypes.Find(), "Description");
         }
     }
 
@@ -187,6 +201,13 @@ namespace NorlaVio.UserInterface
         public BrowseEquipmentCategorys()
             : base("Equipment Categories", "Equipment Category", BLL.EquipmentCategorys.Find, BLL.EquipmentCategorys.FindByID, BLL.EquipmentCategorys.Save, BLL.EquipmentCategorys.Delete, "Description", "EquipmentType")
         {
+            SetLookup("EquipmentType", BLL.EquipmentTypes.Find(), "Description");
+        }
+
+        protected override Form CreateEditor(int id)
+        {
+            return new CRUDLookup<BE.EquipmentCategory>("Equipment Category", id, BLL.EquipmentCategorys.FindByID, BLL.EquipmentCategorys.Save, BLL.EquipmentCategorys.Delete, "Description")
+                .WithLookup("EquipmentType", "Equipment Type", BLL.EquipmentTypes.Find(), "Description");
         }
     }
 
@@ -336,6 +357,8 @@ namespace NorlaVio.UserInterface
         public BrowseTrainings()
             : base("Training", "Training Record", BLL.Trainings.Find, BLL.Trainings.FindByID, BLL.Trainings.Save, BLL.Trainings.Delete, "TrainingCode", "TrainingLevel", "EmpID", "SOPID", "DateCommenced", "DateCompleted", "RenewalDate", "Competent")
         {
+            SetLookup("EmpID", BLL.Employees.Find(), "AKA");
+            SetLookup("SOPID", BLL.SOPs.Find(), "Title");
         }
     
         protected override Form CreateEditor(int id)
@@ -362,6 +385,8 @@ namespace NorlaVio.UserInterface
         public BrowseMSDSRegisters()
             : base("MSDS Register", "MSDS", BLL.MSDSRegisters.Find, BLL.MSDSRegisters.FindByID, BLL.MSDSRegisters.Save, BLL.MSDSRegisters.Delete, "StockID", "SupplierID", "IssueDate", "EmergencyPhone", "Approved", "ApprovalDate")
         {
+            SetLookup("StockID", BLL.StockItems.Find(), "Description");
+            SetLookup("SupplierID", BLL.Suppliers.Find(), "SupplierName");
         }
     
         protected override Form CreateEditor(int id)
@@ -375,6 +400,8 @@ namespace NorlaVio.UserInterface
         public BrowseApprovedParts()
             : base("Approved Parts", "Approved Part", BLL.ApprovedParts.Find, BLL.ApprovedParts.FindByID, BLL.ApprovedParts.Save, BLL.ApprovedParts.Delete, "StockItemID", "EquipmentID")
         {
+            SetLookup("StockItemID", BLL.StockItems.Find(), "Description");
+            SetLookup("EquipmentID", BLL.Equipments.Find(), "PlantID");
         }
     
         protected override Form CreateEditor(int id)
@@ -414,6 +441,7 @@ namespace NorlaVio.UserInterface
         public BrowseEquipmentServices()
             : base("Equipment Services", "Equipment Service", BLL.EquipmentServices.Find, BLL.EquipmentServices.FindByID, BLL.EquipmentServices.Save, BLL.EquipmentServices.Delete, "EquipID", "ServiceName", "ServiceType", "ServiceHours", "ServiceKilometres", "JobID", "ExpectedCost", "ActualCost")
         {
+            SetLookup("EquipID", BLL.Equipments.Find(), "PlantID");
         }
     
         protected override Form CreateEditor(int id)
@@ -427,6 +455,8 @@ namespace NorlaVio.UserInterface
         public BrowsePhoneCalls()
             : base("Phone Calls", "Phone Call", BLL.PhoneCalls.Find, BLL.PhoneCalls.FindByID, BLL.PhoneCalls.Save, BLL.PhoneCalls.Delete, "CallDate", "CallIn", "CallParty", "PhoneNumber", "TakenBy", "ReferredTo", "CallNotes")
         {
+            SetLookup("TakenBy", BLL.Employees.Find(), "AKA");
+            SetLookup("ReferredTo", BLL.Employees.Find(), "AKA");
         }
     
         protected override Form CreateEditor(int id)
@@ -466,6 +496,7 @@ namespace NorlaVio.UserInterface
         public BrowsePurchaseOrders()
             : base("Purchase Orders", "Purchase Order", BLL.PurchaseOrders.Find, BLL.PurchaseOrders.FindByID, BLL.PurchaseOrders.Save, BLL.PurchaseOrders.Delete, "PONumber", "OrderDate", "SupplierID", "OrderTotal", "DeliveryDate", "Approved", "POCompleted")
         {
+            SetLookup("SupplierID", BLL.Suppliers.Find(), "SupplierName");
         }
     
         protected override Form CreateEditor(int id)
@@ -479,6 +510,14 @@ namespace NorlaVio.UserInterface
         public BrowseSupplierInvoices()
             : base("Supplier Invoices", "Supplier Invoice", BLL.SupplierInvoices.Find, BLL.SupplierInvoices.FindByID, BLL.SupplierInvoices.Save, BLL.SupplierInvoices.Delete, "SupplierID", "InvoiceNum", "InvoiceDate", "PurchaseOrderID", "InvoiceTotal", "Invoice", "DeliveryDocket", "Paid", "Comments")
         {
+            SetLookup("SupplierID", BLL.Suppliers.Find(), "SupplierName");
+        }
+
+        protected override Form CreateEditor(int id)
+        {
+            return new CRUDLookup<BE.SupplierInvoice>("Supplier Invoice", id, BLL.SupplierInvoices.FindByID, BLL.SupplierInvoices.Save, BLL.SupplierInvoices.Delete,
+                "InvoiceNum", "InvoiceDate", "PurchaseOrderID|Purchase Order ID", "InvoiceTotal", "Invoice", "DeliveryDocket", "Paid", "Comments")
+                .WithLookup("SupplierID", "Supplier", BLL.Suppliers.Find(), "SupplierName");
         }
     }
 
@@ -487,6 +526,7 @@ namespace NorlaVio.UserInterface
         public BrowseVehicleTransactions()
             : base("Vehicle Transactions", "Vehicle Transaction", BLL.VehicleTransactions.Find, BLL.VehicleTransactions.FindByID, BLL.VehicleTransactions.Save, BLL.VehicleTransactions.Delete, "VehicleID", "TransDate", "TransType", "Litres", "Hours", "Kilometres", "TransTotal")
         {
+            SetLookup("VehicleID", BLL.Vehicles.Find(), "VehicleID");
         }
     
         protected override Form CreateEditor(int id)
@@ -500,6 +540,8 @@ namespace NorlaVio.UserInterface
         public BrowseQuotes()
             : base("Quotes", "Quote", BLL.Quotes.Find, BLL.Quotes.FindByID, BLL.Quotes.Save, BLL.Quotes.Delete, "QuoteNum", "QuoteName", "CustomerID", "QuoteDateTime", "QuoteStatus", "QuoteValue")
         {
+            SetLookup("CustomerID", BLL.Customers.Find(), "MainName");
+            SetLookup("QuoteStatus", BLL.QuoteStatus.Find(), "Description");
         }
     
         protected override Form CreateEditor(int id)
@@ -513,6 +555,7 @@ namespace NorlaVio.UserInterface
         public BrowseProjectFormulae()
             : base("Project Formulae", "Project Formula", BLL.ProjectFormulaes.Find, BLL.ProjectFormulaes.FindByID, BLL.ProjectFormulaes.Save, BLL.ProjectFormulaes.Delete, "ProjectID", "ActivityID", "FormulaNum", "Field1", "Operand", "Parameter", "Parent", "Connector")
         {
+            SetLookup("ProjectID", BLL.Projects.Find(), "ProjectName");
         }
     }
 }

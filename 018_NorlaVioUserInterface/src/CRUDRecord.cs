@@ -412,5 +412,12 @@ namespace NorlaVio.UserInterface
                 AddField(parts[0], parts.Length > 1 ? parts[1] : null);
             }
         }
+
+        /// <summary>Adds a drop-down for a field holding the ID of another table's row.</summary>
+        public CRUDLookup<T> WithLookup(string property, string caption, IList dataSource, string displayMember)
+        {
+            AddLookup(property, caption, dataSource, displayMember);
+            return this;
+        }
     }
 }

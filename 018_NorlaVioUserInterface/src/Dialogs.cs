@@ -278,7 +278,6 @@ namespace NorlaVio.UserInterface
         public JobCopy(BaseJob callingForm, BE.Job job, bool repeat)
         {
             this.job = job;
-            this.Owner = callingForm;
             this.Text = "Copy Job " + job.JobNum;
             chkTasks = AddEditor("Copy tasks", new CheckEdit());
             chkTasks.Properties.Caption = "";
