@@ -1,0 +1,761 @@
+// Stand-in for DevExpress (DevExpress.XtraGrid and its Views, Columns): a GridControl is a DataGridView that shows the
+// bound DataSource (lists, DataTables, BindingSources) through its MainView's visible columns and captions, sorted by
+// SortInfo, and keeps the focused row of the view. Appearance and option settings are plain properties.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Data;
+using System.Drawing;
+using System.IO;
+using System.Linq;
+using System.Text;
+using System.Windows.Forms;
+using DevExpress.Data;
+using DevExpress.LookAndFeel;
+using DevExpress.Utils;
+using DevExpress.Utils.Menu;
+using DevExpress.XtraEditors;
+using DevExpress.XtraEditors.Repository;
+using DevExpress.XtraGrid.Columns;
+using DevExpress.XtraGrid.Views.Base;
+using DevExpress.XtraGrid.Views.Grid;
+
+namespace DevExpress.XtraGrid
+{
+    public class GridControl : UserControl, ISupportInitialize
+    {
+        internal readonly DataGridView grid = new DataGridView
+        {
+            Dock = DockStyle.Fill, ReadOnly = true, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
+            SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = true, RowHeadersWidth = 24,
+            AutoGenerateColumns = false, VirtualMode = false
+        };
+        object dataSource; string dataMember = "";
+        BaseView mainView;
+        int init;
+
+        public const int InvalidRowHandle = -2147483648;
+
+        public GridControl()
+        {
+            Controls.Add(grid);
+            grid.DoubleClick += (s, e) => { OnDoubleClick(e); (mainView as GridView)?.RaiseDoubleClick(e); };
+            grid.Click += (s, e) => { OnClick(e); (mainView as GridView)?.RaiseClick(e); };
+            grid.KeyDown += (s, e) => { OnKeyDown(e); (mainView as GridView)?.RaiseKeyDown(e); };
+            grid.CurrentCellChanged += (s, e) => (mainView as ColumnView)?.OnGridCurrentRowChanged();
+            grid.CellValueChanged += (s, e) => (mainView as ColumnView)?.OnGridCellEdited(e.RowIndex, e.ColumnIndex);
+            grid.DataError += (s, e) => e.ThrowException = false;
+        }
+
+        public object DataSource { get => dataSource; set { dataSource = value; RefreshDataSource(); } }
+        public string DataMember { get => dataMember; set { dataMember = value ?? ""; RefreshDataSource(); } }
+
+        public BaseView MainView
+        {
+            get => mainView;
+            set
+            {
+                mainView = value;
+                if (value != null) { value.GridControl = this; if (!ViewCollection.Contains(value)) ViewCollection.Add(value); }
+                RefreshDataSource();
+            }
+        }
+
+        public BaseView DefaultView => MainView;
+        public List<BaseView> ViewCollection { get; } = new List<BaseView>();
+        public RepositoryItemCollection RepositoryItems { get; } = new RepositoryItemCollection();
+        public IDXMenuManager MenuManager { get; set; }
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public bool UseEmbeddedNavigator { get; set; }
+        public ControlNavigator EmbeddedNavigator { get; } = new ControlNavigator();
+
+        /// Re-reads DataSource and shows it through MainView.
+        public void RefreshDataSource()
+        {
+            if (init > 0) return;
+            if (mainView == null && dataSource != null) MainView = new GridView();
+            (mainView as ColumnView)?.Populate();
+        }
+
+        internal IList SourceRows() => dataSource is StreamReader ? new object[0] : ListData.Rows(dataSource, dataMember);
+        internal object Source => dataSource;
+
+        public void BeginInit() { init++; }
+        public void EndInit() { if (init > 0) init--; if (init == 0) RefreshDataSource(); }
+    }
+
+    public class NavigatorButtons
+    {
+        public NavigatorButton First { get; } = new NavigatorButton(NavigatorButtonType.First);
+        public NavigatorButton PrevPage { get; } = new NavigatorButton(NavigatorButtonType.PrevPage);
+        public NavigatorButton Prev { get; } = new NavigatorButton(NavigatorButtonType.Prev);
+        public NavigatorButton Next { get; } = new NavigatorButton(NavigatorButtonType.Next);
+        public NavigatorButton NextPage { get; } = new NavigatorButton(NavigatorButtonType.NextPage);
+        public NavigatorButton Last { get; } = new NavigatorButton(NavigatorButtonType.Last);
+        public NavigatorButton Append { get; } = new NavigatorButton(NavigatorButtonType.Append);
+        public NavigatorButton Remove { get; } = new NavigatorButton(NavigatorButtonType.Remove);
+        public NavigatorButton Edit { get; } = new NavigatorButton(NavigatorButtonType.Edit);
+        public NavigatorButton EndEdit { get; } = new NavigatorButton(NavigatorButtonType.EndEdit);
+        public NavigatorButton CancelEdit { get; } = new NavigatorButton(NavigatorButtonType.CancelEdit);
+    }
+
+    public class NavigatorButton : NavigatorButtonBase
+    {
+        public NavigatorButton(NavigatorButtonType type) : base(type) { }
+        public bool Visible { get; set; } = true;
+        public bool Enabled { get; set; } = true;
+    }
+
+    public class ControlNavigator
+    {
+        public NavigatorButtons Buttons { get; } = new NavigatorButtons();
+        public string TextStringFormat { get; set; }
+        public XtraEditors.Controls.BorderStyles ButtonStyle { get; set; }
+        public event NavigatorButtonClickEventHandler ButtonClick;
+
+        /// Presses a navigator button as a click does; the grid view acts on it unless a handler sets Handled.
+        public void PerformClick(NavigatorButton button, ColumnView view)
+        {
+            var e = new NavigatorButtonClickEventArgs(button);
+            ButtonClick?.Invoke(this, e);
+            if (e.Handled || view == null) return;
+            if (button.ButtonType == NavigatorButtonType.Remove) view.DeleteSelectedRows();
+            else if (button.ButtonType == NavigatorButtonType.Append) view.AddNewRow();
+        }
+    }
+
+    public enum FormatConditionEnum { None, Equal, NotEqual, Between, NotBetween, Less, Greater, GreaterOrEqual, LessOrEqual, Expression }
+
+    public class StyleFormatCondition
+    {
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public FormatConditionEnum Condition { get; set; }
+        public GridColumn Column { get; set; }
+        public object Value1 { get; set; }
+        public object Value2 { get; set; }
+        public bool ApplyToRow { get; set; }
+        public string Expression { get; set; }
+
+        /// Whether a cell value meets the condition.
+        internal bool Matches(object v)
+        {
+            if (v == null || v == DBNull.Value) return Condition == FormatConditionEnum.Equal && Value1 == null;
+            int C(object o) { try { return o is IComparable c ? c.CompareTo(Convert.ChangeType(v is IComparable ? o : o, v.GetType())) : 0; } catch { return 0; } }
+            int c1 = -C(Value1), c2 = Value2 == null ? 0 : -C(Value2);
+            switch (Condition)
+            {
+                case FormatConditionEnum.Equal: return c1 == 0;
+                case FormatConditionEnum.NotEqual: return c1 != 0;
+                case FormatConditionEnum.Between: return c1 >= 0 && c2 <= 0;
+                case FormatConditionEnum.NotBetween: return c1 < 0 || c2 > 0;
+                case FormatConditionEnum.Less: return c1 < 0;
+                case FormatConditionEnum.Greater: return c1 > 0;
+                case FormatConditionEnum.GreaterOrEqual: return c1 >= 0;
+                case FormatConditionEnum.LessOrEqual: return c1 <= 0;
+                default: return false;
+            }
+        }
+    }
+
+    public class StyleFormatConditionCollection : List<StyleFormatCondition> { }
+
+    public class GridSummaryItem
+    {
+        public GridSummaryItem() { }
+        public GridSummaryItem(SummaryItemType summaryType, string fieldName, string displayFormat) { SummaryType = summaryType; FieldName = fieldName; DisplayFormat = displayFormat; }
+        public SummaryItemType SummaryType { get; set; }
+        public string FieldName { get; set; }
+        public string DisplayFormat { get; set; }
+    }
+
+    public class GridColumnSummaryItem : GridSummaryItem
+    {
+        public GridColumnSummaryItem() { }
+        public GridColumnSummaryItem(SummaryItemType summaryType, string fieldName, string displayFormat) : base(summaryType, fieldName, displayFormat) { }
+    }
+
+    public class GridGroupSummaryItem : GridSummaryItem
+    {
+        public GridGroupSummaryItem() { }
+        public GridGroupSummaryItem(SummaryItemType summaryType, string fieldName, GridColumn showInColumn, string displayFormat) : base(summaryType, fieldName, displayFormat) { ShowInGroupColumnFooter = showInColumn; }
+        public GridColumn ShowInGroupColumnFooter { get; set; }
+    }
+
+    public class GridGroupSummaryItemCollection : List<GridSummaryItem> { }
+}
+
+namespace DevExpress.XtraGrid.Columns
+{
+    public enum FilterPopupMode { Default, List, CheckedList, DateSmart, Date }
+
+    public class OptionsColumn
+    {
+        public bool ReadOnly { get; set; }
+        public bool AllowEdit { get; set; } = true;
+    }
+
+    public class OptionsColumnFilter
+    {
+        public FilterPopupMode FilterPopupMode { get; set; }
+        public bool ShowEmptyDateFilter { get; set; }
+    }
+
+    public class GridColumn
+    {
+        bool visible; int visibleIndex = -1;
+        internal ColumnView View;
+
+        public string Name { get; set; }
+        public string FieldName { get; set; } = "";
+        public string Caption { get; set; }
+        public int Width { get; set; } = 75;
+        public int MinWidth { get; set; }
+        public int MaxWidth { get; set; }
+        public bool Visible { get => visible; set { visible = value; if (value && visibleIndex < 0) visibleIndex = View?.Columns.Count ?? 0; if (!value) visibleIndex = -1; } }
+        public int VisibleIndex { get => visibleIndex; set { visibleIndex = value; visible = value >= 0; } }
+        public RepositoryItem ColumnEdit { get; set; }
+        public FormatInfo DisplayFormat { get; } = new FormatInfo();
+        public AppearanceObject AppearanceCell { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
+        public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
+        public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();
+        public GridColumnSummaryItemCollection Summary { get; } = new GridColumnSummaryItemCollection();
+        public UnboundColumnType UnboundType { get; set; }
+        public string UnboundExpression { get; set; }
+        public bool ShowUnboundExpressionMenu { get; set; }
+        public ColumnGroupInterval GroupInterval { get; set; }
+        public string FieldNameSortGroup { get; set; }
+        public ColumnSortOrder SortOrder { get; set; }
+        public Type ColumnType { get; internal set; } = typeof(object);
+
+        public string GetCaption() => string.IsNullOrEmpty(Caption) ? FieldName : Caption;
+    }
+
+    public class GridColumnSummaryItemCollection : List<GridSummaryItem> { }
+
+    public class GridColumnCollection : CollectionBase
+    {
+        readonly ColumnView view;
+        internal GridColumnCollection(ColumnView view) { this.view = view; }
+        public GridColumn this[int index] => (GridColumn)List[index];
+        public GridColumn this[string fieldName] => ColumnByFieldName(fieldName);
+        public GridColumn ColumnByFieldName(string fieldName) => List.Cast<GridColumn>().FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
+        public int Add(GridColumn c) { c.View = view; return List.Add(c); }
+        public GridColumn AddField(string fieldName) { var c = new GridColumn { FieldName = fieldName, Caption = fieldName }; Add(c); return c; }
+        public void AddRange(GridColumn[] columns) { foreach (var c in columns) Add(c); }
+    }
+
+    public class GridColumnSortInfo
+    {
+        public GridColumnSortInfo(GridColumn column, ColumnSortOrder sortOrder) { Column = column; SortOrder = sortOrder; }
+        public GridColumn Column { get; }
+        public ColumnSortOrder SortOrder { get; }
+    }
+
+    public class GridColumnSortInfoCollection : List<GridColumnSortInfo> { }
+}
+
+namespace DevExpress.XtraGrid
+{
+    public enum ColumnGroupInterval { Default, Value, Date, DateMonth, DateYear, DateRange, Alphabetical }
+}
+
+namespace DevExpress.XtraGrid.Views.Base
+{
+    public enum ShowFilterPanelMode { Default, ShowAlways, Never }
+
+    public class OptionsLayoutGrid : OptionsLayoutBase
+    {
+        public bool StoreAppearance { get; set; }
+        public bool StoreAllOptions { get; set; }
+        public OptionsColumnLayout Columns { get; } = new OptionsColumnLayout();
+    }
+
+    public class OptionsColumnLayout
+    {
+        public bool StoreAppearance { get; set; }
+        public bool StoreAllOptions { get; set; }
+    }
+
+    public class BaseView : Component, ISupportInitialize
+    {
+        public GridControl GridControl { get; set; }
+        public string Name { get; set; }
+        public string PaintStyleName { get; set; }
+        public OptionsLayoutGrid OptionsLayout { get; } = new OptionsLayoutGrid();
+
+        public virtual void RefreshData() { }
+        public virtual void BeginInit() { }
+        public virtual void EndInit() { }
+
+        /// Saves the view's column layout (field, caption, visible index, width) as text lines.
+        public virtual void SaveLayoutToStream(Stream stream) { SaveLayoutToStream(stream, OptionsLayout); }
+        public virtual void SaveLayoutToStream(Stream stream, OptionsLayoutBase options) { }
+        public virtual void RestoreLayoutFromStream(Stream stream) { RestoreLayoutFromStream(stream, OptionsLayout); }
+        public virtual void RestoreLayoutFromStream(Stream stream, OptionsLayoutBase options) { }
+    }
+
+    public class ColumnViewOptionsBehavior
+    {
+        public bool Editable { get; set; } = true;
+        public bool ReadOnly { get; set; }
+        public bool AllowIncrementalSearch { get; set; }
+        public DefaultBoolean AllowAddRows { get; set; }
+        public DefaultBoolean AllowDeleteRows { get; set; }
+    }
+
+    public class ColumnViewOptionsFilter
+    {
+        public bool UseNewCustomFilterDialog { get; set; }
+    }
+
+    public class ColumnViewOptionsSelection
+    {
+        public bool EnableAppearanceFocusedCell { get; set; } = true;
+        public bool MultiSelect { get; set; }
+    }
+
+    public class FocusedRowChangedEventArgs : EventArgs
+    {
+        public FocusedRowChangedEventArgs(int prevFocusedRowHandle, int focusedRowHandle) { PrevFocusedRowHandle = prevFocusedRowHandle; FocusedRowHandle = focusedRowHandle; }
+        public int PrevFocusedRowHandle { get; }
+        public int FocusedRowHandle { get; }
+    }
+    public delegate void FocusedRowChangedEventHandler(object sender, FocusedRowChangedEventArgs e);
+
+    public class DragObjectDropEventArgs : EventArgs
+    {
+        public DragObjectDropEventArgs(object dragObject, object dropInfo) { DragObject = dragObject; DropInfo = dropInfo; }
+        public object DragObject { get; }
+        public object DropInfo { get; }
+    }
+    public delegate void DragObjectDropEventHandler(object sender, DragObjectDropEventArgs e);
+
+    /// A view of rows and columns: the rows of the grid's DataSource, sorted by SortInfo; row handles are the
+    /// positions in that order.
+    public class ColumnView : BaseView
+    {
+        internal IList rows = new object[0];
+        PropertyDescriptorCollection fields;
+        int focused = GridControl.InvalidRowHandle;
+        bool populating;
+
+        public ColumnView() { Columns = new GridColumnCollection(this); }
+
+        public GridColumnCollection Columns { get; }
+        public GridColumnSortInfoCollection SortInfo { get; } = new GridColumnSortInfoCollection();
+        public StyleFormatConditionCollection FormatConditions { get; } = new StyleFormatConditionCollection();
+        public ColumnViewOptionsBehavior OptionsBehavior { get; } = new ColumnViewOptionsBehavior();
+        public ColumnViewOptionsFilter OptionsFilter { get; } = new ColumnViewOptionsFilter();
+        public ColumnViewOptionsSelection OptionsSelection { get; } = new ColumnViewOptionsSelection();
+        public string ActiveFilterString { get; set; } = "";
+        public GridColumn FocusedColumn { get; set; }
+
+        public event FocusedRowChangedEventHandler FocusedRowChanged;
+
+        public int RowCount => rows.Count;
+        public int DataRowCount => rows.Count;
+
+        public int FocusedRowHandle
+        {
+            get => focused;
+            set
+            {
+                int v = value >= 0 && value < rows.Count ? value : rows.Count == 0 ? GridControl.InvalidRowHandle : value < 0 ? GridControl.InvalidRowHandle : rows.Count - 1;
+                if (v == focused) return;
+                int prev = focused;
+                focused = v;
+                var g = GridControl?.grid;
+                if (g != null && !populating && v >= 0 && v < g.Rows.Count && g.Columns.Count > 0 && (g.CurrentCell == null || g.CurrentCell.RowIndex != v))
+                {
+                    populating = true;
+                    try { g.CurrentCell = g.Rows[v].Cells[g.CurrentCell?.ColumnIndex ?? FirstVisibleCell(g)]; } catch (InvalidOperationException) { } finally { populating = false; }
+                }
+                FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, v));
+            }
+        }
+
+        static int FirstVisibleCell(DataGridView g) { foreach (DataGridViewColumn c in g.Columns) if (c.Visible) return c.Index; return 0; }
+
+        internal void OnGridCurrentRowChanged()
+        {
+            if (populating) return;
+            var c = GridControl.grid.CurrentCell;
+            if (c != null)
+            {
+                FocusedRowHandle = c.RowIndex;
+                FocusedColumn = GridControl.grid.Columns[c.ColumnIndex].Tag as GridColumn;
+            }
+        }
+
+        internal void OnGridCellEdited(int row, int col)
+        {
+            if (populating || row < 0 || col < 0) return;
+            var column = GridControl.grid.Columns[col].Tag as GridColumn;
+            if (column != null) SetRowCellValue(row, column, GridControl.grid.Rows[row].Cells[col].Value);
+        }
+
+        public object GetRow(int rowHandle) => rowHandle >= 0 && rowHandle < rows.Count ? rows[rowHandle] : null;
+        public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row ?? GetRow(rowHandle) as DataRow;
+        public object GetFocusedRow() => GetRow(FocusedRowHandle);
+        public DataRow GetFocusedDataRow() => GetDataRow(FocusedRowHandle);
+
+        public object GetRowCellValue(int rowHandle, string fieldName) => ListData.Value(GetRow(rowHandle), fieldName, fields) is object v && GetRow(rowHandle) != null ? v : null;
+        public object GetRowCellValue(int rowHandle, GridColumn column) => column == null ? null : GetRowCellValue(rowHandle, column.FieldName);
+        public object GetFocusedRowCellValue(string fieldName) => GetRowCellValue(FocusedRowHandle, fieldName);
+        public object GetFocusedRowCellValue(GridColumn column) => GetRowCellValue(FocusedRowHandle, column);
+
+        /// The text the cell shows: through the column's editor (lookups show their DisplayMember) or DisplayFormat.
+        public string GetRowCellDisplayText(int rowHandle, GridColumn column)
+        {
+            var v = GetRowCellValue(rowHandle, column);
+            if (column.ColumnEdit != null) return column.ColumnEdit.GetDisplayText(v);
+            return column.DisplayFormat.GetDisplayText(v);
+        }
+
+        public void SetRowCellValue(int rowHandle, GridColumn column, object value)
+        {
+            var row = GetRow(rowHandle);
+            var pd = row == null ? null : (fields?.Find(column.FieldName, true) ?? TypeDescriptor.GetProperties(row).Find(column.FieldName, true));
+            if (pd == null || pd.IsReadOnly) return;
+            try
+            {
+                var t = Nullable.GetUnderlyingType(pd.PropertyType) ?? pd.PropertyType;
+                pd.SetValue(row, value == null || value == DBNull.Value || t.IsInstanceOfType(value) ? value : Convert.ChangeType(value, t));
+            }
+            catch (Exception) { }
+        }
+
+        public void SetFocusedRowCellValue(GridColumn column, object value) => SetRowCellValue(FocusedRowHandle, column, value);
+
+        public int[] GetSelectedRows()
+        {
+            var g = GridControl?.grid;
+            if (g == null) return FocusedRowHandle >= 0 ? new[] { FocusedRowHandle } : new int[0];
+            var sel = g.SelectedRows.Cast<DataGridViewRow>().Select(r => r.Index).OrderBy(i => i).ToArray();
+            return sel.Length > 0 ? sel : FocusedRowHandle >= 0 ? new[] { FocusedRowHandle } : new int[0];
+        }
+
+        public int GetNextVisibleRow(int rowHandle) => rowHandle + 1 < rows.Count ? rowHandle + 1 : GridControl.InvalidRowHandle;
+
+        /// Removes the selected rows from the DataSource (lists and tables that allow it).
+        public virtual void DeleteSelectedRows()
+        {
+            foreach (var h in GetSelectedRows().OrderByDescending(i => i))
+            {
+                var r = GetRow(h);
+                if (r is DataRowView drv) drv.Delete();
+                else { var src = GridControl?.SourceRows(); if (src != null && !src.IsReadOnly && !src.IsFixedSize) src.Remove(r); }
+            }
+            RefreshData();
+        }
+
+        /// Adds a new row to the DataSource (IBindingList.AddNew or a new DataRow) and focuses it.
+        public virtual void AddNewRow()
+        {
+            var src = GridControl?.SourceRows();
+            if (src is IBindingList bl && bl.AllowNew) { var n = bl.AddNew(); (n as IEditableObject)?.EndEdit(); }
+            else if (src != null && !src.IsFixedSize && !src.IsReadOnly)
+            {
+                var t = ListBindingHelper.GetListItemType(src);
+                if (t != null && t.GetConstructor(Type.EmptyTypes) != null) src.Add(Activator.CreateInstance(t));
+            }
+            RefreshData();
+            FocusedRowHandle = rows.Count - 1;
+        }
+
+        public void ClearColumnsFilter() { ActiveFilterString = ""; RefreshData(); }
+
+        public override void RefreshData() { Populate(); }
+
+        public override void EndInit() { if (GridControl?.MainView == this) Populate(); }
+
+        IEnumerable<GridColumn> VisibleColumns() => Columns.Cast<GridColumn>().Where(c => c.Visible).OrderBy(c => c.VisibleIndex);
+
+        /// Reads the grid's DataSource into rows (sorted by SortInfo) and shows the visible columns.
+        internal void Populate()
+        {
+            var gc = GridControl;
+            if (gc == null || gc.MainView != this) return;
+            int prevFocus = focused;
+            var src = gc.SourceRows();
+            fields = ListData.Fields(gc.Source, src);
+            if (Columns.Count == 0) foreach (PropertyDescriptor p in fields) { var c = Columns.AddField(p.Name); c.VisibleIndex = Columns.Count - 1; }
+            foreach (GridColumn c in Columns) { var pd = fields.Find(c.FieldName, true); if (pd != null) c.ColumnType = pd.PropertyType; }
+            IEnumerable<object> ordered = src.Cast<object>();
+            var sorts = SortInfo.Where(s => s.Column != null && s.SortOrder != ColumnSortOrder.None).ToList();
+            if (sorts.Count > 0)
+            {
+                IOrderedEnumerable<object> o = null;
+                foreach (var s in sorts)
+                {
+                    Func<object, object> key = r => ListData.Value(r, s.Column.FieldName, fields) is IComparable k ? k : null;
+                    var cmp = Comparer<object>.Create(CompareValues);
+                    o = o == null ? (s.SortOrder == ColumnSortOrder.Ascending ? ordered.OrderBy(key, cmp) : ordered.OrderByDescending(key, cmp))
+                                  : (s.SortOrder == ColumnSortOrder.Ascending ? o.ThenBy(key, cmp) : o.ThenByDescending(key, cmp));
+                }
+                ordered = o;
+            }
+            rows = ordered.ToList();
+
+            var g = gc.grid;
+            populating = true;
+            try
+            {
+                g.ReadOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
+                g.Rows.Clear();
+                g.Columns.Clear();
+                foreach (var c in VisibleColumns())
+                {
+                    DataGridViewColumn dc = c.ColumnEdit is RepositoryItemCheckEdit || (c.ColumnEdit == null && (c.ColumnType == typeof(bool) || c.ColumnType == typeof(bool?)))
+                        ? (DataGridViewColumn)new DataGridViewCheckBoxColumn() : new DataGridViewTextBoxColumn();
+                    dc.HeaderText = c.GetCaption();
+                    dc.Name = c.Name ?? c.FieldName;
+                    dc.Width = Math.Max(20, c.Width);
+                    dc.Tag = c;
+                    dc.ReadOnly = c.OptionsColumn.ReadOnly || !c.OptionsColumn.AllowEdit || !(dc is DataGridViewCheckBoxColumn) && c.ColumnEdit is RepositoryItemLookUpEditBase;
+                    dc.SortMode = DataGridViewColumnSortMode.NotSortable;
+                    g.Columns.Add(dc);
+                }
+                var cols = VisibleColumns().ToList();
+                for (int i = 0; i < rows.Count; i++)
+                {
+                    var cells = new object[cols.Count];
+                    for (int k = 0; k < cols.Count; k++)
+                        cells[k] = g.Columns[k] is DataGridViewCheckBoxColumn ? (GetRowCellValue(i, cols[k]) is bool b && b) : (object)GetRowCellDisplayText(i, cols[k]);
+                    int r = g.Rows.Add(cells);
+                    ApplyConditions(g.Rows[r], i, cols);
+                }
+            }
+            finally { populating = false; }
+            focused = GridControl.InvalidRowHandle;
+            FocusedRowHandle = rows.Count == 0 ? GridControl.InvalidRowHandle : prevFocus >= 0 && prevFocus < rows.Count ? prevFocus : 0;
+        }
+
+        static int CompareValues(object a, object b)
+        {
+            if (a == null) return b == null ? 0 : -1;
+            if (b == null) return 1;
+            try { return ((IComparable)a).CompareTo(b); } catch { return string.Compare(a.ToString(), b.ToString(), StringComparison.CurrentCulture); }
+        }
+
+        void ApplyConditions(DataGridViewRow row, int handle, List<GridColumn> cols)
+        {
+            foreach (var f in FormatConditions)
+            {
+                if (f.Column == null || !f.Matches(GetRowCellValue(handle, f.Column))) continue;
+                for (int k = 0; k < cols.Count; k++)
+                    if (f.ApplyToRow || cols[k] == f.Column)
+                    {
+                        if (f.Appearance.Options.UseBackColor || !f.Appearance.BackColor.IsEmpty) row.Cells[k].Style.BackColor = f.Appearance.BackColor;
+                        if (f.Appearance.Options.UseForeColor || !f.Appearance.ForeColor.IsEmpty) row.Cells[k].Style.ForeColor = f.Appearance.ForeColor;
+                    }
+            }
+        }
+
+        /// Writes the shown rows as tab-separated text (captions first).
+        public void ExportToText(string filePath)
+        {
+            var cols = VisibleColumns().ToList();
+            var sb = new StringBuilder();
+            sb.AppendLine(string.Join("\t", cols.Select(c => c.GetCaption())));
+            for (int i = 0; i < rows.Count; i++) sb.AppendLine(string.Join("\t", cols.Select(c => GetRowCellDisplayText(i, c))));
+            File.WriteAllText(filePath, sb.ToString());
+        }
+
+        public override void SaveLayoutToStream(Stream stream, OptionsLayoutBase options)
+        {
+            var w = new StreamWriter(stream);
+            foreach (GridColumn c in Columns) w.WriteLine(string.Join("\t", c.FieldName, c.VisibleIndex, c.Width));
+            w.Flush();
+        }
+
+        public override void RestoreLayoutFromStream(Stream stream, OptionsLayoutBase options)
+        {
+            var r = new StreamReader(stream);
+            string line;
+            while ((line = r.ReadLine()) != null)
+            {
+                var p = line.Split('\t');
+                var c = p.Length == 3 ? Columns.ColumnByFieldName(p[0]) : null;
+                if (c == null) continue;
+                if (int.TryParse(p[1], out var vi)) c.VisibleIndex = vi;
+                if (int.TryParse(p[2], out var w)) c.Width = w;
+            }
+            Populate();
+        }
+    }
+}
+
+namespace DevExpress.XtraGrid.Views.Grid
+{
+    public enum DrawFocusRectStyle { None, CellFocus, RowFocus, RowFullFocus }
+
+    public class GridViewAppearances
+    {
+        public AppearanceObject ColumnFilterButton { get; } = new AppearanceObject();
+        public AppearanceObject ColumnFilterButtonActive { get; } = new AppearanceObject();
+        public AppearanceObject DetailTip { get; } = new AppearanceObject();
+        public AppearanceObject Empty { get; } = new AppearanceObject();
+        public AppearanceObject EvenRow { get; } = new AppearanceObject();
+        public AppearanceObject FilterCloseButton { get; } = new AppearanceObject();
+        public AppearanceObject FilterPanel { get; } = new AppearanceObject();
+        public AppearanceObject FixedLine { get; } = new AppearanceObject();
+        public AppearanceObject FocusedCell { get; } = new AppearanceObject();
+        public AppearanceObject FocusedRow { get; } = new AppearanceObject();
+        public AppearanceObject FooterPanel { get; } = new AppearanceObject();
+        public AppearanceObject GroupButton { get; } = new AppearanceObject();
+        public AppearanceObject GroupFooter { get; } = new AppearanceObject();
+        public AppearanceObject GroupPanel { get; } = new AppearanceObject();
+        public AppearanceObject GroupRow { get; } = new AppearanceObject();
+        public AppearanceObject HeaderPanel { get; } = new AppearanceObject();
+        public AppearanceObject HideSelectionRow { get; } = new AppearanceObject();
+        public AppearanceObject HorzLine { get; } = new AppearanceObject();
+        public AppearanceObject OddRow { get; } = new AppearanceObject();
+        public AppearanceObject Preview { get; } = new AppearanceObject();
+        public AppearanceObject Row { get; } = new AppearanceObject();
+        public AppearanceObject RowSeparator { get; } = new AppearanceObject();
+        public AppearanceObject SelectedRow { get; } = new AppearanceObject();
+        public AppearanceObject TopNewRow { get; } = new AppearanceObject();
+        public AppearanceObject VertLine { get; } = new AppearanceObject();
+    }
+
+    public class GridViewPrintAppearances
+    {
+        public AppearanceObject EvenRow { get; } = new AppearanceObject();
+        public AppearanceObject OddRow { get; } = new AppearanceObject();
+        public AppearanceObject Row { get; } = new AppearanceObject();
+    }
+
+    public class GridOptionsView
+    {
+        public bool ColumnAutoWidth { get; set; } = true;
+        public bool EnableAppearanceEvenRow { get; set; }
+        public bool EnableAppearanceOddRow { get; set; }
+        public bool RowAutoHeight { get; set; }
+        public bool ShowAutoFilterRow { get; set; }
+        public bool ShowDetailButtons { get; set; } = true;
+        public ShowFilterPanelMode ShowFilterPanelMode { get; set; }
+        public bool ShowFooter { get; set; }
+        public bool ShowGroupExpandCollapseButtons { get; set; } = true;
+        public bool ShowGroupPanel { get; set; } = true;
+    }
+
+    public class GridOptionsPrint
+    {
+        public bool AllowCancelPrintExport { get; set; } = true;
+        public bool AutoResetPrintDocument { get; set; } = true;
+        public bool AutoWidth { get; set; } = true;
+        public bool EnableAppearanceEvenRow { get; set; }
+        public bool EnableAppearanceOddRow { get; set; }
+        public bool PrintDetails { get; set; }
+        public bool PrintFilterInfo { get; set; }
+        public bool PrintFooter { get; set; } = true;
+        public bool PrintGroupFooter { get; set; } = true;
+        public bool PrintHeader { get; set; } = true;
+        public bool PrintHorzLines { get; set; } = true;
+        public bool ShowPrintExportProgress { get; set; } = true;
+        public bool SplitCellPreviewAcrossPages { get; set; }
+        public bool UsePrintStyles { get; set; } = true;
+    }
+
+    public class GridOptionsNavigation
+    {
+        public bool AutoFocusNewRow { get; set; }
+    }
+
+    public class RowCellStyleEventArgs : EventArgs
+    {
+        public RowCellStyleEventArgs(int rowHandle, GridColumn column, AppearanceObject appearance) { RowHandle = rowHandle; Column = column; Appearance = appearance; }
+        public int RowHandle { get; }
+        public GridColumn Column { get; }
+        public AppearanceObject Appearance { get; }
+    }
+    public delegate void RowCellStyleEventHandler(object sender, RowCellStyleEventArgs e);
+
+    public class RowHeightEventArgs : EventArgs
+    {
+        public RowHeightEventArgs(int rowHandle, int rowHeight) { RowHandle = rowHandle; RowHeight = rowHeight; }
+        public int RowHandle { get; }
+        public int RowHeight { get; set; }
+    }
+    public delegate void RowHeightEventHandler(object sender, RowHeightEventArgs e);
+
+    public class CustomFilterDialogEventArgs : EventArgs
+    {
+        public CustomFilterDialogEventArgs(GridColumn column) { Column = column; }
+        public GridColumn Column { get; }
+        public bool Handled { get; set; }
+    }
+    public delegate void CustomFilterDialogEventHandler(object sender, CustomFilterDialogEventArgs e);
+
+    public class GridView : ColumnView
+    {
+        public GridView() { }
+        public GridView(GridControl grid) { GridControl = grid; }
+
+        public GridViewAppearances Appearance { get; } = new GridViewAppearances();
+        public GridViewPrintAppearances AppearancePrint { get; } = new GridViewPrintAppearances();
+        public GridOptionsView OptionsView { get; } = new GridOptionsView();
+        public GridOptionsPrint OptionsPrint { get; } = new GridOptionsPrint();
+        public GridOptionsNavigation OptionsNavigation { get; } = new GridOptionsNavigation();
+        public GridGroupSummaryItemCollection GroupSummary { get; } = new GridGroupSummaryItemCollection();
+        public DrawFocusRectStyle FocusRectStyle { get; set; }
+        public int ColumnPanelRowHeight { get; set; }
+        public string GroupFormat { get; set; }
+        public string GroupPanelText { get; set; }
+        public int GroupCount => 0;
+        public Rectangle CustomizationFormBounds { get; set; }
+        public int DetailHeight { get; set; }
+
+        public event EventHandler DoubleClick;
+        public event EventHandler Click;
+        public event KeyEventHandler KeyDown;
+        public event RowHeightEventHandler CalcRowHeight;
+        public event CustomFilterDialogEventHandler CustomFilterDialog;
+        public event DragObjectDropEventHandler DragObjectDrop;
+        public event EventHandler StartGrouping;
+        public event EventHandler EndGrouping;
+
+        internal void RaiseDoubleClick(EventArgs e) => DoubleClick?.Invoke(this, e);
+        internal void RaiseClick(EventArgs e) => Click?.Invoke(this, e);
+        internal void RaiseKeyDown(KeyEventArgs e) => KeyDown?.Invoke(this, e);
+
+        public void BeginSort() { }
+        public void EndSort() { RefreshData(); }
+
+        /// Shows the rows in a print preview (the grid's listing through WinForms printing).
+        public void ShowRibbonPrintPreview() { XtraPrinting.GridPrinter.Preview(this); }
+
+        /// Writes the shown rows as an .xlsx workbook-compatible tab-separated file.
+        public void ExportToXlsx(string filePath) { ExportToText(filePath); }
+    }
+}
+
+namespace DevExpress.XtraGrid.Views.BandedGrid
+{
+    public class GridBand
+    {
+        public string Caption { get; set; }
+        public string Name { get; set; }
+        public int VisibleIndex { get; set; }
+        public int Width { get; set; }
+        public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
+        public BandedGridColumnCollection Columns { get; } = new BandedGridColumnCollection();
+        public GridBandCollection Children { get; } = new GridBandCollection();
+    }
+
+    public class GridBandCollection : List<GridBand> { }
+
+    public class BandedGridColumn : GridColumn { }
+
+    public class BandedGridColumnCollection : List<BandedGridColumn> { }
+
+    public class BandedGridView : GridView
+    {
+        public GridBandCollection Bands { get; } = new GridBandCollection();
+    }
+
+    public class AdvBandedGridView : BandedGridView { }
+}
