@@ -10,7 +10,7 @@ namespace UpdateTablets
     using NorlaVio.BusinessEntities;
     using NorlaVio.BusinessEntities.Constants;
     using NorlaVio.BusinessLogicLayer;
-    using NorlaVio.DataAccessLayer;
+    using DataAccessObject = NorlaVio.DataAccessLayer.DataAccessObject;
     #endregion
 
     /// <summary>
@@ -583,7 +583,7 @@ namespace UpdateTablets
             // When the job uses its own store, only active items held at the project's StoreID
             // with an on-hand quantity above zero are fetched. Otherwise every active item is
             // fetched, whatever its location or quantity. The zero is passed as the string "0".
-            if (Convert.ToBoolean(ProjectPrefs.GetField(ProjectPrefFields.UseProjectStore)))
+            if (Convert.ToBoolean(ProjectPrefs.GetField(ProjectPrefFields.UseProjectStores)))
             {
                 lstItems = StockItems.FindBy(StockItemFields.StockLocation, "=", Project.StoreID, "AND", StockItemFields.OnHandQty, ">", "0", "AND", StockItemFields.IsActive, "=", true);
             }
@@ -597,10 +597,10 @@ namespace UpdateTablets
                 // After the fetch, an item is inserted only if its TypeID matches one of the four
                 // item type IDs held in the settings. Every other type is skipped. These settings
                 // are read again for each item.
-                if (objitem.TypeID == Convert.ToInt32(JalnoLor_Sys.GetField(JalnoLor_SyFields.ImplantItemType)) ||
-                    objitem.TypeID == Convert.ToInt32(JalnoLor_Sys.GetField(JalnoLor_SyFields.EntertainmentItemType)) ||
-                    objitem.TypeID == Convert.ToInt32(JalnoLor_Sys.GetField(JalnoLor_SyFields.FoodItemType)) ||
-                     objitem.TypeID == Convert.ToInt32(JalnoLor_Sys.GetField(JalnoLor_SyFields.InternalStockType)))
+                if (objitem.TypeID == Convert.ToInt32(JalnoLor_Sys.GetField(JalnoLor_SyFields.StockLookup1)) ||
+                    objitem.TypeID == Convert.ToInt32(JalnoLor_Sys.GetField(JalnoLor_SyFields.StockLookup2)) ||
+                    objitem.TypeID == Convert.ToInt32(JalnoLor_Sys.GetField(JalnoLor_SyFields.StockLookup3)) ||
+                     objitem.TypeID == Convert.ToInt32(JalnoLor_Sys.GetField(JalnoLor_SyFields.StockLookup4)))
                 {
                     sSQL = "INSERT INTO StockItems ([ID],[ItemNum],[ParentID],[StockCode],[TypeID],[Description],[Brand],[Model],[Size],[StockLocation],[IsActive],[TrackStock],[Tax],[SupplierID], [SupplierItemCode],[BarCode],[DeptID],[GroupID],[AreaID],[CategoryID],[ItemType],[RRPPrice],[SellPrice],[DiscountPrice],[Price4],[Price5],[Price6],[SpecialPrice], [WebPrice],[OnSpecial],[OnHandQty],[OnOrderQty])  VALUES (@ID,@ItemNum, @ParentID, @StockCode, @TypeID, @Description, @Brand, @Model, @Size, @StockLocation, @IsActive, @TrackStock, @Tax, @SupplierID, @SupplierItemCode, @BarCode, @DeptID, @GroupID, @AreaID, @CategoryID, @ItemType, @RRPPrice, @SellPrice, @DiscountPrice, @Price4, @Price5, @Price6, @SpecialPrice, @WebPrice, @OnSpecial, @OnHandQty, @OnOrderQty)";
                     command = new SqlCeCommand(sSQL, connCETablet);
