@@ -28,13 +28,13 @@ Friend Class Scripting
         Dim CompilerParams As New CodeDom.Compiler.CompilerParameters 'Create the compile parameters
         Dim Results As CodeDom.Compiler.CompilerResults
         'configure the parameters
-        Dim dllFileNmaePath As String = "C:\VBScript"
+        Dim dllFileNmaePath As String = IO.Path.Combine(IO.Path.GetTempPath(), "VBScript")
         If Not (System.IO.Directory.Exists(dllFileNmaePath)) Then
             System.IO.Directory.CreateDirectory(dllFileNmaePath)
         End If
         ' The same iHash always maps to the same file, so compiling again with that hash targets
         ' the earlier DLL's path.
-        dllFileNmaePath = dllFileNmaePath & "\Script" & iHash.ToString() & ".dll"
+        dllFileNmaePath = IO.Path.Combine(dllFileNmaePath, "Script" & iHash.ToString() & ".dll")
         ' This is set before compiling, so it holds the name even when compilation fails.
         frmxml.dllFileName = "Script" & iHash.ToString() & ".dll"
 
@@ -75,8 +75,8 @@ Friend Class Scripting
 
             .ReferencedAssemblies.Add("System.Windows.Forms.dll")
             .ReferencedAssemblies.Add("System.dll")
-            .ReferencedAssemblies.Add("system.Xml.dll")
-            .ReferencedAssemblies.Add("System.data.dll")
+            .ReferencedAssemblies.Add("System.Xml.dll")
+            .ReferencedAssemblies.Add("System.Data.dll")
             .ReferencedAssemblies.Add("Microsoft.VisualBasic.dll")
             .ReferencedAssemblies.Add("System.Drawing.dll")
             .ReferencedAssemblies.Add("System.Web.Services.dll")

@@ -277,7 +277,7 @@ Partial Public Class xmlForm
         If nl.Count = 0 Then
             ' An empty page keeps one deleted placeholder, so UBound is 0 as callers expect.
             ReDim a(0)
-            Dim o As Object = a(0)
+            Dim o As ValueType = a(0)
             Dim fi As Reflection.FieldInfo = GetType(T).GetField("bDeleted")
             If fi IsNot Nothing Then fi.SetValue(o, True)
             a(0) = o
@@ -295,7 +295,7 @@ Partial Public Class xmlForm
     ''' read from the x, y, w and h attributes.
     ''' </summary>
     Private Shared Function ReadFields(ByVal el As XmlElement, ByVal t As Type) As Object
-        Dim o As Object = Activator.CreateInstance(t)
+        Dim o As ValueType = CType(Activator.CreateInstance(t), ValueType)
         For Each fi As Reflection.FieldInfo In t.GetFields()
             Try
                 If fi.FieldType Is GetType(RectangleF) Then

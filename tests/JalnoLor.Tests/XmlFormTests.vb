@@ -1,0 +1,162 @@
+Imports System.IO
+Imports JalnoLor
+
+''' <summary>
+''' The document window (xmlForm) as the host drives it through ClientAssembly, under Xvfb.
+''' </summary>
+<Collection("JalnoLor windows")>
+Public Class XmlFormTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "xmlform-" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly sdk As ClientAssembly
+
+    ' Fields: 0 Name (text), 1 Agree (check box), 2 Qty (number), 3 Total (text), 4 Signer (required).
+    Private Const Fields As String =
+        "<label sText='Name' x='40' y='100' w='90' h='20'/>" &
+        "<filltext Alias='Name' x='140' y='100' w='200' h='20' oControlType='oText_Plain'/>" &
+        "<filltext Alias='Agree' x='140' y='130' w='16' h='16' oControlType='oCheck'/>" &
+        "<filltext Alias='Qty' x='140' y='160' w='80' h='20' oControlType='oInteger'/>" &
+        "<filltext Alias='Total' x='140' y='190' w='80' h='20'/>" &
+        "<filltext Alias='Signer' x='140' y='220' w='200' h='20' Required='1' sValidation='Signer is missing'/>" &
+        "<line x='40' y='250' x2='400' y2='250'/>"
+
+    Private Const Script As String =
+        "using AInterfaces;" &
+        "public class FormScript : IScript {" &
+        " IHost h;" &
+        " public void Initialize(IHost host) { h = host; }" &
+        " public void LoadScript() { h.set_ES(3, ""ready""); }" &
+        " public void ButtonScript() {}" &
+        " public void ElementChangedScript(int i) { if (i == 2) h.set_ES(3, (h.get_I(2) * 2).ToString()); }" &
+        " public void CalculationScript() {}" &
+        " public void ValidationScript() {}" &
+        " public void PageChangeScript(ref bool Cancel) {}" &
+        " public void FormClosingScript(ref bool Cancel) {}" &
+        " public void ElementClickedScript(int i) {}" &
+        " public void ElementGotFocus(int i) {}" &
+        " public void ElementLostFocus(int i) {}" &
+        " public void MenuButtonClick(string s, ref bool Cancel) {}" &
+        " public void MenuClick(string s, ref bool Cancel) {}" &
+        " public string BatchProcess1() { return h.get_ES(0); }" &
+        " public string BatchProcess2() { return """"; }" &
+        " public string BatchProcess3() { return """"; }" &
+        " public string BatchProcess4() { return """"; }" &
+        " public string BatchProcess5() { return """"; }" &
+        "}"
+
+    Public Sub New()
+        Directory.CreateDirectory(dir)
+        sdk = New ClientAssembly
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        sdk.CloseSDK()
+    End Sub
+
+    Private Function Template(ByVal sName As String, Optional ByVal sScript As String = "", Optional ByVal iPages As Integer = 1) As String
+        Dim sXml As String = "<axml version='110'>"
+        If sScript <> "" Then sXml &= "<script language='CSharp'><![CDATA[" & sScript & "]]></script>"
+        For p As Integer = 1 To iPages
+            sXml &= "<page name='P" & p & "'>" & Fields & "</page>"
+        Next
+        Dim sFile As String = Path.Combine(dir, sName & ".ActFrm")
+        File.WriteAllText(sFile, sXml & "</axml>")
+        Return sFile
+    End Function
+
+    <Fact>
+    Public Sub FilledDocumentSavedAsReopensWithItsValues()
+        sdk.LoadForm(Template("order"), "doc1")
+        Dim changed As New List(Of String)
+        AddHandler sdk.ElementChanged, Sub(i, sAlias, sData) changed.Add(sAlias & "=" & sData)
+
+        sdk.SetElementValue("Name", "Ann Lee")
+        sdk.SetElementValue(1, "Yes")
+        sdk.SetElementValue(sdk.FindIndexFromAlias("Qty"), "7")
+        Dim sDoc As String = Path.Combine(dir, "order 1.ActInk")
+        sdk.SaveAs(sDoc)
+        sdk.CloseForm("doc1")
+
+        Assert.Contains("Name=Ann Lee", changed)
+        sdk.LoadForm(sDoc, "doc2")
+        Assert.Equal("doc2", sdk.FormID)
+        Assert.Equal("Ann Lee", sdk.ES("Name"))
+        Assert.IsType(Of Boolean)(sdk.E(1))
+        Assert.True(sdk.E(1))
+        Assert.Equal(7, sdk.I("Qty"))
+    End Sub
+
+    <Fact>
+    Public Sub AddedPageKeepsItsOwnValues()
+        Dim sTemplate As String = Template("pages")
+        sdk.LoadForm(sTemplate, "doc")
+        Dim shown As New List(Of Integer)
+        AddHandler sdk.PageChange, Sub(n) shown.Add(n)
+
+        sdk.AddPageToForm(sTemplate, 0)
+        Assert.Equal(2, sdk.Pages)
+        sdk.SetElementValue("Name", "first")
+        sdk.PageNumber = 2
+        Assert.Equal("", sdk.ES("Name"))
+        sdk.SetElementValue("Name", "second")
+        sdk.PageNumber = 1
+
+        Assert.Equal("first", sdk.ES("Name"))
+        Assert.Equal("second", sdk.PageForm.EFromPage(0, 2))
+        Assert.Equal({2, 1}, shown.ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub PdfAndImageOfEveryPageAreWritten()
+        sdk.LoadForm(Template("export", "", 2), "doc")
+        sdk.SetElementValue("Name", "Printed")
+        Dim sPdf As String = Path.Combine(dir, "out.pdf")
+        Dim sJpg As String = Path.Combine(dir, "out.jpg")
+
+        sdk.MakePDF(sPdf)
+        sdk.MakeImage(sJpg)
+
+        Assert.Equal("%PDF", File.ReadAllText(sPdf).Substring(0, 4))
+        Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(File.ReadAllText(sPdf), "/Type\s*/Page\b").Count)
+        Using img As System.Drawing.Image = System.Drawing.Image.FromFile(Path.Combine(dir, "out(2).jpg"))
+            Assert.Equal(850, img.Width)
+        End Using
+        Assert.Equal(1, sdk.PageNumber)
+    End Sub
+
+    <Fact>
+    Public Sub FormScriptRunsThroughTheHost()
+        sdk.LoadForm(Template("scripted", Script), "doc")
+
+        Assert.Equal("ready", sdk.ES("Total"))
+        sdk.SetElementValue("Qty", "21")
+        Assert.Equal("42", sdk.ES("Total"))
+        sdk.SetElementValue("Name", "Bo")
+        Assert.Equal("Bo", sdk.PageForm.RunBatchProcess1())
+    End Sub
+
+    <Fact>
+    Public Sub RequiredFieldFailsValidationUntilFilled()
+        sdk.LoadForm(Template("valid"), "doc")
+
+        sdk.PageForm.RunValidationScript()
+        Assert.Equal(1, sdk.Valid)
+        Assert.Contains("Signer is missing", sdk.ValidationMessage)
+
+        sdk.SetElementValue("Signer", "Dr Who")
+        sdk.PageForm.RunValidationScript()
+        Assert.Equal(0, sdk.Valid)
+    End Sub
+
+    <Fact>
+    Public Sub LockedFieldKeepsItsValue()
+        sdk.LoadForm(Template("locked"), "doc")
+        sdk.SetElementValue("Name", "kept")
+
+        sdk.ELocked("Name") = True
+        sdk.SetElementValue("Name", "changed")
+
+        Assert.Equal("kept", sdk.ES("Name"))
+    End Sub
+End Class
