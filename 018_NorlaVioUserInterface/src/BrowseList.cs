@@ -56,11 +56,13 @@ namespace NorlaVio.UserInterface
             this.recordName = recordName;
             InitializeComponent();
             this.Text = "Browse " + title;
+            ((ISupportInitialize)(this.gvw)).BeginInit();
             foreach (string column in columns)
             {
                 string[] parts = column.Split('|');
                 AddColumn(parts[0], parts.Length > 1 ? parts[1] : Regex.Replace(parts[0], "(?<=[a-z])(?=[A-Z])", " "));
             }
+            ((ISupportInitialize)(this.gvw)).EndInit();
         }
 
         #region Overridables

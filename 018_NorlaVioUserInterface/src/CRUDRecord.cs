@@ -169,7 +169,6 @@ namespace NorlaVio.UserInterface
             grid.Location = new Point(5, 25);
             grid.Size = new Size(690, 160);
             BindingSource bsDetail = new BindingSource();
-            grid.DataSource = bsDetail;
             foreach (string column in columns)
             {
                 DevExpress.XtraGrid.Columns.GridColumn col = new DevExpress.XtraGrid.Columns.GridColumn();
@@ -179,6 +178,7 @@ namespace NorlaVio.UserInterface
                 col.VisibleIndex = view.Columns.Count;
                 view.Columns.Add(col);
             }
+            grid.DataSource = bsDetail;
             Action load = delegate { bsDetail.DataSource = RecordID > 0 ? find(RecordID) : new ArrayList(); };
             Action<int> open = delegate(int rowID)
             {

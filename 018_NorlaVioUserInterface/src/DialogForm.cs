@@ -59,7 +59,6 @@ namespace NorlaVio.UserInterface
             grid.ViewCollection.Add(view);
             view.GridControl = grid;
             view.OptionsBehavior.Editable = false;
-            grid.DataSource = dataSource;
             grid.Location = new Point(10, nextTop);
             grid.Size = new Size(Math.Max(this.ClientSize.Width, 640) - 20, height);
             foreach (string column in columns)
@@ -71,6 +70,7 @@ namespace NorlaVio.UserInterface
                 col.VisibleIndex = view.Columns.Count;
                 view.Columns.Add(col);
             }
+            grid.DataSource = dataSource;
             this.Controls.Add(grid);
             nextTop += height + 6;
             this.ClientSize = new Size(Math.Max(this.ClientSize.Width, 640), nextTop + 50);
