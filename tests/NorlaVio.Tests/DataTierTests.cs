@@ -1,0 +1,175 @@
+using System;
+using System.Drawing;
+using NorlaVio.BusinessEntities;
+using NorlaVio.BusinessEntities.Constants;
+using NorlaVio.BusinessLogicLayer;
+using Xunit;
+
+namespace NorlaVio.Tests
+{
+    /// <summary>
+    /// The NorlaVio business rules and the added data-tier classes, through the BLL as the screens call it, against the
+    /// SQL Server stand-in.
+    /// </summary>
+    public class DataTierTests
+    {
+        public DataTierTests()
+        {
+            Database.Start();
+        }
+
+        private static string Unique(string prefix)
+        {
+            return prefix + Guid.NewGuid().ToString("N").Substring(0, 8);
+        }
+
+        [Fact]
+        public void ProductCategorySavesFindsUpdatesAndDeletes()
+        {
+            string name = Unique("Cat ");
+            var picture = new Bitmap(3, 2);
+            var category = new ProductCategory { Name = name, Description = "Pumps", ParentID = 4, Display = true, CategoryPic = picture };
+
+            Assert.True(ProductCategorys.Save(ref category));
+            Assert.True(category.ID > 0);
+
+            ProductCategory found = Assert.Single(ProductCategorys.FindBy(ProductCategoryFields.Name, name));
+            Assert.Equal(category.ID, found.ID);
+            Assert.Equal(4, found.ParentID);
+            Assert.True(found.Display);
+            Assert.False(found.DisplayWeb);
+            Assert.Equal(3, found.CategoryPic.Width);
+
+            found.Description = "Valves";
+            Assert.True(ProductCategorys.Save(ref found));
+            Assert.Equal("Valves", ProductCategorys.FindByID(category.ID).Description);
+
+            Assert.True(ProductCategorys.Delete(found));
+            Assert.Null(ProductCategorys.FindByID(category.ID));
+        }
+
+        [Fact]
+        public void LoginCountIsRefusedAboveTheLicensedUsers()
+        {
+            int licenses = Convert.ToInt32(NorlaVio.BusinessLogicLayer.Account_Prefs.GetField(Account_PrefsFields.Licenses));
+            NorlaVio_Sy sys = NorlaVio_Sys.FindByID(1);
+            int before = sys.CurrentLogins;
+            try
+            {
+                sys.CurrentLogins = licenses - 1;
+                NorlaVio_Sys.Save(ref sys);
+
+                Assert.Equal(licenses, NorlaVio_Sys.UpdateLoginCount(true));
+                Assert.Equal(-1, NorlaVio_Sys.UpdateLoginCount(true));
+                Assert.Equal(licenses, NorlaVio_Sys.FindByID(1).CurrentLogins);
+                Assert.Equal(licenses - 1, NorlaVio_Sys.UpdateLoginCount(false));
+
+                sys = NorlaVio_Sys.FindByID(1);
+                sys.CurrentLogins = 0;
+                NorlaVio_Sys.Save(ref sys);
+                Assert.Equal(0, NorlaVio_Sys.UpdateLoginCount(false));
+                Assert.Equal(0, NorlaVio_Sys.FindByID(1).CurrentLogins);
+            }
+            finally
+            {
+                sys = NorlaVio_Sys.FindByID(1);
+                sys.CurrentLogins = before;
+                NorlaVio_Sys.Save(ref sys);
+            }
+        }
+
+        [Fact]
+        public void AuthoriseNeedsEveryRequiredRightOrTheAdministratorRight()
+        {
+            Permissions held = Permissions.ViewSafety | Permissions.JobCreate;
+
+            Assert.True(Employees.Authorise(held, Permissions.ViewInspection));
+            Assert.False(Employees.Authorise(held, Permissions.ManageSetup));
+            Assert.False(Employees.Authorise(held, Permissions.JobCreate | Permissions.JobDelete));
+            Assert.True(Employees.Authorise(Permissions.Administrator, Permissions.DATABASE_MAINTENANCE));
+            Assert.True(Employees.Authorise(new Employee { Permissions = held }, Permissions.JobWrite));
+        }
+
+        [Fact]
+        public void AuthenticateRefusesAnInactiveEmployee()
+        {
+            var employee = new Employee { EmpCode = Unique("E"), Surname = "Jones", FirstNames = "Ann", Password = "pw", Active = false };
+            Assert.True(Employees.Save(ref employee));
+            try
+            {
+                Assert.False(Employees.Authenticate(employee.EmpCode, "pw"));
+
+                employee.Active = true;
+                Employees.Save(ref employee);
+                Assert.True(Employees.Authenticate(employee.EmpCode, "pw"));
+                Assert.Equal(employee.ID, Employees.FindByUsernamePassword(employee.EmpCode, "pw").ID);
+                Assert.Null(Employees.FindByUsernamePassword(employee.EmpCode, "PW"));
+            }
+            finally
+            {
+                Employees.Delete(employee);
+            }
+        }
+
+        [Fact]
+        public void UpdateAuditWritesAnAuditLogRow()
+        {
+            string activity = Unique("Edit Customer: ");
+
+            Assert.True(Utils.UpdateAudit(activity, 7));
+
+            AuditLog log = Assert.Single(AuditLogs.FindBy(AuditLogFields.ActivityType, activity));
+            Assert.Equal(7, log.EmpID);
+            Assert.True((DateTime.Now - log.ActivityDate).TotalMinutes < 5);
+            AuditLogs.Delete(log);
+        }
+
+        [Fact]
+        public void ProjectFormulaIsCompiledAndRun()
+        {
+            string[] code = { "using System; namespace FormulaNS { public class Formula { public static Double Main() { return (2.5 * 4); } } }" };
+
+            Assert.Equal(10m, Utils.CompileAndRun(code, new[] { "System.dll" }, "FormulaNS.Formula", "Main", "Decimal"));
+        }
+
+        [Fact]
+        public void EquipmentCostCountsSupplierInvoicesOfItsPurchaseOrders()
+        {
+            var equipment = new Equipment { PlantID = Unique("P") };
+            Equipments.Save(ref equipment);
+            var stock = new StockItem { StockCode = Unique("S"), SellPrice = 2.5m };
+            StockItems.Save(ref stock);
+            var order = new PurchaseOrder { EquipmentID = equipment.ID };
+            PurchaseOrders.Save(ref order);
+            var invoice = new SupplierInvoice { PurchaseOrderID = order.ID };
+            SupplierInvoices.Save(ref invoice);
+            var item = new SupplierInvoiceItem { InvoiceID = invoice.ID, StockItemID = stock.ID, QtyDelivered = 4 };
+            SupplierInvoiceItems.Save(ref item);
+            try
+            {
+                decimal gained = -1, cost = -1;
+                Equipments.CalcTotals(equipment.ID, ref gained, ref cost);
+
+                Assert.Equal(0m, gained);
+                Assert.Equal(10m, cost);
+            }
+            finally
+            {
+                SupplierInvoiceItems.Delete(item);
+                SupplierInvoices.Delete(invoice);
+                PurchaseOrders.Delete(order);
+                StockItems.Delete(stock);
+                Equipments.Delete(equipment);
+            }
+        }
+
+        [Fact]
+        public void UpdateGlobalsCopiesTheSettingsRows()
+        {
+            Assert.True(GlobalVars.UpdateGlobals());
+
+            Assert.Equal(Comms_Prefs.FindByID(1).SMTPServer, GlobalVars.gstrSMTPServer);
+            Assert.Equal(Convert.ToDecimal(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.GSTRate)), GlobalVars.gdecTaxRate);
+        }
+    }
+}
