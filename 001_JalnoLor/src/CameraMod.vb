@@ -1,7 +1,6 @@
 Option Compare Text
 Imports Intel.Healthcare
 Imports Intel.Healthcare.Device
-Imports Intel.Healthcare.Exception
 
 Module CameraMod
     ''' <summary>

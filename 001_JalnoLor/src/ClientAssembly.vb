@@ -443,14 +443,14 @@ Public Class ClientAssembly
     Public Property ButtonVisible(ByVal sButtonText As String) As Boolean
         Get
 
-            For i = 0 To MDIForm.ToolBar1.Buttons.Count - 1
+            For i As Integer = 0 To MDIForm.ToolBar1.Buttons.Count - 1
                 If MDIForm.ToolBar1.Buttons(i).Tag = sButtonText Or MDIForm.ToolBar1.Buttons(i).ToolTipText = sButtonText Then
                     Return MDIForm.ToolBar1.Buttons(i).Visible
                 End If
             Next
         End Get
         Set(ByVal Value As Boolean)
-            For i = 0 To MDIForm.ToolBar1.Buttons.Count - 1
+            For i As Integer = 0 To MDIForm.ToolBar1.Buttons.Count - 1
                 If MDIForm.ToolBar1.Buttons(i).Tag = sButtonText Or MDIForm.ToolBar1.Buttons(i).ToolTipText = sButtonText Then
                     MDIForm.ToolBar1.Buttons(i).Visible = Value
                     Exit Property
@@ -459,7 +459,7 @@ Public Class ClientAssembly
         End Set
     End Property
     Public Sub HideAllButtons()
-        For i = 0 To MDIForm.ToolBar1.Buttons.Count - 1
+        For i As Integer = 0 To MDIForm.ToolBar1.Buttons.Count - 1
             MDIForm.ToolBar1.Buttons(i).Visible = False
         Next
     End Sub
@@ -2171,6 +2171,28 @@ Again:
         oBlankPage = 24
         oOffense = 25
         oICDCode = 26
+        oUser = 27
+        oLink = 28
+        oFolder = 29
+        oASDA = 30
+        oASDALab = 31
+        oAddress_Delphi = 32
+        oDESCKTPFile = 33
+        oJobActionCodes = 34
+        oPersonnel_Defencelink = 35
+        oBlankPages = 36
+        oFavoriteLabel = 37
+        oPictureLabel = 38
+        oPicturePage = 39
+        oLine = 40
+        oCustomSearch = 41
+        oBusiness = 42
+        oLocation = 43
+        oPerson = 44
+        oPicture = 45
+        oVehicle = 46
+        oIllnessInjury = 47
+        oSavedSearch = 48
 
     End Enum
 
@@ -2236,6 +2258,42 @@ Again:
         oMergeParagraph = 54
         oRichText = 55
         oTreeList = 56
+        oPage = 57
+        oBarCodeLabel = 58
+        oCheckBox = 59
+        oRadioButton = 60
+        oCircleRadioButton = 61
+        oTextbox = 62
+        olabel = 63
+        oTextblock = 64
+        oCharDialog = 65
+        oDatePicker = 66
+        oPhoneNumber = 67
+        oSocialSecurity = 68
+        oUserDefined = 69
+        oTimeField = 70
+        oZipCode = 71
+        oNumSort = 72
+        oLineMultiChoice = 73
+        osingleMultiChoice = 74
+        oListBox = 75
+        oMultiSelect = 76
+        oTickBox = 77
+        oSStateBox = 78
+        oText_Numeric = 79
+        oText_Float = 80
+        oText_OD = 81
+        oText_Bizarre = 82
+        oText_Money = 83
+        oText_Phone = 84
+        oText_Paragraph = 85
+        oText_Time = 86
+        oHollowCircle = 87
+        oImage = 88
+        oText = 89
+        oType13 = 90
+        oHTMLImage = 91
+        oCircledText = 92
     End Enum
     Public Enum eOrientation
         oHorizontal
@@ -2245,6 +2303,11 @@ Again:
         oStacked
         oStretchToFit
         oVariableSpaces
+        Horizontal
+        CounterClockwise
+        CounterClockwiseHorizontal
+        Vertical
+        Upside_down
     End Enum
     Public Enum eLineStyle
         Solid
@@ -2261,6 +2324,7 @@ Again:
         Star
         Oval
         RoundRect
+        Ellipse
     End Enum
 
     ''' <summary>

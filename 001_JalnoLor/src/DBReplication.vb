@@ -92,7 +92,7 @@ Module DBReplication
                 ' hour 14, minute 7 gives "_BU_5147", and day 1, hour 12, minute 3 gives the same
                 ' "_BU_1123" as day 11, hour 2, minute 3. Copy without overwrite throws if that
                 ' name already exists, and the Catch then skips the rest.
-                System.IO.File.Copy(sTo, sTo + "_BU_" + CStr(Day(Now)) + CStr(Hour(Now)) + CStr(Minute(Now)))
+                System.IO.File.Copy(sTo, sTo + "_BU_" + CStr(DateAndTime.Day(Now)) + CStr(Hour(Now)) + CStr(Minute(Now)))
             End If
             ' Overwrites the live file. While the server has this database attached it holds the
             ' file open, so the copy throws and the Catch jumps to the exit.
@@ -109,7 +109,7 @@ Module DBReplication
             sTo = szSQLPath + "\" + szDBName + ".mdf"
 
             If Len(Dir(sTo)) > 0 Then
-                System.IO.File.Copy(sTo, sTo + "_BU_" + CStr(Day(Now)) + CStr(Hour(Now)) + CStr(Minute(Now)))
+                System.IO.File.Copy(sTo, sTo + "_BU_" + CStr(DateAndTime.Day(Now)) + CStr(Hour(Now)) + CStr(Minute(Now)))
             End If
 
             System.IO.File.Copy(sFrom, sTo, True)

@@ -1,6 +1,5 @@
 Option Compare Text
 
-Imports Intel.Healthcare.Registry.Win32RegistryHandler
 
 Partial Module ModStructures
 

@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Windows
 Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
-Imports ClientAssembly
+Imports JalnoLor.ClientAssembly
 
 Partial Public Class SDKMainForm
     Inherits System.Windows.Forms.Form

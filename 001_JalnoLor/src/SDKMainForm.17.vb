@@ -18,7 +18,7 @@ Imports System.Math
 
 Imports Microsoft.Ink
 Imports Microsoft.Win32
-Imports Intel.Healthcare.ClientAssembly
+Imports JalnoLor.ClientAssembly
 
 
 Imports Microsoft.Office.Interop

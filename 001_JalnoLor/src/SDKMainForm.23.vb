@@ -260,7 +260,7 @@ Partial Public Class SDKMainForm
             tvNode = tvNode.Parent
         Loop
         Dim sDirectory As String = CStr(tvNode.Tag)
-        Dim sNewFolder As String = GetInput("Enter the New Folder Name", "New Folder", "", "")
+        Dim sNewFolder As String = InkInputBox("Enter the New Folder Name", "New Folder", "", "")
         If Len(sNewFolder) > 0 Then
             sDirectory += "\" + sNewFolder
             Try
@@ -287,7 +287,7 @@ Partial Public Class SDKMainForm
         Dim sNewName As String, sOldName As String
         If tvNode.ImageIndex = 0 Then
             'folder here
-            sNewName = GetInput("Enter the new Folder name", "Rename Folder", "(!IS_FILE_FILENAME)", "")
+            sNewName = InkInputBox("Enter the new Folder name", "Rename Folder", "(!IS_FILE_FILENAME)", "")
             If Len(sNewName) > 0 Then
                 sOldName = tvNode.Text
                 'do the folder rename here
@@ -317,7 +317,7 @@ Partial Public Class SDKMainForm
 
         Else
             'file here
-            sNewName = GetInput("Enter the new File name", "Rename File", "(!IS_FILE_FILENAME)", "")
+            sNewName = InkInputBox("Enter the new File name", "Rename File", "(!IS_FILE_FILENAME)", "")
             If Len(sNewName) > 0 Then
                 sOldName = tvNode.Text
                 Dim vFile As New IO.FileInfo(tvNode.Tag)
@@ -380,7 +380,7 @@ Partial Public Class SDKMainForm
         Dim sNewName As String, sOldName As String
         If tvNode.ImageIndex = 0 Then
             'folder here
-            sNewName = GetInput("Enter the new Folder name", "Rename Folder", "(!IS_FILE_FILENAME)", "")
+            sNewName = InkInputBox("Enter the new Folder name", "Rename Folder", "(!IS_FILE_FILENAME)", "")
             If Len(sNewName) > 0 Then
                 sOldName = tvNode.Text
                 'do the folder rename here
@@ -403,7 +403,7 @@ Partial Public Class SDKMainForm
 
         Else
             'file here
-            sNewName = GetInput("Enter the new File name", "Rename File", "(!IS_FILE_FILENAME)", "")
+            sNewName = InkInputBox("Enter the new File name", "Rename File", "(!IS_FILE_FILENAME)", "")
             If Len(sNewName) > 0 Then
                 sOldName = tvNode.Text
                 Dim vFile As New IO.FileInfo(tvNode.Tag)

@@ -177,7 +177,7 @@ Partial Public Class SDKMainForm
         End While
         sPath = oNode.Tag
 
-        sfoldername = GetInput("Enter the New Folder Name", "New Folder", "", "")
+        sfoldername = InkInputBox("Enter the New Folder Name", "New Folder", "", "")
 
         ' An empty name creates nothing.
         If Len(sfoldername) > 0 Then

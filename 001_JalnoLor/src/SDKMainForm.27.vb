@@ -8,7 +8,7 @@ Imports Microsoft.Office.Interop
 Imports System.Windows.Forms
 Imports JalnoLor.DBData
 Imports System.Drawing.Drawing2D
-Imports ClientAssembly
+Imports JalnoLor.ClientAssembly
 
 Partial Public Class SDKMainForm
     Inherits System.Windows.Forms.Form

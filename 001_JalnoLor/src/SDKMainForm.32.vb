@@ -53,6 +53,18 @@ Partial Public Class SDKMainForm
         Editor = 16
         LockForSignature
         Drawing
+        FreeText
+        NoInk
+        [Erase]
+        Highlighter
+        Cursor
+        Pointer
+        A1000
+        [Type]
+        InputTable
+        ClinicalNotes
+        DropDown
+        Pen
     End Enum
 
 #End Region

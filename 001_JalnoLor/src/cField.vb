@@ -18,7 +18,7 @@ Class cField
     ''' Get returns "" for negative, never-set or past-the-end rows. Set ignores negative rows and
     ''' grows the array with ReDim Preserve, keeping existing values.
     ''' </summary>
-    Default Public Property DataValue(ByVal iRow As Integer) As String
+    Default Public Property Data(ByVal iRow As Integer) As String
         Get
             If iRow < 0 Then
                 Return ""

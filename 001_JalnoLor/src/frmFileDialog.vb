@@ -2,6 +2,7 @@ Option Compare Text
 Option Explicit On
 Imports System.Threading
 Imports System.IO
+Imports ExpTreeLib
 
 ''' <summary>
 ''' Pen-input open/save dialog. Callers set DialogMode, Filter, DefaultExt and FileName or

@@ -7,7 +7,7 @@ Imports ClientAssembly.wangtwain_Now.wangtwain_Now
 Imports Microsoft.ApplicationBlocks.Data
 Imports ClientAssembly.wanglib_Renamed.wanglib_Renamed.pagehandle_t
 Imports Microsoft.Ink
-Imports ClientAssembly
+Imports JalnoLor.ClientAssembly
 Imports Rebex.Mail
 Imports Microsoft.VisualBasic.FileIO
 Imports System.Drawing.Imaging

@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports System.Drawing.Drawing2D
-Imports ClientAssembly
+Imports JalnoLor.ClientAssembly
 
 Partial Friend Class frmViewer
 	Inherits System.Windows.Forms.Form

@@ -17,24 +17,24 @@ Friend Class mnuOfficeEmail
             ' LineNumber records the last step reached for the error message.
             LineNumber = 10
             If rbOutlook.Checked Then
-                EmailClient = "Outlook"
+                ABC.MDIForm.EmailClient = "Outlook"
             Else
-                EmailClient = "Yahoo"
+                ABC.MDIForm.EmailClient = "Yahoo"
             End If
             LineNumber = 15
             ' Username and password are stored whichever client is chosen.
-            YahooUserName = txtUserName.Text
-            YahooPassword = txtPassword.Text
-            OfficeEmail = txtOfficeEmail.Text
+            ABC.MDIForm.YahooUserName = txtUserName.Text
+            ABC.MDIForm.YahooPassword = txtPassword.Text
+            ABC.MDIForm.OfficeEmail = txtOfficeEmail.Text
             LineNumber = 20
             If rbyahoocom.Checked Then
-                YahooDomain = "@yahoo.com"
+                ABC.MDIForm.YahooDomain = "@yahoo.com"
             Else
                 If rbymailcom.Checked Then
-                    YahooDomain = "@ymail.com"
+                    ABC.MDIForm.YahooDomain = "@ymail.com"
                 Else
                     ' Falls to rocketmail when neither other domain is checked.
-                    YahooDomain = "@rocketmail.com"
+                    ABC.MDIForm.YahooDomain = "@rocketmail.com"
                 End If
             End If
             LineNumber = 30
