@@ -150,6 +150,36 @@ Public Class XmlFormTests
     End Sub
 
     <Fact>
+    Public Sub InkOnThePageIsKeptInTheDocument()
+        sdk.LoadForm(Template("ink"), "doc")
+        Page().Ink.CreateStroke({New System.Drawing.Point(150, 105), New System.Drawing.Point(300, 110)})
+        Dim sDoc As String = Path.Combine(dir, "ink.ActInk")
+        sdk.SaveAs(sDoc)
+        sdk.CloseForm("doc")
+
+        sdk.LoadForm(sDoc, "doc2")
+
+        Assert.Equal(1, Page().Ink.Strokes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub DataOfOneFormLoadsIntoAnother()
+        sdk.LoadForm(Template("a"), "a")
+        sdk.SetElementValue("Name", "Carried")
+        Dim sData As String = sdk.GetDataString()
+        sdk.LoadForm(Template("b"), "b")
+        Assert.Equal("", sdk.ES("Name"))
+
+        sdk.LoadData(sData)
+
+        Assert.Equal("Carried", sdk.ES("Name"))
+    End Sub
+
+    Private Function Page() As Microsoft.Ink.InkPicture
+        Return CType(sdk.PageForm.Controls.Find("Panel1", True)(0), Microsoft.Ink.InkPicture)
+    End Function
+
+    <Fact>
     Public Sub LockedFieldKeepsItsValue()
         sdk.LoadForm(Template("locked"), "doc")
         sdk.SetElementValue("Name", "kept")
