@@ -130,6 +130,7 @@ Partial Public Class xmlForm
         DownArrow.Visible = False
         frmxml = Me
         If MyMDIForm IsNot Nothing Then MyMDIForm.MYfrmxml = Me
+        SetupInkCollector()
         Zoom(iDenominator, False)
     End Sub
 
@@ -160,6 +161,7 @@ Partial Public Class xmlForm
         domDoc = doc
         iVersion = CInt(Val(root.GetAttribute("version")))
         Landscape = CInt(Val(root.GetAttribute("landscape")))
+        Zoom(iDenominator, False)
         FileNameSeed = root.GetAttribute("filenameseed")
         FileNameSeedIndex = root.GetAttribute("filenameseedindex")
         TempBackGroundFileName = root.GetAttribute("background")
@@ -400,7 +402,7 @@ Partial Public Class xmlForm
                 Dim i As Integer = CInt(el.GetAttribute("index"))
                 If Len(el.InnerText) > 0 Then
                     aImage(i).Image = ImageFromBase64(el.InnerText)
-                    aImage(i).Dynamic = False
+                    aImage(i).Dynamic = True
                 End If
             Catch ex As Exception
             End Try
@@ -544,6 +546,7 @@ Partial Public Class xmlForm
         SaveFilltext(False, False, False)
         StorePageTemplate()
         StorePageData()
+        If Landscape = 1 Then FormRoot(domDoc).SetAttribute("landscape", "1") Else FormRoot(domDoc).RemoveAttribute("landscape")
         If Len(sFileName) = 0 Then sFileName = MyFileName
         Dim sXML As String = domDoc.OuterXml
         If Len(sFileName) > 0 Then
@@ -1284,6 +1287,7 @@ Partial Public Class xmlForm
     End Sub
 
     Private Function Command(ByVal sSQL As String, ByVal ParamArray values() As Object) As Common.DbCommand
+        If m_Conn Is Nothing Then Throw New InvalidOperationException("No database: call ConnectToSQL or ConnectToAccess first.")
         Dim cmd As Common.DbCommand = m_Conn.CreateCommand
         cmd.CommandText = sSQL
         For k As Integer = 0 To values.Length - 1
@@ -1604,10 +1608,10 @@ Partial Public Class xmlForm
                 End Select
             End Using
         Next
-        If bInk Then
-            If Panel1.Ink.Strokes.Count > 0 Then Panel1.Renderer.Draw(g, Panel1.Ink.Strokes)
-        End If
-        If SigInk.Strokes.Count > 0 Then Panel1.Renderer.Draw(g, SigInk.Strokes)
+        ' g is already in page units, so the ink is drawn unscaled.
+        Dim rnd As New Microsoft.Ink.Renderer
+        If bInk AndAlso Panel1.Ink.Strokes.Count > 0 Then rnd.Draw(g, Panel1.Ink.Strokes)
+        If SigInk.Strokes.Count > 0 Then rnd.Draw(g, SigInk.Strokes)
     End Sub
 
     Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
@@ -1668,6 +1672,9 @@ Partial Public Class xmlForm
         Dim sz As SizeF = PageSize
         Panel1.Size = New Size(CInt(sz.Width * iDenominator), CInt(sz.Height * iDenominator))
         Panel2.Size = New Size(Panel1.Width + 10, Panel1.Height + 10)
+        ' Ink is kept in page units; the picture shows and collects it at this scale.
+        Panel1.Renderer = New Microsoft.Ink.Renderer
+        Panel1.Renderer.Scale(iDenominator, iDenominator)
         SetScrollBarMaximums()
         If RefreshScreen Then
             PlaceEditors()
