@@ -71,19 +71,15 @@ namespace DevExpress.XtraEditors.Repository
         public TextEditStyles TextEditStyle { get => textEditStyle; set => Set(ref textEditStyle, value); }
 
         public event ButtonPressedEventHandler ButtonClick;
-        public event ButtonPressedEventHandler ButtonPressed;
         internal void RaiseButtonClick(object sender, ButtonPressedEventArgs e) => ButtonClick?.Invoke(sender, e);
-        internal void RaiseButtonPressed(object sender, ButtonPressedEventArgs e) => ButtonPressed?.Invoke(sender, e);
     }
 
     public class RepositoryItemPopupBase : RepositoryItemButtonEdit
     {
         public bool PopupSizeable { get; set; }
         public Size PopupFormSize { get; set; }
-        public PopupBorderStyles PopupBorderStyle { get; set; }
-        public KeyShortcut CloseUpKey { get; set; }
 
-        public event ClosedEventHandler Closed;
+        internal event ClosedEventHandler Closed;
         internal void RaiseClosed(object sender, ClosedEventArgs e) => Closed?.Invoke(sender, e);
     }
 
@@ -95,7 +91,7 @@ namespace DevExpress.XtraEditors.Repository
         public string ValueMember { get => valueMember; set => Set(ref valueMember, value ?? ""); }
         public int PopupWidth { get; set; }
 
-        public event ProcessNewValueEventHandler ProcessNewValue;
+        internal event ProcessNewValueEventHandler ProcessNewValue;
 
         /// The DisplayMember of the DataSource row whose ValueMember equals the value (grid cells show this).
         public override string GetDisplayText(object value)
@@ -150,8 +146,6 @@ namespace DevExpress.XtraEditors.Repository
     {
         public RepositoryItemTimeEdit CalendarTimeProperties { get; } = new RepositoryItemTimeEdit();
         public RepositoryItemTimeEdit VistaTimeProperties { get; } = new RepositoryItemTimeEdit();
-        public DateTime MinValue { get; set; }
-        public DateTime MaxValue { get; set; }
     }
 
     public class RepositoryItemSpinEdit : RepositoryItemButtonEdit
@@ -215,7 +209,6 @@ namespace DevExpress.XtraEditors.Repository
 
     public class RepositoryItemCollection : CollectionBase
     {
-        public RepositoryItem this[int index] => (RepositoryItem)List[index];
         public int Add(RepositoryItem item) => List.Add(item);
         public void AddRange(RepositoryItem[] items) { foreach (var i in items) Add(i); }
     }

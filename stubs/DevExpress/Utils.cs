@@ -22,7 +22,6 @@ namespace DevExpress.Utils
         public bool UseBackColor { get; set; }
         public bool UseTextOptions { get; set; }
         public bool UseBorderColor { get; set; }
-        public bool UseImage { get; set; }
     }
 
     public class TextOptions
@@ -53,7 +52,7 @@ namespace DevExpress.Utils
         public string FormatString { get; set; } = "";
 
         // Formats a value as its FormatType/FormatString ask.
-        public string GetDisplayText(object value)
+        internal string GetDisplayText(object value)
         {
             if (value == null || value == DBNull.Value) return "";
             if (FormatType != FormatType.None && !string.IsNullOrEmpty(FormatString) && value is IFormattable f)
@@ -64,8 +63,7 @@ namespace DevExpress.Utils
 
     public class KeyShortcut
     {
-        public KeyShortcut(Keys key) { Key = key; }
-        public Keys Key { get; }
+        public KeyShortcut(Keys key) { }
     }
 
     public abstract class BaseToolTipItem
@@ -99,20 +97,19 @@ namespace DevExpress.Utils
 
     public class ImageCollection : Component, ISupportInitialize
     {
-        public ImageCollection() { }
-        public ImageCollection(IContainer container) { container?.Add(this); }
+        internal ImageCollection() { }
         public ImageCollectionStreamer ImageStream { get; set; }
         public ImageList.ImageCollection Images { get; } = new ImageList().Images;
-        public void BeginInit() { }
-        public void EndInit() { }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
     }
 
     public class SharedImageCollection : Component, ISupportInitialize
     {
         public SharedImageCollection(IContainer container) { container?.Add(this); }
         public ImageCollection ImageSource { get; } = new ImageCollection();
-        public void BeginInit() { }
-        public void EndInit() { }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
     }
 }
 
@@ -122,7 +119,7 @@ namespace DevExpress.LookAndFeel
 
     public class UserLookAndFeel
     {
-        public UserLookAndFeel() { }
+        internal UserLookAndFeel() { }
         public UserLookAndFeel(object owner) { }
         public static UserLookAndFeel Default { get; } = new UserLookAndFeel();
         public string SkinName { get; set; } = "";
@@ -140,8 +137,6 @@ namespace DevExpress.LookAndFeel
 
     public class DefaultLookAndFeel : Component
     {
-        public DefaultLookAndFeel() { }
-        public DefaultLookAndFeel(IContainer container) { container?.Add(this); }
         public UserLookAndFeel LookAndFeel => UserLookAndFeel.Default;
     }
 }
@@ -150,7 +145,7 @@ namespace DevExpress.Skins
 {
     public class SkinContainer
     {
-        public SkinContainer(string skinName) { SkinName = skinName; }
+        internal SkinContainer(string skinName) { SkinName = skinName; }
         public string SkinName { get; }
         public string SkinSkinName => SkinName;
     }

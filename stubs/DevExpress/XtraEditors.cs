@@ -21,11 +21,6 @@ namespace DevExpress.XtraEditors
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
     }
 
-    public class XtraUserControl : UserControl
-    {
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-    }
-
     public static class XtraMessageBox
     {
         public static DialogResult Show(string text) => MessageBox.Show(text);
@@ -84,8 +79,6 @@ namespace DevExpress.XtraEditors
         public PopupContainerEdit OwnerEdit { get; internal set; }
     }
 
-    public class SplitGroupPanel : Panel { }
-
     public class SplitContainerControl : SplitContainer
     {
         public int SplitterPosition { get => SplitterDistance; set => SplitterDistance = value; }
@@ -107,11 +100,8 @@ namespace DevExpress.XtraEditors
         public IDXMenuManager MenuManager { get; set; }
         public SuperToolTip SuperTip { get; set; }
         public string ToolTip { get; set; }
-        public bool IsModified { get; set; }
-        public string ErrorText { get; set; }
 
         public event EventHandler EditValueChanged;
-        public event ChangingEventHandler EditValueChanging;
 
         [Bindable(true)]
         public virtual object EditValue
@@ -120,9 +110,6 @@ namespace DevExpress.XtraEditors
             set
             {
                 if (Equals(editValue, value)) { ShowValue(); return; }
-                var ce = new ChangingEventArgs(editValue, value);
-                EditValueChanging?.Invoke(this, ce);
-                if (ce.Cancel) { ShowValue(); return; }
                 editValue = value;
                 ShowValue();
                 OnEditValueChanged();
@@ -131,7 +118,6 @@ namespace DevExpress.XtraEditors
 
         protected virtual void OnEditValueChanged()
         {
-            IsModified = true;
             EditValueChanged?.Invoke(this, EventArgs.Empty);
             properties?.RaiseEditValueChanged(this);
         }
@@ -200,8 +186,6 @@ namespace DevExpress.XtraEditors
             box.CharacterCasing = Properties.CharacterCasing;
             box.PasswordChar = Properties.PasswordChar;
         }
-
-        public void SelectAll() => box.SelectAll();
     }
 
     public class MemoEdit : TextEdit
@@ -228,7 +212,6 @@ namespace DevExpress.XtraEditors
         public new RepositoryItemButtonEdit Properties => (RepositoryItemButtonEdit)properties;
 
         public event ButtonPressedEventHandler ButtonClick { add => Properties.ButtonClick += value; remove => Properties.ButtonClick -= value; }
-        public event ButtonPressedEventHandler ButtonPressed { add => Properties.ButtonPressed += value; remove => Properties.ButtonPressed -= value; }
 
         internal protected override void OnPropertiesChanged()
         {
@@ -249,10 +232,9 @@ namespace DevExpress.XtraEditors
             k == ButtonPredefines.Combo ? "v" : k == ButtonPredefines.Close ? "x" : k == ButtonPredefines.Delete ? "-" : k == ButtonPredefines.Plus ? "+" : "...";
 
         /// Presses one of the buttons, as a click on it does.
-        public virtual void PerformClick(EditorButton button)
+        internal void PerformClick(EditorButton button)
         {
             var e = new ButtonPressedEventArgs(button);
-            Properties.RaiseButtonPressed(this, e);
             Properties.RaiseButtonClick(this, e);
             if (button.Kind == ButtonPredefines.Combo && this is PopupBaseEdit p) p.ShowPopup();
         }
@@ -266,8 +248,8 @@ namespace DevExpress.XtraEditors
 
         public event ClosedEventHandler Closed { add => Properties.Closed += value; remove => Properties.Closed -= value; }
 
-        public virtual void ShowPopup() { }
-        public virtual void ClosePopup() { Properties.RaiseClosed(this, new ClosedEventArgs(PopupCloseMode.Normal)); }
+        internal virtual void ShowPopup() { }
+        internal virtual void ClosePopup() { Properties.RaiseClosed(this, new ClosedEventArgs()); }
     }
 
     /// Reads the rows and fields of a lookup's DataSource (lists, DataTables, BindingSources).
@@ -322,7 +304,7 @@ namespace DevExpress.XtraEditors
                 if (updating || combo.SelectedIndex < 0) return;
                 SetValueFromUser(ListData.Value(rows[combo.SelectedIndex], Properties.ValueMember, fields));
             };
-            combo.DropDownClosed += (s, e) => Properties.RaiseClosed(this, new ClosedEventArgs(PopupCloseMode.Normal));
+            combo.DropDownClosed += (s, e) => Properties.RaiseClosed(this, new ClosedEventArgs());
         }
 
         internal override RepositoryItem CreateProperties() => new RepositoryItemLookUpEditBase();
@@ -361,7 +343,7 @@ namespace DevExpress.XtraEditors
             try { combo.SelectedIndex = IndexOfValue(EditValue); } finally { updating = was; }
         }
 
-        public object GetSelectedDataRow()
+        internal object GetSelectedDataRow()
         {
             int i = IndexOfValue(EditValue);
             return i < 0 ? null : rows[i];
@@ -369,10 +351,8 @@ namespace DevExpress.XtraEditors
 
         public object GetColumnValue(string fieldName) => ListData.Value(GetSelectedDataRow(), fieldName, fields);
 
-        public override void ShowPopup() { combo.DroppedDown = true; }
-        public override void ClosePopup() { combo.DroppedDown = false; base.ClosePopup(); }
-
-        public int ItemIndex { get => IndexOfValue(EditValue); set => combo.SelectedIndex = value; }
+        internal override void ShowPopup() { combo.DroppedDown = true; }
+        internal override void ClosePopup() { combo.DroppedDown = false; base.ClosePopup(); }
     }
 
     public class LookUpEdit : LookUpEditBase
@@ -385,12 +365,6 @@ namespace DevExpress.XtraEditors
     {
         internal override RepositoryItem CreateProperties() => new RepositoryItemGridLookUpEdit();
         public new RepositoryItemGridLookUpEdit Properties => (RepositoryItemGridLookUpEdit)properties;
-    }
-
-    public class SearchLookUpEdit : GridLookUpEdit
-    {
-        internal override RepositoryItem CreateProperties() => new RepositoryItemSearchLookUpEdit();
-        public new RepositoryItemSearchLookUpEdit Properties => (RepositoryItemSearchLookUpEdit)properties;
     }
 
     /// A combo box of Properties.Items; EditValue is the chosen item or the text typed.
@@ -462,7 +436,7 @@ namespace DevExpress.XtraEditors
             Controls.Remove(box);
             Host(picker);
             picker.ValueChanged += (s, e) => { if (!updating) SetValueFromUser(picker.Checked ? (object)picker.Value : null); };
-            picker.CloseUp += (s, e) => Properties.RaiseClosed(this, new ClosedEventArgs(PopupCloseMode.Normal));
+            picker.CloseUp += (s, e) => Properties.RaiseClosed(this, new ClosedEventArgs());
         }
 
         internal override RepositoryItem CreateProperties() => new RepositoryItemDateEdit();
@@ -695,7 +669,7 @@ namespace DevExpress.XtraEditors
         internal override RepositoryItem CreateProperties() => new RepositoryItemColorEdit();
         public new RepositoryItemColorEdit Properties => (RepositoryItemColorEdit)properties;
 
-        public Color Color { get => EditValue is Color c ? c : Color.Empty; set => EditValue = value; }
+        internal Color Color => EditValue is Color c ? c : Color.Empty;
 
         public override string Text { get => Color.IsEmpty ? "" : Color.IsNamedColor ? Color.Name : Color.ToArgb().ToString(); set { } }
 
@@ -705,7 +679,7 @@ namespace DevExpress.XtraEditors
             try { box.Text = Text; box.BackColor = Color.IsEmpty ? SystemColors.Window : Color; } finally { updating = was; }
         }
 
-        public override void ShowPopup()
+        internal override void ShowPopup()
         {
             if (Properties.ReadOnly) return;
             using (var d = new ColorDialog { Color = Color })
@@ -720,7 +694,7 @@ namespace DevExpress.XtraEditors
         internal override RepositoryItem CreateProperties() => new RepositoryItemPopupContainerEdit();
         public new RepositoryItemPopupContainerEdit Properties => (RepositoryItemPopupContainerEdit)properties;
 
-        public override void ShowPopup()
+        internal override void ShowPopup()
         {
             var c = Properties.PopupControl;
             if (c == null) return;
@@ -760,13 +734,13 @@ namespace DevExpress.XtraEditors
 
     public class NavigatorButtonBase
     {
-        public NavigatorButtonBase(NavigatorButtonType type) { ButtonType = type; }
+        internal NavigatorButtonBase(NavigatorButtonType type) { ButtonType = type; }
         public NavigatorButtonType ButtonType { get; }
     }
 
     public class NavigatorButtonClickEventArgs : EventArgs
     {
-        public NavigatorButtonClickEventArgs(NavigatorButtonBase button) { Button = button; }
+        internal NavigatorButtonClickEventArgs(NavigatorButtonBase button) { Button = button; }
         public NavigatorButtonBase Button { get; }
         public bool Handled { get; set; }
     }
@@ -785,62 +759,42 @@ namespace DevExpress.XtraEditors.Controls
     public enum PictureStoreMode { Default, Image, ByteArray }
     public enum BorderStyles { Default, NoBorder, Simple, Flat, HotFlat, UltraFlat, Style3D, Office2003 }
     public enum StyleIndeterminate { Unchecked, Checked, Inactive, Grayed }
-    public enum PopupCloseMode { Normal, Cancel, Immediate, ButtonClick, CloseUpKey }
 
     public class EditorButton
     {
         public EditorButton() : this(ButtonPredefines.Ellipsis) { }
         public EditorButton(ButtonPredefines kind) { Kind = kind; }
-        public EditorButton(Image image) : this(ButtonPredefines.Glyph) { Image = image; }
         public EditorButton(ButtonPredefines kind, string caption, int width, bool enabled, bool visible, bool isLeft, ImageLocation imageLocation,
             Image image, KeyShortcut shortcut, AppearanceObject appearance, string toolTip, object tag, SuperToolTip superTip, bool enableImageTransparency)
             : this(kind)
         {
-            Caption = caption; Enabled = enabled; Visible = visible; Image = image; ToolTip = toolTip; Tag = tag;
+            Caption = caption; Enabled = enabled; Visible = visible; Image = image;
         }
         public ButtonPredefines Kind { get; set; }
         public string Caption { get; set; } = "";
         public bool Enabled { get; set; } = true;
         public bool Visible { get; set; } = true;
         public Image Image { get; set; }
-        public string ToolTip { get; set; }
-        public object Tag { get; set; }
-        public int Index { get; internal set; }
     }
 
     public class EditorButtonCollection : CollectionBase
     {
         internal Action Changed;
-        public EditorButton this[int index] => (EditorButton)List[index];
-        public int Add(EditorButton b) { b.Index = Count; int i = List.Add(b); Changed?.Invoke(); return i; }
+        internal int Add(EditorButton b) { int i = List.Add(b); Changed?.Invoke(); return i; }
         public void AddRange(EditorButton[] buttons) { foreach (var b in buttons) Add(b); }
     }
 
     public class LookUpColumnInfo
     {
-        public LookUpColumnInfo() { }
-        public LookUpColumnInfo(string fieldName) { FieldName = fieldName; Caption = fieldName; }
-        public LookUpColumnInfo(string fieldName, string caption) { FieldName = fieldName; Caption = caption; }
-        public LookUpColumnInfo(string fieldName, string caption, int width) : this(fieldName, caption) { Width = width; }
-        public LookUpColumnInfo(string fieldName, string caption, int width, FormatType formatType, string formatString, bool visible, HorzAlignment alignment)
-            : this(fieldName, caption, width) { Visible = visible; FormatString = formatString; }
-        public LookUpColumnInfo(string fieldName, string caption, int width, FormatType formatType, string formatString, bool visible, HorzAlignment alignment, Data.ColumnSortOrder sortOrder)
-            : this(fieldName, caption, width, formatType, formatString, visible, alignment) { }
-        public LookUpColumnInfo(string fieldName, int width) : this(fieldName, fieldName, width) { }
-        public LookUpColumnInfo(string fieldName, int width, string caption) : this(fieldName, caption, width) { }
-        public string FieldName { get; set; }
-        public string Caption { get; set; }
-        public int Width { get; set; }
-        public bool Visible { get; set; } = true;
-        public string FormatString { get; set; }
+        public LookUpColumnInfo(string fieldName, string caption) { }
+        public LookUpColumnInfo(string fieldName, string caption, int width, FormatType formatType, string formatString, bool visible, HorzAlignment alignment) { }
+        public LookUpColumnInfo(string fieldName, string caption, int width, FormatType formatType, string formatString, bool visible, HorzAlignment alignment, Data.ColumnSortOrder sortOrder) { }
+        public LookUpColumnInfo(string fieldName, int width, string caption) { }
     }
 
     public class LookUpColumnInfoCollection : CollectionBase
     {
-        public LookUpColumnInfo this[int index] => (LookUpColumnInfo)List[index];
-        public LookUpColumnInfo this[string fieldName] => List.Cast<LookUpColumnInfo>().FirstOrDefault(c => c.FieldName == fieldName);
-        public int Add(LookUpColumnInfo c) => List.Add(c);
-        public void AddRange(LookUpColumnInfo[] columns) { foreach (var c in columns) Add(c); }
+        public void AddRange(LookUpColumnInfo[] columns) { foreach (var c in columns) List.Add(c); }
     }
 
     public class RadioGroupItem
@@ -863,38 +817,28 @@ namespace DevExpress.XtraEditors.Controls
     public class ComboBoxItemCollection : CollectionBase
     {
         internal Action Changed;
-        public object this[int index] => List[index];
+        internal object this[int index] => List[index];
         public int Add(object item) { int i = List.Add(item); Changed?.Invoke(); return i; }
         public void AddRange(object[] items) { foreach (var i in items) Add(i); }
-        public new void Clear() { List.Clear(); Changed?.Invoke(); }
-        public int IndexOf(object item) => List.IndexOf(item);
+        protected override void OnClearComplete() { Changed?.Invoke(); }
     }
-
-    public class ChangingEventArgs : CancelEventArgs
-    {
-        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
-        public object OldValue { get; }
-        public object NewValue { get; set; }
-    }
-    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
 
     public class ButtonPressedEventArgs : EventArgs
     {
-        public ButtonPressedEventArgs(EditorButton button) { Button = button; }
+        internal ButtonPressedEventArgs(EditorButton button) { Button = button; }
         public EditorButton Button { get; }
     }
     public delegate void ButtonPressedEventHandler(object sender, ButtonPressedEventArgs e);
 
     public class ClosedEventArgs : EventArgs
     {
-        public ClosedEventArgs(PopupCloseMode closeMode) { CloseMode = closeMode; }
-        public PopupCloseMode CloseMode { get; }
+        internal ClosedEventArgs() { }
     }
     public delegate void ClosedEventHandler(object sender, ClosedEventArgs e);
 
     public class ProcessNewValueEventArgs : EventArgs
     {
-        public ProcessNewValueEventArgs(object displayValue) { DisplayValue = displayValue; }
+        internal ProcessNewValueEventArgs(object displayValue) { DisplayValue = displayValue; }
         public object DisplayValue { get; set; }
         public bool Handled { get; set; }
     }

@@ -31,7 +31,7 @@ namespace DevExpress.XtraGrid
             SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = true, RowHeadersWidth = 24,
             AutoGenerateColumns = false, VirtualMode = false
         };
-        object dataSource; string dataMember = "";
+        object dataSource;
         BaseView mainView;
         int init;
 
@@ -49,7 +49,6 @@ namespace DevExpress.XtraGrid
         }
 
         public object DataSource { get => dataSource; set { dataSource = value; RefreshDataSource(); } }
-        public string DataMember { get => dataMember; set { dataMember = value ?? ""; RefreshDataSource(); } }
 
         public BaseView MainView
         {
@@ -78,11 +77,11 @@ namespace DevExpress.XtraGrid
             (mainView as ColumnView)?.Populate();
         }
 
-        internal IList SourceRows() => dataSource is StreamReader ? new object[0] : ListData.Rows(dataSource, dataMember);
+        internal IList SourceRows() => dataSource is StreamReader ? new object[0] : ListData.Rows(dataSource);
         internal object Source => dataSource;
 
-        public void BeginInit() { init++; }
-        public void EndInit() { if (init > 0) init--; if (init == 0) RefreshDataSource(); }
+        void ISupportInitialize.BeginInit() { init++; }
+        void ISupportInitialize.EndInit() { if (init > 0) init--; if (init == 0) RefreshDataSource(); }
     }
 
     public class NavigatorButtons
@@ -94,7 +93,6 @@ namespace DevExpress.XtraGrid
         public NavigatorButton NextPage { get; } = new NavigatorButton(NavigatorButtonType.NextPage);
         public NavigatorButton Last { get; } = new NavigatorButton(NavigatorButtonType.Last);
         public NavigatorButton Append { get; } = new NavigatorButton(NavigatorButtonType.Append);
-        public NavigatorButton Remove { get; } = new NavigatorButton(NavigatorButtonType.Remove);
         public NavigatorButton Edit { get; } = new NavigatorButton(NavigatorButtonType.Edit);
         public NavigatorButton EndEdit { get; } = new NavigatorButton(NavigatorButtonType.EndEdit);
         public NavigatorButton CancelEdit { get; } = new NavigatorButton(NavigatorButtonType.CancelEdit);
@@ -102,9 +100,8 @@ namespace DevExpress.XtraGrid
 
     public class NavigatorButton : NavigatorButtonBase
     {
-        public NavigatorButton(NavigatorButtonType type) : base(type) { }
+        internal NavigatorButton(NavigatorButtonType type) : base(type) { }
         public bool Visible { get; set; } = true;
-        public bool Enabled { get; set; } = true;
     }
 
     public class ControlNavigator
@@ -115,7 +112,7 @@ namespace DevExpress.XtraGrid
         public event NavigatorButtonClickEventHandler ButtonClick;
 
         /// Presses a navigator button as a click does; the grid view acts on it unless a handler sets Handled.
-        public void PerformClick(NavigatorButton button, ColumnView view)
+        internal void PerformClick(NavigatorButtonBase button, ColumnView view)
         {
             var e = new NavigatorButtonClickEventArgs(button);
             ButtonClick?.Invoke(this, e);
@@ -158,31 +155,21 @@ namespace DevExpress.XtraGrid
         }
     }
 
-    public class StyleFormatConditionCollection : List<StyleFormatCondition> { }
-
     public class GridSummaryItem
     {
-        public GridSummaryItem() { }
-        public GridSummaryItem(SummaryItemType summaryType, string fieldName, string displayFormat) { SummaryType = summaryType; FieldName = fieldName; DisplayFormat = displayFormat; }
-        public SummaryItemType SummaryType { get; set; }
-        public string FieldName { get; set; }
-        public string DisplayFormat { get; set; }
+        internal GridSummaryItem() { }
     }
 
     public class GridColumnSummaryItem : GridSummaryItem
     {
-        public GridColumnSummaryItem() { }
-        public GridColumnSummaryItem(SummaryItemType summaryType, string fieldName, string displayFormat) : base(summaryType, fieldName, displayFormat) { }
+        public GridColumnSummaryItem(SummaryItemType summaryType, string fieldName, string displayFormat) { }
     }
 
     public class GridGroupSummaryItem : GridSummaryItem
     {
-        public GridGroupSummaryItem() { }
-        public GridGroupSummaryItem(SummaryItemType summaryType, string fieldName, GridColumn showInColumn, string displayFormat) : base(summaryType, fieldName, displayFormat) { ShowInGroupColumnFooter = showInColumn; }
-        public GridColumn ShowInGroupColumnFooter { get; set; }
+        public GridGroupSummaryItem(SummaryItemType summaryType, string fieldName, GridColumn showInColumn, string displayFormat) { }
     }
 
-    public class GridGroupSummaryItemCollection : List<GridSummaryItem> { }
 }
 
 namespace DevExpress.XtraGrid.Columns
@@ -192,7 +179,6 @@ namespace DevExpress.XtraGrid.Columns
     public class OptionsColumn
     {
         public bool ReadOnly { get; set; }
-        public bool AllowEdit { get; set; } = true;
     }
 
     public class OptionsColumnFilter
@@ -220,29 +206,25 @@ namespace DevExpress.XtraGrid.Columns
         public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
         public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
         public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();
-        public GridColumnSummaryItemCollection Summary { get; } = new GridColumnSummaryItemCollection();
+        public List<GridSummaryItem> Summary { get; } = new List<GridSummaryItem>();
         public UnboundColumnType UnboundType { get; set; }
         public string UnboundExpression { get; set; }
         public bool ShowUnboundExpressionMenu { get; set; }
         public ColumnGroupInterval GroupInterval { get; set; }
         public string FieldNameSortGroup { get; set; }
-        public ColumnSortOrder SortOrder { get; set; }
         public Type ColumnType { get; internal set; } = typeof(object);
 
         public string GetCaption() => string.IsNullOrEmpty(Caption) ? FieldName : Caption;
     }
-
-    public class GridColumnSummaryItemCollection : List<GridSummaryItem> { }
 
     public class GridColumnCollection : CollectionBase
     {
         readonly ColumnView view;
         internal GridColumnCollection(ColumnView view) { this.view = view; }
         public GridColumn this[int index] => (GridColumn)List[index];
-        public GridColumn this[string fieldName] => ColumnByFieldName(fieldName);
         public GridColumn ColumnByFieldName(string fieldName) => List.Cast<GridColumn>().FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
         public int Add(GridColumn c) { c.View = view; return List.Add(c); }
-        public GridColumn AddField(string fieldName) { var c = new GridColumn { FieldName = fieldName, Caption = fieldName }; Add(c); return c; }
+        internal GridColumn AddField(string fieldName) { var c = new GridColumn { FieldName = fieldName, Caption = fieldName }; Add(c); return c; }
         public void AddRange(GridColumn[] columns) { foreach (var c in columns) Add(c); }
     }
 
@@ -250,7 +232,7 @@ namespace DevExpress.XtraGrid.Columns
     {
         public GridColumnSortInfo(GridColumn column, ColumnSortOrder sortOrder) { Column = column; SortOrder = sortOrder; }
         public GridColumn Column { get; }
-        public ColumnSortOrder SortOrder { get; }
+        internal ColumnSortOrder SortOrder { get; }
     }
 
     public class GridColumnSortInfoCollection : List<GridColumnSortInfo> { }
@@ -285,14 +267,12 @@ namespace DevExpress.XtraGrid.Views.Base
         public string PaintStyleName { get; set; }
         public OptionsLayoutGrid OptionsLayout { get; } = new OptionsLayoutGrid();
 
-        public virtual void RefreshData() { }
-        public virtual void BeginInit() { }
-        public virtual void EndInit() { }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { EndInit(); }
+        internal virtual void EndInit() { }
 
-        /// Saves the view's column layout (field, caption, visible index, width) as text lines.
-        public virtual void SaveLayoutToStream(Stream stream) { SaveLayoutToStream(stream, OptionsLayout); }
+        /// Saves the view's column layout (field, visible index, width) as text lines.
         public virtual void SaveLayoutToStream(Stream stream, OptionsLayoutBase options) { }
-        public virtual void RestoreLayoutFromStream(Stream stream) { RestoreLayoutFromStream(stream, OptionsLayout); }
         public virtual void RestoreLayoutFromStream(Stream stream, OptionsLayoutBase options) { }
     }
 
@@ -318,7 +298,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
     public class FocusedRowChangedEventArgs : EventArgs
     {
-        public FocusedRowChangedEventArgs(int prevFocusedRowHandle, int focusedRowHandle) { PrevFocusedRowHandle = prevFocusedRowHandle; FocusedRowHandle = focusedRowHandle; }
+        internal FocusedRowChangedEventArgs(int prevFocusedRowHandle, int focusedRowHandle) { PrevFocusedRowHandle = prevFocusedRowHandle; FocusedRowHandle = focusedRowHandle; }
         public int PrevFocusedRowHandle { get; }
         public int FocusedRowHandle { get; }
     }
@@ -326,9 +306,8 @@ namespace DevExpress.XtraGrid.Views.Base
 
     public class DragObjectDropEventArgs : EventArgs
     {
-        public DragObjectDropEventArgs(object dragObject, object dropInfo) { DragObject = dragObject; DropInfo = dropInfo; }
+        internal DragObjectDropEventArgs(object dragObject) { DragObject = dragObject; }
         public object DragObject { get; }
-        public object DropInfo { get; }
     }
     public delegate void DragObjectDropEventHandler(object sender, DragObjectDropEventArgs e);
 
@@ -345,7 +324,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         public GridColumnCollection Columns { get; }
         public GridColumnSortInfoCollection SortInfo { get; } = new GridColumnSortInfoCollection();
-        public StyleFormatConditionCollection FormatConditions { get; } = new StyleFormatConditionCollection();
+        public List<StyleFormatCondition> FormatConditions { get; } = new List<StyleFormatCondition>();
         public ColumnViewOptionsBehavior OptionsBehavior { get; } = new ColumnViewOptionsBehavior();
         public ColumnViewOptionsFilter OptionsFilter { get; } = new ColumnViewOptionsFilter();
         public ColumnViewOptionsSelection OptionsSelection { get; } = new ColumnViewOptionsSelection();
@@ -396,10 +375,9 @@ namespace DevExpress.XtraGrid.Views.Base
             if (column != null) SetRowCellValue(row, column, GridControl.grid.Rows[row].Cells[col].Value);
         }
 
-        public object GetRow(int rowHandle) => rowHandle >= 0 && rowHandle < rows.Count ? rows[rowHandle] : null;
+        internal object GetRow(int rowHandle) => rowHandle >= 0 && rowHandle < rows.Count ? rows[rowHandle] : null;
         public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row ?? GetRow(rowHandle) as DataRow;
         public object GetFocusedRow() => GetRow(FocusedRowHandle);
-        public DataRow GetFocusedDataRow() => GetDataRow(FocusedRowHandle);
 
         public object GetRowCellValue(int rowHandle, string fieldName) => ListData.Value(GetRow(rowHandle), fieldName, fields) is object v && GetRow(rowHandle) != null ? v : null;
         public object GetRowCellValue(int rowHandle, GridColumn column) => column == null ? null : GetRowCellValue(rowHandle, column.FieldName);
@@ -407,14 +385,14 @@ namespace DevExpress.XtraGrid.Views.Base
         public object GetFocusedRowCellValue(GridColumn column) => GetRowCellValue(FocusedRowHandle, column);
 
         /// The text the cell shows: through the column's editor (lookups show their DisplayMember) or DisplayFormat.
-        public string GetRowCellDisplayText(int rowHandle, GridColumn column)
+        internal string GetRowCellDisplayText(int rowHandle, GridColumn column)
         {
             var v = GetRowCellValue(rowHandle, column);
             if (column.ColumnEdit != null) return column.ColumnEdit.GetDisplayText(v);
             return column.DisplayFormat.GetDisplayText(v);
         }
 
-        public void SetRowCellValue(int rowHandle, GridColumn column, object value)
+        internal void SetRowCellValue(int rowHandle, GridColumn column, object value)
         {
             var row = GetRow(rowHandle);
             var pd = row == null ? null : (fields?.Find(column.FieldName, true) ?? TypeDescriptor.GetProperties(row).Find(column.FieldName, true));
@@ -427,8 +405,6 @@ namespace DevExpress.XtraGrid.Views.Base
             catch (Exception) { }
         }
 
-        public void SetFocusedRowCellValue(GridColumn column, object value) => SetRowCellValue(FocusedRowHandle, column, value);
-
         public int[] GetSelectedRows()
         {
             var g = GridControl?.grid;
@@ -440,7 +416,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public int GetNextVisibleRow(int rowHandle) => rowHandle + 1 < rows.Count ? rowHandle + 1 : GridControl.InvalidRowHandle;
 
         /// Removes the selected rows from the DataSource (lists and tables that allow it).
-        public virtual void DeleteSelectedRows()
+        internal void DeleteSelectedRows()
         {
             foreach (var h in GetSelectedRows().OrderByDescending(i => i))
             {
@@ -452,7 +428,7 @@ namespace DevExpress.XtraGrid.Views.Base
         }
 
         /// Adds a new row to the DataSource (IBindingList.AddNew or a new DataRow) and focuses it.
-        public virtual void AddNewRow()
+        internal void AddNewRow()
         {
             var src = GridControl?.SourceRows();
             if (src is IBindingList bl && bl.AllowNew) { var n = bl.AddNew(); (n as IEditableObject)?.EndEdit(); }
@@ -467,9 +443,9 @@ namespace DevExpress.XtraGrid.Views.Base
 
         public void ClearColumnsFilter() { ActiveFilterString = ""; RefreshData(); }
 
-        public override void RefreshData() { Populate(); }
+        public void RefreshData() { Populate(); }
 
-        public override void EndInit() { if (GridControl?.MainView == this) Populate(); }
+        internal override void EndInit() { if (GridControl?.MainView == this) Populate(); }
 
         IEnumerable<GridColumn> VisibleColumns() => Columns.Cast<GridColumn>().Where(c => c.Visible).OrderBy(c => c.VisibleIndex);
 
@@ -514,7 +490,7 @@ namespace DevExpress.XtraGrid.Views.Base
                     dc.Name = c.Name ?? c.FieldName;
                     dc.Width = Math.Max(20, c.Width);
                     dc.Tag = c;
-                    dc.ReadOnly = c.OptionsColumn.ReadOnly || !c.OptionsColumn.AllowEdit || !(dc is DataGridViewCheckBoxColumn) && c.ColumnEdit is RepositoryItemLookUpEditBase;
+                    dc.ReadOnly = c.OptionsColumn.ReadOnly || !(dc is DataGridViewCheckBoxColumn) && c.ColumnEdit is RepositoryItemLookUpEditBase;
                     dc.SortMode = DataGridViewColumnSortMode.NotSortable;
                     g.Columns.Add(dc);
                 }
@@ -667,16 +643,15 @@ namespace DevExpress.XtraGrid.Views.Grid
 
     public class RowCellStyleEventArgs : EventArgs
     {
-        public RowCellStyleEventArgs(int rowHandle, GridColumn column, AppearanceObject appearance) { RowHandle = rowHandle; Column = column; Appearance = appearance; }
+        internal RowCellStyleEventArgs(int rowHandle, GridColumn column, AppearanceObject appearance) { RowHandle = rowHandle; Column = column; Appearance = appearance; }
         public int RowHandle { get; }
         public GridColumn Column { get; }
         public AppearanceObject Appearance { get; }
     }
-    public delegate void RowCellStyleEventHandler(object sender, RowCellStyleEventArgs e);
 
     public class RowHeightEventArgs : EventArgs
     {
-        public RowHeightEventArgs(int rowHandle, int rowHeight) { RowHandle = rowHandle; RowHeight = rowHeight; }
+        internal RowHeightEventArgs(int rowHandle, int rowHeight) { RowHandle = rowHandle; RowHeight = rowHeight; }
         public int RowHandle { get; }
         public int RowHeight { get; set; }
     }
@@ -684,7 +659,7 @@ namespace DevExpress.XtraGrid.Views.Grid
 
     public class CustomFilterDialogEventArgs : EventArgs
     {
-        public CustomFilterDialogEventArgs(GridColumn column) { Column = column; }
+        internal CustomFilterDialogEventArgs(GridColumn column) { Column = column; }
         public GridColumn Column { get; }
         public bool Handled { get; set; }
     }
@@ -692,15 +667,12 @@ namespace DevExpress.XtraGrid.Views.Grid
 
     public class GridView : ColumnView
     {
-        public GridView() { }
-        public GridView(GridControl grid) { GridControl = grid; }
-
         public GridViewAppearances Appearance { get; } = new GridViewAppearances();
         public GridViewPrintAppearances AppearancePrint { get; } = new GridViewPrintAppearances();
         public GridOptionsView OptionsView { get; } = new GridOptionsView();
         public GridOptionsPrint OptionsPrint { get; } = new GridOptionsPrint();
         public GridOptionsNavigation OptionsNavigation { get; } = new GridOptionsNavigation();
-        public GridGroupSummaryItemCollection GroupSummary { get; } = new GridGroupSummaryItemCollection();
+        public List<GridSummaryItem> GroupSummary { get; } = new List<GridSummaryItem>();
         public DrawFocusRectStyle FocusRectStyle { get; set; }
         public int ColumnPanelRowHeight { get; set; }
         public string GroupFormat { get; set; }
@@ -738,24 +710,10 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     public class GridBand
     {
         public string Caption { get; set; }
-        public string Name { get; set; }
-        public int VisibleIndex { get; set; }
-        public int Width { get; set; }
-        public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
-        public BandedGridColumnCollection Columns { get; } = new BandedGridColumnCollection();
-        public GridBandCollection Children { get; } = new GridBandCollection();
     }
 
-    public class GridBandCollection : List<GridBand> { }
-
-    public class BandedGridColumn : GridColumn { }
-
-    public class BandedGridColumnCollection : List<BandedGridColumn> { }
-
-    public class BandedGridView : GridView
+    public class AdvBandedGridView : GridView
     {
-        public GridBandCollection Bands { get; } = new GridBandCollection();
+        public List<GridBand> Bands { get; } = new List<GridBand>();
     }
-
-    public class AdvBandedGridView : BandedGridView { }
 }

@@ -15,8 +15,7 @@ namespace DevExpress.XtraNavBar
 {
     public class NavBarLinkEventArgs : EventArgs
     {
-        public NavBarLinkEventArgs(NavBarItemLink link) { Link = link; }
-        public NavBarItemLink Link { get; }
+        internal NavBarLinkEventArgs(NavBarItemLink link) { }
     }
     public delegate void NavBarLinkEventHandler(object sender, NavBarLinkEventArgs e);
 
@@ -29,7 +28,6 @@ namespace DevExpress.XtraNavBar
         public string Name { get; set; }
         public string Hint { get; set; }
         public Image LargeImage { get; set; }
-        public Image SmallImage { get; set; }
         public int LargeImageIndex { get; set; } = -1;
         public int SmallImageIndex { get; set; } = -1;
         public AppearanceObject Appearance { get; } = new AppearanceObject();
@@ -39,8 +37,6 @@ namespace DevExpress.XtraNavBar
 
     public class NavBarItem : NavElement
     {
-        public NavBarItem() { }
-        public NavBarItem(string caption) { Caption = caption; }
         public bool Visible { get; set; } = true;
         public bool Enabled { get; set; } = true;
         public event NavBarLinkEventHandler LinkClicked;
@@ -52,21 +48,16 @@ namespace DevExpress.XtraNavBar
     public class NavBarItemLink
     {
         public NavBarItemLink(NavBarItem item) { Item = item; }
-        public NavBarItem Item { get; }
-        public string Caption => Item.Caption;
+        internal NavBarItem Item { get; }
     }
 
     public class NavLinkCollection : CollectionBase
     {
-        public NavBarItemLink this[int index] => (NavBarItemLink)List[index];
-        public NavBarItemLink Add(NavBarItem item) { var l = new NavBarItemLink(item); List.Add(l); return l; }
         public void AddRange(NavBarItemLink[] links) { foreach (var l in links) List.Add(l); }
     }
 
     public class NavBarGroup : NavElement
     {
-        public NavBarGroup() { }
-        public NavBarGroup(string caption) { Caption = caption; }
         public bool Expanded { get; set; }
         public bool Visible { get; set; } = true;
         public NavBarImage GroupCaptionUseImage { get; set; }
@@ -118,7 +109,7 @@ namespace DevExpress.XtraNavBar
                 foreach (NavBarItemLink l in g.ItemLinks)
                 {
                     if (!l.Item.Visible) continue;
-                    var ll = new LinkLabel { Text = l.Caption, AutoSize = true, Enabled = l.Item.Enabled };
+                    var ll = new LinkLabel { Text = l.Item.Caption, AutoSize = true, Enabled = l.Item.Enabled };
                     var link = l;
                     ll.LinkClicked += (s, e) => link.Item.PerformClick(link);
                     links.Controls.Add(ll);
@@ -143,7 +134,7 @@ namespace DevExpress.XtraTab
 {
     public class TabPageChangedEventArgs : EventArgs
     {
-        public TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; }
+        internal TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; }
         public XtraTabPage PrevPage { get; }
         public XtraTabPage Page { get; }
     }
@@ -152,7 +143,6 @@ namespace DevExpress.XtraTab
     public class PageAppearance
     {
         public AppearanceObject PageClient { get; } = new AppearanceObject();
-        public AppearanceObject Header { get; } = new AppearanceObject();
     }
 
     public class XtraTabPage : TabPage
@@ -185,7 +175,6 @@ namespace DevExpress.XtraTab
         public event TabPageChangedEventHandler SelectedPageChanged;
 
         public XtraTabPage SelectedTabPage { get => SelectedTab as XtraTabPage; set { if (value != null && value.PageVisible) SelectedTab = value; } }
-        public int SelectedTabPageIndex { get => SelectedIndex; set => SelectedIndex = value; }
 
         protected override void OnControlAdded(ControlEventArgs e)
         {
@@ -226,7 +215,7 @@ namespace DevExpress.XtraWizard
 
     public class WizardCommandButtonClickEventArgs : EventArgs
     {
-        public WizardCommandButtonClickEventArgs(BaseWizardPage page) { Page = page; }
+        internal WizardCommandButtonClickEventArgs(BaseWizardPage page) { Page = page; }
         public BaseWizardPage Page { get; }
         public bool Handled { get; set; }
     }
@@ -235,9 +224,7 @@ namespace DevExpress.XtraWizard
     public class BaseWizardPage : Panel
     {
         public bool AllowNext { get; set; } = true;
-        public bool AllowBack { get; set; } = true;
         public bool AllowCancel { get; set; } = true;
-        public bool AllowFinish { get; set; } = true;
     }
 
     public class WizardPage : BaseWizardPage
@@ -245,10 +232,7 @@ namespace DevExpress.XtraWizard
         public string DescriptionText { get; set; }
     }
 
-    public class WelcomeWizardPage : BaseWizardPage
-    {
-        public string IntroductionText { get; set; }
-    }
+    public class WelcomeWizardPage : BaseWizardPage { }
 
     public class CompletionWizardPage : BaseWizardPage
     {
@@ -259,7 +243,7 @@ namespace DevExpress.XtraWizard
     {
         readonly WizardControl owner;
         internal WizardPageCollection(WizardControl owner) { this.owner = owner; }
-        public BaseWizardPage this[int index] => (BaseWizardPage)List[index];
+        internal BaseWizardPage this[int index] => (BaseWizardPage)List[index];
         public int Add(BaseWizardPage p) { int i = List.Add(p); owner.ShowPage(); return i; }
         public void AddRange(BaseWizardPage[] pages) { foreach (var p in pages) Add(p); }
     }
@@ -292,10 +276,9 @@ namespace DevExpress.XtraWizard
             set { selected = Math.Max(0, Math.Min(value, Pages.Count - 1)); ShowPage(); SelectedPageChanged?.Invoke(this, EventArgs.Empty); }
         }
 
-        public BaseWizardPage SelectedPage { get => Pages.Count == 0 ? null : Pages[selected]; set { int i = -1; for (int k = 0; k < Pages.Count; k++) if (Pages[k] == value) i = k; if (i >= 0) SelectedPageIndex = i; } }
+        BaseWizardPage SelectedPage => Pages.Count == 0 ? null : Pages[selected];
 
         public event WizardCommandButtonClickEventHandler NextClick;
-        public event WizardCommandButtonClickEventHandler PrevClick;
         public event CancelEventHandler FinishClick;
         public event CancelEventHandler CancelClick;
         public event EventHandler SelectedPageChanged;
@@ -318,15 +301,12 @@ namespace DevExpress.XtraWizard
             if (!e.Handled) SelectedPageIndex = selected + 1;
         }
 
-        public void PerformBack()
+        void PerformBack()
         {
-            if (selected == 0) return;
-            var e = new WizardCommandButtonClickEventArgs(SelectedPage);
-            PrevClick?.Invoke(this, e);
-            if (!e.Handled) SelectedPageIndex = selected - 1;
+            if (selected > 0) SelectedPageIndex = selected - 1;
         }
 
-        public void PerformCancel()
+        void PerformCancel()
         {
             var c = new CancelEventArgs();
             CancelClick?.Invoke(this, c);
@@ -343,7 +323,7 @@ namespace DevExpress.XtraWizard
                 if (i == selected) p.BringToFront();
             }
             var page = SelectedPage;
-            back.Enabled = selected > 0 && (page?.AllowBack ?? true);
+            back.Enabled = selected > 0;
             next.Enabled = page?.AllowNext ?? true;
             next.Text = IsLast ? "Finish" : "Next >";
             cancel.Enabled = page?.AllowCancel ?? true;

@@ -21,7 +21,6 @@ namespace DevExpress.XtraScheduler
     public enum RecurrentAppointmentAction { Ask, Series, Occurrence, Cancel }
     public enum AppointmentTimeVisibility { Auto, Always, Never }
     public enum ColorSavingType { OleColor, ArgbColor, Color }
-    public enum AppointmentType { Normal, Pattern, Occurrence, ChangedOccurrence, DeletedOccurrence }
     [Flags] public enum WeekDays { None = 0, Sunday = 1, Monday = 2, Tuesday = 4, Wednesday = 8, Thursday = 16, Friday = 32, Saturday = 64, WorkDays = 62, WeekendDays = 65, EveryDay = 127 }
 
     public static class TimeZoneId
@@ -83,15 +82,12 @@ namespace DevExpress.XtraScheduler
 
     public class SchedulerOptionsCustomization { public bool AllowAppointmentMultiSelect { get; set; } = true; }
 
-    public class WorkDay { }
-
-    public class WeekDaysWorkDay : WorkDay
+    public class WeekDaysWorkDay
     {
-        public WeekDaysWorkDay(WeekDays weekDays) { WeekDays = weekDays; }
-        public WeekDays WeekDays { get; }
+        public WeekDaysWorkDay(WeekDays weekDays) { }
     }
 
-    public class WorkDaysCollection : List<WorkDay>
+    public class WorkDaysCollection : List<WeekDaysWorkDay>
     {
         public void BeginUpdate() { }
         public void EndUpdate() { }
@@ -99,16 +95,12 @@ namespace DevExpress.XtraScheduler
 
     public class AppointmentLabel
     {
-        public AppointmentLabel(Color color, string displayName) { Color = color; DisplayName = displayName; }
-        public AppointmentLabel(Color color, string displayName, string menuCaption) : this(color, displayName) { MenuCaption = menuCaption; }
-        public Color Color { get; }
-        public string DisplayName { get; }
-        public string MenuCaption { get; }
+        public AppointmentLabel(Color color, string displayName, string menuCaption) { }
     }
 
     public class AppointmentLabelCollection : List<AppointmentLabel>
     {
-        public void Add(Color color, string displayName) => Add(new AppointmentLabel(color, displayName));
+        public void Add(Color color, string displayName) => Add(new AppointmentLabel(color, displayName, displayName));
     }
 
     public class AppointmentMappingInfo
@@ -135,14 +127,8 @@ namespace DevExpress.XtraScheduler
         public string Image { get; set; }
     }
 
-    public class CustomFieldMapping
-    {
-        public CustomFieldMapping(string name, string member) { Name = name; Member = member; }
-        public string Name { get; }
-        public string Member { get; }
-    }
-    public class AppointmentCustomFieldMapping : CustomFieldMapping { public AppointmentCustomFieldMapping(string name, string member) : base(name, member) { } }
-    public class ResourceCustomFieldMapping : CustomFieldMapping { public ResourceCustomFieldMapping(string name, string member) : base(name, member) { } }
+    public class AppointmentCustomFieldMapping { public AppointmentCustomFieldMapping(string name, string member) { } }
+    public class ResourceCustomFieldMapping { public ResourceCustomFieldMapping(string name, string member) { } }
 
     /// An appointment read from one DataSource row through the mappings; changes are written back to the row.
     public class Appointment
@@ -166,8 +152,7 @@ namespace DevExpress.XtraScheduler
         public DateTime Start { get => Date(Get(storage.Mappings.Start)); set => Put(storage.Mappings.Start, value); }
         public DateTime End { get => Date(Get(storage.Mappings.End)); set => Put(storage.Mappings.End, value); }
         public object ResourceId { get => Get(storage.Mappings.ResourceId); set => Put(storage.Mappings.ResourceId, value); }
-        public AppointmentType Type => Get(storage.Mappings.Type) is object t && t != DBNull.Value ? (AppointmentType)Convert.ToInt32(t) : AppointmentType.Normal;
-        public bool IsRecurring => Type != AppointmentType.Normal;
+        public bool IsRecurring => Int(Get(storage.Mappings.Type)) != 0;
         public bool AllDay { get => Get(storage.Mappings.AllDay) is bool b && b; set => Put(storage.Mappings.AllDay, value); }
         public int LabelId { get => Int(Get(storage.Mappings.Label)); set => Put(storage.Mappings.Label, value); }
         public int StatusId { get => Int(Get(storage.Mappings.Status)); set => Put(storage.Mappings.Status, value); }
@@ -183,7 +168,7 @@ namespace DevExpress.XtraScheduler
         public AppointmentLabelCollection Labels { get; } = new AppointmentLabelCollection();
 
         /// The appointments of the DataSource's rows.
-        public List<Appointment> Items => ListData.Rows(DataSource).Cast<object>().Select(r => new Appointment(this, r)).ToList();
+        internal List<Appointment> Items => ListData.Rows(DataSource).Cast<object>().Select(r => new Appointment(this, r)).ToList();
 
         public Appointment GetAppointmentById(object id) => Items.FirstOrDefault(a => Equals(Convert.ToString(a.Id), Convert.ToString(id)));
 
@@ -216,15 +201,13 @@ namespace DevExpress.XtraScheduler
 
     public class PersistentObjectsEventArgs : EventArgs
     {
-        public PersistentObjectsEventArgs(IList objects) { Objects = objects; }
-        public IList Objects { get; }
+        internal PersistentObjectsEventArgs() { }
     }
     public delegate void PersistentObjectsEventHandler(object sender, PersistentObjectsEventArgs e);
 
     public class PersistentObjectCancelEventArgs : CancelEventArgs
     {
-        public PersistentObjectCancelEventArgs(object obj) { Object = obj; }
-        public object Object { get; }
+        internal PersistentObjectCancelEventArgs() { }
     }
     public delegate void PersistentObjectCancelEventHandler(object sender, PersistentObjectCancelEventArgs e);
 
@@ -242,30 +225,30 @@ namespace DevExpress.XtraScheduler
         public event PersistentObjectCancelEventHandler AppointmentDeleting;
         internal event EventHandler DataChanged;
 
-        internal bool Deleting(Appointment a) { var e = new PersistentObjectCancelEventArgs(a); AppointmentDeleting?.Invoke(this, e); return !e.Cancel; }
-        internal void Deleted(Appointment a) { AppointmentsDeleted?.Invoke(this, new PersistentObjectsEventArgs(new[] { a })); RefreshData(); }
-        internal void Changed(Appointment a) { AppointmentsChanged?.Invoke(this, new PersistentObjectsEventArgs(new[] { a })); RefreshData(); }
+        internal bool Deleting(Appointment a) { var e = new PersistentObjectCancelEventArgs(); AppointmentDeleting?.Invoke(this, e); return !e.Cancel; }
+        internal void Deleted(Appointment a) { AppointmentsDeleted?.Invoke(this, new PersistentObjectsEventArgs()); RefreshData(); }
+        internal void Changed(Appointment a) { AppointmentsChanged?.Invoke(this, new PersistentObjectsEventArgs()); RefreshData(); }
 
         public void RefreshData() { DataChanged?.Invoke(this, EventArgs.Empty); }
-        public void BeginInit() { }
-        public void EndInit() { RefreshData(); }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { RefreshData(); }
     }
 
     public class AppointmentFormEventArgs : EventArgs
     {
-        public AppointmentFormEventArgs(Appointment apt) { Appointment = apt; }
+        internal AppointmentFormEventArgs(Appointment apt) { Appointment = apt; }
         public Appointment Appointment { get; }
         public bool Handled { get; set; }
         public DialogResult DialogResult { get; set; }
     }
     public delegate void AppointmentFormEventHandler(object sender, AppointmentFormEventArgs e);
 
-    public class DeleteRecurrentAppointmentFormEventArgs : AppointmentFormEventArgs { public DeleteRecurrentAppointmentFormEventArgs(Appointment apt) : base(apt) { } }
+    public class DeleteRecurrentAppointmentFormEventArgs : AppointmentFormEventArgs { internal DeleteRecurrentAppointmentFormEventArgs(Appointment apt) : base(apt) { } }
     public delegate void DeleteRecurrentAppointmentFormEventHandler(object sender, DeleteRecurrentAppointmentFormEventArgs e);
 
     public class AppointmentDragEventArgs : EventArgs
     {
-        public AppointmentDragEventArgs(Appointment source, Appointment edited) { SourceAppointment = source; EditedAppointment = edited; }
+        internal AppointmentDragEventArgs(Appointment source, Appointment edited) { SourceAppointment = source; EditedAppointment = edited; }
         public Appointment SourceAppointment { get; }
         public Appointment EditedAppointment { get; }
         public bool Allow { get; set; } = true;
@@ -329,8 +312,8 @@ namespace DevExpress.XtraScheduler
             list.EndUpdate();
         }
 
-        public void BeginInit() { }
-        public void EndInit() { RefreshList(); }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { RefreshList(); }
     }
 
     /// A month calendar; DateTime is the date picked.
@@ -339,8 +322,8 @@ namespace DevExpress.XtraScheduler
         public DateTime DateTime { get => SelectionStart; set => SetDate(value); }
         public DateTime HotDate => SelectionStart;
         public SchedulerControl SchedulerControl { get; set; }
-        public void BeginInit() { }
-        public void EndInit() { }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
     }
 
     /// Seven check boxes, one per week day; WeekDays is the set checked.
@@ -353,7 +336,6 @@ namespace DevExpress.XtraScheduler
             foreach (var d in new[] { WeekDays.Sunday, WeekDays.Monday, WeekDays.Tuesday, WeekDays.Wednesday, WeekDays.Thursday, WeekDays.Friday, WeekDays.Saturday })
             {
                 var cb = new CheckBox { Text = d.ToString().Substring(0, 3), Tag = d, AutoSize = true };
-                cb.CheckedChanged += (s, e) => WeekDaysChanged?.Invoke(this, EventArgs.Empty);
                 boxes.Add(cb);
                 Controls.Add(cb);
             }
@@ -363,7 +345,6 @@ namespace DevExpress.XtraScheduler
             get => boxes.Where(b => b.Checked).Aggregate(WeekDays.None, (a, b) => a | (WeekDays)b.Tag);
             set { foreach (var b in boxes) b.Checked = (value & (WeekDays)b.Tag) != 0; }
         }
-        public event EventHandler WeekDaysChanged;
     }
 }
 
@@ -379,8 +360,8 @@ namespace DevExpress.XtraScheduler.UI
     public class ResourcesCheckedListBoxControl : CheckedListBox, ISupportInitialize
     {
         public SchedulerControl SchedulerControl { get; set; }
-        public void BeginInit() { }
-        public void EndInit() { }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
     }
 
     public class ResourcesTree : XtraTreeList.TreeList

@@ -77,8 +77,8 @@ namespace DevExpress.XtraTreeList
         public void EndUpdate() { tree.EndUpdate(); }
         public void BeginUnboundLoad() { tree.BeginUpdate(); }
         public void EndUnboundLoad() { tree.EndUpdate(); }
-        public void BeginInit() { }
-        public void EndInit() { tree.CheckBoxes = OptionsView.ShowCheckBoxes; }
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { tree.CheckBoxes = OptionsView.ShowCheckBoxes; }
     }
 }
 
@@ -102,7 +102,7 @@ namespace DevExpress.XtraTreeList.Nodes
         public string GetDisplayText(int columnIndex) => columnIndex >= 0 && columnIndex < values.Length ? Convert.ToString(values[columnIndex]) : "";
     }
 
-    public class TreeListNodes : IEnumerable<TreeListNode>
+    public class TreeListNodes
     {
         readonly TreeList owner; readonly TreeListNode parent;
         readonly List<TreeListNode> items = new List<TreeListNode>();
@@ -124,8 +124,6 @@ namespace DevExpress.XtraTreeList.Nodes
             (parent == null ? owner.tree.Nodes : parent.View.Nodes).Clear();
         }
 
-        public IEnumerator<TreeListNode> GetEnumerator() => items.GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => items.GetEnumerator();
     }
 }
 
@@ -146,8 +144,8 @@ namespace DevExpress.XtraMap
     public class GeoPoint
     {
         public GeoPoint(double latitude, double longitude) { Latitude = latitude; Longitude = longitude; }
-        public double Latitude { get; }
-        public double Longitude { get; }
+        internal double Latitude { get; }
+        internal double Longitude { get; }
     }
 
     public class MapDataProviderBase { }
