@@ -11,7 +11,8 @@ Public Class XmlFormTests
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "xmlform-" & Guid.NewGuid.ToString("N"))
     Private ReadOnly sdk As ClientAssembly
 
-    ' Fields: 0 Name (text), 1 Agree (check box), 2 Qty (number), 3 Total (text), 4 Signer (required).
+    ' Fields: 0 Name (text), 1 Agree (check box), 2 Qty (number), 3 Total (text), 4 Signer (required),
+    ' 5 Colour (drop-down with the picklist Colours).
     Private Const Fields As String =
         "<label sText='Name' x='40' y='100' w='90' h='20'/>" &
         "<filltext Alias='Name' x='140' y='100' w='200' h='20' oControlType='oText_Plain'/>" &
@@ -19,7 +20,8 @@ Public Class XmlFormTests
         "<filltext Alias='Qty' x='140' y='160' w='80' h='20' oControlType='oInteger'/>" &
         "<filltext Alias='Total' x='140' y='190' w='80' h='20'/>" &
         "<filltext Alias='Signer' x='140' y='220' w='200' h='20' Required='1' sValidation='Signer is missing'/>" &
-        "<line x='40' y='250' x2='400' y2='250'/>"
+        "<line x='40' y='250' x2='400' y2='250'/>" &
+        "<filltext Alias='Colour' x='140' y='280' w='120' h='20' oControlType='oCombo' sQuery='Colours'/>"
 
     Private Const Script As String =
         "using AInterfaces;" &
@@ -173,6 +175,22 @@ Public Class XmlFormTests
         sdk.LoadData(sData)
 
         Assert.Equal("Carried", sdk.ES("Name"))
+    End Sub
+
+    <Fact>
+    Public Sub DropDownFieldOffersItsPicklist()
+        sdk.LoadForm(Template("pick"), "doc")
+        Dim dt As New System.Data.DataTable
+        dt.Columns.Add("t")
+        dt.Columns.Add("c1")
+        dt.Rows.Add("Red", "R")
+        dt.Rows.Add("Blue", "B")
+
+        sdk.CreatePicklist("Colours", dt)
+        sdk.ESetFocus("Colour")
+
+        Dim list As System.Windows.Forms.ListBox = sdk.PageForm.Controls.Find("ListBox", True)(0)
+        Assert.Equal({"Red", "Blue"}, list.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
     End Sub
 
     Private Function Page() As Microsoft.Ink.InkPicture
