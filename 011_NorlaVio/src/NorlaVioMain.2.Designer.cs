@@ -8,18 +8,14 @@ using DevExpress.XtraBars;
 using DevExpress.XtraGrid.Columns;
 using DevExpress.Utils;
 using DevExpress.XtraGrid;
-using DevExpress.Data.Filtering;
 using DevExpress.XtraGrid.Views.Base;
 using NorlaVio.UserInterface;
 using System.IO.Ports;
-using DevExpress.XtraSplashScreen;
 using NorlaVio.Import;
 using System.Security.Principal;
 using System.DirectoryServices;
 using DevExpress.XtraTreeList;
 using NorlaVio.BusinessEntities;
-using DevExpress.XtraTreeList.ViewInfo;
-using DevExpress.XtraTreeList.Menu;
 using DevExpress.XtraPrinting;
 using NorlaVio.BusinessLogicLayer;
 

@@ -10,12 +10,9 @@ using DevExpress.XtraPrinting;
 using System.Xml.XPath;
 using DevExpress.XtraEditors.Repository;
 using DevExpress.XtraGrid.Views.Grid;
-using DevExpress.XtraGrid.Views.Card;
 using DevExpress.Skins;
 using NorlaVio.UserInterface;
 using NorlaVio.Import;
-using DevExpress.XtraGrid.Views.Grid.ViewInfo;
-using DevExpress.Utils.Drawing;
 
 namespace NorlaVio
 {

@@ -4,22 +4,17 @@ using DevExpress.XtraEditors;
 using NorlaVio.BusinessEntities;
 using NorlaVio.UserInterface;
 using NorlaVio.BusinessLogicLayer;
-using DevExpress.XtraGrid.Views.Layout.ViewInfo;
 using NorlaVio.Import;
 using DevExpress.XtraNavBar;
 using wyDay.Controls;
 using DevExpress.XtraBars;
 using DevExpress.XtraGrid;
 using DevExpress.XtraGrid.Views.Grid;
-using DevExpress.XtraGrid.Views.Grid.ViewInfo;
 using DevExpress.XtraGrid.Columns;
-using DevExpress.XtraGrid.Views.Layout;
 using DevExpress.XtraEditors.Controls;
-using DevExpress.XtraLayout;
 using DevExpress.Utils;
 using DevExpress.XtraReports.UI;
 using BrideRa.PresentationLayer.UserInterface;
-using DevExpress.XtraGrid.Views.Card;
 namespace NorlaVio
 {
     public partial class NorlaVioMain : DevExpress.XtraEditors.XtraForm

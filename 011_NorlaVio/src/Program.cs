@@ -7,7 +7,6 @@ using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using DevExpress.XtraEditors;
 using NorlaVio.Import;
-using DevExpress.XtraSplashScreen;
 
 namespace NorlaVio
 {

@@ -4,12 +4,9 @@ namespace NorlaVio.UserInterface
     using BrideRa.BusinessTier.BusinessEntities;
     using BrideRa.BusinessTier.BusinessLogicLayer;
     using DevExpress.Utils;
-    using DevExpress.Utils.Drawing;
     using DevExpress.Utils.Menu;
     using DevExpress.XtraEditors;
     using DevExpress.XtraEditors.Controls;
-    using DevExpress.XtraEditors.DXErrorProvider;
-    using DevExpress.XtraEditors.Paint;
     using DevExpress.XtraEditors.Repository;
     using DevExpress.XtraGrid;
     using DevExpress.XtraGrid.Columns;

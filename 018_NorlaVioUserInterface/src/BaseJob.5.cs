@@ -8,11 +8,8 @@ using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessEntities.Constants;
 
 using DevExpress.XtraGrid.Views;
-using DevExpress.XtraGrid.Guides;
-using DevExpress.XtraGrid.Views.Grid.ViewInfo;
 using DevExpress.XtraGrid.Columns;
 using DevExpress.XtraPrinting;
-using DevExpress.XtraEditors.DXErrorProvider;
 using DevExpress.XtraEditors;
 using DevExpress.XtraEditors.Controls;
 using DevExpress.XtraEditors.Repository;

@@ -7,7 +7,6 @@ using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using DevExpress.XtraGrid.Views.Grid;
 using System.Collections.Generic;
-using DevExpress.XtraGrid.Views.Grid.ViewInfo;
 using System.IO;
 using DevExpress.XtraGrid.Columns;
 using DevExpress.Utils;

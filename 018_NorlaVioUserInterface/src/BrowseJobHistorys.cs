@@ -8,7 +8,6 @@ using DevExpress.XtraGrid.Columns;
 using DevExpress.XtraGrid.Views.BandedGrid;
 using DevExpress.XtraGrid.Views.Base;
 using DevExpress.XtraGrid.Views.Grid;
-using DevExpress.XtraPrintingLinks;
 using DevExpress.XtraPrinting;
 
 using BusinessEntities=NorlaVio.BusinessEntities;

@@ -7,11 +7,9 @@ using System.Windows.Forms;
 using NorlaVio.BusinessLogicLayer;
 using DevExpress.XtraEditors;
 using DevExpress.XtraEditors.Controls;
-using DevExpress.XtraLayout;
 using NorlaVio.BusinessEntities;
 using DevExpress.Utils.Menu;
 using DevExpress.XtraGrid;
-using DevExpress.Data.Linq;
 using NorlaVio.BusinessEntities.Constants;
 using NorlaVio.Presentation.PL;
 

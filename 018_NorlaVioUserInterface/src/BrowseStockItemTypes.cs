@@ -1,7 +1,6 @@
 namespace NorlaVio.UserInterface
 {
     using DevExpress.Utils;
-    using DevExpress.Utils.Controls;
     using DevExpress.XtraBars;
     using DevExpress.XtraEditors;
     using DevExpress.XtraEditors.Controls;

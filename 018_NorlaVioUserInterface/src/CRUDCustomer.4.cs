@@ -10,11 +10,9 @@ using DevExpress.XtraGrid.Views.Grid;
 using DevExpress.XtraReports.UI;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
-using DevExpress.XtraGrid.Views.Layout;
 using BrideRa.BusinessTier.BusinessLogicLayer;
 using BrideRa.BusinessTier.BusinessEntities;
 using DevExpress.XtraRichEdit;
-using DevExpress.Dashboard.Service;
 using UpdateTablets;
 
 

@@ -3,7 +3,6 @@ using DevExpress.XtraBars;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
 using NorlaVio.BusinessLogicLayer;
-using DevExpress.XtraEditors.DXErrorProvider;
 
 namespace NorlaVio.UserInterface
 {

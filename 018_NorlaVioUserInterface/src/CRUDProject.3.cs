@@ -9,7 +9,6 @@ using DevExpress.XtraEditors.Repository;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.BusinessEntities;
 using DevExpress.XtraMap;
-using DevExpress.XtraMap.Native;
 
 using System.IO;
 using System.Data.SqlClient;

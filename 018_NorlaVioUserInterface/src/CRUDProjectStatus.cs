@@ -4,7 +4,6 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
-using DevExpress.XtraEditors.ViewInfo;
 using DevExpress.Utils;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;

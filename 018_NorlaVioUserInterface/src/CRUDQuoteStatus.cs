@@ -2,7 +2,6 @@ using System;
 using System.Windows.Forms;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
-using DevExpress.XtraEditors.DXErrorProvider;
 
 namespace NorlaVio.UserInterface
 {

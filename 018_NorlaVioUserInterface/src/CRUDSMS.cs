@@ -3,7 +3,6 @@ namespace NorlaVio.UserInterface
     using DevExpress.Utils;
     using DevExpress.XtraEditors;
     using DevExpress.XtraEditors.Controls;
-    using DevExpress.XtraEditors.DXErrorProvider;
     using System;
     using System.Collections.Generic;
     using System.ComponentModel;

@@ -1,5 +1,4 @@
 using System;
-using DevExpress.Data.Filtering;
 using DevExpress.XtraEditors;
 using System.Windows.Forms;
 using System.Collections.Generic; 

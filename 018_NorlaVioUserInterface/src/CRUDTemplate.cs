@@ -7,9 +7,7 @@ using DevExpress.XtraEditors;
 using DevExpress.Utils;
 using System.Linq;
 using System.ComponentModel;
-using DevExpress.XtraRichEdit.Commands;
 using System.IO;
-using DevExpress.XtraRichEdit.Services;
 
 namespace NorlaVio.UserInterface
 {

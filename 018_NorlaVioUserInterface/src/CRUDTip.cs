@@ -1,10 +1,6 @@
 using System;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
-using DevExpress.XtraEditors.DXErrorProvider;
-using DevExpress.Utils.Controls;
-using DevExpress.Utils.Drawing;
-using DevExpress.Data.Linq;
 using DevExpress.XtraEditors.Repository;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;

@@ -9,7 +9,6 @@ using System.Windows.Forms;
 using DevExpress.XtraTreeList;
 using DevExpress.XtraTreeList.Nodes;
 using DevExpress.XtraGrid.Views.Grid;
-using DevExpress.XtraTreeList.Repository;
 
 namespace NorlaVio.UserInterface
 {

@@ -12,7 +12,6 @@ namespace NorlaVio.UserInterface
     using DevExpress.Utils.Menu;
     using DevExpress.XtraEditors;
     using DevExpress.XtraEditors.Controls;
-    using DevExpress.XtraEditors.DXErrorProvider;
     using DevExpress.XtraEditors.Repository;
     using DevExpress.XtraPrinting;
     using NorlaVio.Presentation.PE;

@@ -15,8 +15,6 @@ using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.Presentation.PE;
 using DevExpress.XtraEditors.Repository;
-using DevExpress.XtraGrid.Views.Layout;
-using DevExpress.XtraGrid.Views.WinExplorer;
 
 namespace NorlaVio
 {
