@@ -63,7 +63,7 @@ namespace NorlaVio.UserInterface
                 if (string.IsNullOrWhiteSpace(txtInkFieldEmail.Text))
                 {
                     DevExpress.XtraEditors.XtraMessageBox.Show("This form cannot be emailed to the field until the Ink Field Email is supplied", "Small problem");
-                    xtabProjects.SelectedTabPage = xtabProjects.GetTabPageByName("Notes");
+                    xtabProjects.SelectedTabPage = UIUtils.GetTabPageByName(xtabProjects, "Notes");
                     txtInkFieldEmail.Focus();
                     return;
                 }
