@@ -9,6 +9,7 @@ using System.Diagnostics;
 using NorlaVio.BusinessLogicLayer;
 using BrideRa.BusinessTier;
 using NorlaVio.BusinessEntities;
+using NorlaVio.UserInterface;
 
 namespace NorlaVio
 {

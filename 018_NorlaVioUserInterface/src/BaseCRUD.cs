@@ -22,6 +22,22 @@ namespace NorlaVio.UserInterface
 		protected int intID { get { return recordId; } set { recordId = value; } }
 		protected int u_ID { get { return recordId; } set { recordId = value; } }
 		protected int KeyFieldValue { get { return recordId; } set { recordId = value; } }
+		protected int uID { get { return recordId; } set { recordId = value; } }
+		protected int Id { get { return recordId; } set { recordId = value; } }
+		// The editors' designer code names the bar manager of this form in these ways; each is barManager.
+		protected DevExpress.XtraBars.BarManager v { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager barManager1 { get { return barManager; } set { barManager = value; } }
+		protected DevExpress.XtraBars.BarManager barManagerMain { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager menuManager1 { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager MenuManager { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager ribbonControl1 { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager DXMenu { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager DocumentMenu { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager bsiMenu { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager mnuMain { get { return barManager; } }
+		protected DevExpress.XtraBars.BarManager defaultLookAndFeel1 { get { return barManager; } }
+		// CRUDDoc hides its own add-document item as "ac".
+		protected DevExpress.XtraBars.BarButtonItem ac { get { return btnAddDoc; } }
 		protected BusinessEntities.Constants.Permissions readPermission = BusinessEntities.Constants.Permissions.Details;
 		protected BusinessEntities.Constants.Permissions editPermission = BusinessEntities.Constants.Permissions.Update;
 		protected BusinessEntities.Constants.Permissions delPermission = BusinessEntities.Constants.Permissions.Delete;

@@ -5,7 +5,6 @@ using System.Windows.Forms;
 using DevExpress.XtraEditors;
 using DevExpress.Utils;
 using DevExpress.XtraBars;
-using DevExpress.XtraLayout;
 using NorlaVio;
 using NorlaVio.BusinessLogicLayer;
 using DevExpress.XtraGrid.Columns;
@@ -15,19 +14,11 @@ using DevExpress.XtraGrid.Views.Grid;
 using System.IO;
 using DevExpress.XtraScheduler;
 using DevExpress.XtraEditors.Controls;
-using DevExpress.Xpo;
-using DevExpress.XtraEditors.DXErrorProvider;
 using DevExpress.XtraRichEdit;
-using DevExpress.XtraRichEdit.API.Native;
 using DevExpress.XtraReports;
 using DevExpress.XtraReports.UI;
 using NorlaVio.BusinessEntities;
 using JalnoLor;
-using DevExpress.Dashboard.Extensions;
-using DevExpress.Pdf;
-using DevExpress.XtraBars.Ribbon;
-using DevExpress.XtraGrid.Views.Layout;
-using DevExpress.XtraGrid.Views.Tile;
 using DevExpress.XtraMap;
 using Arrow;
 
@@ -304,7 +295,7 @@ namespace NorlaVio.UserInterface
                     // {0} is the newline, so the service details sit between blank lines.
                     memoSafetyNotes.Text = String.Format("Work to be done: {0}{0}{1}{0}", Environment.NewLine, equipService.ServiceDetails);
                     memoActivity.Text = "Job created from Equipment Service record " + equipService.ID;
-                    xcbCause.EditValue = JobCauses.GetJobCause("WSR");
+                    xcbCause.EditValue = BusinessLogicLayer.JobCauses.GetJobCause("WSR");
                     xcbBookedInBy.EditValue = Employees.GetIDByEmpCode("WMA");
                     var cust = Customers.FindByID(equipService.EquipID);
                     if (cust != null)
@@ -538,7 +529,7 @@ namespace NorlaVio.UserInterface
             parts = Parts.FindBy(Constants.PartFields.JobID, Job.ID);
             jobstatus = BusinessLogicLayer.JobStatuses.Find();
             jobPrefs = Job_Prefs.FindByID(1);
-            jobCauses = JobCauses.Find();
+            jobCauses = BusinessLogicLayer.JobCauses.Find();
             jobResponses = JobResponses.Find();
             jobSources = JobSources.Find();
             jobTypes = JobTypes.Find();

@@ -18,8 +18,6 @@ using Arrow.BusinessLogicLayer;
 using DevExpress.XtraTab;
 using DevExpress.XtraGrid.Columns;
 using DevExpress.XtraGrid.Views.Grid;
-using DevExpress.XtraGrid.Views.Grid.ViewInfo;
-using DevExpress.XtraGrid.Views.Layout;
 using DevExpress.XtraBars;
 using UpdateTablets;
 using System.Reflection;
@@ -322,14 +320,14 @@ namespace NorlaVio.UserInterface
                     // the form alpha+filler,code, one per van location that has a matching stock
                     // master record.
                     vanFileName = NorlaVio.BusinessLogicLayer.JalnoLor_Sys.GetField(JalnoLor_SyFields.SQLPath).ToString() + "ArrowParts.csv";
-                    List<LOCMAST> lcms = LOCMASTs.FindBy(LOCMASTFields.LOCN_ACRONYM, veh.VehicleID);
+                    List<LOCMAST> lcms = LOCMASTs.FindBy(Arrow.BusinessEntities.Constants.LOCMASTFields.LOCN_ACRONYM, veh.VehicleID);
                     if (lcms.Count > 0)
                     {
                         StreamWriter sw = new StreamWriter(vanFileName);
                         List<STKMAST> stks;
                         foreach (LOCMAST lcm in lcms)
                         {
-                            stks = STKMASTs.FindBy(STKMASTFields.STOCK_CODE, lcm.STOCK_CODE);
+                            stks = STKMASTs.FindBy(Arrow.BusinessEntities.Constants.STKMASTFields.STOCK_CODE, lcm.STOCK_CODE);
                             if (stks.Count > 0)
                             {
                                 sw.WriteLine(stks[0].STOCK_ALPHA.Trim() + stks[0].STOCK_FILLER.Trim() + "," + stks[0].STOCK_CODE.Trim());

@@ -10,18 +10,12 @@ using DevExpress.XtraReports;
 using DevExpress.XtraReports.UI;
 using DevExpress.XtraPrinting;
 using DevExpress.XtraScheduler;
-using DevExpress.XtraScheduler.Exchange;
-using DevExpress.XtraScheduler.VCalendarSerializer;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using BrideRa.BusinessTier.BusinessLogicLayer;
-using DevExpress.XtraRichEdit.Commands;
-using DevExpress.XtraRichEdit.API.Native;
 using DevExpress.XtraRichEdit;
 using DevExpress.XtraEditors.Repository;
 using DevExpress.XtraBars;
-using DevExpress.XtraRichEdit.API.Native.Implementation;
-using DevExpress.XtraRichEdit.Export;
 using DevExpress.Utils;
 using StockItem = NorlaVio.BusinessEntities.StockItem;
 using System.Xml.Serialization;
@@ -198,6 +192,7 @@ namespace NorlaVio.UserInterface
         /// </summary>
         private System.ComponentModel.IContainer components;
         protected DevExpress.XtraEditors.MemoEdit memoAddress;
+        protected DevExpress.XtraEditors.LabelControl labelControl8 = new DevExpress.XtraEditors.LabelControl();
         // The job form export names the date the job came in "requested"; the repeat-work and
         // internal-job flags have no control on the job forms, so they export empty.
         private DevExpress.XtraEditors.DateEdit dteRequested { get { return dteJobIn; } }

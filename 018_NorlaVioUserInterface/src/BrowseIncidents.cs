@@ -15,7 +15,7 @@ namespace NorlaVio.UserInterface
     public partial class BrowseIncidents : DevExpress.XtraEditors.XtraForm
     {
         private int intID;
-        private List<Incident> Incidents;
+        private List<BusinessEntities.Incident> Incidents;
         public string layoutFile;
 
         public BrowseIncidents()
@@ -76,7 +76,7 @@ namespace NorlaVio.UserInterface
             {
                 // With no focused row, Convert.ToInt32 of a null value gives 0.
                 intID = Convert.ToInt32(gvw.GetFocusedRowCellValue("ID"));
-                Incident item = NorlaVio.BusinessLogicLayer.Incidents.FindByID(intID);
+                BusinessEntities.Incident item = NorlaVio.BusinessLogicLayer.Incidents.FindByID(intID);
                 if (NorlaVio.BusinessLogicLayer.Incidents.Delete(item))
                 {
                     // The audit entry is written only when the delete reports success, but the

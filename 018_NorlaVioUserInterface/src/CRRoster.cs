@@ -168,7 +168,7 @@ namespace NorlaVio.UserInterface
                         rgpOptions.Name = string.Format("rgpDay{0}", tabIndex);
                         rgpOptions.Properties.Appearance.BackColor = System.Drawing.Color.FromArgb(235, 236, 239);
                         rgpOptions.Properties.Appearance.Options.UseBackColor = true;
-                        rgpOptions.Properties.BorderStyle = BorderStyles.NoBorder;
+                        rgpOptions.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder;
                         foreach (Shift shift in shifts)
                         {
                             DevExpress.XtraEditors.Controls.RadioGroupItem rgpItem = new DevExpress.XtraEditors.Controls.RadioGroupItem();

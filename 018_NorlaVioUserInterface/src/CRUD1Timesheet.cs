@@ -6,10 +6,10 @@ using System.Linq;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
 using NorlaVio.BusinessEntities;
+using NorlaVio.BusinessEntities.Constants;
 using DevExpress.XtraEditors.Controls;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.UserInterface.Maps;
-using DevExpress.XtraRichEdit.API.Native;
 
 namespace NorlaVio.UserInterface {
 	public class CRUD1Timesheet : BaseCRUD {

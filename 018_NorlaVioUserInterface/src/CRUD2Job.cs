@@ -15,6 +15,32 @@ namespace NorlaVio.UserInterface
 {
     public partial class CRUD2Job : BaseJob
     {
+        // Controls that only this job form's designer code lays out.
+        private DevExpress.XtraEditors.GroupControl grpLastServiced;
+        private System.Windows.Forms.Label label1;
+        private System.Windows.Forms.Label label12;
+        private System.Windows.Forms.Label label17;
+        private System.Windows.Forms.Label label2;
+        private System.Windows.Forms.Label label3;
+        private System.Windows.Forms.Label label5;
+        private System.Windows.Forms.Label label9;
+        private DevExpress.XtraEditors.LabelControl labelControl12;
+        private DevExpress.XtraEditors.LabelControl labelControl24;
+        private DevExpress.XtraEditors.LabelControl labelControl25;
+        private System.Windows.Forms.Label lblLocation;
+        private DevExpress.XtraEditors.LabelControl lbldteActivity;
+        private DevExpress.XtraEditors.LabelControl lbldteApproved;
+        private DevExpress.XtraEditors.LabelControl lbldteCompleted;
+        private DevExpress.XtraEditors.LabelControl lbldteEquipIn;
+        private DevExpress.XtraEditors.LabelControl lbldteInvoiced;
+        private DevExpress.XtraEditors.LabelControl lbldteJobDue;
+        private DevExpress.XtraEditors.LabelControl lbldteJobIn;
+        private DevExpress.XtraEditors.LabelControl lbldtePickedUp;
+        private DevExpress.XtraEditors.LabelControl lbldteQuoted;
+        private DevExpress.XtraEditors.LabelControl lbldteRepaired;
+        private DevExpress.XtraEditors.PopupContainerControl popEquip;
+        private DevExpress.XtraEditors.PopupContainerEdit popupEquip;
+
         /// <summary>
         /// Parameterless form, mainly for the designer; intID and boolNew keep whatever defaults
         /// BaseJob gives them.

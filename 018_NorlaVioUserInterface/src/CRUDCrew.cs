@@ -75,7 +75,7 @@ namespace NorlaVio.UserInterface
         protected override void btnEdit_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             EditRecord();
-            Utils.UpdateAudit("Edit Crew: " + Crew.Name);
+            BusinessLogicLayer.Utils.UpdateAudit("Edit Crew: " + Crew.Name);
         }
 
         protected override void btnDelete_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
@@ -90,7 +90,7 @@ namespace NorlaVio.UserInterface
                 {
                     // The audit entry is written only when Crews.Delete reports success; the form
                     // closes after a Yes either way.
-                    Utils.UpdateAudit("Delete Crew: " + Crew.Name);
+                    BusinessLogicLayer.Utils.UpdateAudit("Delete Crew: " + Crew.Name);
                 }
                 CloseForm();
             }
@@ -103,7 +103,7 @@ namespace NorlaVio.UserInterface
             // by ref.
             Crew crew = Crew;
             Crews.Save(ref crew);
-            Utils.UpdateAudit("Save Crew: " + Crew.Name);
+            BusinessLogicLayer.Utils.UpdateAudit("Save Crew: " + Crew.Name);
             Save();
         }
 

@@ -3,7 +3,6 @@ using System.Collections.Generic;
 using System.Drawing;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
-using DevExpress.XtraEditors.DXErrorProvider;
 
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
@@ -91,7 +90,7 @@ namespace NorlaVio.UserInterface
             if (!boolJobs)
             {
                 jobs = Jobs.FindBy(Constants.JobFields.EquipmentID, Equipment.ID);
-                jobStatus = JobStatuses.Find();
+                jobStatus = BusinessLogicLayer.JobStatuses.Find();
                 jobTypes = JobTypes.Find();
 
                 bsJobs.DataSource = jobs;
@@ -164,7 +163,7 @@ namespace NorlaVio.UserInterface
 
         private void SetGridStyleConditions()
         {
-            foreach (JobStatuses jobstat in jobStatus)
+            foreach (BusinessEntities.JobStatuses jobstat in jobStatus)
             {
                 DevExpress.XtraGrid.StyleFormatCondition styleJob = new DevExpress.XtraGrid.StyleFormatCondition();
                 styleJob.Appearance.BackColor = Color.FromName(jobstat.BackColor1);

@@ -626,7 +626,7 @@ namespace NorlaVio.UserInterface
 		{
 			if (!boolDocs)
 			{
-				docs = DocManagement.FindBy(Constants.DocManagementFields.EquipmentID, intID);
+				docs = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipmentID, intID);
 				docTypes = DocTypes.Find();
 				docCategories = DocCategorys.Find();
 				bsDocs.DataSource = docs;

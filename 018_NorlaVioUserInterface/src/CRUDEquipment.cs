@@ -94,7 +94,7 @@ namespace NorlaVio.UserInterface
         private List<DocCategory> docCategories;
 
         private List<Site> sites;
-        private List<Incident> incidents;
+        private List<BusinessEntities.Incident> incidents;
         private List<IncidentCategory> incidentCats;
         private List<IncidentStatus> incidentStatus;
         private List<IncidentType> incidentTypes;

@@ -7,7 +7,6 @@ using NorlaVio.BusinessEntities;
 using NorlaVio.DataAccessLayer;
 using NorlaVio.BusinessLogicLayer;
 using DevExpress.XtraEditors;
-using DevExpress.Printing.ExportHelpers;
 using System.Data.SqlClient;
 using DevExpress.Utils.Menu;
 using DevExpress.XtraPrinting;
@@ -161,7 +160,7 @@ namespace NorlaVio.UserInterface
             {
                 // The audit entry is written only when the delete reports success. After Yes, the
                 // form closes whether or not the delete succeeded.
-                if (Incidents.Delete(this.Incident))
+                if (NorlaVio.BusinessLogicLayer.Incidents.Delete(this.Incident))
                 {
                     Utils.UpdateAudit("Delete Incident: " + this.Incident.IncidentTitle);
                 }
@@ -180,7 +179,7 @@ namespace NorlaVio.UserInterface
             
             // The entity is passed by ref, so Save may replace the local reference. The audit line
             // below reads its title from this.Incident.
-            if (Incidents.Save(ref incident))
+            if (NorlaVio.BusinessLogicLayer.Incidents.Save(ref incident))
             {
                 Utils.UpdateAudit("Save Incident: " + this.Incident.IncidentTitle);
             }

@@ -16,10 +16,8 @@ using DevExpress.XtraGrid.Views.Grid;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.BusinessEntities;
 using DevExpress.XtraGrid.Columns;
-using DevExpress.XtraRichEdit.Layout;
 using DevExpress.XtraPrinting;
 using DevExpress.XtraRichEdit;
-using DevExpress.XtraPrintingLinks;
 using DevExpress.XtraReports.UI;
 
 namespace NorlaVio.UserInterface
@@ -146,7 +144,7 @@ namespace NorlaVio.UserInterface
 		                            // The result of FindByID is dereferenced straight away, so an
 		                            // EmpID that points at a missing employee causes a failure
 		                            // here.
-		                            Employee emp = Employees.FindByID(t.EmpID);
+		                            Employee emp = BusinessLogicLayer.Employees.FindByID(t.EmpID);
                                     booking.Employee = emp.AKA;
 	                            }
                                 else
@@ -177,7 +175,7 @@ namespace NorlaVio.UserInterface
 
                                 if (t.EmpID > 0)
                                 {
-                                    Employee taskEmployee = Employees.FindByID(t.EmpID);
+                                    Employee taskEmployee = BusinessLogicLayer.Employees.FindByID(t.EmpID);
                                     jBooking.Employee = taskEmployee.AKA;
                                     // A task with an assigned employee books against that
                                     // employee. A task without one falls back to the project
@@ -259,7 +257,7 @@ namespace NorlaVio.UserInterface
 
             if (!string.IsNullOrWhiteSpace(xcbSupervisor.Text))
             {
-                Supervisor = Employees.FindByID(System.Convert.ToInt32(xcbSupervisor.EditValue));
+                Supervisor = BusinessLogicLayer.Employees.FindByID(System.Convert.ToInt32(xcbSupervisor.EditValue));
             }
 
             // The notification dialog opens only when both the client and the supervisor have an

@@ -53,7 +53,7 @@ namespace NorlaVio.UserInterface
             }
         }
 
-        private void RefreshData()
+        public void RefreshData()
         {
             Project = boolNew ? new Project() : Projects.FindByID(intID);
             clientID = Project.ClientID;

@@ -15,7 +15,7 @@ namespace NorlaVio.UserInterface
         /// <summary>
         /// Returns false when the save fails; no audit entry is written then.
         /// </summary>
-        public static Boolean SaveLayout(String layName, GridControl xdg, String formName, int width, int height, int x, int y, Object AllRecords, Object Refresh)
+        public static Boolean SaveLayout(String layName, GridControl xdg, String formName, int width, int height, int x, int y, Object AllRecords = null, Object Refresh = null)
         {
             // Get Current GridView Layout
             MemoryStream ms = new MemoryStream();

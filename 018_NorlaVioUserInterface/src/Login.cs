@@ -87,7 +87,7 @@ namespace NorlaVio.UserInterface
                 return;
             }
 
-            Employee employee = Employees.FindByUsernamePassword(txtUserName.Text.Trim(), txtPassword.Text);
+            NorlaVio.BusinessEntities.Employee employee = Employees.FindByUsernamePassword(txtUserName.Text.Trim(), txtPassword.Text);
             GlobalVars.gintUserID = employee.ID;
             GlobalVars.gstrUser = employee.AKA;
             GlobalVars.gstrUserCode = employee.EmpCode;

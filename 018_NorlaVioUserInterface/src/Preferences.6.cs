@@ -496,11 +496,11 @@ namespace NorlaVio.UserInterface
                 // The tip is looked up by the ID column of the focused row. If no row is focused,
                 // the value is null and converts to 0.
                 int rowHandle = Convert.ToInt32(gvw.GetFocusedRowCellValue("ID"));
-                NorlaVio.BusinessEntities.Tip t = Tips.FindByID(rowHandle);
+                NorlaVio.BusinessEntities.Tip t = BusinessLogicLayer.Tips.FindByID(rowHandle);
 
                 // An audit entry is written only when the delete succeeds. The grid is refreshed
                 // either way.
-                if (Tips.Delete(t))
+                if (BusinessLogicLayer.Tips.Delete(t))
                 {
                     // The title comes from the object already loaded, so it is still available
                     // after the row is deleted.
@@ -516,14 +516,14 @@ namespace NorlaVio.UserInterface
             {
                 // Every tip is marked unshown and saved one at a time. A single audit entry covers
                 // the whole reset.
-                List<NorlaVio.BusinessEntities.Tip> tips = Tips.Find();
+                List<NorlaVio.BusinessEntities.Tip> tips = BusinessLogicLayer.Tips.Find();
                 foreach (NorlaVio.BusinessEntities.Tip tip in tips)
                 {
                     tip.Shown = false;
                     // A foreach iteration variable cannot be passed by ref, so it is copied to a
                     // local first.
                     NorlaVio.BusinessEntities.Tip t = tip;
-                    Tips.Save(ref t);
+                    BusinessLogicLayer.Tips.Save(ref t);
                 }
                 Utils.UpdateAudit("Reset Tips", NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID);
                 RefreshData();

@@ -34,7 +34,7 @@ namespace NorlaVio.UserInterface
             stockTypes = StockItemTypes.Find();
             glAccounts = GLAccounts.Find();
             projectStatuses = ProjectStatus.Find();
-            tips = Tips.Find();
+            tips = BusinessLogicLayer.Tips.Find();
 
             bsSys.DataSource = Sys;
             bsPrefs.DataSource = Prefs;
@@ -87,7 +87,7 @@ namespace NorlaVio.UserInterface
             for (int i = 0; i < stockTypes.Count; i++) { BE.StockItemType item = stockTypes[i]; StockItemTypes.Save(ref item); }
             for (int i = 0; i < glAccounts.Count; i++) { BE.GLAccount item = glAccounts[i]; GLAccounts.Save(ref item); }
             for (int i = 0; i < projectStatuses.Count; i++) { BE.ProjectStatus item = projectStatuses[i]; ProjectStatus.Save(ref item); }
-            for (int i = 0; i < tips.Count; i++) { BE.Tip item = tips[i]; Tips.Save(ref item); }
+            for (int i = 0; i < tips.Count; i++) { BE.Tip item = tips[i]; BusinessLogicLayer.Tips.Save(ref item); }
         }
     }
 

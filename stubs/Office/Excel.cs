@@ -142,7 +142,7 @@ namespace Microsoft.Office.Interop.Excel
         internal Sheets(Workbook book) { this.book = book; }
 
         /// <summary>Inserts a new sheet before the active one and makes it active, as Excel does.</summary>
-        public object Add(object Before, object After, object Count, object Type)
+        public dynamic Add(object Before, object After, object Count, object Type)
         {
             Worksheet sheet = new Worksheet(book) { Name = "Sheet" + (sheets.Count + 1) };
             int at = book.Active == null ? sheets.Count : sheets.IndexOf(book.Active);
@@ -335,6 +335,8 @@ namespace Microsoft.Office.Interop.Excel
         }
 
         public object Select() { return true; }
+
+        public object Activate() { return true; }
 
         public object AutoFilter(object Field, object Criteria1, XlAutoFilterOperator Operator, object Criteria2, object VisibleDropDown) { return true; }
 

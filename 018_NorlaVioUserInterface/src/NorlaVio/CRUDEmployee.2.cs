@@ -30,7 +30,7 @@ namespace NorlaVio
             Licenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(LicensesFields.EMPLOYEEID, u);
             certifications = Certifications.FindBy(CertificationFields.EMPLOYEEID, Employee.ID);
             timesheets = TimeSheets.FindBy(TimeSheetFields.EMPLOYEEID, Employee.ID);
-            docs = DocManagement.ShortFindBy(DocManagementFields.EMPLOYEEID, Employee.ID);
+            docs = BusinessLogicLayer.DocManagement.ShortFindBy(DocManagementFields.EMPLOYEEID, Employee.ID);
             rosters = Rosters.FindBy(RosterFields.EMPLOYEEID, Employee.ID);
             // Notifications are matched on the recipient's full name rather than an id, so
             // renaming an employee stops earlier notifications from appearing here.
@@ -631,12 +631,12 @@ namespace NorlaVio
             }
 
             //get the empcharges in grps
-            List<EmployeeChargeRate> empRates = EmployeeChargeRates.Find();
+            List<BusinessEntities.EmployeeChargeRate> empRates = EmployeeChargeRates.Find();
             // The counter starts at 1 to match txtChargeRate1. Rates after the eighth fall to the
             // default case and are dropped, and when fewer than eight rates exist, the remaining
             // boxes keep their values.
             short intRow = 1;
-            foreach (EmployeeChargeRate rate in empRates)
+            foreach (BusinessEntities.EmployeeChargeRate rate in empRates)
             {
                 switch (intRow)
                 {

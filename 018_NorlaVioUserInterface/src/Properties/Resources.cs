@@ -49,6 +49,7 @@ namespace NorlaVio.UserInterface.Properties
         internal static Bitmap announcement_32x32 { get { return Blank(32, 32); } }
         internal static Bitmap cancel_16x16 { get { return Blank(16, 16); } }
         internal static Bitmap cancel_32x32 { get { return Blank(32, 32); } }
+        internal static Bitmap calendar_32x32 { get { return Blank(32, 32); } }
         internal static Bitmap certificate16 { get { return Blank(16, 16); } }
         internal static Bitmap close_32x32 { get { return Blank(32, 32); } }
         internal static Bitmap copy_32x32 { get { return Blank(32, 32); } }
