@@ -865,7 +865,7 @@ namespace NorlaVio.Import
                         // and a name that matches nothing leaves the default of 1 set above.
                         if (!string.IsNullOrEmpty(thisLine[3]))
                         {
-                            var step = JobStatuses.FindBy(Constants.JobStatusesFields.Name, thisLine[3]);
+                            var step = NorlaVio.BusinessLogicLayer.JobStatuses.FindBy(Constants.JobStatusesFields.JobStatus, thisLine[3]);
 
                             if (step.Count > 0)
                             {
@@ -880,7 +880,7 @@ namespace NorlaVio.Import
 
                         if (!string.IsNullOrEmpty(thisLine[5]))
                         {
-                            var type = JobTypes.FindBy(Constants.JobTypeFields.Name, thisLine[5]);
+                            var type = JobTypes.FindBy(Constants.JobTypeFields.Description, thisLine[5]);
 
                             if (type.Count > 0)
                             {
@@ -895,7 +895,7 @@ namespace NorlaVio.Import
 
                         if (!string.IsNullOrEmpty(thisLine[8]))
                         {
-                            var emp = Employees.FindBy(Constants.EmployeeFields.ShortName, thisLine[8]);
+                            var emp = Employees.FindBy(Constants.EmployeeFields.AKA, thisLine[8]);
 
                             if (emp.Count > 0)
                             {
@@ -910,7 +910,7 @@ namespace NorlaVio.Import
 
                         if (!string.IsNullOrEmpty(thisLine[9]))
                         {
-                            var emp = Employees.FindBy(Constants.EmployeeFields.ShortName, thisLine[9]);
+                            var emp = Employees.FindBy(Constants.EmployeeFields.AKA, thisLine[9]);
 
                             if (emp.Count > 0)
                             {
@@ -925,7 +925,7 @@ namespace NorlaVio.Import
 
                         if (!string.IsNullOrEmpty(thisLine[10]))
                         {
-                            var tech2 = Employees.FindBy(Constants.EmployeeFields.ShortName, thisLine[10]);
+                            var tech2 = Employees.FindBy(Constants.EmployeeFields.AKA, thisLine[10]);
 
                             if (tech2.Count > 0)
                             {
@@ -958,7 +958,7 @@ namespace NorlaVio.Import
 
                         if (!string.IsNullOrEmpty(thisLine[14]))
                         {
-                            var resp = JobResponses.FindBy(Constants.JobResponseFields.Name, thisLine[14]);
+                            var resp = JobResponses.FindBy(Constants.JobResponseFields.ResponseName, thisLine[14]);
 
                             if (resp.Count > 0)
                             {
@@ -984,7 +984,7 @@ namespace NorlaVio.Import
 
                         if (!string.IsNullOrEmpty(thisLine[22]))
                         {
-                            var cause = JobCauses.FindBy(Constants.JobCauseFields.Name, thisLine[22]);
+                            var cause = NorlaVio.BusinessLogicLayer.JobCauses.FindBy(Constants.JobCauseFields.Description, thisLine[22]);
 
                             if (cause.Count > 0)
                             {

@@ -126,7 +126,7 @@ namespace NorlaVio.Import
 
                     // A project number that already exists is skipped, not updated. No row is
                     // written for it, though it still counts towards n.
-                    var projs = NorlaVio.BusinessLogicLayer.Projects.FindBy(NorlaVio.BusinessEntities.Constants.ProjectFields.ProjectNo, parts[0]);
+                    var projs = NorlaVio.BusinessLogicLayer.Projects.FindBy(NorlaVio.BusinessEntities.Constants.ProjectFields.ProjectNum, parts[0]);
                     if (projs.Count <= 0)
                     {
                         DateTime dateVal;

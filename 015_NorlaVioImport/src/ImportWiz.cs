@@ -9,7 +9,6 @@ using System.Data.OleDb;
 using System.Data.SqlClient;
 using DevExpress.XtraEditors.Repository;
 using DevExpress.XtraGrid.Columns;
-using DevExpress.XtraGrid.Views.Grid.ViewInfo;
 
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
@@ -211,7 +210,7 @@ namespace NorlaVio.Import
 								SQLTableName = "Equipment";
 								break;
 							case "C":
-								SQLTableName = "Customers";
+								SQLTableName = "Customer";
 								break;
 							case "E":
 								SQLTableName = "Employees";
@@ -608,7 +607,7 @@ namespace NorlaVio.Import
                     case "C":
                         if (chkOverWrite.Checked)
                         {
-                            var foundClients = Customers.FindBy(Constants.CustomerFields.AKA, wiMappings[0].CSVData);
+                            var foundClients = Customers.FindBy(Constants.CustomerFields.MainName, wiMappings[0].CSVData);
                             if (foundClients.Count > 0)
                             {
                                 Customer = foundClients[0];
@@ -774,7 +773,7 @@ namespace NorlaVio.Import
                     case "I":
                         if (chkOverWrite.Checked)
                         {
-                            var foundStockitems = StockItems.FindBy(Constants.StockItemFields.Code, wiMappings[0].CSVData);
+                            var foundStockitems = StockItems.FindBy(Constants.StockItemFields.StockCode, wiMappings[0].CSVData);
                             if (foundStockitems.Count > 0)
                             {
                                 StockItem = foundStockitems[0];
@@ -799,7 +798,7 @@ namespace NorlaVio.Import
                     case "S":
                         if (chkOverWrite.Checked)
                         {
-                            var foundSuppliers = Suppliers.FindBy(Constants.SupplierFields.MainName, wiMappings[0].CSVData);
+                            var foundSuppliers = Suppliers.FindBy(Constants.SupplierFields.SupplierName, wiMappings[0].CSVData);
                             if (foundSuppliers.Count > 0)
                             {
                                 Supplier = foundSuppliers[0];
