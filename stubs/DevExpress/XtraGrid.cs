@@ -134,9 +134,10 @@ namespace DevExpress.XtraGrid
         public bool ApplyToRow { get; set; }
         public string Expression { get; set; }
 
-        /// Whether a cell value meets the condition.
-        internal bool Matches(object v)
+        /// Whether a cell value (or, for an Expression condition, the row's fields) meets the condition.
+        internal bool Matches(object v, Func<string, object> field)
         {
+            if (Condition == FormatConditionEnum.Expression) return Criteria.Test(Expression, field);
             if (v == null || v == DBNull.Value) return Condition == FormatConditionEnum.Equal && Value1 == null;
             int C(object o) { try { return o is IComparable c ? c.CompareTo(Convert.ChangeType(v is IComparable ? o : o, v.GetType())) : 0; } catch { return 0; } }
             int c1 = -C(Value1), c2 = Value2 == null ? 0 : -C(Value2);
@@ -170,6 +171,97 @@ namespace DevExpress.XtraGrid
         public GridGroupSummaryItem(SummaryItemType summaryType, string fieldName, GridColumn showInColumn, string displayFormat) { }
     }
 
+}
+
+namespace DevExpress.XtraGrid
+{
+    /// Evaluates the criteria and expressions the grids are given: [Field] names, numbers, 'text', #dates#, True/False,
+    /// + - * /, comparisons, AND/OR/NOT, and the functions Iif, IsNull, Now, Today, DateDiffDay/Hour/Minute.
+    internal class Criteria
+    {
+        readonly string s; readonly Func<string, object> field; int p;
+        Criteria(string s, Func<string, object> field) { this.s = s; this.field = field; }
+
+        public static object Eval(string expr, Func<string, object> field) => new Criteria(expr, field).Or();
+        public static bool Test(string expr, Func<string, object> field) { try { return Eval(expr, field) is bool b && b; } catch (Exception) { return false; } }
+
+        void Ws() { while (p < s.Length && char.IsWhiteSpace(s[p])) p++; }
+        bool Eat(string t)
+        {
+            Ws();
+            if (string.Compare(s, p, t, 0, t.Length, StringComparison.OrdinalIgnoreCase) != 0) return false;
+            if (char.IsLetter(t[0]) && p + t.Length < s.Length && char.IsLetterOrDigit(s[p + t.Length])) return false;
+            p += t.Length; return true;
+        }
+        static bool Bool(object o) => o is bool b && b;
+        static decimal? Num(object o) { try { return o == null || o == DBNull.Value ? (decimal?)null : Convert.ToDecimal(o); } catch (Exception) { return null; } }
+        static DateTime Date(object o) => o is DateTime d ? d : Convert.ToDateTime(o);
+
+        object Or() { var a = And(); while (Eat("OR") || Eat("||")) { var b = And(); a = Bool(a) || Bool(b); } return a; }
+        object And() { var a = Not(); while (Eat("AND") || Eat("&&")) { var b = Not(); a = Bool(a) && Bool(b); } return a; }
+        object Not() => Eat("NOT") ? !Bool(Not()) : Cmp();
+
+        object Cmp()
+        {
+            var a = Sum();
+            foreach (var op in new[] { "==", "!=", "<>", "<=", ">=", "=", "<", ">" })
+            {
+                if (!Eat(op)) continue;
+                var b = Sum();
+                if (a == null || a == DBNull.Value || b == null || b == DBNull.Value) return op == "==" || op == "=" ? (a == null || a == DBNull.Value) && (b == null || b == DBNull.Value) : false;
+                int c = Num(a) is decimal x && Num(b) is decimal y && !(a is DateTime) ? x.CompareTo(y) : a is DateTime ? Date(a).CompareTo(Date(b)) : string.Compare(a.ToString(), b.ToString(), StringComparison.OrdinalIgnoreCase);
+                switch (op) { case "<": return c < 0; case ">": return c > 0; case "<=": return c <= 0; case ">=": return c >= 0; case "!=": case "<>": return c != 0; default: return c == 0; }
+            }
+            return a;
+        }
+
+        object Sum() { var a = Product(); for (;;) { if (Eat("+")) a = Arith(a, Product(), '+'); else if (Eat("-")) a = Arith(a, Product(), '-'); else return a; } }
+        object Product() { var a = Unary(); for (;;) { if (Eat("*")) a = Arith(a, Unary(), '*'); else if (Eat("/")) a = Arith(a, Unary(), '/'); else return a; } }
+        object Unary() => Eat("-") ? Arith(0m, Unary(), '-') : Primary();
+
+        static object Arith(object a, object b, char op)
+        {
+            if (op == '+' && (a is string || b is string)) return Convert.ToString(a) + Convert.ToString(b);
+            var x = Num(a); var y = Num(b);
+            if (x == null || y == null) return null;
+            switch (op) { case '+': return x + y; case '-': return x - y; case '*': return x * y; default: return y == 0 ? (decimal?)null : x / y; }
+        }
+
+        object Primary()
+        {
+            Ws();
+            if (Eat("(")) { var v = Or(); Eat(")"); return v; }
+            char ch = s[p];
+            if (ch == '[') { int e = s.IndexOf(']', p); var n = s.Substring(p + 1, e - p - 1); p = e + 1; return field(n); }
+            if (ch == '#') { int e = s.IndexOf('#', p + 1); var d = DateTime.Parse(s.Substring(p + 1, e - p - 1), System.Globalization.CultureInfo.InvariantCulture); p = e + 1; return d; }
+            if (ch == '\'') { int e = s.IndexOf('\'', p + 1); var t = s.Substring(p + 1, e - p - 1); p = e + 1; return t; }
+            if (char.IsDigit(ch) || ch == '.')
+            {
+                int st = p; while (p < s.Length && (char.IsDigit(s[p]) || s[p] == '.')) p++;
+                return decimal.Parse(s.Substring(st, p - st), System.Globalization.CultureInfo.InvariantCulture);
+            }
+            int b = p; while (p < s.Length && char.IsLetterOrDigit(s[p])) p++;
+            var name = s.Substring(b, p - b).ToLowerInvariant();
+            if (name == "true") return true;
+            if (name == "false") return false;
+            if (name == "null") return null;
+            var args = new List<object>();
+            if (Eat("(") && !Eat(")")) { do args.Add(Or()); while (Eat(",")); Eat(")"); }
+            switch (name)
+            {
+                case "now": return DateTime.Now;
+                case "today": return DateTime.Today;
+                case "iif": return Bool(args[0]) ? args[1] : args[2];
+                case "isnull": return args.Count == 1 ? (object)(args[0] == null || args[0] == DBNull.Value) : args[0] ?? args[1];
+                case "datediffday": return (decimal)(Date(args[1]).Date - Date(args[0]).Date).Days;
+                case "datediffhour": return (decimal)Math.Round((Trunc(Date(args[1]), TimeSpan.TicksPerHour) - Trunc(Date(args[0]), TimeSpan.TicksPerHour)).TotalHours);
+                case "datediffminute": return (decimal)Math.Round((Trunc(Date(args[1]), TimeSpan.TicksPerMinute) - Trunc(Date(args[0]), TimeSpan.TicksPerMinute)).TotalMinutes);
+            }
+            throw new FormatException("Unknown function " + name);
+        }
+
+        static DateTime Trunc(DateTime d, long ticks) => new DateTime(d.Ticks - d.Ticks % ticks);
+    }
 }
 
 namespace DevExpress.XtraGrid.Columns
@@ -328,7 +420,9 @@ namespace DevExpress.XtraGrid.Views.Base
         public ColumnViewOptionsBehavior OptionsBehavior { get; } = new ColumnViewOptionsBehavior();
         public ColumnViewOptionsFilter OptionsFilter { get; } = new ColumnViewOptionsFilter();
         public ColumnViewOptionsSelection OptionsSelection { get; } = new ColumnViewOptionsSelection();
-        public string ActiveFilterString { get; set; } = "";
+        string filter = "";
+        /// A criteria the shown rows must meet, e.g. "[LastContact] <= #2020-1-31#".
+        public string ActiveFilterString { get => filter; set { filter = value ?? ""; Populate(); } }
         public GridColumn FocusedColumn { get; set; }
 
         public event FocusedRowChangedEventHandler FocusedRowChanged;
@@ -379,7 +473,17 @@ namespace DevExpress.XtraGrid.Views.Base
         public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row ?? GetRow(rowHandle) as DataRow;
         public object GetFocusedRow() => GetRow(FocusedRowHandle);
 
-        public object GetRowCellValue(int rowHandle, string fieldName) => ListData.Value(GetRow(rowHandle), fieldName, fields) is object v && GetRow(rowHandle) != null ? v : null;
+        public object GetRowCellValue(int rowHandle, string fieldName) => CellValue(GetRow(rowHandle), fieldName);
+
+        /// A field of a row; an unbound column's value is its UnboundExpression over the row's fields.
+        object CellValue(object row, string fieldName)
+        {
+            if (row == null) return null;
+            var pd = fields?.Find(fieldName, true) ?? TypeDescriptor.GetProperties(row).Find(fieldName, true);
+            if (pd != null) return pd.GetValue(row);
+            var unbound = Columns.ColumnByFieldName(fieldName)?.UnboundExpression;
+            return string.IsNullOrEmpty(unbound) ? null : Criteria.Eval(unbound, n => CellValue(row, n));
+        }
         public object GetRowCellValue(int rowHandle, GridColumn column) => column == null ? null : GetRowCellValue(rowHandle, column.FieldName);
         public object GetFocusedRowCellValue(string fieldName) => GetRowCellValue(FocusedRowHandle, fieldName);
         public object GetFocusedRowCellValue(GridColumn column) => GetRowCellValue(FocusedRowHandle, column);
@@ -441,7 +545,7 @@ namespace DevExpress.XtraGrid.Views.Base
             FocusedRowHandle = rows.Count - 1;
         }
 
-        public void ClearColumnsFilter() { ActiveFilterString = ""; RefreshData(); }
+        public void ClearColumnsFilter() { ActiveFilterString = ""; }
 
         public void RefreshData() { Populate(); }
 
@@ -460,6 +564,7 @@ namespace DevExpress.XtraGrid.Views.Base
             if (Columns.Count == 0) foreach (PropertyDescriptor p in fields) { var c = Columns.AddField(p.Name); c.VisibleIndex = Columns.Count - 1; }
             foreach (GridColumn c in Columns) { var pd = fields.Find(c.FieldName, true); if (pd != null) c.ColumnType = pd.PropertyType; }
             IEnumerable<object> ordered = src.Cast<object>();
+            if (filter != "") ordered = ordered.Where(r => Criteria.Test(filter, n => CellValue(r, n))).ToList();
             var sorts = SortInfo.Where(s => s.Column != null && s.SortOrder != ColumnSortOrder.None).ToList();
             if (sorts.Count > 0)
             {
@@ -520,9 +625,10 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             foreach (var f in FormatConditions)
             {
-                if (f.Column == null || !f.Matches(GetRowCellValue(handle, f.Column))) continue;
+                var data = GetRow(handle);
+                if (f.Column == null && f.Condition != FormatConditionEnum.Expression || !f.Matches(GetRowCellValue(handle, f.Column), n => CellValue(data, n))) continue;
                 for (int k = 0; k < cols.Count; k++)
-                    if (f.ApplyToRow || cols[k] == f.Column)
+                    if (f.ApplyToRow || f.Column == null || cols[k] == f.Column)
                     {
                         if (f.Appearance.Options.UseBackColor || !f.Appearance.BackColor.IsEmpty) row.Cells[k].Style.BackColor = f.Appearance.BackColor;
                         if (f.Appearance.Options.UseForeColor || !f.Appearance.ForeColor.IsEmpty) row.Cells[k].Style.ForeColor = f.Appearance.ForeColor;
