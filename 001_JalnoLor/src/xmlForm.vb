@@ -131,6 +131,8 @@ Partial Public Class xmlForm
         frmxml = Me
         If MyMDIForm IsNot Nothing Then MyMDIForm.MYfrmxml = Me
         SetupInkCollector()
+        ' A new document opens at the main window's zoom ("125%").
+        If MyMDIForm IsNot Nothing AndAlso Val(Replace(MyMDIForm.cboZoom.Text, "%", "")) > 0 Then iDenominator = CSng(Val(Replace(MyMDIForm.cboZoom.Text, "%", "")) / 100)
         Zoom(iDenominator, False)
     End Sub
 
@@ -2066,6 +2068,16 @@ Partial Public Class xmlForm
         If bCancel And e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Exit Sub
+        End If
+        ' Unsaved changes are offered for saving unless the host shuts down or asked not to.
+        If bDirty AndAlso MyMDIForm IsNot Nothing AndAlso Not MyMDIForm.ForceClose AndAlso Not MyMDIForm.DoNotPromptForSave Then
+            Select Case MsgBox("Save the changes to " & Me.Text & "?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Close")
+                Case MsgBoxResult.Yes
+                    MyMDIForm.SaveTheForm(Me)
+                Case MsgBoxResult.Cancel
+                    e.Cancel = True
+                    Exit Sub
+            End Select
         End If
         Active = False
         If frmxml Is Me Then frmxml = Nothing
