@@ -80,29 +80,64 @@ namespace NorlaVio.UserInterface
             AddButton("Close", DialogResult.Cancel, null);
         }
 
-        /// <summary>
-        /// Project notice: one message to each recipient whose flag is set (customer, client,
-        /// supervisor and two spare recipients, each a Customer, Contact or Employee).
-        /// </summary>
+        /// <summary>Project notice: see the full form below; smsMessage is the text offered when SMS is chosen.</summary>
         public CRUDNotification(int id, Form callingForm, string message, bool custNotif, object customer, bool clientNotif, object client,
             bool superNotif, object supervisor, bool notif4, object recipient4, bool notif5, object recipient5, string smsMessage)
+            : this(id, callingForm, message, custNotif, customer, clientNotif, client, superNotif, supervisor, notif4, recipient4, notif5, recipient5, smsMessage, 0)
+        {
+        }
+
+        /// <summary>Job notice: the job is noted as the reference.</summary>
+        public CRUDNotification(int id, Form callingForm, string message, bool custNotif, object customer, bool clientNotif, object client,
+            bool superNotif, object supervisor, bool notif4, object recipient4, bool notif5, object recipient5, int jobID)
+            : this(id, callingForm, message, custNotif, customer, clientNotif, client, superNotif, supervisor, notif4, recipient4, notif5, recipient5, "", jobID)
+        {
+        }
+
+        /// <summary>
+        /// One message to each recipient whose flag is set (customer, client, supervisor and two
+        /// more, each a Customer, Contact or Employee): by e-mail to their addresses, or by SMS to
+        /// their mobiles with the SMS text when SMS is chosen.
+        /// </summary>
+        public CRUDNotification(int id, Form callingForm, string message, bool custNotif, object customer, bool clientNotif, object client,
+            bool superNotif, object supervisor, bool notif4, object recipient4, bool notif5, object recipient5, string smsMessage, int jobID)
             : this(id, 0, "EMAIL", message, "", "", null)
         {
             List<string> names = new List<string>();
-            List<string> addresses = new List<string>();
+            List<string> emails = new List<string>();
+            List<string> mobiles = new List<string>();
             object[] recipients = { custNotif ? customer : null, clientNotif ? client : null, superNotif ? supervisor : null, notif4 ? recipient4 : null, notif5 ? recipient5 : null };
             foreach (object recipient in recipients)
             {
-                string email = recipient == null ? null : recipient.GetType().GetProperty("Email").GetValue(recipient, null) as string;
-                if (!string.IsNullOrEmpty(email))
+                if (recipient != null)
                 {
-                    PropertyInfo name = recipient.GetType().GetProperty("MainName") ?? recipient.GetType().GetProperty("AKA");
+                    Type t = recipient.GetType();
+                    PropertyInfo name = t.GetProperty("MainName") ?? t.GetProperty("AKA");
                     names.Add(Convert.ToString(name.GetValue(recipient, null)));
-                    addresses.Add(email);
+                    AddIfAny(emails, t.GetProperty("Email").GetValue(recipient, null));
+                    AddIfAny(mobiles, t.GetProperty("Mobile").GetValue(recipient, null));
                 }
             }
+            if (jobID > 0)
+            {
+                reference = "Job " + jobID;
+            }
             txtTo.Text = string.Join("; ", names.ToArray());
-            txtAddress.Text = string.Join(";", addresses.ToArray());
+            txtAddress.Text = string.Join(";", emails.ToArray());
+            cboType.EditValueChanged += delegate
+            {
+                bool sms = Convert.ToString(cboType.EditValue) == "SMS";
+                txtAddress.Text = string.Join(";", (sms ? mobiles : emails).ToArray());
+                memoMessage.Text = sms && !string.IsNullOrEmpty(smsMessage) ? smsMessage : message;
+            };
+        }
+
+        private static void AddIfAny(List<string> list, object value)
+        {
+            if (!string.IsNullOrEmpty(value as string))
+            {
+                list.Add((string)value);
+            }
         }
 
         private BE.Notification BuildNotification()
