@@ -2,6 +2,7 @@
 // Settings that change what an editor shows tell the editor that owns them; the rest are plain properties.
 using System;
 using System.Collections;
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -86,9 +87,25 @@ namespace DevExpress.XtraEditors.Repository
     public class RepositoryItemLookUpEditBase : RepositoryItemPopupBase
     {
         object dataSource; string displayMember = "", valueMember = "";
-        public object DataSource { get => dataSource; set => Set(ref dataSource, value); }
-        public string DisplayMember { get => displayMember; set => Set(ref displayMember, value ?? ""); }
-        public string ValueMember { get => valueMember; set => Set(ref valueMember, value ?? ""); }
+        Action unwatch;
+        Dictionary<string, string> texts;
+        internal event Action SourceChanged;
+
+        /// The rows offered; the editor (and any grid showing this editor's column) follows changes of the list.
+        public object DataSource
+        {
+            get => dataSource;
+            set
+            {
+                unwatch?.Invoke();
+                unwatch = ListData.Watch(value, () => { texts = null; Changed(); SourceChanged?.Invoke(); });
+                texts = null;
+                Set(ref dataSource, value);
+                SourceChanged?.Invoke();
+            }
+        }
+        public string DisplayMember { get => displayMember; set { texts = null; Set(ref displayMember, value ?? ""); } }
+        public string ValueMember { get => valueMember; set { texts = null; Set(ref valueMember, value ?? ""); } }
         public int PopupWidth { get; set; }
 
         internal event ProcessNewValueEventHandler ProcessNewValue;
@@ -96,12 +113,19 @@ namespace DevExpress.XtraEditors.Repository
         /// The DisplayMember of the DataSource row whose ValueMember equals the value (grid cells show this).
         public override string GetDisplayText(object value)
         {
-            var rows = ListData.Rows(DataSource);
-            var fields = ListData.Fields(DataSource, rows);
-            foreach (var r in rows)
-                if (ListData.Same(ListData.Value(r, ValueMember, fields), value))
-                    return Convert.ToString(ListData.Value(r, DisplayMember, fields));
-            return value == null || value == DBNull.Value ? NullText : "";
+            if (value == null || value == DBNull.Value) return NullText;
+            if (texts == null)
+            {
+                texts = new Dictionary<string, string>();
+                var rows = ListData.Rows(DataSource);
+                var fields = ListData.Fields(DataSource, rows);
+                foreach (var r in rows)
+                {
+                    var key = Convert.ToString(ListData.Value(r, ValueMember, fields));
+                    if (key != null && !texts.ContainsKey(key)) texts[key] = Convert.ToString(ListData.Value(r, DisplayMember, fields));
+                }
+            }
+            return texts.TryGetValue(Convert.ToString(value), out var t) ? t : "";
         }
     }
 

@@ -276,6 +276,17 @@ namespace DevExpress.XtraEditors
             return pd?.GetValue(row);
         }
 
+        /// Calls changed whenever the source's list changes (binding sources, binding lists, tables); returns the way to stop.
+        public static Action Watch(object dataSource, Action changed)
+        {
+            IBindingList list = null;
+            try { list = ListBindingHelper.GetList(dataSource) as IBindingList; } catch (Exception) { }
+            if (list == null) return () => { };
+            ListChangedEventHandler h = (s, e) => changed();
+            list.ListChanged += h;
+            return () => list.ListChanged -= h;
+        }
+
         public static bool Same(object a, object b)
         {
             if (a == null || a == DBNull.Value) return b == null || b == DBNull.Value;

@@ -48,7 +48,30 @@ namespace DevExpress.XtraGrid
             grid.DataError += (s, e) => e.ThrowException = false;
         }
 
-        public object DataSource { get => dataSource; set { dataSource = value; RefreshDataSource(); } }
+        Action unwatch;
+        public object DataSource
+        {
+            get => dataSource;
+            set
+            {
+                unwatch?.Invoke();
+                dataSource = value;
+                unwatch = ListData.Watch(value, () => (mainView as ColumnView)?.Invalidate());
+                if (value is BindingSource bs)
+                {
+                    EventHandler moved = (s, e) => (mainView as ColumnView)?.OnSourcePositionChanged(bs);
+                    bs.PositionChanged += moved;
+                    var u = unwatch; unwatch = () => { u(); bs.PositionChanged -= moved; };
+                }
+                RefreshDataSource();
+            }
+        }
+
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            base.OnHandleCreated(e);
+            (mainView as ColumnView)?.Invalidate();
+        }
 
         public BaseView MainView
         {
@@ -427,14 +450,31 @@ namespace DevExpress.XtraGrid.Views.Base
 
         public event FocusedRowChangedEventHandler FocusedRowChanged;
 
-        public int RowCount => rows.Count;
-        public int DataRowCount => rows.Count;
+        public int RowCount => Data.Count;
+        public int DataRowCount => Data.Count;
+
+        bool dirty, pending;
+        readonly HashSet<RepositoryItemLookUpEditBase> watched = new HashSet<RepositoryItemLookUpEditBase>();
+
+        /// The shown rows, read again first when the data changed since.
+        IList Data { get { if (dirty) Populate(); return rows; } }
+
+        /// The data changed: read it again when next asked, or soon when the grid is on screen.
+        internal void Invalidate()
+        {
+            dirty = true;
+            var gc = GridControl;
+            if (gc == null || !gc.IsHandleCreated || pending) return;
+            pending = true;
+            gc.BeginInvoke((Action)(() => { pending = false; if (dirty) Populate(); }));
+        }
 
         public int FocusedRowHandle
         {
-            get => focused;
+            get { if (dirty) Populate(); return focused; }
             set
             {
+                var rows = Data;
                 int v = value >= 0 && value < rows.Count ? value : rows.Count == 0 ? GridControl.InvalidRowHandle : value < 0 ? GridControl.InvalidRowHandle : rows.Count - 1;
                 if (v == focused) return;
                 int prev = focused;
@@ -445,8 +485,22 @@ namespace DevExpress.XtraGrid.Views.Base
                     populating = true;
                     try { g.CurrentCell = g.Rows[v].Cells[g.CurrentCell?.ColumnIndex ?? FirstVisibleCell(g)]; } catch (InvalidOperationException) { } finally { populating = false; }
                 }
+                if (GridControl?.Source is BindingSource bs && v >= 0)
+                {
+                    int i = bs.IndexOf(rows[v]);
+                    if (i >= 0 && bs.Position != i) bs.Position = i;
+                }
                 FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, v));
             }
+        }
+
+        /// The binding source moved: focus its current row.
+        internal void OnSourcePositionChanged(BindingSource bs)
+        {
+            int p = bs.Position;
+            if (p < 0 || p >= bs.Count) return;
+            int i = Data.IndexOf(bs[p]);
+            if (i >= 0 && i != focused) FocusedRowHandle = i;
         }
 
         static int FirstVisibleCell(DataGridView g) { foreach (DataGridViewColumn c in g.Columns) if (c.Visible) return c.Index; return 0; }
@@ -469,7 +523,7 @@ namespace DevExpress.XtraGrid.Views.Base
             if (column != null) SetRowCellValue(row, column, GridControl.grid.Rows[row].Cells[col].Value);
         }
 
-        internal object GetRow(int rowHandle) => rowHandle >= 0 && rowHandle < rows.Count ? rows[rowHandle] : null;
+        internal object GetRow(int rowHandle) { var rows = Data; return rowHandle >= 0 && rowHandle < rows.Count ? rows[rowHandle] : null; }
         public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row ?? GetRow(rowHandle) as DataRow;
         public object GetFocusedRow() => GetRow(FocusedRowHandle);
 
@@ -517,7 +571,7 @@ namespace DevExpress.XtraGrid.Views.Base
             return sel.Length > 0 ? sel : FocusedRowHandle >= 0 ? new[] { FocusedRowHandle } : new int[0];
         }
 
-        public int GetNextVisibleRow(int rowHandle) => rowHandle + 1 < rows.Count ? rowHandle + 1 : GridControl.InvalidRowHandle;
+        public int GetNextVisibleRow(int rowHandle) => rowHandle + 1 < Data.Count ? rowHandle + 1 : GridControl.InvalidRowHandle;
 
         /// Removes the selected rows from the DataSource (lists and tables that allow it).
         internal void DeleteSelectedRows()
@@ -542,7 +596,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (t != null && t.GetConstructor(Type.EmptyTypes) != null) src.Add(Activator.CreateInstance(t));
             }
             RefreshData();
-            FocusedRowHandle = rows.Count - 1;
+            FocusedRowHandle = Data.Count - 1;
         }
 
         public void ClearColumnsFilter() { ActiveFilterString = ""; }
@@ -558,11 +612,17 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             var gc = GridControl;
             if (gc == null || gc.MainView != this) return;
+            dirty = false;
             int prevFocus = focused;
             var src = gc.SourceRows();
             fields = ListData.Fields(gc.Source, src);
             if (Columns.Count == 0) foreach (PropertyDescriptor p in fields) { var c = Columns.AddField(p.Name); c.VisibleIndex = Columns.Count - 1; }
-            foreach (GridColumn c in Columns) { var pd = fields.Find(c.FieldName, true); if (pd != null) c.ColumnType = pd.PropertyType; }
+            foreach (GridColumn c in Columns)
+            {
+                var pd = fields.Find(c.FieldName, true);
+                if (pd != null) c.ColumnType = pd.PropertyType;
+                if (c.ColumnEdit is RepositoryItemLookUpEditBase lk && watched.Add(lk)) lk.SourceChanged += Invalidate;
+            }
             IEnumerable<object> ordered = src.Cast<object>();
             if (filter != "") ordered = ordered.Where(r => Criteria.Test(filter, n => CellValue(r, n))).ToList();
             var sorts = SortInfo.Where(s => s.Column != null && s.SortOrder != ColumnSortOrder.None).ToList();
@@ -571,7 +631,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 IOrderedEnumerable<object> o = null;
                 foreach (var s in sorts)
                 {
-                    Func<object, object> key = r => ListData.Value(r, s.Column.FieldName, fields) is IComparable k ? k : null;
+                    Func<object, object> key = r => CellValue(r, s.Column.FieldName) is IComparable k ? k : null;
                     var cmp = Comparer<object>.Create(CompareValues);
                     o = o == null ? (s.SortOrder == ColumnSortOrder.Ascending ? ordered.OrderBy(key, cmp) : ordered.OrderByDescending(key, cmp))
                                   : (s.SortOrder == ColumnSortOrder.Ascending ? o.ThenBy(key, cmp) : o.ThenByDescending(key, cmp));
@@ -642,7 +702,7 @@ namespace DevExpress.XtraGrid.Views.Base
             var cols = VisibleColumns().ToList();
             var sb = new StringBuilder();
             sb.AppendLine(string.Join("\t", cols.Select(c => c.GetCaption())));
-            for (int i = 0; i < rows.Count; i++) sb.AppendLine(string.Join("\t", cols.Select(c => GetRowCellDisplayText(i, c))));
+            for (int i = 0; i < Data.Count; i++) sb.AppendLine(string.Join("\t", cols.Select(c => GetRowCellDisplayText(i, c))));
             File.WriteAllText(filePath, sb.ToString());
         }
 
