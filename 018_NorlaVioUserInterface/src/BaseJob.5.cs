@@ -609,7 +609,7 @@ namespace NorlaVio.UserInterface
             // "Service". This needs the name to contain a dot.
             int nPos = aiFormName.IndexOf(".");
             AI.SetElementValue("formName", jobType.Description);
-            AI.PageForm.EFromPage[2, 27] = aiFormName.Substring(0, nPos);
+            AI.PageForm.set_EFromPage(2, 27, aiFormName.Substring(0, nPos));
 
             if (GlobalVars.gboolDashboard)
                 AI.SetElementValue("dashboard", "YES");   //go to dashboard screen

@@ -269,7 +269,7 @@ namespace NorlaVio.UserInterface
                             c++;
                             // The global value is keyed by PlantID, so two plant items with the
                             // same PlantID leave only the last one's hours.
-                            client.MainForm.set_GlobalValue(pe.PlantID, pe.CurrentHours.ToString());
+                            client.MainForm[pe.PlantID] = pe.CurrentHours.ToString();
                         }
                     }
                     client.MDIFormVisible = true;
