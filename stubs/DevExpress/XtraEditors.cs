@@ -216,16 +216,22 @@ namespace DevExpress.XtraEditors
         internal protected override void OnPropertiesChanged()
         {
             base.OnPropertiesChanged();
+            BuildButtons();
+            box.ReadOnly = Properties.ReadOnly || Properties.TextEditStyle != TextEditStyles.Standard;
+        }
+
+        /// One button per visible EditorButton; a drop-down's own arrow stands for its Combo button.
+        internal void BuildButtons()
+        {
             buttonPanel.Controls.Clear();
             foreach (EditorButton b in Properties.Buttons)
             {
-                if (!b.Visible) continue;
+                if (!b.Visible || b.Kind == ButtonPredefines.Combo && !Controls.Contains(box)) continue;
                 var btn = new Button { Text = b.Kind == ButtonPredefines.Glyph ? b.Caption : ButtonText(b.Kind), Image = b.Image, Width = 22, Height = 20, Margin = Padding.Empty, Enabled = b.Enabled, FlatStyle = FlatStyle.Flat };
                 var eb = b;
                 btn.Click += (s, e) => PerformClick(eb);
                 buttonPanel.Controls.Add(btn);
             }
-            box.ReadOnly = Properties.ReadOnly || Properties.TextEditStyle != TextEditStyles.Standard;
         }
 
         static string ButtonText(ButtonPredefines k) =>
@@ -327,6 +333,7 @@ namespace DevExpress.XtraEditors
 
         internal protected override void OnPropertiesChanged()
         {
+            BuildButtons();
             combo.Enabled = !Properties.ReadOnly;
             rows = ListData.Rows(Properties.DataSource);
             fields = ListData.Fields(Properties.DataSource, rows);
@@ -406,6 +413,7 @@ namespace DevExpress.XtraEditors
             bool was = updating; updating = true;
             try
             {
+                BuildButtons();
                 combo.Items.Clear();
                 foreach (var i in Properties.Items) combo.Items.Add(i);
                 combo.Enabled = !Properties.ReadOnly;
@@ -461,7 +469,7 @@ namespace DevExpress.XtraEditors
 
         public override string Text { get => EditValue == null || EditValue == DBNull.Value ? "" : Properties.DisplayFormat.GetDisplayText(DateTime) is string s && s != "" ? s : DateTime.ToShortDateString(); set => EditValue = string.IsNullOrEmpty(value) ? null : (object)System.DateTime.Parse(value); }
 
-        internal protected override void OnPropertiesChanged() { picker.Enabled = !Properties.ReadOnly; }
+        internal protected override void OnPropertiesChanged() { BuildButtons(); picker.Enabled = !Properties.ReadOnly; }
 
         protected override void ShowValue()
         {
