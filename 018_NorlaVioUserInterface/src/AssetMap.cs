@@ -42,7 +42,7 @@
              mapControl.Layers.Add(imageLayer);
              VectorItemsLayer markerLayer = new VectorItemsLayer();
              mapControl.Layers.Add(markerLayer);
-             mapControl.ZoomLevel = Convert.ToInt32(NorlaVio.BusinessLogicLayer.Map_Prefs.GetField(Constants.Map_PrefsFields.Zoom));
+             mapControl.ZoomLevel = Convert.ToInt32(NorlaVio.BusinessLogicLayer.Map_Prefs.GetField(Constants.Map_PrefsFields.MapZoomLevel));
  
              mapControl.SuspendLayout();
              try
@@ -73,9 +73,9 @@
                  System.Windows.Forms.MessageBox.Show(ex.Message);
              }
  
-             if (!string.IsNullOrWhiteSpace(Convert.ToString(Map_Prefs.GetField(Constants.Map_PrefsFields.LastView))))
+             if (!string.IsNullOrWhiteSpace(Convert.ToString(Map_Prefs.GetField(Constants.Map_PrefsFields.MapCentreLocation))))
              {
-                 string place = Convert.ToString(Map_Prefs.GetField(Constants.Map_PrefsFields.LastView));
+                 string place = Convert.ToString(Map_Prefs.GetField(Constants.Map_PrefsFields.MapCentreLocation));
                  // Expected as "lat,lon", e.g. "51.5,-0.12" gives 51.5 and -0.12. Parsing uses the
                  // current culture.
                  string[] coordinates = place.Split(',');

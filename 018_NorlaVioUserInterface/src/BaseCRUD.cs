@@ -38,7 +38,7 @@ namespace NorlaVio.UserInterface
 		protected DevExpress.XtraBars.BarManager defaultLookAndFeel1 { get { return barManager; } }
 		// CRUDDoc hides its own add-document item as "ac".
 		protected DevExpress.XtraBars.BarButtonItem ac { get { return btnAddDoc; } }
-		protected BusinessEntities.Constants.Permissions readPermission = BusinessEntities.Constants.Permissions.Details;
+		protected BusinessEntities.Constants.Permissions readPermission = BusinessEntities.Constants.Permissions.Read;
 		protected BusinessEntities.Constants.Permissions editPermission = BusinessEntities.Constants.Permissions.Update;
 		protected BusinessEntities.Constants.Permissions delPermission = BusinessEntities.Constants.Permissions.Delete;
 

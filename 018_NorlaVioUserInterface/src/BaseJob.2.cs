@@ -253,7 +253,7 @@ namespace NorlaVio.UserInterface
 
                     // An asset is picked automatically only when the site has exactly one. With
                     // none, the list shows every asset so one can still be chosen.
-                    equips = Equipments.FindBy(Constants.EquipmentFields.CustomerSite, CustID);
+                    equips = Equipments.FindBy(Constants.EquipmentFields.CustomerID, CustID);
                     if (equips.Count == 1)
                         Equipment = equips[0];
 
@@ -301,7 +301,7 @@ namespace NorlaVio.UserInterface
                     if (cust != null)
                         xcbCustomer.EditValue = cust.ID;
                     chkSM.Checked = true;
-                    var parts = EquipmentServiceStockItems.FindBy(Constants.EquipmentServiceStockItemFields.EquipmentServiceID, equipService.ID);
+                    var parts = EquipmentServiceStockItems.FindBy(Constants.EquipmentServiceStockItemFields.ServiceID, equipService.ID);
                     // Each part adds a "qty x" line. Type, description and price are added only
                     // when the stock item is found, so a missing item leaves just the quantity.
                     if (parts.Count > 0)
@@ -330,7 +330,7 @@ namespace NorlaVio.UserInterface
                             memoSafetyNotes.Text = es.ServiceName + Environment.NewLine + es.ServiceDetails.Trim();
                             if(es.PartsRequired)
                             {
-                                var esParts = EquipmentServiceStockItems.FindBy(Constants.EquipmentServiceStockItemFields.EquipmentServiceID, es.ID);
+                                var esParts = EquipmentServiceStockItems.FindBy(Constants.EquipmentServiceStockItemFields.ServiceID, es.ID);
                                 if(esParts.Count > 0)
                                 {
                                     memoSafetyNotes.Text += String.Format("{0} *** Parts Required ***{0}", Environment.NewLine);
@@ -372,7 +372,7 @@ namespace NorlaVio.UserInterface
                 {
                     // The job address comes from the customer or the asset, as set in job
                     // preferences. Nothing is filled when no asset is known.
-                    if(Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobAddress)) == (Int32) Constants.JobAddress.Customer)
+                    if(Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.FillAddressPriority)) == (Int32) Constants.JobAddress.Customer)
                         FillAddressFromCustomer();
                     else
                         FillAddressFromAsset();
@@ -453,14 +453,14 @@ namespace NorlaVio.UserInterface
                 }
 
                 // Opens the detail tab named in job preferences.
-                String pageName = Job_Prefs.GetField(Constants.Job_PrefFields.StartingDetailTab).ToString();
+                String pageName = Job_Prefs.GetField(Constants.Job_PrefFields.DefaultTab).ToString();
                 xtraTabJobs.SelectedTabPage = GetTabPageByName(pageName);
             }
             // Credit hold is only reported when invoice preferences ask for it. After the warning
             // the method returns, so the parent-job button and BringToFront are skipped.
             if (Client != null)
             {
-                if (Convert.ToBoolean(Invoice_Prefs.GetField(Constants.Invoice_PrefFields.DisplayCreditHold)))
+                if (Convert.ToBoolean(Invoice_Prefs.GetField(Constants.Invoice_PrefFields.EnforceCreditHold)))
                 {
                     if (Client.AccountOnHold)
                     {
@@ -522,7 +522,7 @@ namespace NorlaVio.UserInterface
                 Customer = Customers.FindByID(CustID);
             }
             equips = Equipments.Find();
-            employees = Employees.FindBy(Constants.EmployeeFields.Productive, true);
+            employees = Employees.FindBy(Constants.EmployeeFields.Active, true);
             stockItems = StockItems.Find();
             // Runs on every load, after the branch above, so bsParts always shows the parts for
             // Job.ID.
@@ -592,7 +592,7 @@ namespace NorlaVio.UserInterface
             {
                 BaseJob baseJob = new BaseJob();
 
-                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobViewer)))
+                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
                     case (Int32)Constants.JobForms.Job1:
                         baseJob = new CRUD1Job(0);
@@ -682,7 +682,7 @@ namespace NorlaVio.UserInterface
             Jobs.Save(ref job);
             BaseJob baseJob = new BaseJob();
 
-            switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobViewer)))
+            switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
             {
                 case (Int32)Constants.JobForms.Job1:
                     baseJob = new CRUD1Job(job.ID);

@@ -380,7 +380,7 @@ namespace NorlaVio.UserInterface
 
             // When this preference is on, a blank customer is filled with the first customer found
             // instead of blocking the save.
-            bool blSetDefaultCustomer = Convert.ToBoolean(BusinessLogicLayer.Equipment_Prefs.GetField(NorlaVio.BusinessEntities.Constants.Equipment_PrefFields.Setto1stcustomeronlist));
+            bool blSetDefaultCustomer = Convert.ToBoolean(BusinessLogicLayer.Equipment_Prefs.GetField(NorlaVio.BusinessEntities.Constants.Equipment_PrefFields.SingleCustomer));
 
             if (blSetDefaultCustomer)
             {
@@ -592,7 +592,7 @@ namespace NorlaVio.UserInterface
 
                 // Checking for out-of-stock parts happens only after the job is saved and locked,
                 // so intID is the saved job's ID when purchase orders are raised.
-                if (Convert.ToBoolean(BusinessLogicLayer.Job_Prefs.GetField(NorlaVio.BusinessEntities.Constants.Job_PrefFields.PromptOutOfStock)))
+                if (Convert.ToBoolean(BusinessLogicLayer.Job_Prefs.GetField(NorlaVio.BusinessEntities.Constants.Job_PrefFields.CheckPartStocks)))
                 {
                     // First we have to determine whether any items are out of stock and actually in stock
                     List<BusinessEntities.StockItem> outofStock = new List<BusinessEntities.StockItem>();

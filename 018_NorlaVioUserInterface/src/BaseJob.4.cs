@@ -308,7 +308,7 @@ namespace NorlaVio.UserInterface
                 BaseJob job = new BaseJob();
                 // The screen preference chooses which job form opens the parent job. Values other
                 // than 1 to 5 leave the plain BaseJob created above.
-                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.Screen)))
+                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
                     case 1: job = new CRUD1Job(Convert.ToInt32(xcbParents.EditValue)); break;
                     case 2: job = new CRUD2Job(Convert.ToInt32(xcbParents.EditValue)); break;
@@ -364,12 +364,12 @@ namespace NorlaVio.UserInterface
         private void CreateDocs()
         {
             string strNewPath = string.Empty;
-            List<DocType> dts = DocTypes.FindBy(Constants.DocTypeFields.Name, "Template");
+            List<DocType> dts = DocTypes.FindBy(Constants.DocTypeFields.Description, "Template");
             // This expects at least one document type named "Template". If the list is empty,
             // indexing it throws.
             int nId = dts[0].ID;
 
-            List<NorlaVio.BusinessEntities.DocManagement> docs = NorlaVio.BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.DocTypeID, "=", nId,
+            List<NorlaVio.BusinessEntities.DocManagement> docs = NorlaVio.BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.DocType, "=", nId,
                 Constants.DocManagementFields.JobTypeID, "=", Job.JobType);
 
             if (docs.Count > 0)
@@ -399,7 +399,7 @@ namespace NorlaVio.UserInterface
                             document.ReplaceText("[Supervisor]", Supervisor.AKA);
                             document.ReplaceText("[JobDescription]", Job.Descrip);
                             document.ReplaceText("[JobDate]", Job.DueDate.ToShortDateString());
-                            document.ReplaceText("[JobType]", Convert.ToString(JobTypes.GetField(Job.JobType, Constants.JobTypeFields.Name)));
+                            document.ReplaceText("[JobType]", Convert.ToString(JobTypes.GetField(Job.JobType, Constants.JobTypeFields.Description)));
                             document.ReplaceText("[ComAct]", "Work, Health & Safety Act, 2011");
                             document.ReplaceText("[ComRegs]", "Work, Health & Safety Regulations, 2011");
                             document.ReplaceText("[Standard]", "AS/NZ 4801:2001 Occupational Health and Safety Management Standard");
@@ -429,7 +429,7 @@ namespace NorlaVio.UserInterface
 
                             // The local file is deleted when the KeepLocal preference is true. The
                             // stored blob remains the copy.
-                            if (Convert.ToBoolean(Doc_Prefs.GetField(Constants.Doc_PrefsFields.KeepLocal)))
+                            if (Convert.ToBoolean(Doc_Prefs.GetField(Constants.Doc_PrefsFields.DeleteFileFromFolder)))
                             {
                                 File.Delete(strNewPath);
                                 Utils.UpdateAudit(string.Format("DELETED file {0} from folder", strNewPath));
@@ -556,7 +556,7 @@ namespace NorlaVio.UserInterface
                 // the catch block and nothing is recorded.
                 NorlaVio.BusinessLogicLayer.Notifications.SendEmail(email, subject, null);
 
-                NorlaVio.BusinessLogicLayer.ActivityTypes.FindBy(NorlaVio.BusinessEntities.Constants.ActivityTypeFields.TypeName, "EMAIL");
+                NorlaVio.BusinessLogicLayer.ActivityTypes.FindBy(NorlaVio.BusinessEntities.Constants.ActivityTypeFields.Description, "EMAIL");
                 UpdateActivity(true, "Sent email to " + name);
                 this.Cursor = Cursors.Default;
                 XtraMessageBox.Show("Your message was sent successfully.", "Message Sent", MessageBoxButtons.OK, MessageBoxIcon.Asterisk);

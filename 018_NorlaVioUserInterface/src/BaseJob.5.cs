@@ -483,24 +483,24 @@ namespace NorlaVio.UserInterface
                 // job type object, the form name is read from the AIForm1 column of the job type
                 // combo.
                 if (string.IsNullOrWhiteSpace(jobType.AIForm1))
-                    aiFormName = Convert.ToString(JalnoLor_Sys.GetField(JalnoLor_SyFields.AIForm1Name));   //get the required form
+                    aiFormName = Convert.ToString(JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormName));   //get the required form
                 else aiFormName = jobType.AIForm1;
             }
             else aiFormName = xcbJobType.GetColumnValue("AIForm1").ToString();
 
             // The folder and the file name are joined directly, so the folder setting has to end
             // with a path separator.
-            if (!File.Exists(JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormsFolder).ToString() + aiFormName))
+            if (!File.Exists(JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormPath).ToString() + aiFormName))
             {
-                XtraMessageBox.Show("The JalnoLor form linked to this job type could not be found" + Environment.NewLine + JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormsFolder).ToString() + aiFormName, "Small problem");
+                XtraMessageBox.Show("The JalnoLor form linked to this job type could not be found" + Environment.NewLine + JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormPath).ToString() + aiFormName, "Small problem");
                 return;
             }
-            AI.LoadForm((JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormsFolder)).ToString() + aiFormName, "");  // folder and then form
+            AI.LoadForm((JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormPath)).ToString() + aiFormName, "");  // folder and then form
 
-            if (Convert.ToBoolean(JobTypes.GetField(jobType.ID, JobTypeFields.ShowPreStartIssues)))
+            if (Convert.ToBoolean(JobTypes.GetField(jobType.ID, JobTypeFields.FillAIFormWithInspectionIssues)))
             {
                 int nEquipType = Convert.ToInt32(xcbEquipType.EditValue);
-                List<PreStartIssue> issues = PreStartIssues.FindBy(PreStartIssueFields.EquipType, "=", nEquipType, PreStartIssueFields.IsActive, "=", true);
+                List<PreStartIssue> issues = PreStartIssues.FindBy(PreStartIssueFields.AssetTypeID, "=", nEquipType, PreStartIssueFields.Active, "=", true);
 
                 if (issues.Count > 0)
                 {
@@ -603,7 +603,7 @@ namespace NorlaVio.UserInterface
             AI.SetElementValue("HQEmail", GlobalVars.aiHQEmail);
             AI.SetElementValue("TechEmail", Tech1.Email);
             AI.SetElementValue("formType", xcbJobType.Text.Trim());
-            AI.SetElementValue("formFolder", JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormsFolder).ToString());
+            AI.SetElementValue("formFolder", JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormPath).ToString());
 
             // The form name is stored without its extension, for example "Service.aif" becomes
             // "Service". This needs the name to contain a dot.
@@ -709,7 +709,7 @@ namespace NorlaVio.UserInterface
                 // automatically. When there are no matches, the list falls back to all equipment.
                 if (Equipment == null)
                 {
-                    equips = Equipments.FindBy(EquipmentFields.CustID, CustID);
+                    equips = Equipments.FindBy(EquipmentFields.CustomerID, CustID);
                     if (equips.Count == 1)
                     {
                         Equipment = equips[0];

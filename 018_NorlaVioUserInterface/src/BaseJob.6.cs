@@ -103,7 +103,7 @@ namespace NorlaVio.UserInterface
         {
             List<PreStart> preStarts = new List<PreStart>();
             bool hasIssues = false;
-            preStarts = PreStarts.FindBy(PreStartFields.EquipID, Equipment.ID, PreStartFields.IsSynched, 0);
+            preStarts = PreStarts.FindBy(PreStartFields.EquipmentID, Equipment.ID);
             if (preStarts.Count > 0)
             {
                 int k;
@@ -156,7 +156,7 @@ namespace NorlaVio.UserInterface
         private void AddIssuesToJob()
         {
             List<PreStart> preStarts = new List<PreStart>();
-            preStarts = PreStarts.FindBy(PreStartFields.EquipID, Equipment.ID, PreStartFields.IsSynched, 0);
+            preStarts = PreStarts.FindBy(PreStartFields.EquipmentID, Equipment.ID);
             foreach (PreStart preStart in preStarts)
             {
                 if (string.IsNullOrWhiteSpace(memoSafetyNotes.Text))
@@ -177,7 +177,7 @@ namespace NorlaVio.UserInterface
         {
             // With the Arrow link enabled, parts are handled through the van parts file, so only
             // the button is toggled. Otherwise the parts tab itself is shown or hidden.
-            if (Convert.ToBoolean(Account_Prefs.GetField(Account_PrefsFields.HasArrowLink)))
+            if (Convert.ToBoolean(Account_Prefs.GetField(Account_PrefsFields.UseArrow)))
             {
                 if (chkParts.CheckState == CheckState.Checked )
                 {
@@ -301,7 +301,7 @@ namespace NorlaVio.UserInterface
         }
         protected void btnParts_Click(object sender, EventArgs e)
         {
-            if (Convert.ToBoolean(Account_Prefs.GetField(Account_PrefsFields.HasArrowLink)))
+            if (Convert.ToBoolean(Account_Prefs.GetField(Account_PrefsFields.UseArrow)))
             {
                 if (xcbAllocated.Text.Trim() == String.Empty)
                 {
@@ -312,15 +312,15 @@ namespace NorlaVio.UserInterface
                 List<NorlaVio.BusinessEntities.Vehicle> vehs = new List<NorlaVio.BusinessEntities.Vehicle>();
                 // Only the first vehicle linked to the allocated technician is used for the van
                 // file.
-                vehs = NorlaVio.BusinessLogicLayer.Vehicles.FindBy(VehicleFields.EmployeeID, Tech1.ID);
+                vehs = NorlaVio.BusinessLogicLayer.Vehicles.FindBy(VehicleFields.EmpID, Tech1.ID);
                 if (vehs.Count > 0)
                 {
                     NorlaVio.BusinessEntities.Vehicle veh = vehs[0];
                     // The file sits in the SQL path and is overwritten on each run. Its lines have
                     // the form alpha+filler,code, one per van location that has a matching stock
                     // master record.
-                    vanFileName = NorlaVio.BusinessLogicLayer.JalnoLor_Sys.GetField(JalnoLor_SyFields.SQLPath).ToString() + "ArrowParts.csv";
-                    List<LOCMAST> lcms = LOCMASTs.FindBy(Arrow.BusinessEntities.Constants.LOCMASTFields.LOCN_ACRONYM, veh.VehicleID);
+                    vanFileName = NorlaVio.BusinessLogicLayer.JalnoLor_Sys.GetField(JalnoLor_SyFields.AIDataPath).ToString() + "ArrowParts.csv";
+                    List<LOCMAST> lcms = LOCMASTs.FindBy(Arrow.BusinessEntities.Constants.LOCMASTFields.STOCK_LOCATION, veh.VehicleID);
                     if (lcms.Count > 0)
                     {
                         StreamWriter sw = new StreamWriter(vanFileName);
@@ -521,7 +521,7 @@ namespace NorlaVio.UserInterface
                     }
                     // Certification checks run only for the two tech roles, and only when the
                     // certification preference is on.
-                    if (xcb.Contains("Tech") && Convert.ToBoolean(Equipment_Prefs.GetField(Equipment_PrefFields.UseCertification)))
+                    if (xcb.Contains("Tech") && Convert.ToBoolean(Equipment_Prefs.GetField(Equipment_PrefFields.EnforceCertification)))
                     {
                         CheckCertifications(employee);
                     }
@@ -547,7 +547,7 @@ namespace NorlaVio.UserInterface
             if (!string.IsNullOrWhiteSpace(xcbJobType.Text))
             {
                 int xcat = Convert.ToInt32(xcbJobType.EditValue);
-                jobCategories = JobCategorys.FindBy(JobCategoryFields.JobTypeID, xcat);
+                jobCategories = JobCategorys.FindBy(JobCategoryFields.JobType, xcat);
                 // Falls back to all categories when the job type has none of its own, so the list
                 // is never left empty.
                 if (jobCategories.Count <= 0)
@@ -574,7 +574,7 @@ namespace NorlaVio.UserInterface
                                 // a CRUDLevel outside 1 to 5, the plain BaseJob is shown instead.
                                 BaseJob X;
                                 X = new BaseJob();
-                                switch  (Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.CRUDLevel)))
+                                switch  (Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.JobForm)))
                                 {
                                     case 1 :
                                         X = new CRUD1Job (0);
@@ -610,7 +610,7 @@ namespace NorlaVio.UserInterface
                                 {
                                     // Only the most recent service record for the job, the last in
                                     // the list, supplies the parts.
-                                    List<EquipmentServiceStockItem> lstEquipServStockitms = EquipmentServiceStockItems.FindBy(EquipmentServiceStockItemFields.EquipServID, lstEqServices[lstEqServices.Count - 1].ID);
+                                    List<EquipmentServiceStockItem> lstEquipServStockitms = EquipmentServiceStockItems.FindBy(EquipmentServiceStockItemFields.ServiceID, lstEqServices[lstEqServices.Count - 1].ID);
                                     foreach (EquipmentServiceStockItem serviceItem in lstEquipServStockitms)
                                     {
                                         AddPartToJob(serviceItem);
@@ -642,7 +642,7 @@ namespace NorlaVio.UserInterface
             // empty equipment selection converts to 0 and skips every alert.
             if ((tech.ID > 0) && (eqID > 0))
             {
-                List<Certification> certs = Certifications.FindBy(CertificationFields.EmployeeID, "=", tech.ID, CertificationFields.EquipID, "=", eqID);
+                List<Certification> certs = Certifications.FindBy(CertificationFields.EmployeeID, "=", tech.ID, CertificationFields.AssetID, "=", eqID);
                 if (certs.Count > 0)
                 {
                     certed = true; 
@@ -696,7 +696,7 @@ namespace NorlaVio.UserInterface
                             // UseCertification must already be true for this method to be reached
                             // from GetEmployeeDetails, so on that path the Notifications route is
                             // the one taken.
-                            if (Convert.ToBoolean(Equipment_Prefs.GetField(Equipment_PrefFields.UseCertification)))
+                            if (Convert.ToBoolean(Equipment_Prefs.GetField(Equipment_PrefFields.EnforceCertification)))
                             {
                                 Notifications.SendEmail(message, subject, null);
                             }
@@ -723,7 +723,7 @@ namespace NorlaVio.UserInterface
                         string subject = "Employee NOT certified for machine";
                         string words = "Employee NOT certified for machine - " + _emp.AKA + " has submitted an inspection form for equipment " + _equipment.PlantID + " " + _equipment.Descrip + "." + Environment.NewLine + "There is no record of a certification for " + _emp.AKA+ "on this equipment.";
                         message.Message = subject+ Environment.NewLine + words;
-                        if (Convert.ToBoolean(Equipment_Prefs.GetField(Equipment_PrefFields.UseCertification)))
+                        if (Convert.ToBoolean(Equipment_Prefs.GetField(Equipment_PrefFields.EnforceCertification)))
                         {
                             Notifications.SendEmail(message, subject, null);
                         }

@@ -41,7 +41,7 @@ namespace NorlaVio.UserInterface
                     docs = NorlaVio.BusinessLogicLayer.DocManagement.ShortFindBy(
                     DocManagementFields.JobID, "=", Job.ID,
                     "OR",
-                    DocManagementFields.SerialNum, "=", Job.SerialNum);
+                    DocManagementFields.EquipID, "=", Job.SerialNum);
                 }
                 else
                 {
@@ -87,7 +87,7 @@ namespace NorlaVio.UserInterface
         {
             if (!boolInvoices)
             {
-                invoices = InvoiceHeaders.FindBy(InvoiceHeaderFields.JobID, Job.ID);
+                invoices = InvoiceHeaders.FindBy(InvoiceHeaderFields.MasterJobNum, Job.ID);
                 this.bsInvoices.DataSource = invoices;
                 boolInvoices = true;
             }

@@ -62,9 +62,9 @@ namespace NorlaVio.UserInterface
             {
                 // When private layouts are allowed, only this user's layouts for this form are
                 // offered. Otherwise every user's layouts for the form are offered.
-                if(Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UsersCanSavePrivateLayouts)))
+                if(Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                 {
-                    layouts = Layouts.FindBy(Constants.LayoutFields.LayoutName,"=",this.Name.ToUpper(),Constants.LayoutFields.UserID,"=",GlobalVars.gintUserID);
+                    layouts = Layouts.FindBy(Constants.LayoutFields.LayoutName,"=",this.Name.ToUpper(),Constants.LayoutFields.EmpID,"=",GlobalVars.gintUserID);
                 }
                 else
                 {
@@ -204,7 +204,7 @@ namespace NorlaVio.UserInterface
         {
             if (this.fromProjects)
             {
-                assets = Equipments.FindBy(Constants.EquipmentFields.CanManage, true);
+                assets = Equipments.FindBy(Constants.EquipmentFields.Active, true);
             }
             else
             {
@@ -258,7 +258,7 @@ namespace NorlaVio.UserInterface
                     // With no focused row, the cell value is null and Convert.ToInt32 gives 0.
                     int id = Convert.ToInt32(this.gvw.GetFocusedRowCellValue("ID"));
                     //Check if any inspection forms exist
-                    List<PreStart> preStarts = PreStarts.FindBy(Constants.PreStartFields.EquipID, id);
+                    List<PreStart> preStarts = PreStarts.FindBy(Constants.PreStartFields.EquipmentID, id);
                     if (preStarts.Count <= 0)
                     {
                         List<ProjectEquipment> pes = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.EquipID, id);
@@ -364,9 +364,9 @@ namespace NorlaVio.UserInterface
                 if (FormUtils.SaveLayout(layout, this.xdg, this.Name, this.Width, this.Height, this.Left, this.Top, 
                     true,this.barReturnRefresh.EditValue))
                 {
-                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UsersCanSavePrivateLayouts)))
+                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                     {
-                        layouts = Layouts.FindBy(Constants.LayoutFields.LayoutName, "=", this.Name.ToUpper(), Constants.LayoutFields.UserID, "=", GlobalVars.gintUserID);
+                        layouts = Layouts.FindBy(Constants.LayoutFields.LayoutName, "=", this.Name.ToUpper(), Constants.LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                     }
                     else
                     {

@@ -68,16 +68,16 @@ namespace NorlaVio.UserInterface
         {
             if ((GlobalVars.gboolSaveLayouts))
             {
-                if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.UseUserLayout)))
+                if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.UserLayouts)))
                 {
                     // When UseUserLayout is set, only layouts saved by the current user for this
                     // form are offered. Otherwise every user's layouts for the form are offered.
                     // The form name is upper-cased to match how layouts are looked up here.
-                    layouts =  Layouts.FindBy(LayoutFields.FormName, "=", Name.ToUpper(),LayoutFields.UserID,"=",GlobalVars.gintUserID);
+                    layouts =  Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper(),LayoutFields.EmpID,"=",GlobalVars.gintUserID);
                 }
                 else
                 {
-                    layouts =  Layouts.FindBy(LayoutFields.FormName, "=", Name.ToUpper());
+                    layouts =  Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper());
                 }
                 bsLayouts.DataSource = layouts;
                 barFilterMgr.DataSource = bsLayouts;
@@ -125,7 +125,7 @@ namespace NorlaVio.UserInterface
             if(poID == 0)
                 DocManagements = BusinessLogicLayer.DocManagement.FindSome();
             else
-                DocManagements = BusinessLogicLayer.DocManagement.FindBy(DocManagementFields.POID, poID);
+                DocManagements = BusinessLogicLayer.DocManagement.FindBy(DocManagementFields.PurchaseOrderID, poID);
 
             docTypes = DocTypes.Find();
             employees = Employees.Find();
@@ -370,12 +370,12 @@ namespace NorlaVio.UserInterface
                 string layoutName = (sender as LookUpEdit).Text;
                 if (FormUtils.SaveLayout(layoutName, xdg, Name, Width, Height, Location.X, Location.Y, true, true))
                 {
-                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.UseUserLayout)))
+                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.UserLayouts)))
                     {
-                        layouts = Layouts.FindBy(LayoutFields.FormName, "=", Name.ToUpper(), LayoutFields.UserID, "=", GlobalVars.gintUserID);
+                        layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper(), LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                         return;
                     }
-                    layouts = Layouts.FindBy(LayoutFields.FormName, "=", Name.ToUpper());
+                    layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper());
                 }
             }
         }

@@ -94,13 +94,13 @@ namespace NorlaVio.UserInterface
             // Manager stays empty.
             if (GlobalVars.gboolSaveLayouts)
             {
-                if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.SHAREUSERFILTERS)))
+                if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                 {
-                    this.layouts = Layouts.FindBy(Constants.LayoutFields.ScreenName, "=", base.Name.ToUpper(), Constants.LayoutFields.CreatedBy, "=", GlobalVars.gintUserID);
+                    this.layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", base.Name.ToUpper(), Constants.LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                 }
                 else
                 {
-                    this.layouts = Layouts.FindBy(Constants.LayoutFields.ScreenName, "=", base.Name.ToUpper());
+                    this.layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", base.Name.ToUpper());
                 }
                 this.bsLayouts.DataSource = this.layouts;
                 ((RepositoryItemLookUpEditBase) this.barFilterMgr).DataSource = this.bsLayouts;
@@ -207,13 +207,13 @@ namespace NorlaVio.UserInterface
                 // The form's size and position are saved together with the grid layout.
                 if (FormUtils.SaveLayout(text, this.xdg, base.Name, base.Width, base.Height, base.Location.X, base.Location.Y, true, true))
                 {
-                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.SHAREUSERFILTERS)))
+                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                     {
-                        this.layouts = Layouts.FindBy(Constants.LayoutFields.ScreenName, "=", base.Name.ToUpper(), Constants.LayoutFields.CreatedBy, "=", GlobalVars.gintUserID);
+                        this.layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", base.Name.ToUpper(), Constants.LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                     }
                     else
                     {
-                        this.layouts = Layouts.FindBy(Constants.LayoutFields.ScreenName, "=", base.Name.ToUpper());
+                        this.layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", base.Name.ToUpper());
                     }
                 }
             }

@@ -34,7 +34,7 @@ namespace NorlaVio.UserInterface
                 {
                     // Layouts are looked up by the upper-cased form name, the same key used as
                     // LayoutType when one is saved.
-                    List<Layout> layouts = Layouts.FindBy(Constants.LayoutFields.SCREEN, this.Name.ToUpper());
+                    List<Layout> layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, this.Name.ToUpper());
                     this.bsLayouts.DataSource = layouts;
                     this.barFilterMgr.DataSource = this.bsLayouts;
 

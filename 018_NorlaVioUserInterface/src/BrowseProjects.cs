@@ -39,13 +39,13 @@ namespace NorlaVio.UserInterface
                 // When per-user layouts are on, only layouts this user saved for this window are
                 // listed; when off, every user's layouts for the window are listed. Window names
                 // are matched in upper case.
-                if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.SaveUserLayouts)) == true)//do user layouts
+                if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.SaveLayouts)) == true)//do user layouts
                 {
-                    layouts = Layouts.FindBy(LayoutFields.WindowName, "=", this.Name.ToUpper(), LayoutFields.UserID, "=", GlobalVars.gintUserID);
+                    layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", this.Name.ToUpper(), LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                 }
                 else
                 {
-                    layouts = Layouts.FindBy(LayoutFields.WindowName, "=", this.Name.ToUpper());
+                    layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", this.Name.ToUpper());
                 }
                 bsLayouts.DataSource = layouts;
                 barFilterMgr.DataSource = bsLayouts;
@@ -308,13 +308,13 @@ namespace NorlaVio.UserInterface
                 // can be picked straight away.
                 if(FormUtils.SaveLayout(syear,xdg,this.Name, this.Width,this.Height,this.Location.X,this.Location.Y,true,true))
                 {
-                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.SaveUserLayouts)) == true)//do user layouts
+                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.SaveLayouts)) == true)//do user layouts
                     {
-                        layouts = Layouts.FindBy(LayoutFields.WindowName, "=", this.Name.ToUpper(), LayoutFields.UserID, "=", GlobalVars.gintUserID);
+                        layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", this.Name.ToUpper(), LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                     }
                     else
                     {
-                        layouts = Layouts.FindBy(LayoutFields.WindowName, "=", this.Name.ToUpper());
+                        layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", this.Name.ToUpper());
                     }
                 }
             }

@@ -58,7 +58,7 @@ namespace NorlaVio.UserInterface
             List<Roster> rosters = new List<Roster>();
             // Only rosters on legislated shifts are offered. Names are gathered across all such
             // shifts with duplicates removed.
-            List<Shift> shifts = BLL.Shifts.FindBy(Constants.ShiftFields.Legislated, true);
+            List<Shift> shifts = BLL.Shifts.FindBy(Constants.ShiftFields.OnRoster, true);
             foreach (Shift s in shifts)
             {
                 List<Roster> resultList = BLL.Rosters.FindBy(Constants.RosterFields.ShiftID, s.ID);
@@ -265,7 +265,7 @@ namespace NorlaVio.UserInterface
                         // field. RosterName is only set when the user picks a roster, so it must
                         // be chosen before notices are sent.
                         bookings = BLL.ATMBookings.FindBy(Constants.ATMBookingFields.EmployeeID, "=", er.EmployeeID,
-                            Constants.ATMBookingFields.RosterName, "=", RosterName,
+                            Constants.ATMBookingFields.Roster, "=", RosterName,
                             Constants.ATMBookingFields.Type, "=", "Accommodation");
                         if (bookings.Count > 0)
                         {
@@ -449,7 +449,7 @@ namespace NorlaVio.UserInterface
                     if (er.TravelBookingID > 0)
                     {
                         bookings = BLL.ATMBookings.FindBy(Constants.ATMBookingFields.EmployeeID, "=", er.EmployeeID,
-                            Constants.ATMBookingFields.RosterName, "=", RosterName,
+                            Constants.ATMBookingFields.Roster, "=", RosterName,
                             Constants.ATMBookingFields.Type, "=", "Travel");
                         if (bookings.Count > 0)
                         {
@@ -569,7 +569,7 @@ namespace NorlaVio.UserInterface
                     if (er.MealsBookingID > 0)
                     {
                         bookings = BLL.ATMBookings.FindBy(Constants.ATMBookingFields.EmployeeID, "=", er.EmployeeID,
-                            Constants.ATMBookingFields.RosterName, "=", RosterName,
+                            Constants.ATMBookingFields.Roster, "=", RosterName,
                             Constants.ATMBookingFields.Type, "=", "Meals");
                         if (bookings.Count > 0)
                         {

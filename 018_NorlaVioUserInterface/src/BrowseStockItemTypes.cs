@@ -96,7 +96,7 @@ namespace NorlaVio.UserInterface
             // selected, which raises EditValueChanged and restores it before the data loads.
             if (GlobalVars.gboolSaveLayouts && GlobalVars.gboolSaveLayouts)
             {
-                List<Layout> layouts = BusinessLogicLayer.Layouts.FindBy(LayoutFields.LAYOUT_TYPE, base.Name.ToUpper());
+                List<Layout> layouts = BusinessLogicLayer.Layouts.FindBy(LayoutFields.LayoutType, base.Name.ToUpper());
                 this.bsLayouts.DataSource = layouts;
                 this.barFilterMgr.DataSource = this.bsLayouts;
                 foreach (Layout layout in layouts)

@@ -230,14 +230,14 @@ namespace NorlaVio.UserInterface
             if (GlobalVars.gboolSaveLayouts)
             {
                 //need to check whether to save layout for this user  and load layouts for this user or all users as per Layout  setting
-                var showUserLayout = Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.ShowUserLayoutsOnly));
+                var showUserLayout = Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.UserLayouts));
                 if (showUserLayout)
                 {
-                    layouts = Layouts.FindBy(LayoutFields.FormName, "=", Name.ToUpper(), LayoutFields.UserID, "=", GlobalVars.gintUserID);
+                    layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper(), LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                 }
                 else
                 {
-                    layouts = Layouts.FindBy(LayoutFields.FormName, "=", Name.ToUpper());
+                    layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper());
                 }
                 bsLayouts.DataSource = layouts;
                 barFilterMgr.DataSource = bsLayouts;
@@ -910,14 +910,14 @@ namespace NorlaVio.UserInterface
                 if (FormUtils.SaveLayout(layoutName, xdg, Name, Width, Height, Location.X, Location.Y) == true)
                 {
                     //need to check whether to save layout for this user  and load layouts for this user or all users as per Layout  setting
-                    var showUserLayout = Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.ShowUserLayoutsOnly));
+                    var showUserLayout = Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.UserLayouts));
                     if (showUserLayout)
                     {
-                        layouts = Layouts.FindBy(LayoutFields.FormName, "=", Name.ToUpper(), LayoutFields.UserID, "=", GlobalVars.gintUserID);
+                        layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper(), LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                     }
                     else
                     {
-                        layouts = Layouts.FindBy(LayoutFields.FormName, "=", Name.ToUpper());
+                        layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper());
                     }
 
                 }

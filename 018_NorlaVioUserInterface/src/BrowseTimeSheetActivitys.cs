@@ -96,7 +96,7 @@ namespace NorlaVio.UserInterface
         {
             if (GlobalVars.gboolSaveLayouts == true && GlobalVars.gboolSaveLayouts == true)
             {
-                layouts = Layouts.FindBy(Constants.LayoutFields.FormName, this.Name.ToUpper());
+                layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, this.Name.ToUpper());
                 bsLayouts.DataSource = layouts;
                 this.barFilterMgr.DataSource = bsLayouts;
                 foreach (Layout layout in layouts)
@@ -261,12 +261,12 @@ namespace NorlaVio.UserInterface
                 {
                     // After a save, the layout list is queried again. When the IsLayoutPublic
                     // preference is true, the query is also restricted to the current user.
-                    if(Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.IsLayoutPublic)))
-                        this.layouts = Layouts.FindBy(Constants.LayoutFields.FormName,
-                        "=", this.Name.ToUpper(), Constants.LayoutFields.UserID,
+                    if(Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
+                        this.layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType,
+                        "=", this.Name.ToUpper(), Constants.LayoutFields.EmpID,
                         "=", GlobalVars.gintUserID);
                     else
-                        this.layouts = Layouts.FindBy(Constants.LayoutFields.FormName,
+                        this.layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType,
                         "=", this.Name.ToUpper());
                 }
             }

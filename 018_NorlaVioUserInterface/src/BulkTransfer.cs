@@ -104,7 +104,7 @@ namespace NorlaVio.UserInterface
         {
             // Convert.ToInt32 turns a null EditValue into 0, so a cleared picker queries location
             // ID 0.
-            toStockItems = StockItems.FindBy(Constants.StockItemFields.StockLocationID, Convert.ToInt32(xcbToLocation.EditValue));
+            toStockItems = StockItems.FindBy(Constants.StockItemFields.StockLocation, Convert.ToInt32(xcbToLocation.EditValue));
             bsToStockItems.DataSource = toStockItems;
         }
     }

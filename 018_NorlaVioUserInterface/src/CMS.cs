@@ -195,7 +195,7 @@ namespace NorlaVio.UserInterface
             }
             else
             {
-                projectEquips = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.ProjID,Project.ID);
+                projectEquips = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.ProjectID,Project.ID);
             }
 
 
@@ -368,7 +368,7 @@ namespace NorlaVio.UserInterface
 
             // Each certification returned here becomes one heading from column G onward, while
             // data rows fill only columns A to F.
-            List<Certification> certs = Certifications.FindBy(Constants.CertificationFields.CertType, "<", "0");
+            List<Certification> certs = Certifications.FindBy(Constants.CertificationFields.TypeID, "<", "0");
             foreach (Certification cert in certs)
             {
                 xlsheet.Cells[2, nCol] = cert.CertifName;
@@ -382,7 +382,7 @@ namespace NorlaVio.UserInterface
             }
             else
             {
-                projectEquips = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.ProjID, "=", Project.ID);
+                projectEquips = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.ProjectID, "=", Project.ID);
 
             }
 
@@ -532,7 +532,7 @@ namespace NorlaVio.UserInterface
             }
             else
             {
-                projectEquips = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.ProjID, "=", Project.ID);
+                projectEquips = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.ProjectID, "=", Project.ID);
 
             }
 

@@ -331,7 +331,7 @@ namespace NorlaVio.UserInterface
 
             // A crew value other than zero takes precedence, and every employee in that crew is
             // rostered. Otherwise only the selected employee is used.
-            emps = (crewNo != 0 ? BusinessLogicLayer.Employees.FindBy(Constants.EmployeeFields.CrewID, crewNo) : BusinessLogicLayer.Employees.FindBy(Constants.EmployeeFields.ID, employeeNo));
+            emps = (crewNo != 0 ? BusinessLogicLayer.Employees.FindBy(Constants.EmployeeFields.Crew, crewNo) : BusinessLogicLayer.Employees.FindBy(Constants.EmployeeFields.ID, employeeNo));
 
             for(var e = 0; e < emps.Count; e++)
             {

@@ -139,8 +139,8 @@ namespace NorlaVio.UserInterface {
 			} else {
 				materials = StockItems.Find();
 			}
-			employees = Employees.FindBy(EmployeeFields.Category, true);
-			projects = Projects.FindBy(ProjectFields.ProjectStatus, "<=", 35);
+			employees = Employees.FindBy(EmployeeFields.Active, true);
+			projects = Projects.FindBy(ProjectFields.Status, "<=", 35);
 			customers = Customers.Find();
 			eStatus = NorlaVio.BusinessLogicLayer.EquipStatus.Find();
 			eTypes = NorlaVio.BusinessLogicLayer.EquipmentTypes.Find();
@@ -189,7 +189,7 @@ namespace NorlaVio.UserInterface {
 			SaveTime();
 			// The configured timesheet layout decides which form opens the new copy. Any value
 			// other than 1 or 2 opens no form.
-			int sID = System.Convert.ToInt32(Operations_Prefs.GetField(Operations_PrefsFields.FormLayoutTimesheet));
+			int sID = System.Convert.ToInt32(Operations_Prefs.GetField(Operations_PrefsFields.TimesheetForm));
 			switch (sID) {
 				case 1:
 					CRUD1Timesheet frmCRUDUser = new CRUD1Timesheet(Timesheet.ID);
@@ -252,12 +252,12 @@ namespace NorlaVio.UserInterface {
 			if (!string.IsNullOrEmpty(rWap.ComplianceEmails.Trim())) {
 
 				//*** Check hours worked versus Shift Hours ***//
-				if (Timesheet.HoursWorked < System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftHrs))) {
+				if (Timesheet.HoursWorked < System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftHours))) {
 					XtraMessageBox.Show("Working hours are less than Shift Hours", "Small problem");
 					//*** Sends email to Manager ***//
 					NorlaVio.BusinessEntities.Notification SMSAlert = new Notification();
-					SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString();
-					SMSAlert.NotificationTo = Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString();
+					SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString();
+					SMSAlert.NotificationTo = Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString();
 					if (!string.IsNullOrEmpty(SMSAlert.NotificationAddress)) {
 						string body = "Working hours did not match Shift Hours";
 						string message = xcbEmployees.Text + " has submitted a timesheet (" + Timesheet.TimeSheetNum + ") that indicates he/she worked less hours than the shift hours.  " + "These details should be reviewed.";
@@ -271,12 +271,12 @@ namespace NorlaVio.UserInterface {
 
 				// Hours above the maximum also exceed the shift hours. For example, with shift 8
 				// and max 12, 13 hours gives both the overtime notice and the maximum warning.
-				if (Timesheet.HoursWorked > System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftHrs))) {
+				if (Timesheet.HoursWorked > System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftHours))) {
 					XtraMessageBox.Show("Working hours are greater than Shift Hours", "Has overtime been approved?");
 					//*** Sends email to Manager ***//
 					NorlaVio.BusinessEntities.Notification SMSAlert = new Notification();
-					SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString();
-					SMSAlert.NotificationTo = Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString();
+					SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString();
+					SMSAlert.NotificationTo = Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString();
 					if (!string.IsNullOrEmpty(SMSAlert.NotificationAddress)) {
 						string body = "Working hours exceeded Shift Hours";
 						string message = xcbEmployees.Text + " has submitted a timesheet (" + Timesheet.TimeSheetNum + ") that indicates he/she worked longer hours than the shift hours.  " + "Overtime rates may apply to the extra time.";
@@ -288,13 +288,13 @@ namespace NorlaVio.UserInterface {
 				}
 
 				//*** Check hours worked versus Maximum Shift Hours ***//
-				if (Timesheet.HoursWorked > System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.MaxShiftHrs))) {
+				if (Timesheet.HoursWorked > System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftMaxHours))) {
 					XtraMessageBox.Show("Working hours are more than the maximum allowed Shift Hours", "WARNING !");
 
 					//*** Sends email to Compliance ***//
 					NorlaVio.BusinessEntities.Notification SMSAlert = new Notification();
-					SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString();
-					SMSAlert.NotificationTo = Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString();
+					SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString();
+					SMSAlert.NotificationTo = Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString();
 					if (!string.IsNullOrEmpty(SMSAlert.NotificationAddress)) {
 						string body = "Maximum working hours exceeded !";
 						string message = xcbEmployees.Text + " has submitted a timesheet (" + Timesheet.TimeSheetNum + ") that indicates he/she exceeded the maximum working hours allowed.  " + "These details should be reviewed.";
@@ -406,10 +406,10 @@ namespace NorlaVio.UserInterface {
 				xcbShifts.EditValue = 1;
 			}
 			//*** Inform user on shift hours problems - No Action ***//
-			if (decTotalHours < System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftHrs))) {
+			if (decTotalHours < System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftHours))) {
 				XtraMessageBox.Show("Hours for this timesheet do not match the total hours for this shift", "Small problem");
 			}
-			if (decTotalHours > System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.MaxShiftHrs))) {
+			if (decTotalHours > System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftMaxHours))) {
 				XtraMessageBox.Show("Hours for this timesheet exceed the total hours allowed for this shift", "Small problem");
 			}
 			// Material is the only mandatory rule here. Choosing a material with a quantity of 0
@@ -482,11 +482,11 @@ namespace NorlaVio.UserInterface {
 						if (jType.Count != 0) {
 							newJob.JobType = jType[0].ID;
 						}
-						List<NorlaVio.BusinessEntities.JobStatuses> jStat = NorlaVio.BusinessLogicLayer.JobStatuses.FindBy(JobStatusesFields.Description, "C");// Completed job status
+						List<NorlaVio.BusinessEntities.JobStatuses> jStat = NorlaVio.BusinessLogicLayer.JobStatuses.FindBy(JobStatusesFields.JobStatus, "C");// Completed job status
 						if (jStat.Count != 0) {
 							newJob.JobStatus = jStat[0].ID;
 						}
-						List<JobResponse> jResp = JobResponses.FindBy(JobResponseFields.Description, "Normal");// Normal job response
+						List<JobResponse> jResp = JobResponses.FindBy(JobResponseFields.ResponseName, "Normal");// Normal job response
 						if (jResp.Count != 0) {
 							newJob.Response = jResp[0].ID;
 						}
@@ -530,7 +530,7 @@ namespace NorlaVio.UserInterface {
 			if (System.Convert.ToInt32(xcbEmployees.EditValue) != 0 && System.Convert.ToInt32(xcbEquipment.EditValue) != 0) {
 				// The query uses EmpID and assetID as captured at the last save or selection, not
 				// values read from the controls at this point.
-				List<Certification> certs = Certifications.FindBy(CertificationFields.EmployeeID, "=", this.EmpID, CertificationFields.EquipID, "=", this.assetID);
+				List<Certification> certs = Certifications.FindBy(CertificationFields.EmployeeID, "=", this.EmpID, CertificationFields.AssetID, "=", this.assetID);
 				if (certs.Count > 0) {
 					boolIsCertified = true;
 					// 99 acts as a sentinel meaning "nothing due soon". It stays 99 when every
@@ -556,13 +556,13 @@ namespace NorlaVio.UserInterface {
 				}
 				if (boolIsCertified) {
 					// Nothing is shown or sent when no manager address is configured.
-					if (daysToExpiry <= 30 && !string.IsNullOrEmpty(Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString())) {
+					if (daysToExpiry <= 30 && !string.IsNullOrEmpty(Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString())) {
 						XtraMessageBox.Show("This employee's certification to use the selected equipment is due for renewal!" + Environment.NewLine + "An email will be sent to the appropriate people", "Small problem");
 						//Get emails for compliance reasons
 						NorlaVio.BusinessEntities.WAP_Sys rWap = NorlaVio.BusinessLogicLayer.WAP_Sys.FindByID(1);
 						Equipment = Equipments.FindByID(System.Convert.ToInt32(xcbEquipment.EditValue));
 						Notification SMSAlert = new Notification();
-						SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString();
+						SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString();
 						string body = "Employee certification due for renewal.";
 						// The date in the message comes from the first certification returned,
 						// which is not necessarily the one closest to expiry.
@@ -581,14 +581,14 @@ namespace NorlaVio.UserInterface {
 						rWap = null;
 					}
 				} else {
-					if (!string.IsNullOrEmpty(Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString())) {
+					if (!string.IsNullOrEmpty(Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString())) {
 						XtraMessageBox.Show("This employee is NOT certified to use the selected equipment!" + Environment.NewLine + "An email will be sent to the appropriate people", "Small problem");
 						//Get emails for compliance reasons
 						NorlaVio.BusinessEntities.WAP_Sys rWap = NorlaVio.BusinessLogicLayer.WAP_Sys.FindByID(1);
 						Equipment = Equipments.FindByID(System.Convert.ToInt32(xcbEquipment.EditValue));
 						//Sends email to Manager
 						Notification SMSAlert = new Notification();
-						SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.ManagersEmail).ToString();
+						SMSAlert.NotificationAddress = Operations_Prefs.GetField(Operations_PrefsFields.TimesheetNotificationEmails).ToString();
 						string body = "Employee NOT certified for machine";
 						string message = xcbEmployees.Text + " has submitted a timesheet that indicates he/she worked with equipment " + Equipment.PlantID + " " + Equipment.Descrip + " while not licensed." + Environment.NewLine + "Please arrange for appropriate training/licensing.";
 						SMSAlert.Message = body + Environment.NewLine + message;
@@ -704,7 +704,7 @@ namespace NorlaVio.UserInterface {
 
 		private void btnFormNum_Click(object sender, EventArgs e) {
 			// Only the first document linked to this timesheet is opened.
-			List<NorlaVio.BusinessEntities.DocManagement> dms = NorlaVio.BusinessLogicLayer.DocManagement.FindBy(DocManagementFields.SourceDocID, Timesheet.ID);
+			List<NorlaVio.BusinessEntities.DocManagement> dms = NorlaVio.BusinessLogicLayer.DocManagement.FindBy(DocManagementFields.TimeSheetID, Timesheet.ID);
 			if (dms.Count > 0) {
 				CRUDDoc uc = new CRUDDoc(dms[0].ID);
 				uc.ShowDialog();
@@ -735,7 +735,7 @@ namespace NorlaVio.UserInterface {
 			// Jobs, projects and materials are gated on the equipment permission.
 			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > 3) {
 				BaseJob baseJob = new BaseJob();
-				int sID = System.Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.FormLayout));
+				int sID = System.Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.JobForm));
 				switch (sID) {
 					case 1:
 						baseJob = new CRUD1Job(System.Convert.ToInt32(xcbJobs.EditValue));

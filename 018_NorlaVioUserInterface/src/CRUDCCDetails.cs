@@ -44,7 +44,7 @@ namespace NorlaVio.UserInterface
         public override void RefreshData()
         {
           CCDetails = BusinessLogicLayer.CCDetails.FindByID(this.intID);
-          customers = BusinessLogicLayer.Customers.FindBy(CustomerFields.Inactive,true);
+          customers = BusinessLogicLayer.Customers.FindBy(CustomerFields.Active,false);
           this.bsCCDetails.DataSource = CCDetails;
           this.bsCustomers.DataSource = customers;
         }

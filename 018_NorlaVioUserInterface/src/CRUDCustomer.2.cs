@@ -293,7 +293,7 @@ namespace NorlaVio.UserInterface
             string URI = string.Empty;
             // The request URI is built only when the preference is on and an address line exists;
             // otherwise URI stays empty and the request below fails into the catch.
-            if (Convert.ToBoolean(Map_Prefs.GetField(Constants.Map_PrefsFields.CalcLatLong)))
+            if (Convert.ToBoolean(Map_Prefs.GetField(Constants.Map_PrefsFields.AutoCalcGeo)))
             {
                 if (!string.IsNullOrWhiteSpace(txtAddr1.Text))
                 {
@@ -373,7 +373,7 @@ namespace NorlaVio.UserInterface
             // latitude is held, so a known position is not replaced.
             if (string.IsNullOrWhiteSpace(txtLat.Text) && boolEditMode)
             {
-                if (Convert.ToBoolean(Map_Prefs.GetField(Constants.Map_PrefsFields.CalcLatLong)))
+                if (Convert.ToBoolean(Map_Prefs.GetField(Constants.Map_PrefsFields.AutoCalcGeo)))
                 {
                     CalcLatLong();
                 }
@@ -384,7 +384,7 @@ namespace NorlaVio.UserInterface
         {
             if (string.IsNullOrWhiteSpace(txtLat.Text) && boolEditMode)
             {
-                if (Convert.ToBoolean(Map_Prefs.GetField(Constants.Map_PrefsFields.CalcLatLong)))
+                if (Convert.ToBoolean(Map_Prefs.GetField(Constants.Map_PrefsFields.AutoCalcGeo)))
                 {
                     CalcLatLong();
                 }
@@ -416,7 +416,7 @@ namespace NorlaVio.UserInterface
                 BaseJob baseJobCustomer = new BaseJob();
                 // The job form type comes from the job preferences, using values 1 to 5. Any other
                 // value shows the plain BaseJob created above.
-                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.TabTypeSelected)))
+                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
                     case 1:
                         baseJobCustomer = new CRUD1Job(this, this.Customer.ID);
@@ -543,7 +543,7 @@ namespace NorlaVio.UserInterface
         {
             if (boolProjects == false)
             {
-                projects = Projects.FindBy(Constants.ProjectFields.CustomerID, this.Customer.ID);
+                projects = Projects.FindBy(Constants.ProjectFields.ClientID, this.Customer.ID);
                 this.bsProjects.DataSource = projects;
                 boolProjects = true;
             }
@@ -564,7 +564,7 @@ namespace NorlaVio.UserInterface
         {
             if (boolInvoices == false)
             {
-            invoices = InvoiceHeaders.FindBy(Constants.InvoiceHeaderFields.CustomerID, this.Customer.ID);
+            invoices = InvoiceHeaders.FindBy(Constants.InvoiceHeaderFields.InvClient, this.Customer.ID);
                 this.bsInvoices.DataSource = invoices;
                 boolInvoices = true;
             }
@@ -573,7 +573,7 @@ namespace NorlaVio.UserInterface
         {
             if (boolPhoneCalls == false)
             {
-                phoneCalls = PhoneCalls.FindBy(Constants.PhoneCallsFields.CustProspID,this.Customer.ID);
+                phoneCalls = PhoneCalls.FindBy(Constants.PhoneCallsFields.CustomerID,this.Customer.ID);
                 this.bsPhoneCalls.DataSource = phoneCalls;
                 boolPhoneCalls = true;
             }
@@ -622,7 +622,7 @@ namespace NorlaVio.UserInterface
             if (!string.IsNullOrWhiteSpace(this.xcbCustType.Text))
             {
                 int intCustType = Convert.ToInt32(this.xcbCustType.EditValue);
-                categories = CustomerCategories.FindBy(Constants.CustomerCategoryFields.CustomerTypeID, intCustType);
+                categories = CustomerCategories.FindBy(Constants.CustomerCategoryFields.CustomerType, intCustType);
                 // When a customer type has no categories of its own, the full category list is
                 // offered instead of an empty one.
                 if (categories.Count <= 0)

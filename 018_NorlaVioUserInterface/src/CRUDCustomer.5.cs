@@ -285,7 +285,7 @@ namespace NorlaVio.UserInterface
             {
                 int intJobRow = Convert.ToInt32(gvwJobs.GetFocusedRowCellValue("ID"));
                 BaseJob job = new BaseJob();
-                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.TabTypeSelected)))
+                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
                     case 1: job = new CRUD1Job(intJobRow); break;
                     case 2: job = new CRUD2Job(intJobRow); break;

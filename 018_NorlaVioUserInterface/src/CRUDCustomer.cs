@@ -565,7 +565,7 @@ namespace NorlaVio.UserInterface
             }
 
             //Set active tabPage to as specified in preferences
-            string p = BusinessLogicLayer.Customer_Prefs.GetField(BusinessEntities.Constants.Customer_PrefsFields.StartupTab).ToString();
+            string p = BusinessLogicLayer.Customer_Prefs.GetField(BusinessEntities.Constants.Customer_PrefsFields.DefaultTab).ToString();
             // The selected page is whatever GetTabPageByName returns for that name. Because this
             // runs last, the earlier steps have already bound every tab's data before it is shown.
             xTabCustomers.SelectedTabPage = UIUtils.GetTabPageByName(xTabCustomers, p);

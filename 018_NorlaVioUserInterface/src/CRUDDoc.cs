@@ -168,7 +168,7 @@ namespace NorlaVio.UserInterface
                 this.Text = Doc.DocTitle;
 				
 				//we are editing an existing doc... if it is a TEMPLATE, show the button to update the template
-                List<BusinessEntities.DocType> lstDocType = BusinessLogicLayer.DocTypes.FindBy(BusinessEntities.Constants.DocTypeFields.DocType, "Template");
+                List<BusinessEntities.DocType> lstDocType = BusinessLogicLayer.DocTypes.FindBy(BusinessEntities.Constants.DocTypeFields.Description, "Template");
                 if (lstDocType.Count > 0)
                 {
                     docType = lstDocType[0];
@@ -193,7 +193,7 @@ namespace NorlaVio.UserInterface
         {
             Doc = BusinessLogicLayer.DocManagement.FindByID(intDocID);
             customers = BusinessLogicLayer.Customers.FindBy(BusinessEntities.Constants.CustomerFields.Active, true);
-            equipment = BusinessLogicLayer.Equipments.FindBy(BusinessEntities.Constants.EquipmentFields.Available, true);
+            equipment = BusinessLogicLayer.Equipments.FindBy(BusinessEntities.Constants.EquipmentFields.Active, true);
             equipTypes = BusinessLogicLayer.EquipmentTypes.Find();
             jobs = BusinessLogicLayer.Jobs.Find();
             jobTypes = BusinessLogicLayer.JobTypes.Find();
@@ -207,7 +207,7 @@ namespace NorlaVio.UserInterface
             purchaseOrders = BusinessLogicLayer.PurchaseOrders.Find();
             msds = BusinessLogicLayer.MSDSRegisters.Find();
             stockItems = BusinessLogicLayer.StockItems.Find();
-            suppliers = BusinessLogicLayer.Suppliers.FindBy(BusinessEntities.Constants.SupplierFields.IsActive, true);
+            suppliers = BusinessLogicLayer.Suppliers.FindBy(BusinessEntities.Constants.SupplierFields.Active, true);
             certifications = BusinessLogicLayer.Certifications.Find();
             SOPs = BusinessLogicLayer.SOPs.Find();
 
@@ -487,7 +487,7 @@ namespace NorlaVio.UserInterface
         // When the document preference for deleting files is on, the file last chosen in the open
         // dialog is removed from its folder after saving. Its bytes remain only in the database
         // copy, if one was stored.
-        if (Convert.ToBoolean(BusinessLogicLayer.Doc_Prefs.GetField(BusinessEntities.Constants.Doc_PrefsFields.DeleteFiles)))
+        if (Convert.ToBoolean(BusinessLogicLayer.Doc_Prefs.GetField(BusinessEntities.Constants.Doc_PrefsFields.DeleteFileFromFolder)))
         {
             File.Delete(ofdDocs.FileName);
             BusinessLogicLayer.Utils.UpdateAudit(String.Format("DELETED file {0} from folder", ofdDocs.FileName));

@@ -89,7 +89,7 @@ namespace NorlaVio.UserInterface
             }
             
             this.xcbOwners.Focus();                                         
-            string pagename = Equipment_Prefs.GetField(Constants.Equipment_PrefFields.DefaultTabName).ToString();
+            string pagename = Equipment_Prefs.GetField(Constants.Equipment_PrefFields.DefaultTab).ToString();
             
             // The audit and the remaining date, hour and kilometre figures only apply to a saved
             // asset. When the preference is on, the next service date is also recalculated.
@@ -101,7 +101,7 @@ namespace NorlaVio.UserInterface
                 GetPriorNotifs();
                 GetRemainingHours();
                 GetRemainingKilometres();
-                if (Convert.ToBoolean(Equipment_Prefs.GetField(Constants.Equipment_PrefFields.AutoCalcServiceDates)))
+                if (Convert.ToBoolean(Equipment_Prefs.GetField(Constants.Equipment_PrefFields.AutomaticUpdates)))
                     SetNextServiceDate();
             }            
 
@@ -192,7 +192,7 @@ namespace NorlaVio.UserInterface
                 if (XtraMessageBox.Show("Are you sure you want to delete this asset?", "Are you sure", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) == DialogResult.Yes)
                 {   
                     //Check to see if this is in any Jobs
-                    List<Job> list = Jobs.FindBy(Constants.JobFields.EquipID, Equipment.ID);
+                    List<Job> list = Jobs.FindBy(Constants.JobFields.SerialNum, Equipment.ID);
                     // When jobs exist, the method returns at once and the form stays open.
                     if (list.Count > 0)
                     {
@@ -201,7 +201,7 @@ namespace NorlaVio.UserInterface
                     }
 
                     //Check to see if this is in any Prestarts too
-                    List<PreStart> prestart_list = PreStarts.FindBy(Constants.PreStartFields.EquipID, Equipment.ID);
+                    List<PreStart> prestart_list = PreStarts.FindBy(Constants.PreStartFields.EquipmentID, Equipment.ID);
                     if (prestart_list.Count > 0)
                     {
                         XtraMessageBox.Show("Inspections exist! You cannot delete this asset", "Invalid Action");
@@ -408,7 +408,7 @@ namespace NorlaVio.UserInterface
             // When service dates are calculated automatically, the next service date, hours and
             // kilometres are never unlocked here. They keep whatever read-only state they already
             // had.
-            if (!Convert.ToBoolean(Equipment_Prefs.GetField(Constants.Equipment_PrefFields.AutoCalcServiceDates)))
+            if (!Convert.ToBoolean(Equipment_Prefs.GetField(Constants.Equipment_PrefFields.AutomaticUpdates)))
             {
                 dteNextService.Properties.ReadOnly = boolLock;
                 spinNextServiceHours.Properties.ReadOnly = boolLock;

@@ -377,7 +377,7 @@ namespace NorlaVio.UserInterface
 
                 // The job form is chosen by preference. A value outside 1 to 5 shows the plain
                 // BaseJob created above.
-                switch (Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.TopLevelForm)))
+                switch (Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.JobForm)))
                 {
                     case 1:
                         jobWindowContainer = new CRUD1Job(iSelectedID);
@@ -475,7 +475,7 @@ namespace NorlaVio.UserInterface
                 var iSelectedID = Convert.ToInt32(gvwTimesheets.GetFocusedRowCellValue("ID"));
 
                 // Any preference value other than 2 falls back to the first timesheet form.
-                switch (Convert.ToInt32(Operations_Prefs.GetField(Operations_PrefsFields.SelectTimesheetForm)))
+                switch (Convert.ToInt32(Operations_Prefs.GetField(Operations_PrefsFields.TimesheetForm)))
                 {
                     case 1:
                         using (CRUD1Timesheet crud1Timesheet = new CRUD1Timesheet(iSelectedID))
@@ -658,7 +658,7 @@ namespace NorlaVio.UserInterface
         {
             // Geocoding on leaving the address box runs only in edit mode and only when the auto
             // lat/long preference is on.
-            if (boolEditMode && Convert.ToBoolean(Map_Prefs.GetField(Map_PrefsFields.AutoGenerateLatLong)))
+            if (boolEditMode && Convert.ToBoolean(Map_Prefs.GetField(Map_PrefsFields.AutoCalcGeo)))
             {
                 CalcLatLong();
             }
@@ -677,7 +677,7 @@ namespace NorlaVio.UserInterface
 
             // Construct the URL path
 
-            if (Convert.ToBoolean(Map_Prefs.GetField(Map_PrefsFields.GoogleMaps)))
+            if (Convert.ToBoolean(Map_Prefs.GetField(Map_PrefsFields.MapProvider)))
             {
                 // Using Google Maps
 

@@ -17,7 +17,7 @@ namespace NorlaVio.UserInterface
             // throws, the flag stays false and the next visit tries again.
             if (!boolServices)
             {
-                services = EquipmentServices.FindBy(Constants.EquipmentServiceFields.EquipmentID, Equipment.ID);
+                services = EquipmentServices.FindBy(Constants.EquipmentServiceFields.EquipID, Equipment.ID);
                 bsServices.DataSource = services;
                 boolServices = true;
 
@@ -69,7 +69,7 @@ namespace NorlaVio.UserInterface
         {
             if (!boolFuel)
             {
-                fuelTrans = VehicleTransactions.FindBy(Constants.VehicleTransactionFields.EquipmentID, Equipment.ID);
+                fuelTrans = VehicleTransactions.FindBy(Constants.VehicleTransactionFields.VehicleID, Equipment.ID);
                 bsFuel.DataSource = fuelTrans;
                 boolFuel = true;
             }
@@ -89,7 +89,7 @@ namespace NorlaVio.UserInterface
 		{
             if (!boolJobs)
             {
-                jobs = Jobs.FindBy(Constants.JobFields.EquipmentID, Equipment.ID);
+                jobs = Jobs.FindBy(Constants.JobFields.SerialNum, Equipment.ID);
                 jobStatus = BusinessLogicLayer.JobStatuses.Find();
                 jobTypes = JobTypes.Find();
 

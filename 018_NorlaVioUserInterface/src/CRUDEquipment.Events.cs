@@ -257,7 +257,7 @@ namespace NorlaVio.UserInterface
             var formAddJob = new BaseJob();
             // The FormType preference picks the job form. Any value outside 1 to 5 shows the plain
             // BaseJob created above.
-            var intFormType = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.FormType));
+            var intFormType = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm));
             switch (intFormType)
             {
                 case 1:
@@ -372,7 +372,7 @@ namespace NorlaVio.UserInterface
             decimal decPartCost = 0.0M;
             // CalcTotals fills both totals through ref, starting from zero.
             Equipments.CalcTotals(Equipment.ID, ref decTotalSales, ref decTotalCost);
-            var theJobs = Jobs.FindBy(Constants.JobFields.EquipmentID, Equipment.ID);
+            var theJobs = Jobs.FindBy(Constants.JobFields.SerialNum, Equipment.ID);
             if (theJobs != null)
             {
                 foreach (Job aJob in theJobs)
@@ -520,7 +520,7 @@ namespace NorlaVio.UserInterface
             if (!string.IsNullOrWhiteSpace(xcbEquipTypes.Text))
             {
                 var intTypeID = Convert.ToInt32(xcbEquipTypes.EditValue);
-                categories = EquipmentCategorys.FindBy(Constants.EquipmentCategoryFields.TypeID, intTypeID);
+                categories = EquipmentCategorys.FindBy(Constants.EquipmentCategoryFields.EquipmentType, intTypeID);
                 // A type with no categories of its own falls back to the full category list.
                 if (categories.Count <= 0)
                 {
@@ -612,7 +612,7 @@ namespace NorlaVio.UserInterface
 		{
 			if (!boolTimesheets)
 			{
-				timesheets = TimeSheets.FindBy(Constants.TimeSheetFields.EquipmentID, Equipment.ID);
+				timesheets = TimeSheets.FindBy(Constants.TimeSheetFields.EquipmentUsedID, Equipment.ID);
 				tsActivities = TimeSheetActivitys.FindBy(Constants.TimeSheetActivityFields.EquipmentID, Equipment.ID);
 				timesheetJobs = Jobs.Find();
 				bsTimesheets.DataSource = timesheets;
@@ -626,7 +626,7 @@ namespace NorlaVio.UserInterface
 		{
 			if (!boolDocs)
 			{
-				docs = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipmentID, intID);
+				docs = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipID, intID);
 				docTypes = DocTypes.Find();
 				docCategories = DocCategorys.Find();
 				bsDocs.DataSource = docs;
@@ -650,7 +650,7 @@ namespace NorlaVio.UserInterface
 		{
 			if (!boolCerts)
 			{
-				certifications = Certifications.FindBy(Constants.CertificationFields.EquipmentID, Equipment.ID);
+				certifications = Certifications.FindBy(Constants.CertificationFields.AssetID, Equipment.ID);
 				certGroups = CertificationGroups.Find();
 				certTypes = CertificationTypes.Find();
 				certCats = CertificationCategorys.Find();

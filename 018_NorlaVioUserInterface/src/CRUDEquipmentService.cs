@@ -221,7 +221,7 @@ namespace NorlaVio.UserInterface
                 Equipment					= Equipments.FindByID(EquipmentService.EquipID);
                 // Finds documents that match either the asset's type or the asset itself. GetDocs
                 // uses a narrower single-field query.
-                docs                        = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipType,"=",Equipment.EquipType,"OR",Constants.DocManagementFields.EquipID,"=",EquipID);
+                docs                        = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipTypeID,"=",Equipment.EquipType,"OR",Constants.DocManagementFields.EquipID,"=",EquipID);
             }
 
 			bsEquipmentService.DataSource   = EquipmentService;
@@ -507,7 +507,7 @@ namespace NorlaVio.UserInterface
                     memoServiceDetails.Text         = template.ServiceDetails;
                     if (template.PartsRequired)
                     {
-                        List<EquipmentServiceTemplateStockItem> items = EquipmentServiceTemplateStockItems.FindBy(Constants.EquipmentServiceTemplateStockItemFields.TemplateID, template.ID);
+                        List<EquipmentServiceTemplateStockItem> items = EquipmentServiceTemplateStockItems.FindBy(Constants.EquipmentServiceTemplateStockItemFields.ServiceTemplateID, template.ID);
                         foreach (EquipmentServiceTemplateStockItem item in items)
                         {
                             StockItem stockItem = StockItems.FindByID(item.StockItemID);
@@ -595,7 +595,7 @@ namespace NorlaVio.UserInterface
                    // then shown and its Job.ID is used.
                    form = new BaseJob();
 
-                   int                jobType  = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobType));
+                   int                jobType  = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm));
                    switch             (jobType)
                        {
                            case 1:
@@ -635,7 +635,7 @@ namespace NorlaVio.UserInterface
            {
                form = new BaseJob();
 
-               int                jobType = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobType));
+               int                jobType = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm));
                switch             (jobType)
                {
                    case 1:
@@ -684,7 +684,7 @@ namespace NorlaVio.UserInterface
        {
            BaseJob form = new BaseJob();
 
-           int  jobType = Convert.ToInt32     (Job_Prefs.GetField(Constants.Job_PrefFields.JobType));
+           int  jobType = Convert.ToInt32     (Job_Prefs.GetField(Constants.Job_PrefFields.JobForm));
            switch                   (jobType)
            {
                case 1:
@@ -816,7 +816,7 @@ namespace NorlaVio.UserInterface
         private void GetDocs()
         {
             intEquipTypeID  = Convert.ToInt32(EquipID);
-            docs            = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipType, intEquipTypeID);
+            docs            = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipTypeID, intEquipTypeID);
 
             bsDocs.DataSource = docs;
 

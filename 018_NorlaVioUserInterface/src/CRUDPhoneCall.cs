@@ -85,7 +85,7 @@ namespace NorlaVio.UserInterface
             // Employees are limited to current staff, so the taker and referral lookups only offer
             // active employees.
             this.PhoneCall = PhoneCalls.FindByID(u);
-            employees = Employees.FindBy(NorlaVio.BusinessEntities.Constants.EmployeeFields.EmployeeCurrent, true);
+            employees = Employees.FindBy(NorlaVio.BusinessEntities.Constants.EmployeeFields.Active, true);
             jobs = Jobs.Find();
             projects = Projects.Find();
             customers = Customers.Find();
@@ -275,7 +275,7 @@ namespace NorlaVio.UserInterface
 
                 // The job preference picks one of five job forms, each given this call. Any other
                 // value shows a plain BaseJob.
-                switch (Convert.ToInt32(Job_Prefs.GetField(BusinessEntities.Constants.Job_PrefFields.PreferGeneratedJob)))
+                switch (Convert.ToInt32(Job_Prefs.GetField(BusinessEntities.Constants.Job_PrefFields.JobForm)))
                 {
                     case 1:
                         frmBaseJob = new CRUD1Job(this, 0);
@@ -345,7 +345,7 @@ namespace NorlaVio.UserInterface
                 DateTime.Now.Day, DateTime.Now.Minute, DateTime.Now.Second);
 
             //First check if Phone Notifications are On
-            if (Convert.ToBoolean(Phone_Prefs.GetField(BusinessEntities.Constants.Phone_PrefFields.SendReferredToNotification)))
+            if (Convert.ToBoolean(Phone_Prefs.GetField(BusinessEntities.Constants.Phone_PrefFields.EmailToReferred)))
             {
                 //Get Employee Details
                 NorlaVio.BusinessEntities.Employee referredEmployee = 

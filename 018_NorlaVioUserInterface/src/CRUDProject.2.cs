@@ -348,7 +348,7 @@ namespace NorlaVio.UserInterface
         {
             // The contact list is reloaded whenever focus leaves the client box, so the contact
             // lookup shows only contacts for the selected client.
-            contacts = Contacts.FindBy(Constants.ContactFields.CustID, xcbClient.EditValue);
+            contacts = Contacts.FindBy(Constants.ContactFields.CustomerID, xcbClient.EditValue);
             bsContacts.DataSource = contacts;
         }
 
@@ -397,7 +397,7 @@ namespace NorlaVio.UserInterface
             {
                 frmCRUD.ShowDialog();
             }
-            contacts = Contacts.FindBy(Constants.ContactFields.CustID, xcbClient.EditValue);
+            contacts = Contacts.FindBy(Constants.ContactFields.CustomerID, xcbClient.EditValue);
             bsContacts.DataSource = contacts;
             RefreshData();
             e.Handled = true;
@@ -417,7 +417,7 @@ namespace NorlaVio.UserInterface
                     int intEquipID = System.Convert.ToInt32(gvwEquipment.GetFocusedRowCellValue("ID"));
                     // Only the first link matching both this equipment and this project is
                     // deleted, even if duplicate links exist.
-                    List<ProjectEquipment> pes = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.EquipID, "=", intEquipID, Constants.ProjectEquipmentFields.ProjID, "=", intID);
+                    List<ProjectEquipment> pes = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.EquipID, "=", intEquipID, Constants.ProjectEquipmentFields.ProjectID, "=", intID);
                     if (pes.Count > 0)
                     {
                         ProjectEquipments.Delete(pes[0]);
@@ -440,7 +440,7 @@ namespace NorlaVio.UserInterface
                     int intEmpID = System.Convert.ToInt32(gvwEmployees.GetFocusedRowCellValue("ID"));
                     // Only the first link matching both this employee and this project is deleted,
                     // even if duplicate links exist.
-                    List<ProjectEmployee> pes = ProjectEmployees.FindBy(Constants.ProjectEmployeeFields.EmpID, "=", intEmpID, Constants.ProjectEmployeeFields.ProjID, "=", intID);
+                    List<ProjectEmployee> pes = ProjectEmployees.FindBy(Constants.ProjectEmployeeFields.EmpID, "=", intEmpID, Constants.ProjectEmployeeFields.ProjectID, "=", intID);
                     if (pes.Count > 0)
                     {
                         ProjectEmployees.Delete(pes[0]);
@@ -637,13 +637,13 @@ namespace NorlaVio.UserInterface
                 {
                     // The layout list is reloaded after a save. It is filtered to the current user
                     // only when multi-user layouts are allowed.
-                    if (System.Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.AllowMultiuserLayouts)))
+                    if (System.Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                     {
-                        layouts = Layouts.FindBy(Constants.LayoutFields.Form_X, "=", this.Name.ToUpper(), Constants.LayoutFields.UserID, "=", GlobalVars.gintUserID);
+                        layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper(), Constants.LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                     }
                     else
                     {
-                        layouts = Layouts.FindBy(Constants.LayoutFields.Form_X, "=", this.Name.ToUpper());
+                        layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper());
                     }
                 }
 

@@ -90,12 +90,12 @@ namespace NorlaVio.UserInterface
                     // has already run even if the template check below stops the send.
                     aiMobile.TransferNorlaVioDataToSDF(projectID); 
                     //CALL UP THE REQUIRED FORMS & SUPPORTING MATERIALS
-                    if (!File.Exists(JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormFolder) + JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormTemplate)))
+                    if (!File.Exists(Convert.ToString(JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath)) + JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormName)))
                     {
-                        DevExpress.XtraEditors.XtraMessageBox.Show("The JalnoLor form " + JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormFolder) + JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormTemplate) + " could not be found,", "Small problem");
+                        DevExpress.XtraEditors.XtraMessageBox.Show("The JalnoLor form " + JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath) + JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormName) + " could not be found,", "Small problem");
                         return;
                     }
-                    client.LoadForm(JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormFolder) + JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormTemplate), "");
+                    client.LoadForm(Convert.ToString(JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath)) + JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormName), "");
                     ProjectType pt = ProjectTypes.FindByID(Project.TypeID);
 
                     string AddOnForm;
@@ -103,7 +103,7 @@ namespace NorlaVio.UserInterface
                     // page, and the page-2 entries then land on whatever page is second.
                     if (!string.IsNullOrEmpty(pt.AIForm1))
                     {
-                        AddOnForm = JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormFolder) + pt.AIForm1;
+                        AddOnForm = JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath) + pt.AIForm1;
                         if (!File.Exists(AddOnForm))
                         {
                             DevExpress.XtraEditors.XtraMessageBox.Show("The second JalnoLor form linked to this project type could not be found." + Environment.NewLine + "Please check the JalnoLor configuration.", "Small problem");
@@ -115,7 +115,7 @@ namespace NorlaVio.UserInterface
                     }
                     if (!string.IsNullOrEmpty(pt.AIForm2))
                     {
-                        AddOnForm = JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormFolder) + pt.AIForm2;
+                        AddOnForm = JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath) + pt.AIForm2;
                         if (!File.Exists(AddOnForm))
                         {
                             DevExpress.XtraEditors.XtraMessageBox.Show("The third JalnoLor form linked to this project type could not be found." + Environment.NewLine + "Please check the JalnoLor configuration.", "Small problem");
@@ -137,8 +137,8 @@ namespace NorlaVio.UserInterface
                     client.SetElementValue("projectID", Project.ID.ToString());
                     client.SetElementValue("HQEmail", GlobalVars.aiHQEmail);
                     client.SetElementValue("FormType", pt.TypeCode);
-                    client.SetElementValue("FormFolder", JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormFolder));
-                    client.SetElementValue("DataFolder", JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.DataFolder));
+                    client.SetElementValue("FormFolder", Convert.ToString(JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath)));
+                    client.SetElementValue("DataFolder", Convert.ToString(JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIDataPath)));
                     client.SetElementValue("DestinationFolder", @"C:\JalnoLor\Data\Forms\");
                     client.SetElementValue("TechEmail", Project.InkFieldEmail);
                     client.SetElementValue("siteID", Project.SiteID.ToString());
@@ -151,7 +151,7 @@ namespace NorlaVio.UserInterface
                     client.SetElementValue("Supervisor", Supervisor.AKA);
                     client.SetElementValue("SuperName", Supervisor.AKA);
                     client.SetElementValue("supervisorID", Supervisor.ID.ToString());
-                    client.SetFolderDirectory(JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormFolder), true);
+                    client.SetFolderDirectory(Convert.ToString(JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath)), true);
 
                     // At most five staff are sent (Tech1 to Tech5); any further staff in the list
                     // are left out of the form.
@@ -192,7 +192,7 @@ namespace NorlaVio.UserInterface
                     BusinessEntities.Operations_Prefs op = BusinessLogicLayer.Operations_Prefs.FindByID(1);
                     client.PageForm.set_EFromPage(432, 2, op.ShiftHours.ToString());
                     client.PageForm.set_EFromPage(433, 2, op.ShiftMaxHours.ToString());
-                    string form = JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.FormFolder) + "Prestart.ActFrm";
+                    string form = JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath) + "Prestart.ActFrm";
                     // Pre-start pages start at page 3, after the template and the page-2 entries
                     // above; c goes up by one for every plant page added, so page numbers line up
                     // only if each loop pass adds exactly one page.
@@ -251,7 +251,7 @@ namespace NorlaVio.UserInterface
                             // ordered by title, in place of its type's list.
                             if (pe.EquipType > 0)
                             {
-                                qItems = PreStartIssues.FindBy(Constants.PreStartIssueFields.PlantType, "=", pe.EquipType, Constants.PreStartIssueFields.Title);
+                                qItems = PreStartIssues.FindBy(Constants.PreStartIssueFields.AssetTypeID, "=", pe.EquipType, Constants.PreStartIssueFields.Title);
                             }
                             else
                             {
@@ -362,7 +362,7 @@ namespace NorlaVio.UserInterface
             // The total turns red when accruals reach or pass the PO value; nothing here sets it
             // back to black.
             if (decAllTotal >= Project.POValue) lblTotal.ForeColor = Color.Red;
-            if (Convert.ToBoolean(ProjectPrefs.GetField(Constants.ProjectPrefFields.NewCostings)))
+            if (Convert.ToBoolean(ProjectPrefs.GetField(Constants.ProjectPrefFields.ComplexCalculations)))
             {
                 // Group labels are stacked from (22, 25) in 25-pixel steps, the value 150 pixels
                 // right of its name; with four groups the materials row falls at y = 125.

@@ -59,7 +59,7 @@ namespace NorlaVio.UserInterface
             clientID = Project.ClientID;
             projPrefs = ProjectPrefs.FindByID(1);
             clients = Customers.Find();
-            contacts = Contacts.FindBy(Constants.ContactFields.CustID, Project.ClientID);
+            contacts = Contacts.FindBy(Constants.ContactFields.CustomerID, Project.ClientID);
             sites = Sites.Find();
             supervisors = BusinessLogicLayer.Employees.Find();
             statuses = BusinessLogicLayer.ProjectStatus.Find();
@@ -68,7 +68,7 @@ namespace NorlaVio.UserInterface
             equipRates = EquipmentChargeRates.Find();
             glCodes = GLAccounts.Find();
             storeLocations = Locations.Find();
-            layouts = Layouts.FindBy(Constants.LayoutFields.Form_X, "=", this.Name.ToUpper());
+            layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper());
             Employees = new List<Employee>();
             Equipments = new List<Equipment>();
 

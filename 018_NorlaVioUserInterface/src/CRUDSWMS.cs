@@ -99,8 +99,8 @@ namespace NorlaVio.UserInterface
 
             // Requires at least one document category named "SWMS"; an empty result makes dc[0]
             // throw ArgumentOutOfRangeException.
-            List<DocCategory> dc = DocCategorys.FindBy(Constants.DocCategoryFields.DocCategory, "SWMS");
-            docs = NorlaVio.BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.DocCategoryID, dc[0].ID);
+            List<DocCategory> dc = DocCategorys.FindBy(Constants.DocCategoryFields.Description, "SWMS");
+            docs = NorlaVio.BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.DocCategory, dc[0].ID);
 
             bsSWMS.DataSource = this.SWMS;
             bsJobs.DataSource = jobs;

@@ -479,7 +479,7 @@ namespace NorlaVio.UserInterface
 
             // MSDS rows for this item go into msdsStocks, but bsMSDS is bound below to the full
             // register in msds.
-            msdsStocks = MSDSRegisters.FindBy(MSDSRegisterFields.StockItemID, StockItem.ID);
+            msdsStocks = MSDSRegisters.FindBy(MSDSRegisterFields.StockID, StockItem.ID);
 
             stockSerials = StockSerials.FindBy(StockSerialFields.StockItemID, this.StockItem.ID);
 

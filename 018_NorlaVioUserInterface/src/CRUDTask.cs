@@ -148,7 +148,7 @@ namespace NorlaVio.UserInterface
             taskStatuses = TaskStatus.Find();
             equipments = Equipments.Find();
             glAccounts = GLAccounts.Find();
-            stocks = StockItems.FindBy(NorlaVio.BusinessEntities.Constants.StockItemFields.is_Product, "=", false, "AND", NorlaVio.BusinessEntities.Constants.StockItemFields.Active, "=", true);
+            stocks = StockItems.FindBy(NorlaVio.BusinessEntities.Constants.StockItemFields.IsActive, "=", true);
             jobPrefs = Job_Prefs.FindByID(1);
             bsTask.DataSource = Task;
             bsJobs.DataSource = jobs;

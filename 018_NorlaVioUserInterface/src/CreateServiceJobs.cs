@@ -69,7 +69,7 @@ namespace NorlaVio.UserInterface
             {
                 equipTypeID = Convert.ToInt32(this.xcbAssetType.EditValue);
 
-                List<Equipment> equips = EquipmentDAC.FindBy(Constants.EquipmentFields.EquipTypeID, equipTypeID);
+                List<Equipment> equips = EquipmentDAC.FindBy(Constants.EquipmentFields.EquipType, equipTypeID);
                 foreach (EquipmentService es in equipmentServices)
                 {
                     equipment = EquipmentDAC.FindByID(es.EquipID);
@@ -107,19 +107,19 @@ namespace NorlaVio.UserInterface
                     job.ClientID = 0;
                 }
 
-                jobTypes = JobTypeDAC.FindBy(Constants.JobTypeFields.Name, "SERV");  //use service job
+                jobTypes = JobTypeDAC.FindBy(Constants.JobTypeFields.Description, "SERV");  //use service job
                 job.JobType = jobTypes[0].ID;
 
-                jobStatuses = JobStatusDAC.FindBy(Constants.JobStatusesFields.Name, "PND"); //pending
+                jobStatuses = JobStatusDAC.FindBy(Constants.JobStatusesFields.JobStatus, "PND"); //pending
                 job.JobStatus = jobStatuses[0].ID;
 
-                employees = EmployeeDAC.FindBy(Constants.EmployeeFields.Network, "WMA");
+                employees = EmployeeDAC.FindBy(Constants.EmployeeFields.EmpCode, "WMA");
                 job.RequestedBy = employees[0].ID;
 
-                jobResponses = JobResponseDAC.FindBy(Constants.JobResponseFields.Name, "Normal");
+                jobResponses = JobResponseDAC.FindBy(Constants.JobResponseFields.ResponseName, "Normal");
                 job.Response = jobResponses[0].ID;
 
-                jobCauses = JobCauseDAC.FindBy(Constants.JobCauseFields.Name, "SM"); //Scheduled Maintenance
+                jobCauses = JobCauseDAC.FindBy(Constants.JobCauseFields.Description, "SM"); //Scheduled Maintenance
                 job.Cause = jobCauses[0].ID;
 
                 job.Charge = 0;
@@ -163,7 +163,7 @@ namespace NorlaVio.UserInterface
                 // Copy any stock attached to the parent (ie date base)
                 if (templateRecord.ParentID > 0)
                 {
-                    esStockItems = EquipmentServiceStockItemDAC.FindBy(Constants.EquipmentServiceStockItemFields.EquipmentServiceID, templateRecord.ParentID);
+                    esStockItems = EquipmentServiceStockItemDAC.FindBy(Constants.EquipmentServiceStockItemFields.ServiceID, templateRecord.ParentID);
                     foreach (EquipmentServiceStockItem esStock in esStockItems)
                     {
                         part = new Part();
@@ -176,7 +176,7 @@ namespace NorlaVio.UserInterface
                 }
 
                 // Copy any stock attached to the service
-                esStockItems = EquipmentServiceStockItemDAC.FindBy(Constants.EquipmentServiceStockItemFields.EquipmentServiceID, templateRecord.ID);
+                esStockItems = EquipmentServiceStockItemDAC.FindBy(Constants.EquipmentServiceStockItemFields.ServiceID, templateRecord.ID);
                 foreach (EquipmentServiceStockItem esStock in esStockItems)
                 {
                     part = new Part();

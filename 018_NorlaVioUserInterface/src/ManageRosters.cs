@@ -217,7 +217,7 @@ namespace NorlaVio.UserInterface
                 // Look up rosters already on the target day. The date is built without zero
                 // padding, so month 3, day 7 gives "-3-7 00:00:00.00", and the match depends on
                 // how the data layer compares that text.
-                List<Roster> r = NorlaVio.BusinessLogicLayer.Rosters.FindDynamic("*", Constants.RosterFields.RosterDate, "=", e.EditedAppointment.Start.Year + "-" + e.EditedAppointment.Start.Month + "-" + e.EditedAppointment.Start.Day + " 00:00:00.00", Constants.RosterFields.RosterStatus, "=", e.EditedAppointment.ResourceId);
+                List<Roster> r = NorlaVio.BusinessLogicLayer.Rosters.FindDynamic("*", Constants.RosterFields.RosterDate, "=", e.EditedAppointment.Start.Year + "-" + e.EditedAppointment.Start.Month + "-" + e.EditedAppointment.Start.Day + " 00:00:00.00", Constants.RosterFields.Status, "=", e.EditedAppointment.ResourceId);
                 if (r.Count > 0)
                 {
                     // Only Yes overwrites the existing rosters. No and Cancel both take the else
@@ -304,7 +304,7 @@ namespace NorlaVio.UserInterface
                 r.ReminderInfo = string.Empty;
                 // The filler takes the first shift not flagged Do_Not_Use as its label. If every
                 // shift is flagged, Label keeps the Roster default.
-                List<Shift> s = Shifts.FindBy(Constants.ShiftFields.Do_Not_Use, false);
+                List<Shift> s = Shifts.FindBy(Constants.ShiftFields.Active, true);
                 if (s.Count > 0)
                 {
                     r.Label = s[0].ID;
@@ -405,7 +405,7 @@ namespace NorlaVio.UserInterface
             if (barShifts.EditValue != null && barShifts.EditValue.ToString() != "0")
             {
                 int tempShift = Convert.ToInt32(barShifts.EditValue);
-                Rosters = NorlaVio.BusinessLogicLayer.Rosters.FindBy(Constants.RosterFields.RosterCategory, tempShift);
+                Rosters = NorlaVio.BusinessLogicLayer.Rosters.FindBy(Constants.RosterFields.ShiftID, tempShift);
                 bsRosters.DataSource = Rosters;
             }
             else
@@ -436,7 +436,7 @@ namespace NorlaVio.UserInterface
                     Roster r = NorlaVio.BusinessLogicLayer.Rosters.FindByID(Convert.ToInt32(a.Id));
                     // Every roster with the same RosterName for this employee counts as one roster
                     // period and is deleted together.
-                    List<Roster> r2 = NorlaVio.BusinessLogicLayer.Rosters.FindDynamic("*", Constants.RosterFields.RosterName, "=", r.RosterName, Constants.RosterFields.RosterStatus, "=", r.EmployeeID);
+                    List<Roster> r2 = NorlaVio.BusinessLogicLayer.Rosters.FindDynamic("*", Constants.RosterFields.RosterName, "=", r.RosterName, Constants.RosterFields.Status, "=", r.EmployeeID);
 
                     foreach (Roster ros in r2)
                     {

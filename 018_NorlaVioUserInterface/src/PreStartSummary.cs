@@ -176,7 +176,7 @@ namespace NorlaVio.UserInterface
 
                 // Check for PreStart Service
                 List<NorlaVio.BusinessEntities.PreStart> PreStartList = BusinessLogicLayer.PreStarts.FindBy(BusinessEntities.Constants.PreStartFields.EquipmentID, equipment.ID,
-                    BusinessEntities.Constants.PreStartFields.ServiceDate, System.DateTime.Now.Date);
+                    BusinessEntities.Constants.PreStartFields.PreStartDate, System.DateTime.Now.Date);
                 // Notes are gathered before the service loop so the same text goes on the item's
                 // row whatever entry is chosen.
                 foreach (NorlaVio.BusinessEntities.PreStart preStart in PreStartList)
@@ -184,7 +184,7 @@ namespace NorlaVio.UserInterface
                     fnotes = fnotes + " " + preStart.Notes;
                 }
                 
-                List<NorlaVio.BusinessEntities.EquipmentService> EquipmentServiceList = BusinessLogicLayer.EquipmentServices.FindBy(BusinessEntities.Constants.EquipmentServiceFields.EquipmentID, equipment.ID,
+                List<NorlaVio.BusinessEntities.EquipmentService> EquipmentServiceList = BusinessLogicLayer.EquipmentServices.FindBy(BusinessEntities.Constants.EquipmentServiceFields.EquipID, equipment.ID,
                     BusinessEntities.Constants.EquipmentServiceFields.ServiceHours);
 
                 // Rows come from the first service entry whose hours exceed the equipment's

@@ -70,7 +70,7 @@ namespace NorlaVio.UserInterface
         {
             bookings = Bookings.Find();
             // Only active employees become resources.
-            employees = Employees.FindBy(Constants.EmployeeFields.IsActive, true);
+            employees = Employees.FindBy(Constants.EmployeeFields.Active, true);
             bsBooking.DataSource = bookings;
             bsEmployee.DataSource = employees;
         }
@@ -215,7 +215,7 @@ namespace NorlaVio.UserInterface
 
                         // The DefaultJob preference chooses which job form to open. Any value
                         // other than 1 to 5 shows the plain BaseJob instance.
-                        switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.DefaultJob)))
+                        switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                         {
                             case 1: crudJob = new CRUD1Job(jobID);
                                 break;

@@ -93,20 +93,20 @@ namespace NorlaVio.UserInterface
 
             // Layouts load only when LocAwr is on. Otherwise layouts stays null, which
             // btnClose_ItemClick allows for.
-            if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.LocAwr)))
+            if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.SaveLayouts)))
             {
                 // With GBLayout on, only the current user's layouts for this form are offered.
                 // Otherwise every user's layouts for the form are listed.
-                if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.GBLayout)))
+                if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                 {
                     layouts = Layouts.FindBy(
-                        Constants.LayoutFields.FormName, "=", this.Name.ToUpper(),
+                        Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper(),
                         Constants.LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                 }
                 else
                 {
                     layouts = Layouts.FindBy(
-                        Constants.LayoutFields.FormName, "=", this.Name.ToUpper());
+                        Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper());
                 }
 
                 bsLayouts.DataSource = layouts;
@@ -157,7 +157,7 @@ namespace NorlaVio.UserInterface
                 // bound to the same bsJobs, so a parent job number is looked up only among the
                 // jobs loaded here.
                 jobs = Jobs.FindBy(
-                    NorlaVio.BusinessEntities.Constants.JobFields.Status, "<", 300);
+                    NorlaVio.BusinessEntities.Constants.JobFields.JobStatus, "<", 300);
             }
 
             jobTypes = JobTypes.Find();
@@ -587,17 +587,17 @@ namespace NorlaVio.UserInterface
                 // as Load.
                 if (b)
                 {
-                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.GBLayout)))
+                    if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                     {
                         layouts = Layouts.FindBy(
-                        Constants.LayoutFields.FormName, "=", this.Name.ToUpper(),
+                        Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper(),
                         Constants.LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                     }
                     else
                     {
 
                         layouts = Layouts.FindBy(
-                            Constants.LayoutFields.FormName, "=", this.Name.ToUpper());
+                            Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper());
                     }
                 }
             }

@@ -26,16 +26,16 @@ namespace NorlaVio
             //Refresh local variables
             Employee = Employees.FindByID(u);
             // Training is filtered on TrainingFields.INVENTORYID using the employee id u.
-            Training = Trainings.FindBy(TrainingFields.INVENTORYID, u);
-            Licenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(LicensesFields.EMPLOYEEID, u);
-            certifications = Certifications.FindBy(CertificationFields.EMPLOYEEID, Employee.ID);
-            timesheets = TimeSheets.FindBy(TimeSheetFields.EMPLOYEEID, Employee.ID);
-            docs = BusinessLogicLayer.DocManagement.ShortFindBy(DocManagementFields.EMPLOYEEID, Employee.ID);
-            rosters = Rosters.FindBy(RosterFields.EMPLOYEEID, Employee.ID);
+            Training = Trainings.FindBy(TrainingFields.EmpID, u);
+            Licenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(LicensesFields.EmpID, u);
+            certifications = Certifications.FindBy(CertificationFields.EmployeeID, Employee.ID);
+            timesheets = TimeSheets.FindBy(TimeSheetFields.EmployeeID, Employee.ID);
+            docs = BusinessLogicLayer.DocManagement.ShortFindBy(DocManagementFields.EmployeeID, Employee.ID);
+            rosters = Rosters.FindBy(RosterFields.EmployeeID, Employee.ID);
             // Notifications are matched on the recipient's full name rather than an id, so
             // renaming an employee stops earlier notifications from appearing here.
-            notifications = Notifications.FindBy(NotificationFields.RECIPIENT, Employee.FullName);
-            incidents = Incidents.FindBy(IncidentFields.EMPLOYEEID, Employee.ID);
+            notifications = Notifications.FindBy(NotificationFields.NotificationTo, Employee.FullName);
+            incidents = Incidents.FindBy(IncidentFields.PersonID, Employee.ID);
             // These lookup lists are loaded unfiltered to feed the combo boxes and grid editors.
             crews = NorlaVio.BusinessLogicLayer.Crews.Find();
             departments = Departments.Find();
@@ -143,13 +143,13 @@ namespace NorlaVio
             List<NorlaVio.BusinessEntities.TimeSheet> items = new List<NorlaVio.BusinessEntities.TimeSheet>();
             // Any timesheet for this employee blocks the delete, so timesheets are never left
             // without their employee.
-            items = NorlaVio.BusinessLogicLayer.TimeSheets.FindBy(NorlaVio.BusinessEntities.Constants.TimeSheetFields.EMPLOYEEID, u);
+            items = NorlaVio.BusinessLogicLayer.TimeSheets.FindBy(NorlaVio.BusinessEntities.Constants.TimeSheetFields.EmployeeID, u);
 
             if (items.Count <= 0)
             {
                 List<NorlaVio.BusinessEntities.Licenses> licenses = new List<NorlaVio.BusinessEntities.Licenses>();
                 // Licences are checked only after timesheets, and any licence blocks the delete.
-                licenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(NorlaVio.BusinessEntities.Constants.LicensesFields.EMPLOYEEID, u);
+                licenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(NorlaVio.BusinessEntities.Constants.LicensesFields.EmpID, u);
                 if (licenses.Count <= 0)
                 {
                     NorlaVio.BusinessEntities.Employee env = NorlaVio.BusinessLogicLayer.Employees.FindByID(u);

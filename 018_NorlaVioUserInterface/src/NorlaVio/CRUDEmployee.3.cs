@@ -43,7 +43,7 @@ namespace NorlaVio
                 // The preference value picks the timesheet editor. Any value other than 2,
                 // including 1 and unknown modes, opens CRUD1Timesheet. A preference that is not
                 // numeric throws in Convert.ToInt32.
-                int timesheetMode = Convert.ToInt32(BusinessLogicLayer.Operations_Prefs.GetField(Constants.Operations_PrefsFields.Mode));
+                int timesheetMode = Convert.ToInt32(BusinessLogicLayer.Operations_Prefs.GetField(Constants.Operations_PrefsFields.TimesheetForm));
                 switch (timesheetMode)
                 {
                     case 1:
