@@ -48,7 +48,7 @@ namespace NorlaVio
                     // The program exits when the stored company name contains this text starting
                     // after its first character. A match at the very start does not trigger the
                     // exit.
-                    if (Convert.ToString(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.Co_Name)).IndexOf("Brackenfold") > 0)
+                    if (Convert.ToString(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.TradingAs)).IndexOf("Brackenfold") > 0)
                     {
                         Application.Exit();
                     }
@@ -82,7 +82,7 @@ namespace NorlaVio
                                     // The IT01 job preference chooses which of the five job forms
                                     // to use. A value outside 1 to 5 leaves the plain BaseJob
                                     // instance, which is then shown as it is.
-                                    switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.IT01)))
+                                    switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                                     {
                                         case 1: gj = new CRUD1Job(GlobalVars.gintParamValue);
                                             break;
@@ -647,7 +647,7 @@ namespace NorlaVio
                                     || GlobalVars.gintSecurityLevel > 3)
             {
                 BaseJob gj = new BaseJob();
-                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.IT01)))
+                switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
                     case 1: gj = new CRUD1Job(0);
                         break;
@@ -766,7 +766,7 @@ namespace NorlaVio
 
             // SMS is offered only when an SMS account is configured. An empty or whitespace-only
             // account shows a message instead.
-            if (!String.IsNullOrWhiteSpace(Convert.ToString(Comms_Prefs.GetField(Constants.Comms_PrefFields.SMS_Account))))
+            if (!String.IsNullOrWhiteSpace(Convert.ToString(Comms_Prefs.GetField(Constants.Comms_PrefFields.SMSUsername))))
             {
                 using (CRUDSMS s = new CRUDSMS(0))
                 {
@@ -783,7 +783,7 @@ namespace NorlaVio
         {
             // This matches btnSMS_ItemClick, so both entry points keep the same configuration
             // check.
-            if (!String.IsNullOrWhiteSpace(Convert.ToString(Comms_Prefs.GetField(Constants.Comms_PrefFields.SMS_Account))))
+            if (!String.IsNullOrWhiteSpace(Convert.ToString(Comms_Prefs.GetField(Constants.Comms_PrefFields.SMSUsername))))
             {
                 using (CRUDSMS s = new CRUDSMS(0))
                 {

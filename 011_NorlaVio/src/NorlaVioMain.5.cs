@@ -144,7 +144,7 @@ namespace NorlaVio
                 // if the stored text is not a whole number, so a malformed preference stops the
                 // form from opening instead of falling back to the default case. A null value
                 // converts to 0 and takes the default case.
-                int intTimesheetVersion = Convert.ToInt32(Operations_Prefs.GetField(Operations_PrefsFields.TimeSheetVersion));
+                int intTimesheetVersion = Convert.ToInt32(Operations_Prefs.GetField(Operations_PrefsFields.TimesheetForm));
                 switch (intTimesheetVersion)
                 {
                     case 1:

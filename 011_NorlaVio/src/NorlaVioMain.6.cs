@@ -138,7 +138,7 @@ namespace NorlaVio
 			defaultLF = new DevExpress.LookAndFeel.UserLookAndFeel(this);
 
 			//Should the SMS options be displayed?
-			if (Convert.ToBoolean(Comms_Prefs.GetField(Constants.Comms_PrefFields.SMSConnectivity)) == true)
+			if (Convert.ToBoolean(Comms_Prefs.GetField(Constants.Comms_PrefFields.HasSMS)) == true)
 			{
 				btnSMS.Visibility = BarItemVisibility.Always;
 			}
@@ -148,13 +148,13 @@ namespace NorlaVio
 			}
 
 			//Hide Roster Management if not enabled
-			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.enumRosterManagement)) == false)
+			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplayATM)) == false)
 			{
 				navGrpRosters.Visible = false;
 			}
 
 			//Projects check
-			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.RustyProtection)) == false)
+			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplayProjects)) == false)
 			{
 				navGrpProjects.Visible = false;
 				navProjectSchedule.Visible = false;
@@ -165,7 +165,7 @@ namespace NorlaVio
 			}
 
 			//PreStarts check
-			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.RustyPreStarts)) == false)
+			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplayInspections)) == false)
 			{
 				btnPrestarts.Visibility = BarItemVisibility.Never;
 				mnuAddPreStart.Visibility = BarItemVisibility.Never;
@@ -174,21 +174,21 @@ namespace NorlaVio
 			}
 
 			//Safety check
-			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.RustySafety)) == false)
+			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplaySafety)) == false)
 			{
 				mnuSafety.Visibility = BarItemVisibility.Never;
 				mnuSubSafety.Visibility = BarItemVisibility.Never;
 			}
 
 			//License Management check
-			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.RustyLics)) == false)
+			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplayLicenses)) == false)
 			{
 				mnuBrowseLicenses.Visibility = BarItemVisibility.Never;
 				mnuSubLicenses.Visibility = BarItemVisibility.Never;
 			}
 
 			//Certifications check
-			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.RustyCerts)) == false)
+			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplayCertifications)) == false)
 			{
 				btnEquipCertifications.Visibility = BarItemVisibility.Never;
 				mnuSubCertifications.Visibility = BarItemVisibility.Never;
@@ -197,7 +197,7 @@ namespace NorlaVio
 			}
 
 			//SOPs check
-			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.RustySOPs)) == false)
+			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplaySOPs)) == false)
 			{
 				btnSOPs.Visibility = BarItemVisibility.Never;
 				// mnuSubCertifications is hidden when either the certifications flag or the SOPs

@@ -41,7 +41,7 @@ namespace NorlaVio
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.ImportNorlaVio) || GlobalVars.gintSecurityLevel > 4)
             {
-                NorlaVio.Import.ImportWiz oFrm = new NorlaVio.Import.ImportWiz();
+                NorlaVio.Import.ImportCSV oFrm = new NorlaVio.Import.ImportCSV();
                 oFrm.MdiParent = this;
                 oFrm.Show();
             }
