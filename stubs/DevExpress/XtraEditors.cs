@@ -18,6 +18,7 @@ namespace DevExpress.XtraEditors
 {
     public class XtraForm : Form
     {
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
     }
 
@@ -255,7 +256,7 @@ namespace DevExpress.XtraEditors
         public event ClosedEventHandler Closed { add => Properties.Closed += value; remove => Properties.Closed -= value; }
 
         internal virtual void ShowPopup() { }
-        internal virtual void ClosePopup() { Properties.RaiseClosed(this, new ClosedEventArgs()); }
+        public virtual void ClosePopup() { Properties.RaiseClosed(this, new ClosedEventArgs()); }
     }
 
     /// Reads the rows and fields of a lookup's DataSource (lists, DataTables, BindingSources).
@@ -370,7 +371,7 @@ namespace DevExpress.XtraEditors
         public object GetColumnValue(string fieldName) => ListData.Value(GetSelectedDataRow(), fieldName, fields);
 
         internal override void ShowPopup() { combo.DroppedDown = true; }
-        internal override void ClosePopup() { combo.DroppedDown = false; base.ClosePopup(); }
+        public override void ClosePopup() { combo.DroppedDown = false; base.ClosePopup(); }
     }
 
     public class LookUpEdit : LookUpEditBase
@@ -838,7 +839,7 @@ namespace DevExpress.XtraEditors.Controls
         internal Action Changed;
         internal object this[int index] => List[index];
         public int Add(object item) { int i = List.Add(item); Changed?.Invoke(); return i; }
-        public void AddRange(object[] items) { foreach (var i in items) Add(i); }
+        public void AddRange(ICollection items) { foreach (var i in items) Add(i); }
         protected override void OnClearComplete() { Changed?.Invoke(); }
     }
 

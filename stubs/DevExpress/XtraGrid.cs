@@ -189,6 +189,11 @@ namespace DevExpress.XtraGrid
         public GridColumnSummaryItem(SummaryItemType summaryType, string fieldName, string displayFormat) { }
     }
 
+    public class GridSummaryItemCollection : List<GridSummaryItem>
+    {
+        public void Add(SummaryItemType summaryType, string fieldName) => Add(new GridColumnSummaryItem(summaryType, fieldName, null));
+    }
+
     public class GridGroupSummaryItem : GridSummaryItem
     {
         public GridGroupSummaryItem(SummaryItemType summaryType, string fieldName, GridColumn showInColumn, string displayFormat) { }
@@ -321,7 +326,7 @@ namespace DevExpress.XtraGrid.Columns
         public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
         public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
         public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();
-        public List<GridSummaryItem> Summary { get; } = new List<GridSummaryItem>();
+        public GridSummaryItemCollection Summary { get; } = new GridSummaryItemCollection();
         public UnboundColumnType UnboundType { get; set; }
         public string UnboundExpression { get; set; }
         public bool ShowUnboundExpressionMenu { get; set; }
@@ -696,13 +701,13 @@ namespace DevExpress.XtraGrid.Views.Base
             }
         }
 
-        /// Writes the shown rows as tab-separated text (captions first).
-        public void ExportToText(string filePath)
+        /// Writes the shown rows as text, the cells parted by separator (captions first).
+        public void ExportToText(string filePath, string separator)
         {
             var cols = VisibleColumns().ToList();
             var sb = new StringBuilder();
-            sb.AppendLine(string.Join("\t", cols.Select(c => c.GetCaption())));
-            for (int i = 0; i < Data.Count; i++) sb.AppendLine(string.Join("\t", cols.Select(c => GetRowCellDisplayText(i, c))));
+            sb.AppendLine(string.Join(separator, cols.Select(c => c.GetCaption())));
+            for (int i = 0; i < Data.Count; i++) sb.AppendLine(string.Join(separator, cols.Select(c => GetRowCellDisplayText(i, c))));
             File.WriteAllText(filePath, sb.ToString());
         }
 
@@ -838,12 +843,12 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridOptionsView OptionsView { get; } = new GridOptionsView();
         public GridOptionsPrint OptionsPrint { get; } = new GridOptionsPrint();
         public GridOptionsNavigation OptionsNavigation { get; } = new GridOptionsNavigation();
-        public List<GridSummaryItem> GroupSummary { get; } = new List<GridSummaryItem>();
+        public GridSummaryItemCollection GroupSummary { get; } = new GridSummaryItemCollection();
         public DrawFocusRectStyle FocusRectStyle { get; set; }
         public int ColumnPanelRowHeight { get; set; }
         public string GroupFormat { get; set; }
         public string GroupPanelText { get; set; }
-        public int GroupCount => 0;
+        public int GroupCount { get; set; }
         public Rectangle CustomizationFormBounds { get; set; }
         public int DetailHeight { get; set; }
 
@@ -867,7 +872,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public void ShowRibbonPrintPreview() { XtraPrinting.GridPrinter.Preview(this); }
 
         /// Writes the shown rows as an .xlsx workbook-compatible tab-separated file.
-        public void ExportToXlsx(string filePath) { ExportToText(filePath); }
+        public void ExportToXlsx(string filePath) { ExportToText(filePath, "\t"); }
     }
 }
 

@@ -320,7 +320,7 @@ namespace DevExpress.XtraScheduler
     public class DateNavigator : MonthCalendar, ISupportInitialize
     {
         public DateTime DateTime { get => SelectionStart; set => SetDate(value); }
-        public DateTime HotDate => SelectionStart;
+        public DateTime? HotDate { get; set; }
         public SchedulerControl SchedulerControl { get; set; }
         void ISupportInitialize.BeginInit() { }
         void ISupportInitialize.EndInit() { }

@@ -38,7 +38,7 @@ namespace DevExpress.XtraTreeList
         }
 
         public TreeListNodes Nodes { get; }
-        public List<TreeListColumn> Columns { get; } = new List<TreeListColumn>();
+        public TreeListColumnCollection Columns { get; } = new TreeListColumnCollection();
         public TreeListOptionsView OptionsView { get; } = new TreeListOptionsView();
         public RepositoryItemCollection RepositoryItems { get; } = new RepositoryItemCollection();
 
@@ -129,6 +129,11 @@ namespace DevExpress.XtraTreeList.Nodes
 
 namespace DevExpress.XtraTreeList.Columns
 {
+    public class TreeListColumnCollection : List<TreeListColumn>
+    {
+        public TreeListColumn Add() { var c = new TreeListColumn { Visible = true, VisibleIndex = Count }; Add(c); return c; }
+    }
+
     public class TreeListColumn
     {
         public string Name { get; set; }
