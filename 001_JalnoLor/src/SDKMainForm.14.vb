@@ -290,7 +290,16 @@ NEXTPRINTCHECK:
         TreeView1.Focus()
     End Sub
 
+    ''' <summary>
+    ''' Design mode on (Tools > Form Designer Tool Box checked) opens the designer's toolbox beside
+    ''' the open form; off, or with no form open, closes it.
+    ''' </summary>
     Public Sub SetUppageBuilder()
+        If mnuPageBuilder2.Checked AndAlso MYfrmxml IsNot Nothing Then
+            Toolbox6.ShowToolbox(MYfrmxml)
+        Else
+            Toolbox6.CloseToolbox()
+        End If
     End Sub
 
     Private Sub mnuPageBuilder2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPageBuilder2.Click
