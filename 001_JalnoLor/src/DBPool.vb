@@ -104,18 +104,14 @@ Public Class DBPool
     Public Function NextPK(ByVal sTable As String) As Double
         If DoNotConnect Then Return 0
         Using cn As SqlConnection = OpenConnection()
-            Using tr As SqlTransaction = cn.BeginTransaction()
-                Dim cmd As New SqlCommand("UPDATE NextKey SET CurrentKey = CurrentKey + 1 WHERE TableName = @TableName", cn, tr)
-                cmd.Parameters.AddWithValue("@TableName", sTable)
-                If cmd.ExecuteNonQuery() = 0 Then
-                    cmd.CommandText = "INSERT INTO NextKey (TableName, CurrentKey) VALUES (@TableName, 1)"
-                    cmd.ExecuteNonQuery()
-                End If
-                cmd.CommandText = "SELECT CurrentKey FROM NextKey WHERE TableName = @TableName"
-                Dim dKey As Double = CDbl(cmd.ExecuteScalar())
-                tr.Commit()
-                Return dKey
-            End Using
+            Dim cmd As New SqlCommand("UPDATE NextKey SET CurrentKey = CurrentKey + 1 WHERE TableName = @TableName", cn)
+            cmd.Parameters.AddWithValue("@TableName", sTable)
+            If cmd.ExecuteNonQuery() = 0 Then
+                cmd.CommandText = "INSERT INTO NextKey (TableName, CurrentKey) VALUES (@TableName, 1)"
+                cmd.ExecuteNonQuery()
+            End If
+            cmd.CommandText = "SELECT CurrentKey FROM NextKey WHERE TableName = @TableName"
+            Return CDbl(cmd.ExecuteScalar())
         End Using
     End Function
 
