@@ -225,6 +225,8 @@ Partial Friend Class Toolbox6
             Next
         Next
         ClientSize = New Size(ClientSize.Width, iBottom + 6)
+        Dim wa As Rectangle = Screen.FromControl(Me).WorkingArea
+        If Bottom > wa.Bottom Then Top = Math.Max(wa.Top, wa.Bottom - Height)
     End Sub
 
     ''' <summary>
