@@ -65,6 +65,7 @@ Partial Friend Class Toolbox6
             RemoveHandler m_Hooked.Panel1.MouseUp, AddressOf Page_MouseUp
             RemoveHandler m_Hooked.Panel1.MouseMove, AddressOf Page_MouseMove
             RemoveHandler m_Hooked.Panel1.Paint, AddressOf Page_Paint
+            RemoveHandler m_Hooked.FormClosed, AddressOf Document_FormClosed
             m_Hooked.RefreshForm()
         End If
         m_Hooked = frm
@@ -75,12 +76,18 @@ Partial Friend Class Toolbox6
             AddHandler frm.Panel1.MouseUp, AddressOf Page_MouseUp
             AddHandler frm.Panel1.MouseMove, AddressOf Page_MouseMove
             AddHandler frm.Panel1.Paint, AddressOf Page_Paint
+            AddHandler frm.FormClosed, AddressOf Document_FormClosed
         End If
         m_Loading = True
         rtbScript.Text = If(frm Is Nothing, "", frm.FormScript & "")
         m_Loading = False
         ScriptChanged = False
         LoadElement()
+    End Sub
+
+    ''' <summary>The toolbox closes with the document it edits.</summary>
+    Private Sub Document_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        Close()
     End Sub
 
     Private ReadOnly Property F() As xmlForm
