@@ -326,8 +326,18 @@ Partial Friend Class Toolbox6
         boxes(Array.IndexOf(New Button() {btnLeft, btnMiddle, btnRight, btnEnd, btnEnd2}, sender)).Text = "0"
     End Sub
 
+    ''' <summary>
+    ''' Text added to the end of the selected fields' aliases; typing replaces what it added before.
+    ''' </summary>
     Private Sub txtAddToAlias_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtAddToAlias.TextChanged
-        txtAddToAlias.Visible = Len(txtAddToAlias.Text) > 0 Or txtAddToAlias.Focused
+        Dim sOld As String = txtAddToAlias.Tag & "", sNew As String = txtAddToAlias.Text
+        txtAddToAlias.Tag = sNew
+        SetField(Sub(i)
+                     Dim s As String = F.aFillText(i).Alias & ""
+                     If Len(sOld) > 0 AndAlso s.EndsWith(sOld) Then s = Strings.Left(s, Len(s) - Len(sOld))
+                     F.aFillText(i).Alias = s & sNew
+                 End Sub)
+        If Has(KField) Then txtAlias.Text = F.aFillText(SelIndex).Alias
     End Sub
 
     ''' <summary>A double click on the alias lists the page's fields to choose from.</summary>

@@ -312,6 +312,8 @@ Partial Friend Class Toolbox6
 
     Private Sub LoadField(ByVal ft As ClientAssembly.tFillText, ByVal i As Integer)
         txtAlias.Text = ft.Alias & ""
+        txtAddToAlias.Text = ""
+        txtAddToAlias.Tag = ""
         txtName.Text = ft.sName & ""
         cboControlType.SelectedIndex = -1
         For k As Integer = 0 To cboControlType.Items.Count - 1
@@ -561,11 +563,11 @@ Partial Friend Class Toolbox6
         Dim parts() As TextBox = {txtLeft, txtMiddle, txtRight, txtEnd, txtEnd2}
         Dim inc() As CheckBox = {chkleft, chkmiddle, chkright, chkend, chkend2}
         Dim s As String = String.Concat(parts.Select(Function(b) b.Text))
-        If Len(s) = 0 Then Return txtAddToAlias.Text & "Field" & i
+        If Len(s) = 0 Then Return "Field" & i
         For k As Integer = 0 To parts.Length - 1
             If inc(k).Checked AndAlso IsNumeric(parts(k).Text) Then parts(k).Text = CStr(CInt(Val(parts(k).Text)) + 1)
         Next
-        Return txtAddToAlias.Text & s
+        Return s
     End Function
 #End Region
 
