@@ -7,7 +7,6 @@ Imports Microsoft.Office.Interop
 
 Imports Microsoft.VisualBasic.CallType
 Imports System.Reflection
-Imports AIEncryption.StringCipher
 Imports System.ServiceProcess
 Imports System.Net
 Imports System.Web

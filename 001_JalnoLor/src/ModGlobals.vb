@@ -6,7 +6,6 @@ Imports System.Diagnostics
 Imports System.Data.OleDb
 Imports System.IO
 Imports System.Xml.Serialization
-Imports IPWorksZip
 
 
 Partial Module ModGlobals

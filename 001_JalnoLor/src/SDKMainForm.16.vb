@@ -8,14 +8,9 @@ Imports Microsoft.Office.Interop
 Imports Microsoft.Office.Interop.Outlook
 Imports System.Data.SqlClient
 Imports System.Drawing
-Imports JalnoLor.ModAttachments
-Imports JalnoLor.ModDBAccess
 Imports JalnoLor.ModGlobals
 Imports JalnoLor.ModStructures
-Imports JalnoLor.ModXMLFiles
 Imports System.Runtime.InteropServices.ComTypes
-Imports Microsoft.Office.Interop.MSForms
-Imports Gsv.Win32.Winlib
 Imports System.Exception
 Imports Rebex.Net
 

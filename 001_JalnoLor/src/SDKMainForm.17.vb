@@ -24,19 +24,14 @@ Imports JalnoLor.ClientAssembly
 Imports Microsoft.Office.Interop
 Imports Microsoft.Office.Interop.Outlook
 Imports Microsoft.Office.Interop.Word
-Imports Microsoft.Office.Core
 
-Imports csInteractionDAO.DAOAdaptor
 Imports System.ServiceProcess
 Imports System.Configuration.Install
 
-Imports AIACAdaptor
-Imports PLCIAdaptor
 Imports System.IO.Path
 Imports System.Data.OleDb
 Imports ExpTreeLib
 Imports Microsoft.Win32.Registry
-Imports IWZip
 
 Partial Public Class SDKMainForm
     Inherits Form

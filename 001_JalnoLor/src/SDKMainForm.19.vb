@@ -9,10 +9,8 @@ Imports System.Windows.Forms
 Imports System.Windows.Forms.Form
 Imports JalnoLor.ModGlobals
 Imports JalnoLor.ModStructures
-Imports JalnoLor.modListbox
 Imports Microsoft.Office.Interop
 Imports System.Runtime.Serialization.Formatters.Binary
-Imports ClientAssembly.ClientAssemblyClass
 
 Partial Public Class SDKMainForm
     Inherits System.Windows.Forms.Form

@@ -3,7 +3,6 @@ Imports System.Runtime.InteropServices.Marshal
 Imports System.Data.OleDb
 Imports System.Data.Odbc
 Imports System.Drawing.Printing
-Imports Intel.Healthcare.Ocr
 Imports System.Threading
 Imports System.Threading.Thread
 Imports System.Configuration.ConfigurationSettings
@@ -13,7 +12,6 @@ Imports System.Security.Cryptography
 Imports Microsoft.Ink
 Imports AInterfaces
 Imports System.Runtime.Serialization.Formatters.Binary
-Imports JalnoLor.HelperClasses
 Imports System.IO.Directory
 Imports System.IO.Path
 Imports Microsoft.VisualBasic.FileIO

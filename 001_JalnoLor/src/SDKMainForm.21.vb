@@ -6,7 +6,6 @@ Imports System.Drawing.Printing
 Imports System.Windows.Forms
 Imports System.Xml.Serialization
 Imports System.Drawing
-Imports AIEventModule
 
 Partial Public Class SDKMainForm
     Inherits System.Windows.Forms.Form

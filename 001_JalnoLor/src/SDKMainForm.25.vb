@@ -3,7 +3,6 @@ Option Compare Text
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports Outlook = Microsoft.Office.Interop.Outlook
-Imports JalnoLor.mod_DBScope
 
 
 Partial Public Class SDKMainForm

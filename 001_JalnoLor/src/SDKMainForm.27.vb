@@ -6,7 +6,6 @@ Imports System.Drawing.Imaging
 Imports Microsoft.Ink
 Imports Microsoft.Office.Interop
 Imports System.Windows.Forms
-Imports JalnoLor.DBData
 Imports System.Drawing.Drawing2D
 Imports JalnoLor.ClientAssembly
 

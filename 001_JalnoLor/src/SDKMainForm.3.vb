@@ -12,12 +12,6 @@ Imports System.Data.OleDb
 Imports System.Data.SqlClient
 Imports System.Runtime.Remoting.Messaging
 Imports System.Threading.Thread
-Imports JalnoLor.HealthcareDatabase
-Imports JalnoLor.IO_Functions
-Imports JalnoLor.Search
-Imports JalnoLor.SearchSQL
-Imports JalnoLor.StringLib
-Imports JalnoLor.AbbreviationFunctions
 Imports Microsoft.Office.Interop
 Imports Microsoft.Ink
 Imports System.Windows.Forms.DataGrid

@@ -3,7 +3,6 @@ Option Explicit On
 Option Strict Off
 Imports JalnoLor.ModGlobals
 Imports JalnoLor.ModStructures
-Imports JalnoLor.ModDirectories
 Imports System.Data.Sql
 Imports System.IO
 Imports System.Xml
@@ -13,11 +12,9 @@ Imports System.Net.Mail
 Imports Microsoft.Win32.Registry
 Imports System.Configuration.Install.AssemblyInstaller
 Imports IWZ = nsoftware.IPWorksZip
-Imports Inks
 Imports expTreelib
 
 
-Imports JalnoLor.ModDeclarations
 Partial Public Class SDKMainForm
 	Inherits System.Windows.Forms.Form
 

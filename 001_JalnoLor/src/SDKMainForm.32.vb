@@ -22,7 +22,6 @@ Imports System.Windows.Forms
 Imports Microsoft.Ink
 Imports System.Configuration.Install
 Imports System.ServiceProcess
-Imports Intel.Healthcare.Utilities
 Imports ExpTreeLib
 
 Partial Public Class SDKMainForm

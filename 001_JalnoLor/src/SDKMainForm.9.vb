@@ -7,10 +7,6 @@ Imports System.Security.Cryptography
 Imports System.Windows.Forms
 Imports System.Drawing
 Imports Intel.Healthcare
-Imports JalnoLor.Ink
-Imports JalnoLor.TemplateObjects
-Imports JalnoLor.clientServer
-Imports JalnoLor.Ink.inkCanvas
 
 #End Region
 

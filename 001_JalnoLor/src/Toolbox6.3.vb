@@ -11,7 +11,6 @@ Imports System.ComponentModel
 Imports Microsoft.Win32
 Imports Microsoft.Ink
 Imports System.Security.Cryptography
-Imports Intel.Healthcare.CleanData
 
 #End Region
 

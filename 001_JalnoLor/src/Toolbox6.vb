@@ -7,14 +7,7 @@ Imports Microsoft.Ink
 Imports Word = Microsoft.Office.Interop.Word
 Imports Microsoft.Office.Interop
 Imports Microsoft.Office.Interop.Excel
-Imports JalnoLor.clsJalnoLorObjects
-Imports JalnoLor.InkHandlers
-Imports JalnoLor.MiscUtils
 Imports System.Drawing.Drawing2D
-Imports JalnoLor.cNewDrawingField
-Imports JalnoLor.clsDisplayControl
-Imports JalnoLor.clsControlsInCmb
-Imports Intel.Healthcare.JalnoLor
 
 
 Partial Friend Class Toolbox6

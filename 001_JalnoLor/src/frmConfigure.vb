@@ -5,10 +5,6 @@ Imports System.Data.SqlClient
 Imports System.ServiceProcess
 
 Imports AInterfaces
-Imports Intel.Healthcare.Services
-Imports Intel.Healthcare.DataStruct
-Imports Intel.Healthcare.DALStuff
-Imports Intel.Healthcare.BizTools
 Imports Intel.Healthcare
 
 Imports Microsoft.Office.Interop
@@ -16,7 +12,6 @@ Imports Microsoft.Office.Interop.Word
 Imports Microsoft.Office.Interop.Excel
 Imports Microsoft.Office.Interop.Outlook
 
-Imports Intel.Healthcare.Data
 Imports ExpTreeLib
 Friend Class frmConfigure
 

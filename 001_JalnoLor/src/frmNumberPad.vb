@@ -1,6 +1,5 @@
 Option Compare Text
 
-Imports AInterfaces.clsMisc
 
 ''' <summary>
 ''' Touch keypad that types into MyFormFill.InputText. SetButtons picks which symbol keys show for

@@ -2,18 +2,11 @@ Option Compare Text
 Option Strict Off
 Option Explicit On
 
-Imports ClientAssembly.wanglib_Renamed.wanglib_Renamed
-Imports ClientAssembly.wangtwain_Now.wangtwain_Now
-Imports Microsoft.ApplicationBlocks.Data
-Imports ClientAssembly.wanglib_Renamed.wanglib_Renamed.pagehandle_t
 Imports Microsoft.Ink
 Imports JalnoLor.ClientAssembly
-Imports Rebex.Mail
 Imports Microsoft.VisualBasic.FileIO
 Imports System.Drawing.Imaging
 Imports Microsoft.Office.Interop
-Imports ClientAssembly.clsUtility.clsUtility
-Imports clsUtility = ClientAssembly.clsUtility.clsUtility
 
 Partial Friend Class frmViewer
     Inherits System.Windows.Forms.Form
