@@ -1,7 +1,8 @@
 // Stand-in for the Office interop assembly Microsoft.Office.Interop.Outlook: an in-process mail
 // store (Inbox, Sent Items, Outbox, Calendar, Tasks). A mail item that is sent is moved to Sent Items
-// and written out as a file (<My Documents>/Outlook/Sent Items/*.eml); Display and Save keep the
-// item in its folder (drafts in Outbox).
+// and written out as a file (<My Documents>/Outlook/Sent Items/*.eml). There is no Outlook window:
+// Display keeps a mail in Outbox and writes it out to <My Documents>/Outlook/Outbox/*.eml, as the mail
+// the user would send; Save keeps an item in its folder.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -80,9 +81,9 @@ namespace Microsoft.Office.Interop.Outlook
         }
 
         /// <summary>There is no Outlook window: the item is saved where Outlook would keep it.</summary>
-        public void Display() { Save(); }
+        public virtual void Display() { Save(); }
 
-        public void Display(object modal) { Save(); }
+        public void Display(object modal) { Display(); }
     }
 
     [ComVisible(true), ProgId("Outlook.MailItem")]
@@ -99,6 +100,13 @@ namespace Microsoft.Office.Interop.Outlook
 
         internal override OlDefaultFolders HomeFolder { get { return OlDefaultFolders.olFolderOutbox; } }
 
+        /// <summary>Keeps the mail in Outbox and writes it out there as an .eml file.</summary>
+        public override void Display()
+        {
+            Save();
+            WriteOut("Outbox", DateTime.Now);
+        }
+
         /// <summary>Sends the mail: it goes to Sent Items and is written out as an .eml file.</summary>
         public void Send()
         {
@@ -106,16 +114,21 @@ namespace Microsoft.Office.Interop.Outlook
             SentOn = DateTime.Now;
             if (Parent != null) Parent.Items.Take(this);
             Session.Store.GetDefaultFolder(OlDefaultFolders.olFolderSentMail).Items.Put(this);
-            string dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook", "Sent Items");
+            WriteOut("Sent Items", SentOn);
+        }
+
+        private void WriteOut(string folder, DateTime stamp)
+        {
+            string dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook", folder);
             Directory.CreateDirectory(dir);
-            string file = Path.Combine(dir, SentOn.ToString("yyyyMMdd-HHmmss-fff", CultureInfo.InvariantCulture) + ".eml");
+            string file = Path.Combine(dir, stamp.ToString("yyyyMMdd-HHmmss-fff", CultureInfo.InvariantCulture) + ".eml");
             StringBuilder eml = new StringBuilder();
             string to = To.Length > 0 ? To : Recipients.ToString();
             eml.Append("To: ").Append(to).Append("\r\n");
             if (CC.Length > 0) eml.Append("Cc: ").Append(CC).Append("\r\n");
             if (BCC.Length > 0) eml.Append("Bcc: ").Append(BCC).Append("\r\n");
             eml.Append("Subject: ").Append(Subject).Append("\r\n");
-            eml.Append("Date: ").Append(SentOn.ToString("r", CultureInfo.InvariantCulture)).Append("\r\n");
+            eml.Append("Date: ").Append(stamp.ToString("r", CultureInfo.InvariantCulture)).Append("\r\n");
             foreach (Attachment a in Attachments) eml.Append("X-Attachment: ").Append(a.PathName).Append("\r\n");
             eml.Append("\r\n").Append(Body);
             File.WriteAllText(file, eml.ToString());

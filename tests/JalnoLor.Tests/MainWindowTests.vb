@@ -1,0 +1,43 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports JalnoLor
+
+''' <summary>
+''' The SDK's main window as the host starts it (ClientAssembly), under Xvfb.
+''' </summary>
+<Collection("JalnoLor windows")>
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "mainwindow-" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly sdk As New ClientAssembly
+
+    <Fact>
+    Public Sub ShownWithTheHostsFolderInItsTree()
+        Directory.CreateDirectory(Path.Combine(dir, "Job 7"))
+        File.WriteAllText(Path.Combine(dir, "Job 7", "Prestart.ActInk"), "<axml/>")
+        sdk.SetFolderDirectory(dir)
+        sdk.MDIFormVisible = True
+        Application.DoEvents()
+
+        Assert.True(sdk.MainForm.Visible)
+        Dim tvFolders As TreeView = sdk.MainForm.tvFolders
+        Dim texts As New List(Of String)
+        For Each n As TreeNode In tvFolders.Nodes
+            texts.Add(n.Text)
+            For Each c As TreeNode In n.Nodes
+                texts.Add(c.Text)
+                For Each d As TreeNode In c.Nodes
+                    texts.Add(d.Text)
+                Next
+            Next
+        Next
+        Assert.Contains("Prestart", texts)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        sdk.CloseSDK()
+        Directory.Delete(dir, True)
+    End Sub
+
+End Class
