@@ -68,8 +68,6 @@ Partial Friend Class Toolbox6
         gbNewText.Visible = Not rbSelect.Checked
         gbFormatCaptions.Visible = rbSelect.Checked
         gbFormatLines.Visible = rbSelect.Checked And Kind = KLine
-        gbCreateFields.Visible = Not rbSelect.Checked
-        gbAliasEditor.Visible = False
         If Created Then FitHeight()
     End Sub
 

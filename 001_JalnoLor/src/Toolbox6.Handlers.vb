@@ -211,6 +211,10 @@ Partial Friend Class Toolbox6
         Next
         panels(k).Location = New Point(70, 0)
         panels(k).Visible = True
+        cboFont.Visible = k = KField Or k = KCaption
+        btnNewFont.Visible = cboFont.Visible
+        cboFont.BringToFront()
+        btnNewFont.BringToFront()
         gbLineLocation.Visible = k = KLine
         gbRectLocation.Visible = k = KRect
         gbShapes.Visible = k = KRect
@@ -227,9 +231,12 @@ Partial Friend Class Toolbox6
         Dim iBottom As Integer = lblControlName.Bottom
         For Each p As Control In New Control() {PanelFields, PanelCaptions, PanelLines, PanelPictures, gbSelectAll}
             If Not p.Visible Then Continue For
+            Dim pb As Integer = 0
             For Each c As Control In p.Controls
-                If c.Visible Then iBottom = Math.Max(iBottom, p.Top + c.Bottom)
+                If c.Visible Then pb = Math.Max(pb, c.Bottom)
             Next
+            p.Height = pb + 2
+            iBottom = Math.Max(iBottom, p.Top + pb)
         Next
         ClientSize = New Size(ClientSize.Width, iBottom + 6)
         Dim wa As Rectangle = Screen.FromControl(Me).WorkingArea
