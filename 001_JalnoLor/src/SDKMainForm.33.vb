@@ -77,7 +77,6 @@ Partial Public Class SDKMainForm
         If dlg.ShowDialog() = DialogResult.OK Then
             SaveSetting("JalnoLor", "FavoriteForms", "Form" & sNumber, dlg.FileName)
         End If
-        ABC.MenuPostClickEvent("Choose Form #" & sNumber)
     End Sub
 
     ''' <summary>
