@@ -538,12 +538,13 @@ Partial Public Class SDKMainForm
                             End Sub)
     End Sub
 
-    ''' <summary>The word list the recognizer is helped with (Dictionary.txt beside the program).</summary>
+    ''' <summary>The word list the recognizer is helped with (Dictionary.txt beside the program), edited in a window.</summary>
     Private Sub mnuManageSystemDictionary_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuManageSystemDictionary.Click
         MenuCommand(sender, Sub()
                                 Dim sFile As String = Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "Dictionary.txt")
-                                If Not File.Exists(sFile) Then File.WriteAllText(sFile, "")
-                                Process.Start(sFile)
+                                Dim sWords As String = ""
+                                If File.Exists(sFile) Then sWords = File.ReadAllText(sFile)
+                                File.WriteAllText(sFile, ShowText(sender.Text, sWords, False))
                             End Sub)
     End Sub
 

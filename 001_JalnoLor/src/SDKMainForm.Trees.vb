@@ -16,7 +16,9 @@ Partial Public Class SDKMainForm
 
 #Region "The window"
     Private Sub SDKMainForm_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
-        If TypeOf Me.ActiveMdiChild Is xmlForm Then MYfrmxml = Me.ActiveMdiChild
+        ' The active document becomes the current one; a document being closed (no longer Active) does not.
+        Dim frm As xmlForm = TryCast(Me.ActiveMdiChild, xmlForm)
+        If frm IsNot Nothing AndAlso frm.Active Then MYfrmxml = frm
     End Sub
 
     Private Sub SDKMainForm_Deactivate(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Deactivate

@@ -1,0 +1,170 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports JalnoLor
+Imports Outlook = Microsoft.Office.Interop.Outlook
+
+''' <summary>
+''' The main window's menus and toolbars through its own handlers, with a document open, under Xvfb.
+''' </summary>
+<Collection("JalnoLor windows")>
+Public Class MainFormTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "mainform-" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly sdk As ClientAssembly
+    Private ReadOnly frm As SDKMainForm
+    Private ReadOnly sDoc As String
+
+    Public Sub New()
+        Directory.CreateDirectory(dir)
+        sdk = New ClientAssembly
+        sdk.MDIFormVisible = True
+        frm = sdk.MDIForm
+        Dim sTemplate As String = Path.Combine(dir, "order.ActFrm")
+        File.WriteAllText(sTemplate, "<axml version='110'><page name='P1'>" &
+            "<filltext Alias='Name' x='140' y='100' w='200' h='20' oControlType='oText_Plain'/>" &
+            "<filltext Alias='Qty' x='140' y='160' w='80' h='20' oControlType='oInteger'/></page></axml>")
+        sdk.LoadForm(sTemplate, "doc")
+        sDoc = Path.Combine(dir, "order 1.ActInk")
+        sdk.SaveAs(sDoc)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        sdk.CloseSDK()
+    End Sub
+
+    ''' <summary>A toolbar button click as the toolbar raises it.</summary>
+    Private Shared Sub ClickButton(ByVal tb As ToolBar, ByVal btn As ToolBarButton)
+        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tb, New Object() {New ToolBarButtonClickEventArgs(btn)})
+    End Sub
+
+    Private Shared Sub Popup(ByVal m As Menu)
+        m.GetType().GetMethod("OnPopup", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, New Object() {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub FileSaveWritesTheChangedDocument()
+        sdk.SetElementValue("Name", "Saved by menu")
+        frm.mnuSaveTemplate.PerformClick()
+
+        Assert.False(frm.MYfrmxml.bDirty)
+        sdk.LoadForm(sDoc, "doc2")
+        Assert.Equal("Saved by menu", sdk.ES("Name"))
+    End Sub
+
+    <Fact>
+    Public Sub HostCancelsAMenuCommand()
+        AddHandler sdk.MenuPreClicked, Sub(sText As String, ByRef bCancel As Boolean) bCancel = True
+        sdk.SetElementValue("Name", "Not saved")
+        frm.mnuSaveTemplate.PerformClick()
+
+        Assert.True(frm.MYfrmxml.bDirty)
+        Assert.DoesNotContain("Not saved", File.ReadAllText(sDoc))
+    End Sub
+
+    <Fact>
+    Public Sub EditMenuWorksOnlyWithAFormOpen()
+        Popup(frm.mnuEdit)
+        Assert.True(frm.mnuUndo.Enabled)
+        frm.MYfrmxml.CloseTheForm()
+        Assert.Null(frm.MYfrmxml)
+        Popup(frm.mnuEdit)
+        Assert.False(frm.mnuUndo.Enabled)
+        Assert.False(frm.mnuPaste.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub ViewToolButtonsShowAndHideTheirButton()
+        Dim btn As ToolBarButton = frm.ToolBar1.Buttons("Save")
+        Dim bBefore As Boolean = btn.Visible
+        frm.mnuShowSave.PerformClick()
+        Assert.Equal(Not bBefore, btn.Visible)
+        Assert.Equal(btn.Visible, frm.mnuShowSave.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub ToolsClearAllAliases()
+        Assert.Equal(1, sdk.FindIndexFromAlias("Qty"))
+        frm.mnuClearAliases.PerformClick()
+        Assert.Equal(-1, sdk.FindIndexFromAlias("Qty"))
+    End Sub
+
+    <Fact>
+    Public Sub ToolsRemovePageKeepsTheOtherPagesValues()
+        sdk.AddPageToForm(Path.Combine(dir, "order.ActFrm"), 0)
+        sdk.PageNumber = 2
+        sdk.SetElementValue("Name", "second")
+        sdk.PageNumber = 1
+        frm.MYfrmxml.RemovePage(1)
+        Assert.Equal(1, sdk.Pages)
+        Assert.Equal("second", sdk.ES("Name"))
+    End Sub
+
+    <Fact>
+    Public Sub OptionsRecognitionLanguageIsSaved()
+        Dim sBefore As String = GetSetting("JalnoLor", "Options", "Language", "EnglishUS")
+        Try
+            frm.mnuEnglishUK.PerformClick()
+            Assert.Equal("EnglishUK", GetSetting("JalnoLor", "Options", "Language", ""))
+        Finally
+            SaveSetting("JalnoLor", "Options", "Language", sBefore)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HelpOnlineHelpOpensTheHelpWindow()
+        frm.MenuItem20.PerformClick()
+        Dim help As Form = Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "frmHelp")
+        Assert.NotNull(help)
+        help.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SendButtonMailsTheDocumentToOutlook()
+        Dim outbox As Outlook.MAPIFolder = New Outlook.Application().Session.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderOutbox)
+        Dim iBefore As Integer = outbox.Items.Count
+        ClickButton(frm.ToolBar1, frm.Send)
+
+        Assert.Equal(iBefore + 1, outbox.Items.Count)
+        Dim mail As Outlook.MailItem = outbox.Items.Cast(Of Object).Last()
+        Assert.EndsWith("order 1.ActInk", mail.Attachments.Cast(Of Outlook.Attachment).Single().PathName)
+    End Sub
+
+    <Fact>
+    Public Sub EraserButtonSwitchesThePenToErasing()
+        frm.Eraser.Pushed = True
+        ClickButton(frm.ToolBar1, frm.Eraser)
+        Assert.Equal(Microsoft.Ink.InkOverlayEditingMode.Delete, frm.MYfrmxml.Panel1.EditingMode)
+        frm.Eraser.Pushed = False
+        ClickButton(frm.ToolBar1, frm.Eraser)
+        Assert.Equal(Microsoft.Ink.InkOverlayEditingMode.Ink, frm.MYfrmxml.Panel1.EditingMode)
+    End Sub
+
+    <Fact>
+    Public Sub DrawingToolbarRectangleToolSquaresTheStroke()
+        ClickButton(frm.tbDrawing, frm.btnColor8)
+        Assert.Equal(Drawing.Color.Red, frm.MYfrmxml.Panel1.DefaultDrawingAttributes.Color)
+
+        ClickButton(frm.tbDrawing, frm.btnRectangles)
+        Dim ink As Microsoft.Ink.Ink = frm.MYfrmxml.Panel1.Ink
+        Dim st As Microsoft.Ink.Stroke = ink.CreateStroke({New Drawing.Point(10, 10), New Drawing.Point(40, 12), New Drawing.Point(38, 30)})
+        GetType(SDKMainForm).GetMethod("DrawingStroke", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {frm.MYfrmxml.Panel1, New Microsoft.Ink.InkCollectorStrokeEventArgs(st)})
+
+        Dim r As Drawing.Rectangle = st.GetBoundingBox()
+        Dim pts() As Drawing.Point = ink.Strokes(ink.Strokes.Count - 1).GetPoints()
+        Assert.Equal({r.Location, New Drawing.Point(r.Right, r.Top), New Drawing.Point(r.Right, r.Bottom), New Drawing.Point(r.Left, r.Bottom), r.Location}, pts)
+        Assert.DoesNotContain(st, ink.Strokes.Cast(Of Microsoft.Ink.Stroke))
+    End Sub
+
+    <Fact>
+    Public Sub RotateMenuTurnsTheInkAboutItsCentre()
+        Dim ink As Microsoft.Ink.Ink = frm.MYfrmxml.Panel1.Ink
+        ink.CreateStroke({New Drawing.Point(0, 10), New Drawing.Point(20, 10)})
+        frm.mnuAdd90.PerformClick()
+        Dim pts() As Drawing.Point = ink.Strokes(ink.Strokes.Count - 1).GetPoints()
+        Assert.Equal(pts(0).X, pts(1).X)
+        Assert.Equal(20, Math.Abs(pts(1).Y - pts(0).Y))
+    End Sub
+
+End Class
