@@ -1071,7 +1071,11 @@ CREATE TABLE [Equipment_Prefs] (
 	[DefaultServiceInterval] int NULL,
 	[DefaultTab] nvarchar(255) NULL,
 	[UpdateUser] nvarchar(255) NULL,
-	[Updated] datetime NULL
+	[Updated] datetime NULL,
+	[NewItemDays] int NULL DEFAULT 0,
+	[AssignUserClient] bit NULL DEFAULT 0,
+	[CTFromEq] bit NULL DEFAULT 0,
+	[UseNotificationService] bit NULL DEFAULT 0
 )
 GO
 
@@ -1292,7 +1296,9 @@ CREATE TABLE [Invoice_Prefs] (
 	[ExportedAsPaid] bit NULL,
 	[InvoiceDisclaimer] nvarchar(255) NULL,
 	[ReceiptMessage] nvarchar(max) NULL,
-	[EnforceCreditHold] bit NULL
+	[EnforceCreditHold] bit NULL,
+	[AllowOpenCreditOverride] bit NULL DEFAULT 0,
+	[CancelCreditHold] bit NULL DEFAULT 0
 )
 GO
 
@@ -1439,7 +1445,9 @@ CREATE TABLE [Job_Prefs] (
 	[CheckPartStocks] bit NULL,
 	[DefaultTab] nvarchar(255) NULL,
 	[FillAddressPriority] int NULL,
-	[UseSWMS] bit NULL
+	[UseSWMS] bit NULL,
+	[ShowAllPartsOrdering] bit NULL DEFAULT 0,
+	[ShowThresholdOnly] bit NULL DEFAULT 0
 )
 GO
 
@@ -1610,7 +1618,8 @@ CREATE TABLE [NorlaVio_Prefs] (
 	[RptPath] nvarchar(255) NULL,
 	[BackupPath] nvarchar(255) NULL,
 	[MDFPath] nvarchar(255) NULL,
-	[SQLExpress] bit NULL
+	[SQLExpress] bit NULL,
+	[CloseAfterSaving] bit NULL DEFAULT 0
 )
 GO
 
@@ -1759,7 +1768,8 @@ CREATE TABLE [Operations_Prefs] (
 	[DisplaySOPs] bit NULL,
 	[UpdateUser] int NULL,
 	[Updated] datetime NULL,
-	[EQPCheckServiceRequirements] bit NULL
+	[EQPCheckServiceRequirements] bit NULL,
+	[CertAlertsAddress] nvarchar(max) NULL DEFAULT ''
 )
 GO
 
@@ -3151,7 +3161,7 @@ VALUES ('', '', '', NULL, 0, 0, 0, '', 0, '', 0, 0, 0, 0, 0, '')
 GO
 
 INSERT INTO [Doc_Prefs] ([Organisation], [LastDocNum], [LastDocDate], [DocPrefix], [AutoDocNum], [AutoDocEmail], [DocEveryChange], [DocClientNotif], [DocSuperNotif], [DocNotificationEmails], [DocForm], [DeleteFileFromFolder])
-VALUES (0, '', NULL, '', 0, 0, 0, 0, 0, '', 0, 0)
+VALUES (0, '0', NULL, '', 0, 0, 0, 0, 0, '', 0, 0)
 GO
 
 INSERT INTO [Equipment_Prefs] ([TradingAs], [LastPlantID], [PlantPrefix], [LastEquipContactDate], [DaysNoContact], [DaysNoPreStart], [AutomaticUpdates], [RoundHours], [LocationSpecific], [SingleCustomer], [EnforceCertification], [EnforceServices], [UseMetrics], [ServiceBase], [CRUDForm], [DefaultServiceInterval], [DefaultTab], [UpdateUser], [Updated])
@@ -3183,7 +3193,7 @@ VALUES (NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 
 GO
 
 INSERT INTO [Operations_Prefs] ([Organisation], [TradingAs], [LastTimesheetNum], [LastTimesheetDate], [TimesheetPrefix], [AutoTimesheetNum], [AutoTimesheetEmail], [TimesheetEveryChange], [TimesheetClientNotif], [TimesheetCustNotif], [TimesheetSuperNotif], [TimesheetNotificationEmails], [TimesheetForm], [ShiftHours], [ShiftMaxHours], [OrdinaryHours], [OverTime1], [OverTime2], [OverTimePaid], [LastPrestartNum], [LastPrestartDate], [PrestartPrefix], [AutoPrestartNum], [AutoPrestartEmail], [PrestartEveryChange], [PrestartClientNotif], [PrestartCustNotif], [PrestartSuperNotif], [PrestartNotificationEmails], [PrestartForm], [LastIncidentNum], [LastIncidentDate], [IncidentPrefix], [AutoIncidentNum], [AutoIncidentEmail], [IncidentEveryChange], [IncidentClientNotif], [IncidentCustNotif], [IncidentSuperNotif], [IncidentNotificationEmails], [IncidentForm], [DisplayATM], [DisplayInspections], [DisplayCertifications], [DisplayLicenses], [DisplayProjects], [DisplaySafety], [DisplayServices], [DisplaySOPs], [UpdateUser], [Updated], [EQPCheckServiceRequirements])
-VALUES (0, '', '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, 0.0, 0.0, 0.0, 0.0, 0.0, 0, '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, '', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, NULL, 0)
+VALUES (0, '', '0', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, 0.0, 0.0, 0.0, 0.0, 0.0, 0, '0', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, '0', NULL, '', 0, 0, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, NULL, 0)
 GO
 
 INSERT INTO [Phone_Prefs] ([AutoEmail], [EmailToCustomer], [EmailToReferred], [EnforceQA], [NotificationEmails])
@@ -3191,15 +3201,15 @@ VALUES (0, 0, 0, 0, '')
 GO
 
 INSERT INTO [Project_Prefs] ([TradingAs], [LastProjectNum], [LastProjectDate], [ProjectPrefix], [AutoProjectNum], [AutoEmail], [EveryChange], [ClientNotif], [CustNotif], [SuperNotif], [NotificationEmails], [ProjectConditions], [ProjectForm], [ComplexCalculations], [UseProjectStores], [UpdateUser], [Updated], [GetAssetsFromProjectCharges])
-VALUES ('', '', NULL, '', 0, 0, 0, 0, 0, 0, '', '', 0, 0, 0, '', NULL, 0)
+VALUES ('', '0', NULL, '', 0, 0, 0, 0, 0, 0, '', '', 0, 0, 0, '', NULL, 0)
 GO
 
 INSERT INTO [Quote_Prefs] ([Organisation], [LastQuoteNum], [LastQuoteDate], [QuotePrefix], [AutoQuoteNum], [AutoQuoteEmail], [QuoteEveryChange], [QuoteCustNotif], [QuoteSuperNotif], [QuoteNotificationEmails], [QuoteForm], [DefaultAdminPercentage], [DefaultMarginPercentage], [MarginOnCOGSOnly])
-VALUES (0, '', NULL, '', 0, 0, 0, 0, 0, '', 0, 0.0, 0.0, 0)
+VALUES (0, '0', NULL, '', 0, 0, 0, 0, 0, '', 0, 0.0, 0.0, 0)
 GO
 
 INSERT INTO [StockControl_Prefs] ([TradingAs], [PurchaseOrderLimit], [PODefaultText], [LastPONum], [LastPODate], [AutoPONum], [NotificationEmails], [MultiStockLocations])
-VALUES ('', 9999999.00, '', '', NULL, 1, '', 1)
+VALUES ('', 9999999.00, '', '0', NULL, 1, '', 1)
 GO
 
 INSERT INTO [WAP_Sys] ([FrequencyMinutes], [ReceivedJobsFolder], [PDFArchiveFolder], [ProcessedFormsFolder], [JobImportFolder], [StockImportFolder], [TimesheetImportFolder], [JobAdjustImportFolder], [OtherImportFolder], [QuoteEmails], [CustomerEmails], [EquipmentEmails], [JobEmails], [EmployeeEmails], [FaxEmails], [StockEmails], [WorkshopEmails], [ProjectEmails], [ComplianceEmails], [ErrorEmails], [UpdateStatus], [UpdateStatusProj], [WAPEmployeeID], [UseExchange])
@@ -3214,8 +3224,12 @@ INSERT INTO [Web_Sys] ([AutoUpdateAccounts], [AutoUpdateOrders], [AutoUpdateProd
 VALUES (0, 0, 0, 0, NULL, 0, NULL, NULL, 0, 0, NULL)
 GO
 
--- The first user for the login (Employees.EmpCode is the user name): admin / admin, active, with the permission
+-- The first user for the login (Employees.EmpCode is the user name): admin / admin, active, in the Administrator role, with the permission
 -- the business logic layer treats as administrator (Employees.AdministratorPermission)
-INSERT INTO [Employees] ([EmpCode], [Surname], [FirstNames], [Active], [Password], [Permissions])
-VALUES ('admin', 'Administrator', '', 1, 'admin', 67108864)
+INSERT INTO [Roles] ([Description], [Permissions])
+VALUES ('Administrator', 67108864)
+GO
+
+INSERT INTO [Employees] ([EmpCode], [Surname], [FirstNames], [Active], [Password], [Permissions], [RoleID])
+VALUES ('admin', 'Administrator', '', 1, 'admin', 67108864, 1)
 GO
