@@ -781,8 +781,8 @@ namespace NorlaVio.UserInterface
         {
             GetDataFromControls();
             //pass the skin through
-            try { quotePrefs.SkinName = ((Skin)cbSkin.EditValue).SkinName; }
-            catch { quotePrefs.SkinName = "DevExpress Style"; }
+            try { Prefs.ThemeSkin = ((Skin)cbSkin.EditValue).SkinName; }
+            catch { Prefs.ThemeSkin = "DevExpress Style"; }
             SaveData();
 
             //store the system name
