@@ -12,6 +12,11 @@ namespace NorlaVio.BusinessLogicLayer
     /// </summary>
     public class ActivityTypes
     {
+        /// <summary>
+        /// The activity type of a contact made by a user (call, tweet), as CRUDCustomer logs it.
+        /// </summary>
+        public const int USER = 4;
+
         #region Find Methods
 
         /// <summary>

@@ -581,7 +581,7 @@ namespace NorlaVio
             // The skype: link is built from the text box, but the activity log records the saved
             // Employee.Skype, so the two can differ before a save.
             System.Diagnostics.Process.Start(string.Format("skype:{0}?call", txtSkype.Text));
-            Activitys.UpdateActivity((int)ActivityTypes.USER, NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID, "Skype call to " + Employee.Skype, employeeid: Employee.ID);
+            Activitys.UpdateActivity((int)ActivityTypes.USER, NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID, "Skype call to " + Employee.Skype, 0, 0, 0);
         }
 
         /* Twitter
@@ -592,7 +592,7 @@ namespace NorlaVio
             // The twitter: link also uses the unsaved text box, while the log uses the saved
             // value.
             System.Diagnostics.Process.Start(string.Format("twitter:{0}?send", txtTwitter.Text));
-            Activitys.UpdateActivity((int)ActivityTypes.USER, NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID, "Tweet sent " + Employee.Twitter, employeeid: Employee.ID);
+            Activitys.UpdateActivity((int)ActivityTypes.USER, NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID, "Tweet sent " + Employee.Twitter, 0, 0, 0);
         }
 
         /* Facebook
