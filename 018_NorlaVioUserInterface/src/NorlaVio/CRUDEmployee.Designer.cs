@@ -17,6 +17,7 @@ namespace NorlaVio
     {
         private void InitializeComponent()
         {
+            this.components = new System.ComponentModel.Container();
             SuperToolTip toolTip1 = new SuperToolTip();
             ToolTipTitleItem item1 = new ToolTipTitleItem();
             ToolTipItem item2 = new ToolTipItem();
