@@ -1,0 +1,180 @@
+using System;
+using System.Collections.Generic;
+using System.IO;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using NorlaVio.BusinessEntities;
+using NorlaVio.BusinessLogicLayer;
+using NorlaVio.Import;
+using Xunit;
+using Constants = NorlaVio.BusinessEntities.Constants;
+
+namespace NorlaVio.Tests
+{
+    /// <summary>
+    /// The NorlaVio import (015): the fixed-layout importers of ImportCSV and the mapping wizard ImportWiz, run through
+    /// the forms' own code on CSV files made here, against the SQL Server stand-in. Message boxes are answered as a
+    /// user would.
+    /// </summary>
+    public class ImportTests
+    {
+        public ImportTests()
+        {
+            Database.Start();
+        }
+
+        private static string Unique(string prefix)
+        {
+            return prefix + Guid.NewGuid().ToString("N").Substring(0, 8);
+        }
+
+        private static string Csv(params string[] lines)
+        {
+            string file = Path.Combine(Path.GetTempPath(), Unique("NorlaVio.Import.") + ".csv");
+            File.WriteAllLines(file, lines);
+            return file;
+        }
+
+        private static T Field<T>(object form, string name)
+        {
+            return (T)form.GetType().GetField(name, BindingFlags.NonPublic | BindingFlags.Instance).GetValue(form);
+        }
+
+        private static void Call(object form, string method, params object[] args)
+        {
+            try
+            {
+                form.GetType().GetMethod(method, BindingFlags.NonPublic | BindingFlags.Instance).Invoke(form, args);
+            }
+            catch (TargetInvocationException e)
+            {
+                throw e.InnerException;
+            }
+        }
+
+        /// <summary>
+        /// Runs the action, answering every message box it shows; returns "caption: text" of each.
+        /// </summary>
+        private static List<string> Answering(DialogResult answer, Action action)
+        {
+            var shown = new List<string>();
+            using (var timer = new Timer { Interval = 50 })
+            {
+                timer.Tick += (s, e) =>
+                {
+                    foreach (Form box in Application.OpenForms.Cast<Form>().Where(f => f.GetType().Name.Contains("MessageBox")).ToList())
+                    {
+                        FieldInfo text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance);
+                        shown.Add(box.Text + ": " + (text == null ? "" : text.GetValue(box)));
+                        box.DialogResult = answer;
+                    }
+                };
+                timer.Start();
+                action();
+            }
+            return shown;
+        }
+
+        [Fact]
+        public void ClientImportAddsEachLineAsACustomer()
+        {
+            string company = Unique("Acme");
+            var columns = new string[28];
+            for (int i = 0; i < columns.Length; i++) columns[i] = "";
+            columns[0] = "42"; columns[2] = company; columns[3] = "Smith"; columns[4] = "0299998888";
+            columns[6] = "1 Main St"; columns[8] = "Newtown"; columns[9] = "NSW"; columns[10] = "2042"; columns[27] = "Australia";
+            string file = Csv("Account,x,Company", string.Join(",", columns));
+
+            using (var form = new ImportCSV())
+            {
+                Field<DevExpress.XtraEditors.CheckEdit>(form, "chkHeader").Checked = true;
+                Field<OpenFileDialog>(form, "openFileDialogSIMS").FileName = file;
+                List<string> shown = Answering(DialogResult.OK, () => Call(form, "GetClientData"));
+                Assert.Contains(shown, s => s.StartsWith("Import completed"));
+            }
+
+            Customer customer = Assert.Single(Customers.FindBy(Constants.CustomerFields.MainName, company));
+            Assert.Equal("A42", customer.CustCode);
+            Assert.Equal("Newtown", customer.Suburb);
+            Assert.Equal("Australia", customer.Country);
+        }
+    
+        [Fact]
+        public void EquipmentImportAddsNewPlantAndUpdatesExistingPlant()
+        {
+            var existing = new Equipment { PlantID = Unique("P").ToUpper(), Descrip = "Old description" };
+            Assert.True(Equipments.Save(ref existing));
+            string added = Unique("P").ToUpper();
+            string file = Csv(existing.PlantID + ",Water cart,", added + ",Grader 12H,");
+
+            using (var form = new ImportCSV())
+            {
+                Field<OpenFileDialog>(form, "openFileDialogSIMS").FileName = file;
+                List<string> shown = Answering(DialogResult.OK, () => Call(form, "GetEquipData"));
+                Assert.Contains(shown, s => s.StartsWith("Import completed"));
+            }
+
+            Assert.Equal("Water cart", Equipments.FindByID(existing.ID).Descrip);
+            Equipment equipment = Assert.Single(Equipments.FindBy(Constants.EquipmentFields.PlantID, added));
+            Assert.Equal("Grader 12H", equipment.Descrip);
+        }
+
+        /// <summary>
+        /// Steps the wizard through its pages for a CSV mapped onto Suppliers: welcome (file), table, mapping, options,
+        /// import. Returns the message boxes shown.
+        /// </summary>
+        private static List<string> ImportSuppliers(string file, params string[] csvToSql)
+        {
+            GlobalVars.gstrDatabaseName = "NorlaVio";
+            GlobalVars.gstrDatabaseUserID = "sa";
+            GlobalVars.gstrDatabasePassword = "test";
+            using (var wizard = new ImportWiz())
+            {
+                var pages = Field<DevExpress.XtraWizard.WizardControl>(wizard, "wizardControl");
+                Field<OpenFileDialog>(wizard, "ofdCSV").FileName = file;
+                Field<DevExpress.XtraEditors.ButtonEdit>(wizard, "btnImportFile").Text = file;
+                Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkHeader").Checked = true;
+                pages.PerformNext();
+                Field<DevExpress.XtraEditors.RadioGroup>(wizard, "rgImportTables").EditValue = "S";
+                pages.PerformNext();
+                var schema = (System.Data.DataTable)Field<DevExpress.XtraGrid.GridControl>(wizard, "xdg").DataSource;
+                foreach (string pair in csvToSql)
+                {
+                    string[] names = pair.Split('>');
+                    System.Data.DataRow column = schema.Rows.Cast<System.Data.DataRow>().Single(r => (string)r["ColumnName"] == names[1]);
+                    Call(wizard, "doMapping", names[1], names[0], column["DataType"].ToString());
+                }
+                pages.PerformNext();
+                pages.PerformNext();
+                return Answering(DialogResult.OK, () => pages.PerformNext());
+            }
+        }
+
+        [Fact]
+        public void WizardMapsOtherColumnNamesOntoSuppliers()
+        {
+            string name = Unique("Supplier ");
+            string file = Csv("Trading Name,Town,Phone No", name + ",Mudgee,0263720000");
+
+            ImportSuppliers(file, "Trading Name>SupplierName", "Town>Suburb", "Phone No>Phone");
+
+            Supplier supplier = Assert.Single(Suppliers.FindBy(Constants.SupplierFields.SupplierName, name));
+            Assert.Equal("Mudgee", supplier.Suburb);
+            Assert.Equal("0263720000", supplier.Phone);
+        }
+
+        [Fact]
+        public void WizardReportsALineItCannotConvertAndSkipsIt()
+        {
+            string good = Unique("Camp "), bad = Unique("Camp ");
+            string file = Csv("Name,Beds", good + ",12", bad + ",twelve");
+
+            List<string> shown = ImportSuppliers(file, "Name>SupplierName", "Beds>NumBeds");
+
+            Assert.Contains(shown, s => s.StartsWith("Import Error: Column: 'NumBeds'"));
+            Assert.Equal(12, Assert.Single(Suppliers.FindBy(Constants.SupplierFields.SupplierName, good)).NumBeds);
+            Assert.Empty(Suppliers.FindBy(Constants.SupplierFields.SupplierName, bad));
+        }
+    }
+}
