@@ -225,7 +225,8 @@ namespace NorlaVio.UserInterface
                 Project p = Project;
                 Projects.Save(ref p);
                 intID = projectID = p.ID;
-                if (boolNew) AddSupervisorToProjectEmployees();
+                // A new project starts its staff with its supervisor, when one is chosen.
+                if (boolNew && Convert.ToInt32(xcbSupervisor.EditValue) > 0) AddSupervisorToProjectEmployees();
                 boolNew = false;
                 Utils.UpdateAudit("Save Project: " + Project.ProjectNum, GlobalVars.gintUserID);
                 RefreshData();
