@@ -120,6 +120,80 @@ namespace NorlaVio.Tests
             Assert.Equal("Grader 12H", equipment.Descrip);
         }
 
+        private static List<string> RunImporter(string worker, string file)
+        {
+            using (var form = new ImportCSV())
+            {
+                Field<OpenFileDialog>(form, "openFileDialogSIMS").FileName = file;
+                return Answering(DialogResult.OK, () => Call(form, worker));
+            }
+        }
+
+        [Fact]
+        public void StockImportStripsQuotesAndSkipsDeletedCodes()
+        {
+            string code = Unique("s"), deleted = "DELETED" + Unique("");
+            RunImporter("GetStockData", Csv(code + ",\"Hose clamp 20mm\"", deleted + ",Old item"));
+
+            StockItem item = Assert.Single(StockItems.FindBy(Constants.StockItemFields.StockCode, code.ToUpper()));
+            Assert.Equal("Hose clamp 20mm", item.Description);
+            Assert.Empty(StockItems.FindBy(Constants.StockItemFields.StockCode, deleted));
+        }
+
+        [Fact]
+        public void EmployeeImportJoinsSuburbAndState()
+        {
+            string surname = Unique("Lee");
+            RunImporter("GetEmployeeData", Csv("Ann," + surname + ",1 High St,Dubbo,NSW,2830,0400111222,0268000000,ann@example.com"));
+
+            Employee employee = Assert.Single(Employees.FindBy(Constants.EmployeeFields.Surname, surname));
+            Assert.Equal("Ann", employee.AKA);
+            Assert.Equal("Dubbo NSW", employee.Suburb);
+            Assert.Equal("ann@example.com", employee.Email);
+        }
+
+        [Fact]
+        public void ProjectImportAddsNewProjectsAndLeavesExistingOnes()
+        {
+            var existing = new Project { ProjectNum = Unique("PR"), Description = "Kept" };
+            Assert.True(Projects.Save(ref existing));
+            string added = Unique("PR");
+            Func<string, string, string> line = (num, desc) =>
+                num + ",2024-02-01,," + desc + ",2,7,Jo,0400,PO-1,1500.50,2024-02-02,3,2024-06-30,,,,Night shift";
+            RunImporter("GetProjectData", Csv(line(existing.ProjectNum, "Changed"), line(added, "Haul road")));
+
+            Assert.Equal("Kept", Projects.FindByID(existing.ID).Description);
+            Project project = Assert.Single(Projects.FindBy(Constants.ProjectFields.ProjectNum, added));
+            Assert.Equal("Haul road", project.Description);
+            Assert.Equal(7, project.ClientID);
+            Assert.Equal(1500.50m, project.POValue);
+            Assert.Equal("Night shift", project.Comments);
+        }
+
+        [Fact]
+        public void JobImportLooksUpStatusPeopleAndPlantByName()
+        {
+            var equipment = new Equipment { PlantID = Unique("P").ToUpper() };
+            Assert.True(Equipments.Save(ref equipment));
+            var status = new NorlaVio.BusinessEntities.JobStatuses { StatusCode = "IMP", JobStatus = Unique("Waiting ") };
+            Assert.True(NorlaVio.BusinessLogicLayer.JobStatuses.Save(ref status));
+            var tech = new Employee { EmpCode = Unique("E"), AKA = Unique("Tech") };
+            Assert.True(Employees.Save(ref tech));
+            string description = Unique("Replace hydraulic hose ");
+            var columns = Enumerable.Repeat("", 30).ToArray();
+            columns[3] = status.JobStatus; columns[4] = description; columns[8] = tech.AKA; columns[9] = tech.AKA;
+            columns[13] = equipment.PlantID; columns[23] = "false"; columns[29] = "Imported comment";
+            RunImporter("GetJobData", Csv(string.Join(",", columns)));
+
+            Job job = Assert.Single(Jobs.FindBy(Constants.JobFields.Descrip, description));
+            Assert.Equal(status.ID, job.JobStatus);
+            Assert.Equal(tech.ID, job.TakenBy);
+            Assert.Equal(tech.ID, job.AllocatedTo);
+            Assert.Equal(equipment.ID, job.SerialNum);
+            Assert.False(job.FTF);
+            Assert.Equal("Imported comment", job.JobComments);
+        }
+
         /// <summary>
         /// Steps the wizard through its pages for a CSV mapped onto Suppliers: welcome (file), table, mapping, options,
         /// import. Returns the message boxes shown.
