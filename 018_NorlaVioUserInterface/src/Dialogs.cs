@@ -747,8 +747,14 @@ namespace NorlaVio.UserInterface
 
         private void ShowResult()
         {
+            if (cboLikely.SelectedIndex < 0 || cboConsequence.SelectedIndex < 0)
+            {
+                lblResult.Text = "";
+                lblResult.BackColor = SystemColors.Control;
+                return;
+            }
             int score = Score(cboLikely.SelectedIndex + 1, cboConsequence.SelectedIndex + 1);
-            lblResult.Text = cboLikely.SelectedIndex < 0 || cboConsequence.SelectedIndex < 0 ? "" : score + " - " + Level(score);
+            lblResult.Text = score + " - " + Level(score);
             lblResult.BackColor = score >= 20 ? Color.Red : score >= 15 ? Color.Fuchsia : score >= 10 ? Color.Orange : score >= 4 ? Color.Yellow : Color.LightGreen;
         }
 
