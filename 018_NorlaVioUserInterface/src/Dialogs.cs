@@ -545,7 +545,7 @@ namespace NorlaVio.UserInterface
             {
                 BE.Employee emp = BLL.Employees.FindByID(b.EmployeeID);
                 sb.AppendLine(string.Join(",", new[] { emp == null ? "" : emp.AKA, b.FromDate.ToShortDateString(), b.ToDate.ToShortDateString(),
-                    "\"" + b.Description.Replace("\"", "\"\"") + "\"", b.Roster, b.Cost.ToString() }));
+                    "\"" + (b.Description ?? "").Replace("\"", "\"\"") + "\"", b.Roster, b.Cost.ToString() }));
             }
             File.WriteAllText(path, sb.ToString());
         }
