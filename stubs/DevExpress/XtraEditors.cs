@@ -61,16 +61,20 @@ namespace DevExpress.XtraEditors
         public string ToolTip { get; set; }
     }
 
-    public class GroupControl : GroupBox
+    public class GroupControl : GroupBox, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
         public bool ShowCaption { get; set; } = true;
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
     }
 
-    public class PanelControl : Panel
+    public class PanelControl : Panel, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
     }
@@ -87,8 +91,10 @@ namespace DevExpress.XtraEditors
     }
 
     /// Base of the editors: holds EditValue and its Properties, shows them in an inner WinForms control.
-    public class BaseEdit : Control
+    public class BaseEdit : Control, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         object editValue;
         internal bool updating;
 
@@ -160,7 +166,7 @@ namespace DevExpress.XtraEditors
         {
             SetProperties(CreateProperties());
             Host(box);
-            box.TextChanged += (s, e) => { if (!updating) SetValueFromUser(ParseText(box.Text)); };
+            box.TextChanged += (s, e) => { if (!updating && box.Text != Properties.DisplayFormat.GetDisplayText(EditValue)) SetValueFromUser(ParseText(box.Text)); };
         }
 
         internal virtual RepositoryItem CreateProperties() => new RepositoryItemTextEdit();
@@ -396,7 +402,7 @@ namespace DevExpress.XtraEditors
             Controls.Remove(box);
             Host(combo);
             combo.SelectedIndexChanged += (s, e) => { if (!updating) { SetValueFromUser(combo.SelectedItem); SelectedIndexChanged?.Invoke(this, e); } };
-            combo.TextChanged += (s, e) => { if (!updating && combo.SelectedIndex < 0) SetValueFromUser(combo.Text); };
+            combo.TextChanged += (s, e) => { if (!updating && combo.SelectedIndex < 0 && combo.Text != Convert.ToString(EditValue)) SetValueFromUser(combo.Text); };
         }
 
         internal override RepositoryItem CreateProperties() => new RepositoryItemComboBox();

@@ -512,13 +512,12 @@ namespace DevExpress.XtraGrid.Views.Base
 
         internal void OnGridCurrentRowChanged()
         {
-            if (populating) return;
-            var c = GridControl.grid.CurrentCell;
-            if (c != null)
-            {
-                FocusedRowHandle = c.RowIndex;
-                FocusedColumn = GridControl.grid.Columns[c.ColumnIndex].Tag as GridColumn;
-            }
+            var g = GridControl.grid;
+            var c = g.CurrentCell;
+            if (populating || dirty || c == null || c.ColumnIndex >= g.Columns.Count || c.RowIndex >= rows.Count) return;
+            var column = g.Columns[c.ColumnIndex].Tag as GridColumn;
+            FocusedRowHandle = c.RowIndex;
+            FocusedColumn = column;
         }
 
         internal void OnGridCellEdited(int row, int col)
@@ -665,7 +664,7 @@ namespace DevExpress.XtraGrid.Views.Base
                     g.Columns.Add(dc);
                 }
                 var cols = VisibleColumns().ToList();
-                for (int i = 0; i < rows.Count; i++)
+                for (int i = 0; i < rows.Count && cols.Count > 0; i++)
                 {
                     var cells = new object[cols.Count];
                     for (int k = 0; k < cols.Count; k++)

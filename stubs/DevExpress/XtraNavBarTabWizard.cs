@@ -77,8 +77,10 @@ namespace DevExpress.XtraNavBar
     }
 
     /// Groups with their links, built as buttons and link labels when the control is shown.
-    public class NavBarControl : Panel
+    public class NavBarControl : Panel, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         public NavBarControl() { AutoScroll = true; }
         public List<NavBarGroup> Groups { get; } = new List<NavBarGroup>();
         public List<NavBarItem> Items { get; } = new List<NavBarItem>();
@@ -145,8 +147,10 @@ namespace DevExpress.XtraTab
         public AppearanceObject PageClient { get; } = new AppearanceObject();
     }
 
-    public class XtraTabPage : TabPage
+    public class XtraTabPage : TabPage, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         bool pageVisible = true;
         internal XtraTabControl Owner;
         public PageAppearance Appearance { get; } = new PageAppearance();
@@ -161,8 +165,10 @@ namespace DevExpress.XtraTab
         }
     }
 
-    public class XtraTabControl : TabControl
+    public class XtraTabControl : TabControl, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         readonly List<XtraTabPage> pages = new List<XtraTabPage>();
         XtraTabPage prev;
         bool showing;
@@ -249,8 +255,10 @@ namespace DevExpress.XtraWizard
     }
 
     /// Shows one page at a time, in the order of Pages, with Back / Next / Finish / Cancel buttons.
-    public class WizardControl : Control
+    public class WizardControl : Control, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         readonly Panel buttons = new Panel { Dock = DockStyle.Bottom, Height = 36 };
         readonly Button back = new Button { Text = "< Back" }, next = new Button { Text = "Next >" }, cancel = new Button { Text = "Cancel" };
         int selected;

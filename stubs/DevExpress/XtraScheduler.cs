@@ -327,8 +327,10 @@ namespace DevExpress.XtraScheduler
     }
 
     /// Seven check boxes, one per week day; WeekDays is the set checked.
-    public class WeekDaysCheckEdit : FlowLayoutPanel
+    public class WeekDaysCheckEdit : FlowLayoutPanel, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         public Utils.AppearanceObject Appearance { get; } = new Utils.AppearanceObject();
         readonly List<CheckBox> boxes = new List<CheckBox>();
         public WeekDaysCheckEdit()

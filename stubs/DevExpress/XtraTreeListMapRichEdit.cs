@@ -183,8 +183,10 @@ namespace DevExpress.XtraMap
     }
 
     /// Draws the pushpins of its vector layers at their Web-Mercator places around CenterPoint at ZoomLevel.
-    public class MapControl : Control
+    public class MapControl : Control, ISupportInitialize
     {
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
         public MapControl() { DoubleBuffered = true; BackColor = Color.FromArgb(230, 236, 240); }
         public List<LayerBase> Layers { get; } = new List<LayerBase>();
         public GeoPoint CenterPoint { get; set; } = new GeoPoint(0, 0);
