@@ -257,7 +257,7 @@ namespace DevExpress.XtraEditors
     public class PopupBaseEdit : ButtonEdit
     {
         internal override RepositoryItem CreateProperties() => new RepositoryItemPopupBase();
-        public new RepositoryItemPopupBase Properties => (RepositoryItemPopupBase)properties;
+        internal new RepositoryItemPopupBase Properties => (RepositoryItemPopupBase)properties;
 
         public event ClosedEventHandler Closed { add => Properties.Closed += value; remove => Properties.Closed -= value; }
 
@@ -332,7 +332,7 @@ namespace DevExpress.XtraEditors
         }
 
         internal override RepositoryItem CreateProperties() => new RepositoryItemLookUpEditBase();
-        public new RepositoryItemLookUpEditBase Properties => (RepositoryItemLookUpEditBase)properties;
+        internal new RepositoryItemLookUpEditBase Properties => (RepositoryItemLookUpEditBase)properties;
 
         public event ProcessNewValueEventHandler ProcessNewValue { add => Properties.ProcessNewValue += value; remove => Properties.ProcessNewValue -= value; }
 
@@ -797,10 +797,10 @@ namespace DevExpress.XtraEditors.Controls
             Caption = caption; Enabled = enabled; Visible = visible; Image = image;
         }
         public ButtonPredefines Kind { get; set; }
-        public string Caption { get; set; } = "";
-        public bool Enabled { get; set; } = true;
-        public bool Visible { get; set; } = true;
-        public Image Image { get; set; }
+        internal string Caption { get; set; } = "";
+        internal bool Enabled { get; set; } = true;
+        internal bool Visible { get; set; } = true;
+        internal Image Image { get; set; }
     }
 
     public class EditorButtonCollection : CollectionBase

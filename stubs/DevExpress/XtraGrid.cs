@@ -70,6 +70,7 @@ namespace DevExpress.XtraGrid
         protected override void OnHandleCreated(EventArgs e)
         {
             base.OnHandleCreated(e);
+            if (useNavigator) UseEmbeddedNavigator = true;
             (mainView as ColumnView)?.Invalidate();
         }
 
@@ -89,7 +90,19 @@ namespace DevExpress.XtraGrid
         public RepositoryItemCollection RepositoryItems { get; } = new RepositoryItemCollection();
         public IDXMenuManager MenuManager { get; set; }
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public bool UseEmbeddedNavigator { get; set; }
+        ToolStrip navigator;
+        bool useNavigator;
+        /// Shows the navigator's buttons under the grid.
+        public bool UseEmbeddedNavigator
+        {
+            get => useNavigator;
+            set
+            {
+                useNavigator = value;
+                if (navigator != null) { Controls.Remove(navigator); navigator.Dispose(); navigator = null; }
+                if (value && IsHandleCreated) { navigator = EmbeddedNavigator.Build(this); Controls.Add(navigator); }
+            }
+        }
         public ControlNavigator EmbeddedNavigator { get; } = new ControlNavigator();
 
         /// Re-reads DataSource and shows it through MainView.
@@ -116,6 +129,7 @@ namespace DevExpress.XtraGrid
         public NavigatorButton NextPage { get; } = new NavigatorButton(NavigatorButtonType.NextPage);
         public NavigatorButton Last { get; } = new NavigatorButton(NavigatorButtonType.Last);
         public NavigatorButton Append { get; } = new NavigatorButton(NavigatorButtonType.Append);
+        internal NavigatorButton Remove { get; } = new NavigatorButton(NavigatorButtonType.Remove);
         public NavigatorButton Edit { get; } = new NavigatorButton(NavigatorButtonType.Edit);
         public NavigatorButton EndEdit { get; } = new NavigatorButton(NavigatorButtonType.EndEdit);
         public NavigatorButton CancelEdit { get; } = new NavigatorButton(NavigatorButtonType.CancelEdit);
@@ -140,8 +154,29 @@ namespace DevExpress.XtraGrid
             var e = new NavigatorButtonClickEventArgs(button);
             ButtonClick?.Invoke(this, e);
             if (e.Handled || view == null) return;
-            if (button.ButtonType == NavigatorButtonType.Remove) view.DeleteSelectedRows();
-            else if (button.ButtonType == NavigatorButtonType.Append) view.AddNewRow();
+            switch (button.ButtonType)
+            {
+                case NavigatorButtonType.Remove: view.DeleteSelectedRows(); break;
+                case NavigatorButtonType.Append: view.AddNewRow(); break;
+                case NavigatorButtonType.First: view.FocusedRowHandle = 0; break;
+                case NavigatorButtonType.Prev: view.FocusedRowHandle = Math.Max(0, view.FocusedRowHandle - 1); break;
+                case NavigatorButtonType.Next: view.FocusedRowHandle = view.FocusedRowHandle + 1; break;
+                case NavigatorButtonType.Last: view.FocusedRowHandle = view.RowCount - 1; break;
+            }
+        }
+
+        /// A strip of the visible buttons under the grid.
+        internal ToolStrip Build(GridControl grid)
+        {
+            var strip = new ToolStrip { Dock = DockStyle.Bottom, GripStyle = ToolStripGripStyle.Hidden };
+            var b = Buttons;
+            foreach (var (button, text) in new[] { (b.First, "First"), (b.Prev, "Previous"), (b.Next, "Next"), (b.Last, "Last"), (b.Append, "Add"), (b.Remove, "Remove"), (b.Edit, "Edit"), (b.EndEdit, "OK"), (b.CancelEdit, "Cancel") })
+            {
+                if (!button.Visible) continue;
+                var nb = button;
+                strip.Items.Add(text, null, (s, e) => PerformClick(nb, grid.MainView as ColumnView));
+            }
+            return strip;
         }
     }
 
@@ -351,7 +386,7 @@ namespace DevExpress.XtraGrid.Columns
     public class GridColumnSortInfo
     {
         public GridColumnSortInfo(GridColumn column, ColumnSortOrder sortOrder) { Column = column; SortOrder = sortOrder; }
-        public GridColumn Column { get; }
+        internal GridColumn Column { get; }
         internal ColumnSortOrder SortOrder { get; }
     }
 
@@ -605,7 +640,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         public void ClearColumnsFilter() { ActiveFilterString = ""; }
 
-        public void RefreshData() { Populate(); }
+        internal void RefreshData() { Populate(); }
 
         internal override void EndInit() { if (GridControl?.MainView == this) Populate(); }
 
@@ -821,17 +856,14 @@ namespace DevExpress.XtraGrid.Views.Grid
 
     public class RowHeightEventArgs : EventArgs
     {
-        internal RowHeightEventArgs(int rowHandle, int rowHeight) { RowHandle = rowHandle; RowHeight = rowHeight; }
-        public int RowHandle { get; }
+        internal RowHeightEventArgs(int rowHeight) { RowHeight = rowHeight; }
         public int RowHeight { get; set; }
     }
     public delegate void RowHeightEventHandler(object sender, RowHeightEventArgs e);
 
     public class CustomFilterDialogEventArgs : EventArgs
     {
-        internal CustomFilterDialogEventArgs(GridColumn column) { Column = column; }
-        public GridColumn Column { get; }
-        public bool Handled { get; set; }
+        internal CustomFilterDialogEventArgs() { }
     }
     public delegate void CustomFilterDialogEventHandler(object sender, CustomFilterDialogEventArgs e);
 

@@ -38,11 +38,11 @@ namespace DevExpress.XtraNavBar
     public class NavBarItem : NavElement
     {
         public bool Visible { get; set; } = true;
-        public bool Enabled { get; set; } = true;
+        internal bool Enabled { get; set; } = true;
         public event NavBarLinkEventHandler LinkClicked;
 
         /// Clicks the link as the user does.
-        public void PerformClick(NavBarItemLink link) { if (Enabled) LinkClicked?.Invoke(this, new NavBarLinkEventArgs(link ?? new NavBarItemLink(this))); }
+        internal void PerformClick(NavBarItemLink link) { if (Enabled) LinkClicked?.Invoke(this, new NavBarLinkEventArgs(link ?? new NavBarItemLink(this))); }
     }
 
     public class NavBarItemLink
@@ -136,8 +136,7 @@ namespace DevExpress.XtraTab
 {
     public class TabPageChangedEventArgs : EventArgs
     {
-        internal TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; }
-        public XtraTabPage PrevPage { get; }
+        internal TabPageChangedEventArgs(XtraTabPage page) { Page = page; }
         public XtraTabPage Page { get; }
     }
     public delegate void TabPageChangedEventHandler(object sender, TabPageChangedEventArgs e);
@@ -210,7 +209,7 @@ namespace DevExpress.XtraTab
             if (now == prev) return;
             var was = prev;
             prev = now;
-            SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(was, now));
+            SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(now));
         }
     }
 }
@@ -221,9 +220,7 @@ namespace DevExpress.XtraWizard
 
     public class WizardCommandButtonClickEventArgs : EventArgs
     {
-        internal WizardCommandButtonClickEventArgs(BaseWizardPage page) { Page = page; }
-        public BaseWizardPage Page { get; }
-        public bool Handled { get; set; }
+        internal bool Handled { get; set; }
     }
     public delegate void WizardCommandButtonClickEventHandler(object sender, WizardCommandButtonClickEventArgs e);
 
@@ -250,7 +247,7 @@ namespace DevExpress.XtraWizard
         readonly WizardControl owner;
         internal WizardPageCollection(WizardControl owner) { this.owner = owner; }
         internal BaseWizardPage this[int index] => (BaseWizardPage)List[index];
-        public int Add(BaseWizardPage p) { int i = List.Add(p); owner.ShowPage(); return i; }
+        internal int Add(BaseWizardPage p) { int i = List.Add(p); owner.ShowPage(); return i; }
         public void AddRange(BaseWizardPage[] pages) { foreach (var p in pages) Add(p); }
     }
 
@@ -281,7 +278,7 @@ namespace DevExpress.XtraWizard
         public int SelectedPageIndex
         {
             get => selected;
-            set { selected = Math.Max(0, Math.Min(value, Pages.Count - 1)); ShowPage(); SelectedPageChanged?.Invoke(this, EventArgs.Empty); }
+            set { selected = Math.Max(0, Math.Min(value, Pages.Count - 1)); ShowPage(); }
         }
 
         BaseWizardPage SelectedPage => Pages.Count == 0 ? null : Pages[selected];
@@ -289,7 +286,6 @@ namespace DevExpress.XtraWizard
         public event WizardCommandButtonClickEventHandler NextClick;
         public event CancelEventHandler FinishClick;
         public event CancelEventHandler CancelClick;
-        public event EventHandler SelectedPageChanged;
 
         bool IsLast => selected >= Pages.Count - 1;
 
@@ -304,7 +300,7 @@ namespace DevExpress.XtraWizard
                 if (!c.Cancel) FindForm()?.Close();
                 return;
             }
-            var e = new WizardCommandButtonClickEventArgs(SelectedPage);
+            var e = new WizardCommandButtonClickEventArgs();
             NextClick?.Invoke(this, e);
             if (!e.Handled) SelectedPageIndex = selected + 1;
         }

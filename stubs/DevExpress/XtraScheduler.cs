@@ -67,9 +67,9 @@ namespace DevExpress.XtraScheduler
     {
         public SchedulerViewBase DayView { get; } = new SchedulerViewBase();
         public SchedulerViewBase WorkWeekView { get; } = new SchedulerViewBase();
-        public SchedulerViewBase WeekView { get; } = new SchedulerViewBase();
-        public SchedulerViewBase MonthView { get; } = new SchedulerViewBase();
-        public SchedulerViewBase TimelineView { get; } = new SchedulerViewBase();
+        internal SchedulerViewBase WeekView { get; } = new SchedulerViewBase();
+        internal SchedulerViewBase MonthView { get; } = new SchedulerViewBase();
+        internal SchedulerViewBase TimelineView { get; } = new SchedulerViewBase();
     }
 
     public class ResourceNavigator { public ResourceNavigatorVisibility Visibility { get; set; } }
