@@ -3,6 +3,7 @@ using System.Linq;
 using System.Windows.Forms;
 using DevExpress.XtraBars;
 using DevExpress.XtraGrid;
+using DevExpress.XtraGrid.Views.Grid;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessEntities.Constants;
 using NorlaVio.BusinessLogicLayer;
@@ -21,7 +22,7 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
-        public void LookupListShowsEveryRecordOfItsTable()
+        public void LookupListShowsItsTableAndDeletesTheChosenRowAfterAsking()
         {
             PayType cash = new PayType { Description = "Cash " + System.Guid.NewGuid().ToString("N"), Deposit = true };
             PayTypes.Save(ref cash);
@@ -32,6 +33,11 @@ namespace NorlaVio.Tests
                 IList rows = Screens.Rows(list);
                 Assert.Equal(PayTypes.Find().Count, rows.Count);
                 Assert.Contains(rows.Cast<PayType>(), p => p.ID == cash.ID && p.Deposit);
+
+                Screens.Field<GridView>(list, "gvw").FocusedRowHandle = rows.Cast<PayType>().ToList().FindIndex(p => p.ID == cash.ID);
+                Screens.ClickAnsweringYes(list, "btnDelete");
+                Assert.Null(PayTypes.FindByID(cash.ID));
+                Assert.DoesNotContain(Screens.Rows(list).Cast<PayType>(), p => p.ID == cash.ID);
             }
         }
 

@@ -48,10 +48,38 @@ namespace NorlaVio.Tests
             }
         }
 
+        public static T Field<T>(object form, string name)
+        {
+            for (Type t = form.GetType(); t != null; t = t.BaseType)
+            {
+                FieldInfo f = t.GetField(name, BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public);
+                if (f != null) return (T)f.GetValue(form);
+            }
+            throw new MissingFieldException(form.GetType().Name, name);
+        }
+
+        /// <summary>Clicks a toolbar button; the confirmation box it raises is answered Yes.</summary>
+        public static void ClickAnsweringYes(Form form, string button)
+        {
+            var timer = new Timer { Interval = 200 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f != form && f.Visible).ToList())
+                {
+                    Button yes = f.Controls.OfType<Button>().FirstOrDefault(b => b.Text.Replace("&", "") == "Yes");
+                    if (yes != null) yes.PerformClick(); else f.Close();
+                }
+            };
+            timer.Start();
+            Field<BarItem>(form, button).PerformClick();
+            Application.DoEvents();
+            timer.Stop();
+            timer.Dispose();
+        }
+
         public static IEnumerable<BarItem> BarItems(Form form)
         {
-            BarManager manager = (BarManager)form.GetType().GetField("barManager", BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public | BindingFlags.FlattenHierarchy).GetValue(form);
-            return manager.Items.Cast<BarItem>();
+            return Field<BarManager>(form, "barManager").Items.Cast<BarItem>();
         }
     }
 
