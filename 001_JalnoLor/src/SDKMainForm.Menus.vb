@@ -177,19 +177,17 @@ Partial Public Class SDKMainForm
         MenuCommand(sender, Sub() If File.Exists(sender.Text) Then OpenFile(sender.Text))
     End Sub
 
-    ''' <summary>Locks (True) or unlocks the fields of the current page, or of every page.</summary>
+    ''' <summary>
+    ''' Locks (True) or unlocks the fields of the current page; with bAllPages the whole form is
+    ''' locked or unlocked as well.
+    ''' </summary>
     Private Sub LockPages(ByVal bLock As Boolean, ByVal bAllPages As Boolean)
         If MYfrmxml Is Nothing Then Exit Sub
-        Dim iPage As Integer = MYfrmxml.PageNumber
-        For p As Integer = IIf(bAllPages, 1, iPage) To IIf(bAllPages, MYfrmxml.Pages, iPage)
-            MYfrmxml.PageNumber = p
-            For i As Integer = 0 To UBound(MYfrmxml.aFillText)
-                MYfrmxml.aFillText(i).LockedField = bLock
-            Next
+        For i As Integer = 0 To UBound(MYfrmxml.aFillText)
+            MYfrmxml.aFillText(i).LockedField = bLock
         Next
-        MYfrmxml.PageNumber = iPage
-        MYfrmxml.FormLocked = bLock
-        MYfrmxml.bDirty = True
+        If bAllPages Then MYfrmxml.FormLocked = bLock
+        MYfrmxml.SetupInkCollector()
         MYfrmxml.RefreshForm()
     End Sub
 
@@ -359,18 +357,23 @@ Partial Public Class SDKMainForm
 #End Region
 
 #Region "Tools"
-    ''' <summary>Sizes the page to its fields, labels and lines (with a margin).</summary>
+    ''' <summary>The next click on the page sets its lower right corner.</summary>
     Private Sub mnuAutoSizeForm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuAutoSizeForm.Click
         MenuCommand(sender, Sub()
                                 If MYfrmxml Is Nothing Then Exit Sub
-                                Dim r As RectangleF = RectangleF.Empty
-                                For Each ft As ClientAssembly.tFillText In MYfrmxml.aFillText
-                                    r = IIf(r.IsEmpty, ft.rect, RectangleF.Union(r, ft.rect))
-                                Next
-                                If r.IsEmpty Then Exit Sub
-                                MYfrmxml.Panel1.Size = New Size(CInt(r.Right / MYfrmxml.iDenominator) + 20, CInt(r.Bottom / MYfrmxml.iDenominator) + 20)
-                                MYfrmxml.SetScrollBarMaximums()
+                                mnuAutoSizeForm.Checked = True
+                                RemoveHandler MYfrmxml.Panel1.MouseDown, AddressOf SizeFormAtClick
+                                AddHandler MYfrmxml.Panel1.MouseDown, AddressOf SizeFormAtClick
                             End Sub)
+    End Sub
+
+    Private Sub SizeFormAtClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+        RemoveHandler CType(sender, Control).MouseDown, AddressOf SizeFormAtClick
+        mnuAutoSizeForm.Checked = False
+        If MYfrmxml Is Nothing OrElse e.X < 10 OrElse e.Y < 10 Then Exit Sub
+        MYfrmxml.Panel1.Size = New Size(e.X, e.Y)
+        MYfrmxml.Panel2.Size = New Size(e.X + 10, e.Y + 10)
+        MYfrmxml.SetScrollBarMaximums()
     End Sub
 
     Private Sub mnuClearAliases_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuClearAliases.Click

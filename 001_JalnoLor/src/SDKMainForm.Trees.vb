@@ -30,7 +30,7 @@ Partial Public Class SDKMainForm
         SaveSettings()
     End Sub
 
-    ''' <summary>Page Up / Page Down turn the pages of the open form.</summary>
+    ''' <summary>Ctrl+Page Up / Ctrl+Page Down turn the pages of the open form.</summary>
     Private Sub SDKMainForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If MYfrmxml Is Nothing Then Exit Sub
         If e.KeyCode = Keys.PageDown And e.Control Then btnNextPage.PerformClick() : e.Handled = True
@@ -159,8 +159,7 @@ Partial Public Class SDKMainForm
 
     Private Sub InkShapes_Stroke(ByVal sender As Object, ByVal e As InkCollectorStrokeEventArgs) Handles InkShapes.Stroke
         ' The library is picked from, not written on.
-        InkShapes.Ink.DeleteStroke(e.Stroke)
-        InkShapes.Invalidate()
+        e.Cancel = True
     End Sub
 
     Private Sub VScrollShapes_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs) Handles VScrollShapes.Scroll
@@ -437,7 +436,7 @@ Partial Public Class SDKMainForm
     Private Sub btnNewTable_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNewTable.Click
         Dim sName As String = Replace(Replace(InputBox("Name of the new table:", "New Table"), " ", ""), "]", "")
         If sName = "" Then Exit Sub
-        If DBLink.InsertData("CREATE TABLE [" & sName & "] ([" & sName & "ID] int NOT NULL PRIMARY KEY, Active bit NULL, CreationUserID int NULL, CreationDateTime datetime NULL, BinderID int NULL)") < 0 Then Exit Sub
+        If DBLink.InsertData("CREATE TABLE [" & sName & "] ([" & sName & "ID] int NOT NULL PRIMARY KEY, Active bit NULL, CreationUserID int NULL, CreationDateTime datetime NULL, BinderID int NULL)") = 0 Then Exit Sub
         cboTables.Items.Add(sName)
         cboTables.SelectedItem = sName
     End Sub
