@@ -17,6 +17,7 @@ namespace NorlaVio.Tests
     /// the forms' own code on CSV files made here, against the SQL Server stand-in. Message boxes are answered as a
     /// user would.
     /// </summary>
+    [Collection("NorlaVio screens")]
     public class ImportTests
     {
         public ImportTests()
@@ -175,7 +176,8 @@ namespace NorlaVio.Tests
         {
             var equipment = new Equipment { PlantID = Unique("P").ToUpper() };
             Assert.True(Equipments.Save(ref equipment));
-            var status = new NorlaVio.BusinessEntities.JobStatuses { StatusCode = "IMP", JobStatus = Unique("Waiting ") };
+            // Job status IDs are the status numbers the user gives, not identities.
+            var status = new NorlaVio.BusinessEntities.JobStatuses { ID = new Random().Next(100000, 1000000), StatusCode = "IMP", JobStatus = Unique("Waiting ") };
             Assert.True(NorlaVio.BusinessLogicLayer.JobStatuses.Save(ref status));
             var tech = new Employee { EmpCode = Unique("E"), AKA = Unique("Tech") };
             Assert.True(Employees.Save(ref tech));
