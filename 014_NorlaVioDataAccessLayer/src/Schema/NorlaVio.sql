@@ -3153,7 +3153,7 @@ VALUES (0, 0, 0, 0, 0, 0, 2, 0)
 GO
 
 INSERT INTO [Comms_Prefs] ([TradingAs], [SMTPServer], [SenderEmail], [BCCEmail], [SQLPort], [CashDrawerPort], [PoleDisplayPort], [DocketPrinterPort], [OrganisationID], [HasEmail], [HasSMS], [SMSUsername], [SMSPassword], [SMSOriginator], [SMSURL], [HasSkype], [HasTwitter], [TwitterAPIKey], [TwitterAccessToken], [TwitterAccessTokenSecret], [TwitterConsumerKey], [TwitterConsumerSecret], [TwitterRequestURI], [TwitterUsername], [TwitterPassword], [HasLinkedIn], [LinkedInAPIKey], [LinkedInAccessToken], [LinkedInAccessTokenSecret], [LinkedInConsumerKey], [LinkedInConsumerSecret], [LinkedInRequestURI], [LinkedInUsername], [LinkedInPassword], [HasFacebook])
-VALUES ('', NULL, NULL, NULL, 0, 0, 0, 0, 0, 0, 0, NULL, NULL, NULL, NULL, 0, 0, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 0, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 0)
+VALUES ('', '', '', '', 0, 0, 0, 0, 0, 0, 0, '', '', '', '', 0, 0, '', '', '', '', '', '', '', '', 0, '', '', '', '', '', '', '', '', 0)
 GO
 
 INSERT INTO [Customer_Prefs] ([TradingAs], [LastCustomerID], [Prefix], [LastContactDate], [DaysNoContact], [SingleCustomer], [CRUDForm], [DefaultTab], [EnforceQA], [NotificationEmails], [AutoEdit], [AutoConfirm], [AutoEmail], [AutoClose], [EncryptCCDetails], [EncryptionKey])
@@ -3165,11 +3165,11 @@ VALUES (0, '0', NULL, '', 0, 0, 0, 0, 0, '', 0, 0)
 GO
 
 INSERT INTO [Equipment_Prefs] ([TradingAs], [LastPlantID], [PlantPrefix], [LastEquipContactDate], [DaysNoContact], [DaysNoPreStart], [AutomaticUpdates], [RoundHours], [LocationSpecific], [SingleCustomer], [EnforceCertification], [EnforceServices], [UseMetrics], [ServiceBase], [CRUDForm], [DefaultServiceInterval], [DefaultTab], [UpdateUser], [Updated])
-VALUES ('', NULL, NULL, NULL, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, NULL, NULL, NULL)
+VALUES ('', '0', '', NULL, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', '', NULL)
 GO
 
 INSERT INTO [Invoice_Prefs] ([TradingAs], [LastInvoiceNum], [InvoiceLimit], [DefaultInvNote], [LastInvoiceDate], [DefaultGLAccount], [Tax], [TaxRate], [ExportedAsPaid], [InvoiceDisclaimer], [ReceiptMessage], [EnforceCreditHold])
-VALUES ('', 0, 0, NULL, NULL, 0, 0, 0, 0, NULL, NULL, 0)
+VALUES ('', 0, 0, '', NULL, 0, 0, 0, 0, '', '', 0)
 GO
 
 INSERT INTO [JalnoLor_Sys] ([AIFormPath], [AIDataPath], [AIFormName], [DefaultFieldEmail], [DefaultHQEmail], [IncludeJobHistory], [StockLookup1], [StockLookup2], [StockLookup3], [StockLookup4])
@@ -3177,7 +3177,7 @@ VALUES ('', '', '', '', '', 0, 0, 0, 0, 0)
 GO
 
 INSERT INTO [Job_Prefs] ([TradingAs], [LastJobNum], [LastJobDate], [JobPrefix], [AutoJobNum], [JobIsTask], [RoundHours], [DefaultRate], [BillingInterval], [AutoEscalate], [EscalateRate], [TATTarget], [FTFTarget], [RRUWTarget], [AutoEmail], [EveryChange], [ClientNotif], [CustNotif], [SuperNotif], [TechNotif], [OrderLimit], [DefaultOrderNote], [GoodsTime], [JobConditions], [JobForm], [TaskUpdatesJob], [UpdateUser], [Updated], [UnifyInspectionJobs], [NewJobStatus], [EnforcePartsPOs], [CheckPartStocks], [DefaultTab], [FillAddressPriority], [UseSWMS])
-VALUES ('', NULL, NULL, NULL, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, NULL, 0, NULL, 0, 0, NULL, NULL, 0, 0, 0, 0, NULL, 0, 0)
+VALUES ('', '', NULL, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, '', 0, 0, '', NULL, 0, 0, 0, 0, '', 0, 0)
 GO
 
 INSERT INTO [Map_Prefs] ([AutoCalcGeo], [UseAssetAddress], [UseCustomerAddress], [MapZoomLevel], [MapProvider], [MapCentreLocation], [MapMarkerImage])
@@ -3185,11 +3185,11 @@ VALUES (0, 0, 0, 0, 1, '', '')
 GO
 
 INSERT INTO [NorlaVio_Prefs] ([TradingAs], [AutoEdit], [AutoConfirm], [AutoEmail], [EnforceQA], [SimpleJob], [AppLaunch], [ShowTips], [StartJobs], [StartDiary], [SaveLayouts], [UserLayouts], [GSTRate], [ManagerRpt], [MgrRptFreq], [DestFax], [DestEmail], [RptPath], [BackupPath], [MDFPath], [SQLExpress])
-VALUES ('', 0, 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0.10, 0, 0, '', NULL, NULL, NULL, NULL, 0)
+VALUES ('', 0, 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0.10, 0, 0, '', '', '', '', '', 0)
 GO
 
 INSERT INTO [NorlaVio_Sys] ([SystemName], [Company], [TradingAs], [ABN], [CustomerName], [Address1], [Address2], [Suburb], [State], [PostCode], [WorkPhone], [Fax], [Email], [RegoNum], [KeyCode], [Version], [DemoDate], [UpdateURL], [ClientLogo], [CurrentLogins])
-VALUES (NULL, NULL, '', NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 0)
+VALUES ('', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', NULL, '', NULL, 0)
 GO
 
 INSERT INTO [Operations_Prefs] ([Organisation], [TradingAs], [LastTimesheetNum], [LastTimesheetDate], [TimesheetPrefix], [AutoTimesheetNum], [AutoTimesheetEmail], [TimesheetEveryChange], [TimesheetClientNotif], [TimesheetCustNotif], [TimesheetSuperNotif], [TimesheetNotificationEmails], [TimesheetForm], [ShiftHours], [ShiftMaxHours], [OrdinaryHours], [OverTime1], [OverTime2], [OverTimePaid], [LastPrestartNum], [LastPrestartDate], [PrestartPrefix], [AutoPrestartNum], [AutoPrestartEmail], [PrestartEveryChange], [PrestartClientNotif], [PrestartCustNotif], [PrestartSuperNotif], [PrestartNotificationEmails], [PrestartForm], [LastIncidentNum], [LastIncidentDate], [IncidentPrefix], [AutoIncidentNum], [AutoIncidentEmail], [IncidentEveryChange], [IncidentClientNotif], [IncidentCustNotif], [IncidentSuperNotif], [IncidentNotificationEmails], [IncidentForm], [DisplayATM], [DisplayInspections], [DisplayCertifications], [DisplayLicenses], [DisplayProjects], [DisplaySafety], [DisplayServices], [DisplaySOPs], [UpdateUser], [Updated], [EQPCheckServiceRequirements])
@@ -3221,7 +3221,7 @@ VALUES (0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)
 GO
 
 INSERT INTO [Web_Sys] ([AutoUpdateAccounts], [AutoUpdateOrders], [AutoUpdateProducts], [AutoUpdateStock], [UpdateFrequency], [UpdateInterval], [ConfirmEmailText], [ConfirmReadyText], [AutoStockUpdate], [AutoPriceUpdate], [UpdateTime])
-VALUES (0, 0, 0, 0, NULL, 0, NULL, NULL, 0, 0, NULL)
+VALUES (0, 0, 0, 0, '', 0, '', '', 0, 0, NULL)
 GO
 
 -- The first user for the login (Employees.EmpCode is the user name): admin / admin, active, in the Administrator role, with the permission
