@@ -111,6 +111,24 @@ namespace DevExpress.XtraEditors.Repository
         internal event ProcessNewValueEventHandler ProcessNewValue;
 
         /// The DisplayMember of the DataSource row whose ValueMember equals the value (grid cells show this).
+        /// The display texts of the rows offered, in their order.
+        internal IEnumerable<string> DisplayTexts()
+        {
+            var rows = ListData.Rows(DataSource);
+            var fields = ListData.Fields(DataSource, rows);
+            foreach (var r in rows) yield return Convert.ToString(ListData.Value(r, DisplayMember, fields)) ?? "";
+        }
+
+        /// The value of the first row showing this text (null for none).
+        internal object ValueOfDisplayText(string text)
+        {
+            var rows = ListData.Rows(DataSource);
+            var fields = ListData.Fields(DataSource, rows);
+            foreach (var r in rows)
+                if (Convert.ToString(ListData.Value(r, DisplayMember, fields)) == text) return ListData.Value(r, ValueMember, fields);
+            return null;
+        }
+
         public override string GetDisplayText(object value)
         {
             if (value == null || value == DBNull.Value) return NullText;

@@ -99,9 +99,20 @@ namespace DevExpress.Utils
     {
         internal ImageCollection() { }
         public ImageCollectionStreamer ImageStream { get; set; }
-        public ImageList.ImageCollection Images { get; } = new ImageList().Images;
+        public ImageNames Images { get; } = new ImageNames();
         void ISupportInitialize.BeginInit() { }
         void ISupportInitialize.EndInit() { }
+    }
+
+    /// The names of the collection's images, by index (the images themselves come from ImageStream).
+    public class ImageNames
+    {
+        readonly List<string> names = new List<string>();
+        public void SetKeyName(int index, string name)
+        {
+            while (names.Count <= index) names.Add(null);
+            names[index] = name;
+        }
     }
 
     public class SharedImageCollection : Component, ISupportInitialize

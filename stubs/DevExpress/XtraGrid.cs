@@ -559,7 +559,9 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (populating || row < 0 || col < 0) return;
             var column = GridControl.grid.Columns[col].Tag as GridColumn;
-            if (column != null) SetRowCellValue(row, column, GridControl.grid.Rows[row].Cells[col].Value);
+            if (column == null) return;
+            var shown = GridControl.grid.Rows[row].Cells[col].Value;
+            SetRowCellValue(row, column, column.ColumnEdit is RepositoryItemLookUpEditBase lookup ? lookup.ValueOfDisplayText(Convert.ToString(shown)) : shown);
         }
 
         internal object GetRow(int rowHandle) { var rows = Data; return rowHandle >= 0 && rowHandle < rows.Count ? rows[rowHandle] : null; }
@@ -688,13 +690,23 @@ namespace DevExpress.XtraGrid.Views.Base
                 g.Columns.Clear();
                 foreach (var c in VisibleColumns())
                 {
-                    DataGridViewColumn dc = c.ColumnEdit is RepositoryItemCheckEdit || (c.ColumnEdit == null && (c.ColumnType == typeof(bool) || c.ColumnType == typeof(bool?)))
-                        ? (DataGridViewColumn)new DataGridViewCheckBoxColumn() : new DataGridViewTextBoxColumn();
+                    DataGridViewColumn dc;
+                    if (c.ColumnEdit is RepositoryItemCheckEdit || (c.ColumnEdit == null && (c.ColumnType == typeof(bool) || c.ColumnType == typeof(bool?))))
+                        dc = new DataGridViewCheckBoxColumn();
+                    else if (c.ColumnEdit is RepositoryItemLookUpEditBase lookup)
+                    {
+                        // A lookup column offers the display texts of its rows; a choice stores that row's value.
+                        var combo = new DataGridViewComboBoxColumn { DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing, FlatStyle = FlatStyle.Flat };
+                        combo.Items.Add("");
+                        foreach (var t in lookup.DisplayTexts()) if (!combo.Items.Contains(t)) combo.Items.Add(t);
+                        dc = combo;
+                    }
+                    else dc = new DataGridViewTextBoxColumn();
                     dc.HeaderText = c.GetCaption();
                     dc.Name = c.Name ?? c.FieldName;
                     dc.Width = Math.Max(20, c.Width);
                     dc.Tag = c;
-                    dc.ReadOnly = c.OptionsColumn.ReadOnly || !(dc is DataGridViewCheckBoxColumn) && c.ColumnEdit is RepositoryItemLookUpEditBase;
+                    dc.ReadOnly = c.OptionsColumn.ReadOnly || c.ColumnEdit?.ReadOnly == true;
                     dc.SortMode = DataGridViewColumnSortMode.NotSortable;
                     g.Columns.Add(dc);
                 }
@@ -703,7 +715,10 @@ namespace DevExpress.XtraGrid.Views.Base
                 {
                     var cells = new object[cols.Count];
                     for (int k = 0; k < cols.Count; k++)
+                    {
                         cells[k] = g.Columns[k] is DataGridViewCheckBoxColumn ? (GetRowCellValue(i, cols[k]) is bool b && b) : (object)GetRowCellDisplayText(i, cols[k]);
+                        if (g.Columns[k] is DataGridViewComboBoxColumn cc && !cc.Items.Contains(cells[k])) cc.Items.Add(cells[k]);
+                    }
                     int r = g.Rows.Add(cells);
                     ApplyConditions(g.Rows[r], i, cols);
                 }
