@@ -18,10 +18,11 @@ Partial Friend Class frmViewer
             ' left unchanged.
             CurrentPath = sel2
             Dim Drv As String = Mid(sel2, 1, 1)
-            ' Only paths starting with a letter are listed; any other path leaves the current
-            ' items in place. An empty path passes, because InStr returns 1 for an empty search
-            ' string. It then fails in Directory.GetFiles, and the Catch clears the list.
-            If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ", Drv, CompareMethod.Text) > 0 Then
+            ' Only paths starting with a drive letter or at the root "/" are listed; any other
+            ' path leaves the current items in place. An empty path passes, because InStr returns
+            ' 1 for an empty search string. It then fails in Directory.GetFiles, and the Catch
+            ' clears the list.
+            If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ", Drv, CompareMethod.Text) > 0 Or Drv = "/" Then
                 If UCase(sel2) = "DESKTOP" Then
                     ListView1.Items.Clear()
                 Else
@@ -182,7 +183,7 @@ Partial Friend Class frmViewer
             Dim sel2 As String = selPath
             CurrentPath = sel2
             Dim Drv As String = Mid(sel2, 1, 1)
-            If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ", Drv, CompareMethod.Text) > 0 Then
+            If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ", Drv, CompareMethod.Text) > 0 Or Drv = "/" Then
                 If UCase(sel2) = "DESKTOP" Then
                     ListView1.Items.Clear()
                 Else
