@@ -36,10 +36,10 @@ Partial Friend Class frmViewer
         Dim sRoot As String = "axml"
         If Not domDoc Is Nothing AndAlso domDoc.SelectSingleNode("axml") Is Nothing Then sRoot = "ofml"
         oPageReader.ReadXMLT("<" & sRoot & ">" & xPage.OuterXml & "</" & sRoot & ">", bTemplateOnly, False)
-        aFillText = oPageReader.aFillText
-        aText = oPageReader.aText
-        aLine = oPageReader.aLine
-        aRect = oPageReader.aRect
+        aFillText = OneBased(oPageReader.aFillText)
+        aText = OneBased(oPageReader.aText)
+        aLine = OneBased(oPageReader.aLine)
+        aRect = OneBased(oPageReader.aRect)
         aImage = oPageReader.aImage
         Dim iFonts As Integer = 0
         If Not aFillText Is Nothing Then
@@ -56,6 +56,14 @@ Partial Friend Class frmViewer
         Next
         bLoaded = True
     End Sub
+
+    ''' <summary>The reader's lists start at 0; the viewer's drawing leaves index 0 unused.</summary>
+    Private Shared Function OneBased(Of T)(ByVal a() As T) As T()
+        If a Is Nothing Then Return Nothing
+        Dim r(a.Length) As T
+        Array.Copy(a, 0, r, 1, a.Length)
+        Return r
+    End Function
 
     ''' <summary>
     ''' Draws the page with g; without g the page is repainted (which calls back with its Graphics).

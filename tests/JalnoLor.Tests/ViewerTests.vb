@@ -39,7 +39,8 @@ Public Class ViewerTests
             Dim doc As ListViewItem = viewer.ListView1.Items.Cast(Of ListViewItem).Single(Function(it) it.Text = "order 1.ActInk")
             doc.Selected = True
             Assert.Equal(2, viewer.Pages)
-            Assert.Equal("Name", viewer.aFillText(0).Alias)
+            Assert.Equal("Name", viewer.aFillText(1).Alias)
+            Assert.Equal("Ann Lee", viewer.aFillText(1).sText)
             viewer.Refresh()
             Application.DoEvents()
 
