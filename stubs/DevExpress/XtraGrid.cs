@@ -646,7 +646,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         internal override void EndInit() { if (GridControl?.MainView == this) Populate(); }
 
-        IEnumerable<GridColumn> VisibleColumns() => Columns.Cast<GridColumn>().Where(c => c.Visible).OrderBy(c => c.VisibleIndex);
+        internal IEnumerable<GridColumn> VisibleColumns() => Columns.Cast<GridColumn>().Where(c => c.Visible).OrderBy(c => c.VisibleIndex);
 
         /// Reads the grid's DataSource into rows (sorted by SortInfo) and shows the visible columns.
         internal void Populate()
@@ -917,8 +917,23 @@ namespace DevExpress.XtraGrid.Views.Grid
         /// Shows the rows in a print preview (the grid's listing through WinForms printing).
         public void ShowRibbonPrintPreview() { XtraPrinting.GridPrinter.Preview(this); }
 
-        /// Writes the shown rows as an .xlsx workbook-compatible tab-separated file.
-        public void ExportToXlsx(string filePath) { ExportToText(filePath, "\t"); }
+        /// Writes the shown rows as an Excel workbook: the captions, then a line per row (lookups as their texts).
+        public void ExportToXlsx(string filePath)
+        {
+            var cols = VisibleColumns().ToList();
+            using (var book = new ClosedXML.Excel.XLWorkbook())
+            {
+                var sheet = book.Worksheets.Add("Sheet1");
+                for (int k = 0; k < cols.Count; k++) sheet.Cell(1, k + 1).Value = cols[k].GetCaption();
+                for (int i = 0; i < RowCount; i++)
+                    for (int k = 0; k < cols.Count; k++)
+                    {
+                        object v = cols[k].ColumnEdit is RepositoryItemLookUpEditBase ? GetRowCellDisplayText(i, cols[k]) : GetRowCellValue(i, cols[k]);
+                        sheet.Cell(i + 2, k + 1).Value = ClosedXML.Excel.XLCellValue.FromObject(v == DBNull.Value ? null : v);
+                    }
+                book.SaveAs(filePath);
+            }
+        }
     }
 }
 
