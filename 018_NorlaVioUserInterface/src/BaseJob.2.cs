@@ -196,7 +196,7 @@ namespace NorlaVio.UserInterface
             // either one missing hides it.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.ApplicationActivInk))
             {
-                if (File.Exists(Application.StartupPath + "\\JalnoLor SDK.DLL"))
+                if (File.Exists(Path.Combine(Application.StartupPath, "JalnoLor SDK.dll")))
                     btnAI.Visible = true;
                 else
                     btnAI.Visible = false;

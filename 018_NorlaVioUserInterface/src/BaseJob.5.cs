@@ -467,7 +467,7 @@ namespace NorlaVio.UserInterface
 
             // The JalnoLor client is only created when its DLL sits in the application startup
             // folder.
-            if (File.Exists(Application.StartupPath + "\\JalnoLor SDK.DLL"))
+            if (File.Exists(Path.Combine(Application.StartupPath, "JalnoLor SDK.dll")))
             {
                 AI = new JalnoLor.ClientAssembly();  //start the process
                 if (AI == null)

@@ -293,7 +293,7 @@ namespace NorlaVio.UserInterface
         {
             // The button and the ink email controls are shown only here and never hidden again, so
             // once shown they stay visible for the life of the form.
-            if (File.Exists("JalnoLor SDK.DLL") && !string.IsNullOrEmpty(xcbSupervisor.Text) && projEmployees != null && projEmployees.Count > 0 && projEquipments != null && projEquipments.Count > 0)
+            if (File.Exists("JalnoLor SDK.dll") && !string.IsNullOrEmpty(xcbSupervisor.Text) && projEmployees != null && projEmployees.Count > 0 && projEquipments != null && projEquipments.Count > 0)
             {
                 // With complex calcs on, the project also needs at least one charge rate before
                 // sending is offered.

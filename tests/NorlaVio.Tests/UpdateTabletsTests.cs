@@ -11,6 +11,7 @@ namespace NorlaVio.Tests
     /// <summary>
     /// UpdateTablets (010): a project's data copied from the SQL Server stand-in into the tablet database.
     /// </summary>
+    [Collection("NorlaVio screens")]
     public class UpdateTabletsTests
     {
         public UpdateTabletsTests()
