@@ -29,7 +29,7 @@ namespace DevExpress.XtraGrid
         {
             Dock = DockStyle.Fill, ReadOnly = true, AllowUserToAddRows = false, AllowUserToDeleteRows = false,
             SelectionMode = DataGridViewSelectionMode.FullRowSelect, MultiSelect = true, RowHeadersWidth = 24,
-            AutoGenerateColumns = false, VirtualMode = false
+            AutoGenerateColumns = false, VirtualMode = true
         };
         object dataSource;
         BaseView mainView;
@@ -44,7 +44,10 @@ namespace DevExpress.XtraGrid
             grid.Click += (s, e) => { OnClick(e); (mainView as GridView)?.RaiseClick(e); };
             grid.KeyDown += (s, e) => { OnKeyDown(e); (mainView as GridView)?.RaiseKeyDown(e); };
             grid.CurrentCellChanged += (s, e) => (mainView as ColumnView)?.OnGridCurrentRowChanged();
-            grid.CellValueChanged += (s, e) => (mainView as ColumnView)?.OnGridCellEdited(e.RowIndex, e.ColumnIndex);
+            // The rows are virtual: cells ask the view for their text and give edits back to it.
+            grid.CellValueNeeded += (s, e) => { if (mainView is ColumnView v) e.Value = v.CellShown(e.RowIndex, e.ColumnIndex); };
+            grid.CellValuePushed += (s, e) => (mainView as ColumnView)?.OnGridCellEdited(e.RowIndex, e.ColumnIndex, e.Value);
+            grid.CellFormatting += (s, e) => (mainView as ColumnView)?.FormatCell(e);
             grid.DataError += (s, e) => e.ThrowException = false;
         }
 
@@ -555,12 +558,22 @@ namespace DevExpress.XtraGrid.Views.Base
             FocusedColumn = column;
         }
 
-        internal void OnGridCellEdited(int row, int col)
+        /// What a grid cell shows: a check box's bool, else the cell's display text.
+        internal object CellShown(int row, int col)
+        {
+            var g = GridControl.grid;
+            if (row < 0 || row >= rows.Count || col < 0 || col >= g.Columns.Count || !(g.Columns[col].Tag is GridColumn column)) return null;
+            if (g.Columns[col] is DataGridViewCheckBoxColumn) return GetRowCellValue(row, column) is bool b && b;
+            var text = GetRowCellDisplayText(row, column);
+            if (g.Columns[col] is DataGridViewComboBoxColumn cc && !cc.Items.Contains(text)) cc.Items.Add(text);
+            return text;
+        }
+
+        internal void OnGridCellEdited(int row, int col, object shown)
         {
             if (populating || row < 0 || col < 0) return;
             var column = GridControl.grid.Columns[col].Tag as GridColumn;
             if (column == null) return;
-            var shown = GridControl.grid.Rows[row].Cells[col].Value;
             SetRowCellValue(row, column, column.ColumnEdit is RepositoryItemLookUpEditBase lookup ? lookup.ValueOfDisplayText(Convert.ToString(shown)) : shown);
         }
 
@@ -573,7 +586,7 @@ namespace DevExpress.XtraGrid.Views.Base
         /// A field of a row; an unbound column's value is its UnboundExpression over the row's fields.
         object CellValue(object row, string fieldName)
         {
-            if (row == null) return null;
+            if (row == null || fieldName == null) return null;
             var pd = fields?.Find(fieldName, true) ?? TypeDescriptor.GetProperties(row).Find(fieldName, true);
             if (pd != null) return pd.GetValue(row);
             var unbound = Columns.ColumnByFieldName(fieldName)?.UnboundExpression;
@@ -686,7 +699,7 @@ namespace DevExpress.XtraGrid.Views.Base
             try
             {
                 g.ReadOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
-                g.Rows.Clear();
+                g.RowCount = 0;
                 g.Columns.Clear();
                 foreach (var c in VisibleColumns())
                 {
@@ -710,18 +723,7 @@ namespace DevExpress.XtraGrid.Views.Base
                     dc.SortMode = DataGridViewColumnSortMode.NotSortable;
                     g.Columns.Add(dc);
                 }
-                var cols = VisibleColumns().ToList();
-                for (int i = 0; i < rows.Count && cols.Count > 0; i++)
-                {
-                    var cells = new object[cols.Count];
-                    for (int k = 0; k < cols.Count; k++)
-                    {
-                        cells[k] = g.Columns[k] is DataGridViewCheckBoxColumn ? (GetRowCellValue(i, cols[k]) is bool b && b) : (object)GetRowCellDisplayText(i, cols[k]);
-                        if (g.Columns[k] is DataGridViewComboBoxColumn cc && !cc.Items.Contains(cells[k])) cc.Items.Add(cells[k]);
-                    }
-                    int r = g.Rows.Add(cells);
-                    ApplyConditions(g.Rows[r], i, cols);
-                }
+                if (g.Columns.Count > 0) g.RowCount = rows.Count;
             }
             finally { populating = false; }
             focused = GridControl.InvalidRowHandle;
@@ -735,18 +737,19 @@ namespace DevExpress.XtraGrid.Views.Base
             try { return ((IComparable)a).CompareTo(b); } catch { return string.Compare(a.ToString(), b.ToString(), StringComparison.CurrentCulture); }
         }
 
-        void ApplyConditions(DataGridViewRow row, int handle, List<GridColumn> cols)
+        /// Colours a cell as the format conditions that its row meets ask.
+        internal void FormatCell(DataGridViewCellFormattingEventArgs e)
         {
+            var g = GridControl.grid;
+            if (e.RowIndex < 0 || e.RowIndex >= rows.Count || e.ColumnIndex < 0 || e.ColumnIndex >= g.Columns.Count) return;
+            var column = g.Columns[e.ColumnIndex].Tag as GridColumn;
+            var data = rows[e.RowIndex];
             foreach (var f in FormatConditions)
             {
-                var data = GetRow(handle);
-                if (f.Column == null && f.Condition != FormatConditionEnum.Expression || !f.Matches(GetRowCellValue(handle, f.Column), n => CellValue(data, n))) continue;
-                for (int k = 0; k < cols.Count; k++)
-                    if (f.ApplyToRow || f.Column == null || cols[k] == f.Column)
-                    {
-                        if (f.Appearance.Options.UseBackColor || !f.Appearance.BackColor.IsEmpty) row.Cells[k].Style.BackColor = f.Appearance.BackColor;
-                        if (f.Appearance.Options.UseForeColor || !f.Appearance.ForeColor.IsEmpty) row.Cells[k].Style.ForeColor = f.Appearance.ForeColor;
-                    }
+                if (!(f.ApplyToRow || f.Column == null || f.Column == column)) continue;
+                if (f.Column == null && f.Condition != FormatConditionEnum.Expression || !f.Matches(CellValue(data, f.Column?.FieldName), n => CellValue(data, n))) continue;
+                if (f.Appearance.Options.UseBackColor || !f.Appearance.BackColor.IsEmpty) e.CellStyle.BackColor = f.Appearance.BackColor;
+                if (f.Appearance.Options.UseForeColor || !f.Appearance.ForeColor.IsEmpty) e.CellStyle.ForeColor = f.Appearance.ForeColor;
             }
         }
 
