@@ -348,7 +348,7 @@ namespace DevExpress.XtraEditors
             try
             {
                 combo.Items.Clear();
-                foreach (var r in rows) combo.Items.Add(Convert.ToString(ListData.Value(r, Properties.DisplayMember, fields)) ?? "");
+                combo.Items.AddRange(rows.Cast<object>().Select(r => (object)(Convert.ToString(ListData.Value(r, Properties.DisplayMember, fields)) ?? "")).ToArray());
             }
             finally { updating = was; }
             ShowValue();
