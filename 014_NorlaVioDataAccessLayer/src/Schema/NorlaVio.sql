@@ -3230,6 +3230,6 @@ INSERT INTO [Roles] ([Description], [Permissions])
 VALUES ('Administrator', 67108864)
 GO
 
-INSERT INTO [Employees] ([EmpCode], [Surname], [FirstNames], [Active], [Password], [Permissions], [RoleID])
-VALUES ('admin', 'Administrator', '', 1, 'admin', 67108864, 1)
+INSERT INTO [Employees] ([EmpCode], [AKA], [Surname], [FirstNames], [Active], [Password], [Permissions], [RoleID])
+VALUES ('admin', 'admin', 'Administrator', '', 1, 'admin', 67108864, 1)
 GO
