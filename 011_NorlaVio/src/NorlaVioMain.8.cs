@@ -86,6 +86,17 @@ namespace NorlaVio
         private void mnuStockStores_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new CRUDStockLocation(0)); }
         private void mnuTips_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new CRUDTip(0)); }
         private void mnuUoM_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new CRUDUOM(0)); }
+        private void mnuCertCategories_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseCertificationCategories()); }
+        private void mnuCertGroups_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseCertificationGroups()); }
+        private void mnuCertTypes_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseCertificationTypes()); }
+        private void mnuChargeTypes_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseChargeTypes()); }
+        private void mnuCouriers_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseCouriers()); }
+        private void mnuDepartments_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseDepartments()); }
+        private void mnuEmployeeAllowances_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseAllowances()); }
+        private void mnuGL_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseGLAccounts()); }
+        private void mnuJobStausCodes_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseJobStatuses()); }
+        private void mnuLayouts_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseLayouts()); }
+        private void mnuLocations_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseLocations()); }
 
         private void mnuSuppliersControl_ItemClick(object sender, ItemClickEventArgs e) { ViewSuppliers(); }
         private void mnuEmployees_ItemClick(object sender, ItemClickEventArgs e) { BrowseEmployees(); }
@@ -98,21 +109,10 @@ namespace NorlaVio
         // No screen for these items exists in the code (no form, list or report of that name).
         private void btnVehicleTypes_ItemClick(object sender, ItemClickEventArgs e) { }
         private void mnuAltParts_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuCertCategories_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuCertGroups_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuCertTypes_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuChargeTypes_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuCouriers_ItemClick(object sender, ItemClickEventArgs e) { }
         private void mnuCustomerRegister_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuDepartments_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuEmployeeAllowances_ItemClick(object sender, ItemClickEventArgs e) { }
         private void mnuFuelTransactions_ItemClick(object sender, ItemClickEventArgs e) { }
         private void mnuFuelUsage_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuGL_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuJobStausCodes_ItemClick(object sender, ItemClickEventArgs e) { }
         private void mnuJobsByLocation_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuLayouts_ItemClick(object sender, ItemClickEventArgs e) { }
-        private void mnuLocations_ItemClick(object sender, ItemClickEventArgs e) { }
         private void mnuOutstandingInvoices_ItemClick(object sender, ItemClickEventArgs e) { }
         private void mnuOutstandingJobs_ItemClick(object sender, ItemClickEventArgs e) { }
         private void mnuWORegister_ItemClick(object sender, ItemClickEventArgs e) { }
