@@ -3,7 +3,19 @@ namespace NorlaVio.UserInterface
     partial class CRUDTemplate
     {
         private System.ComponentModel.IContainer components = null;
-        private NorlaVio.BusinessEntities.DocManagement Doc;
+        private NorlaVio.BusinessEntities.DocManagement _Doc;
+        private NorlaVio.BusinessEntities.DocManagement Doc
+        {
+            get
+            {
+                if (_Doc == null)
+                {
+                    _Doc = new NorlaVio.BusinessEntities.DocManagement();
+                }
+                return _Doc;
+            }
+            set { _Doc = value; }
+        }
         private int DocID;
 
         #region Windows Form Designer generated code

@@ -3233,3 +3233,8 @@ GO
 INSERT INTO [Employees] ([EmpCode], [AKA], [Surname], [FirstNames], [Active], [Password], [Permissions], [RoleID])
 VALUES ('admin', 'admin', 'Administrator', '', 1, 'admin', 67108864, 1)
 GO
+
+-- The document category the SWMS screen files its documents under (CRUDSWMS reads the category named 'SWMS')
+INSERT INTO [DocCategory] ([Description], [DocType])
+VALUES ('SWMS', 0)
+GO
