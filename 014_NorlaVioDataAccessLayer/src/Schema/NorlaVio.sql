@@ -3177,7 +3177,7 @@ VALUES ('', '', '', '', '', 0, 0, 0, 0, 0)
 GO
 
 INSERT INTO [Job_Prefs] ([TradingAs], [LastJobNum], [LastJobDate], [JobPrefix], [AutoJobNum], [JobIsTask], [RoundHours], [DefaultRate], [BillingInterval], [AutoEscalate], [EscalateRate], [TATTarget], [FTFTarget], [RRUWTarget], [AutoEmail], [EveryChange], [ClientNotif], [CustNotif], [SuperNotif], [TechNotif], [OrderLimit], [DefaultOrderNote], [GoodsTime], [JobConditions], [JobForm], [TaskUpdatesJob], [UpdateUser], [Updated], [UnifyInspectionJobs], [NewJobStatus], [EnforcePartsPOs], [CheckPartStocks], [DefaultTab], [FillAddressPriority], [UseSWMS])
-VALUES ('', '', NULL, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, '', 0, 0, '', NULL, 0, 0, 0, 0, '', 0, 0)
+VALUES ('', '0', NULL, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, '', 0, 0, '', NULL, 0, 0, 0, 0, '', 0, 0)
 GO
 
 INSERT INTO [Map_Prefs] ([AutoCalcGeo], [UseAssetAddress], [UseCustomerAddress], [MapZoomLevel], [MapProvider], [MapCentreLocation], [MapMarkerImage])
