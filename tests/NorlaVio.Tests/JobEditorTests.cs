@@ -1,0 +1,104 @@
+using System;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using DevExpress.XtraEditors;
+using NorlaVio.BusinessEntities;
+using NorlaVio.BusinessEntities.Constants;
+using NorlaVio.BusinessLogicLayer;
+using NorlaVio.UserInterface;
+using Xunit;
+
+namespace NorlaVio.Tests
+{
+    /// <summary>
+    /// The job editor (CRUD1Job on BaseJob, the form Jobs > Add New Job opens for JobForm 1) driven under Xvfb against
+    /// the SQL Server stand-in: a new job is filled, saved with the next job number and opened again.
+    /// </summary>
+    [Collection("NorlaVio screens")]
+    public class JobEditorTests
+    {
+        public JobEditorTests()
+        {
+            Database.Start();
+            GlobalVars.gcEffectivePermissions = Permissions.Administrator;
+            GlobalVars.gintSecurityLevel = 5;
+        }
+
+        private static T Field<T>(object form, string name)
+        {
+            for (Type t = form.GetType(); t != null; t = t.BaseType)
+            {
+                FieldInfo f = t.GetField(name, BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public);
+                if (f != null) return (T)f.GetValue(form);
+            }
+            throw new MissingFieldException(form.GetType().Name, name);
+        }
+
+        /// <summary>Clicks a toolbar item; a question it raises is answered Yes, a notice is closed.</summary>
+        private static void Click(Form form, string item)
+        {
+            var timer = new Timer { Interval = 200 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f != form && f.Visible).ToList())
+                {
+                    Button yes = f.Controls.OfType<Button>().FirstOrDefault(b => b.Text.Replace("&", "") == "Yes");
+                    if (yes != null) yes.PerformClick(); else f.Close();
+                }
+            };
+            timer.Start();
+            Field<DevExpress.XtraBars.BarItem>(form, item).PerformClick();
+            Application.DoEvents();
+            timer.Stop();
+            timer.Dispose();
+        }
+
+        [Fact]
+        public void NewJobSavesWithTheNextNumberAndOpensWithItsValues()
+        {
+            string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
+            var status = new NorlaVio.BusinessEntities.JobStatuses { ID = new Random().Next(100000, 1000000), StatusCode = "OPN", JobStatus = "Open " + tag };
+            Assert.True(NorlaVio.BusinessLogicLayer.JobStatuses.Save(ref status));
+            var type = new JobType { TypeCode = "J" + tag.Substring(0, 4), Description = "Pump service " + tag };
+            Assert.True(JobTypes.Save(ref type));
+            var customer = new Customer { MainName = "Customer " + tag };
+            Assert.True(Customers.Save(ref customer));
+            var clerk = new Employee { Surname = "Clerk", AKA = "Clerk " + tag, EmpCode = "C" + tag, Active = true };
+            clerk.Mobile = clerk.Home = clerk.Address = clerk.Suburb = clerk.PostCode = clerk.Allergies = clerk.Medications = "";
+            Assert.True(Employees.Save(ref clerk));
+            string description = "Replace the seals " + tag;
+
+            using (var editor = new CRUD1Job(0))
+            {
+                editor.Show();
+                Field<LookUpEdit>(editor, "xcbJobStatus").EditValue = status.ID;
+                Field<LookUpEdit>(editor, "xcbJobType").EditValue = type.ID;
+                Field<LookUpEdit>(editor, "xcbCustomer").EditValue = customer.ID;
+                Field<LookUpEdit>(editor, "xcbBookedInBy").EditValue = clerk.ID;
+                Field<CheckEdit>(editor, "chkSLA").Checked = true;
+                Field<MemoEdit>(editor, "memoDescription").Text = description;
+                Click(editor, "btnSave");
+            }
+
+            Job saved = Assert.Single(Jobs.FindBy(JobFields.Descrip, description));
+            Assert.Equal(Job_Prefs.FindByID(1).LastJobNum, saved.JobNum);
+            Assert.Equal(status.ID, saved.JobStatus);
+            Assert.Equal(type.ID, saved.JobType);
+            Assert.Equal(customer.ID, saved.CustomerID);
+            Assert.Equal(clerk.ID, saved.TakenBy);
+            Assert.True(saved.SLAJob);
+
+            using (var editor = new CRUD1Job(saved.ID))
+            {
+                editor.Show();
+                Assert.Equal(saved.JobNum, Field<TextEdit>(editor, "txtJobNum").Text);
+                Assert.Equal(customer.ID, Convert.ToInt32(Field<LookUpEdit>(editor, "xcbCustomer").EditValue));
+                Assert.Equal(type.ID, Convert.ToInt32(Field<LookUpEdit>(editor, "xcbJobType").EditValue));
+                Assert.Equal(description, Field<MemoEdit>(editor, "memoDescription").Text);
+                Assert.True(Field<CheckEdit>(editor, "chkSLA").Checked);
+            }
+            Assert.True(Jobs.Delete(saved));
+        }
+    }
+}
