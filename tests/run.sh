@@ -12,7 +12,7 @@ for proj in $(dotnet sln NorlaVio.sln list | grep "^tests/" | tr '\\' /); do
   name=$(basename "${proj%.*}")
   dll=$(dirname "$proj")/bin/Debug/$name.dll
   [ -f "$dll" ] || { echo "missing $dll"; status=1; continue; }
-  xvfb-run -a mono "$runner" "$dll" -noshadow -xml "$out/$name.xml" || status=1
+  timeout 1500 xvfb-run -a mono "$runner" "$dll" -noshadow -xml "$out/$name.xml" || status=1
 done
 python3 - "$out" <<'PY' || status=1
 import sys, glob, xml.etree.ElementTree as ET
