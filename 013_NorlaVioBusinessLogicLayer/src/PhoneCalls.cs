@@ -146,7 +146,6 @@ namespace NorlaVio.BusinessLogicLayer
                 case PhoneCallsFields.CallNotes:
                     returnValue = item.CallNotes;
                     break;
-                // The enum member is JobId, while the entity property is JobID.
                 case PhoneCallsFields.JobID:
                     returnValue = item.JobID;
                     break;
