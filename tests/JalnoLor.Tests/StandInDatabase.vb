@@ -1,22 +1,31 @@
 Imports System.Diagnostics
 Imports System.IO
+Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
 
 ''' <summary>
 ''' Starts the SQL Server stand-in (stubs/SqlServer) once for the JalnoLor tests on a new temporary
-''' database made from JalnoLor.sql.
+''' database made from JalnoLor.sql, on a port free at the time (so two runs on one machine never share a database).
 ''' </summary>
 Public Module StandInDatabase
 
-    Public Const Port As Integer = 11434
-    Public ReadOnly ConnectionString As String = "Data Source=127.0.0.1," & Port & ";Initial Catalog=JalnoLor;User ID=sa;Password=test"
+    Public Port As Integer
+    Public ReadOnly Property ConnectionString As String
+        Get
+            Return "Data Source=127.0.0.1," & Port & ";Initial Catalog=JalnoLor;User ID=sa;Password=test"
+        End Get
+    End Property
     Private ReadOnly StartLock As New Object
     Private Server As Process
 
     Public Sub Start()
         SyncLock StartLock
-            If Server IsNot Nothing OrElse IsListening() Then Return
+            If Server IsNot Nothing Then Return
+            Dim free As New TcpListener(IPAddress.Loopback, 0)
+            free.Start()
+            Port = CType(free.LocalEndpoint, IPEndPoint).Port
+            free.Stop()
             Dim root As String = AppDomain.CurrentDomain.BaseDirectory
             Do Until File.Exists(Path.Combine(root, "NorlaVio.sln"))
                 root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))

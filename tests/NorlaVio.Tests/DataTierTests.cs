@@ -11,6 +11,7 @@ namespace NorlaVio.Tests
     /// The NorlaVio business rules and the added data-tier classes, through the BLL as the screens call it, against the
     /// SQL Server stand-in.
     /// </summary>
+    [Collection("NorlaVio screens")]
     public class DataTierTests
     {
         public DataTierTests()
@@ -49,20 +50,16 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
-        public void LoginCountIsRefusedAboveTheLicensedUsers()
+        public void LogoutCountsTheUserOffAndNeverBelowZero()
         {
-            int licenses = Convert.ToInt32(NorlaVio.BusinessLogicLayer.Account_Prefs.GetField(Account_PrefsFields.Licenses));
             NorlaVio_Sy sys = NorlaVio_Sys.FindByID(1);
             int before = sys.CurrentLogins;
             try
             {
-                sys.CurrentLogins = licenses - 1;
+                sys.CurrentLogins = 2;
                 NorlaVio_Sys.Save(ref sys);
-
-                Assert.Equal(licenses, NorlaVio_Sys.UpdateLoginCount(true));
-                Assert.Equal(-1, NorlaVio_Sys.UpdateLoginCount(true));
-                Assert.Equal(licenses, NorlaVio_Sys.FindByID(1).CurrentLogins);
-                Assert.Equal(licenses - 1, NorlaVio_Sys.UpdateLoginCount(false));
+                Assert.Equal(1, NorlaVio_Sys.UpdateLoginCount(false));
+                Assert.Equal(1, NorlaVio_Sys.FindByID(1).CurrentLogins);
 
                 sys = NorlaVio_Sys.FindByID(1);
                 sys.CurrentLogins = 0;

@@ -1,19 +1,21 @@
 using System;
 using System.Diagnostics;
 using System.IO;
+using System.Net;
 using System.Net.Sockets;
 using System.Threading;
 
 namespace NorlaVio.Tests
 {
     /// <summary>
-    /// Starts the SQL Server stand-in (stubs/SqlServer) once per test run on a new temporary database, unless something
-    /// already listens on the port, and points the NorlaVio data access layer at it. Call Database.Start() first.
+    /// Starts the SQL Server stand-in (stubs/SqlServer) once per test run on a new temporary database, on a port free at
+    /// the time (so two runs on one machine never share a database), and points the NorlaVio data access layer at it.
+    /// Call Database.Start() first.
     /// </summary>
     public static class Database
     {
-        public const int Port = 11433;
-        public static readonly string ConnectionString = "Data Source=127.0.0.1," + Port + ";Initial Catalog=NorlaVio;User ID=sa;Password=test";
+        public static int Port { get; private set; }
+        public static string ConnectionString { get { return "Data Source=127.0.0.1," + Port + ";Initial Catalog=NorlaVio;User ID=sa;Password=test"; } }
 
         private static readonly object _lock = new object();
         private static bool _started;
@@ -25,10 +27,11 @@ namespace NorlaVio.Tests
             {
                 if (!_started)
                 {
-                    if (!IsListening())
-                    {
-                        StartServer();
-                    }
+                    var free = new TcpListener(IPAddress.Loopback, 0);
+                    free.Start();
+                    Port = ((IPEndPoint)free.LocalEndpoint).Port;
+                    free.Stop();
+                    StartServer();
                     NorlaVio.DataAccessLayer.DataConnection.DefaultConnectionString = ConnectionString;
                     _started = true;
                 }

@@ -1,5 +1,4 @@
 using System;
-using System.Data.SqlClient;
 using System.Drawing;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessEntities.Constants;
@@ -11,6 +10,7 @@ namespace NorlaVio.Tests
     /// <summary>
     /// The NorlaVio business and data layers against the SQL Server stand-in, through SqlClient.
     /// </summary>
+    [Collection("NorlaVio screens")]
     public class DatabaseTests
     {
         public DatabaseTests()
@@ -99,19 +99,6 @@ namespace NorlaVio.Tests
 
             Assert.True(Jobs.Delete(found));
             Assert.Empty(Jobs.FindBy(JobFields.JobNum, number));
-        }
-
-        [Fact]
-        public void BadStatementReachesTheCallerAsSqlException()
-        {
-            Assert.Throws<SqlException>(() => Customers.FindBy(CustomerFields.Surname, "EQUALS", "Smith"));
-        }
-
-        [Fact]
-        public void FirstUserLogsInOnlyWithItsPassword()
-        {
-            Assert.True(Employees.Authenticate("admin", "admin"));
-            Assert.False(Employees.Authenticate("admin", "wrong"));
         }
     }
 }

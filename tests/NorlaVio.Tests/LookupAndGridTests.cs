@@ -54,18 +54,20 @@ namespace NorlaVio.Tests
             var sop = new SOP { Title = Unique("SOP "), ClientID = first.ID };
             Assert.True(SOPs.Save(ref sop));
 
-            var form = new CRUDSOP(sop.ID);
-            form.Show();
-            Application.DoEvents();
-            LookUpEdit client = All(form).OfType<LookUpEdit>().Single(l => l.Properties.DisplayMember == "MainName");
-            Assert.Equal(first.MainName, client.Text);
+            using (var form = new CRUDSOP(sop.ID))
+            {
+                form.Show();
+                Application.DoEvents();
+                LookUpEdit client = All(form).OfType<LookUpEdit>().Single(l => l.Properties.DisplayMember == "MainName");
+                Assert.Equal(first.MainName, client.Text);
 
-            ComboBox list = All(client).OfType<ComboBox>().Single();
-            list.SelectedIndex = list.Items.IndexOf(second.MainName);
-            Assert.Equal(second.ID, client.EditValue);
+                ComboBox list = All(client).OfType<ComboBox>().Single();
+                list.SelectedIndex = list.Items.IndexOf(second.MainName);
+                Assert.Equal(second.ID, client.EditValue);
 
-            All(form).OfType<ToolStrip>().SelectMany(s => s.Items.Cast<ToolStripItem>()).First(i => i.Text == "Save" && i.Visible).PerformClick();
-            Application.DoEvents();
+                All(form).OfType<ToolStrip>().SelectMany(s => s.Items.Cast<ToolStripItem>()).First(i => i.Text == "Save" && i.Visible).PerformClick();
+                Application.DoEvents();
+            }
 
             Assert.Equal(second.ID, SOPs.FindByID(sop.ID).ClientID);
         }

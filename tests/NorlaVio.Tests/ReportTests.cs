@@ -14,6 +14,7 @@ namespace NorlaVio.Tests
     /// The reports (018 Reports/rpt*.cs) built from the SQL Server stand-in: each report family's data for the id given,
     /// read from the report's own data source.
     /// </summary>
+    [Collection("NorlaVio screens")]
     public class ReportTests
     {
         public ReportTests()
