@@ -92,11 +92,18 @@ namespace NorlaVio.UserInterface
     }
 
     /// <summary>
-    /// The session's system name, kept when Preferences enters edit mode or saves.
+    /// The session's system name, kept when Preferences enters edit mode or saves. A system name
+    /// not set (NULL in the database) is kept as empty text, so Resetter's null never equals it.
     /// </summary>
     internal static class Session
     {
-        public static string SystemName;
+        private static string systemName = string.Empty;
+
+        public static string SystemName
+        {
+            get { return systemName; }
+            set { systemName = value ?? string.Empty; }
+        }
     }
 
     /// <summary>
