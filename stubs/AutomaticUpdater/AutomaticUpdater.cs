@@ -13,18 +13,14 @@ namespace wyDay.Controls
 
     public class FailArgs : EventArgs
     {
-        public string ErrorTitle { get; set; }
-        public string ErrorMessage { get; set; }
     }
 
     public class BeforeArgs : EventArgs
     {
-        public bool Cancel { get; set; }
     }
 
     public class SuccessArgs : EventArgs
     {
-        public string Version { get; set; }
     }
 
     public class Translation
@@ -66,11 +62,9 @@ namespace wyDay.Controls
         /// <summary>Checks for an update: with no update server, the answer is always "up to date".</summary>
         public bool ForceCheckForUpdate()
         {
-            BeforeArgs before = new BeforeArgs();
-            if (BeforeChecking != null) BeforeChecking(this, before);
-            if (before.Cancel) return false;
+            if (BeforeChecking != null) BeforeChecking(this, new BeforeArgs());
             UpdateStepOn = UpdateStepOn.Nothing;
-            if (UpToDate != null) UpToDate(this, new SuccessArgs { Version = Application.ProductVersion });
+            if (UpToDate != null) UpToDate(this, new SuccessArgs());
             return true;
         }
 

@@ -454,14 +454,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool MultiSelect { get; set; }
     }
 
-    public class FocusedRowChangedEventArgs : EventArgs
-    {
-        internal FocusedRowChangedEventArgs(int prevFocusedRowHandle, int focusedRowHandle) { PrevFocusedRowHandle = prevFocusedRowHandle; FocusedRowHandle = focusedRowHandle; }
-        public int PrevFocusedRowHandle { get; }
-        public int FocusedRowHandle { get; }
-    }
-    public delegate void FocusedRowChangedEventHandler(object sender, FocusedRowChangedEventArgs e);
-
     public class DragObjectDropEventArgs : EventArgs
     {
         internal DragObjectDropEventArgs(object dragObject) { DragObject = dragObject; }
@@ -491,8 +483,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public string ActiveFilterString { get => filter; set { filter = value ?? ""; Populate(); } }
         public GridColumn FocusedColumn { get; set; }
 
-        public event FocusedRowChangedEventHandler FocusedRowChanged;
-
         public int RowCount => Data.Count;
         public int DataRowCount => Data.Count;
 
@@ -520,7 +510,6 @@ namespace DevExpress.XtraGrid.Views.Base
                 var rows = Data;
                 int v = value >= 0 && value < rows.Count ? value : rows.Count == 0 ? GridControl.InvalidRowHandle : value < 0 ? GridControl.InvalidRowHandle : rows.Count - 1;
                 if (v == focused) return;
-                int prev = focused;
                 focused = v;
                 var g = GridControl?.grid;
                 if (g != null && !populating && v >= 0 && v < g.Rows.Count && g.Columns.Count > 0 && (g.CurrentCell == null || g.CurrentCell.RowIndex != v))
@@ -533,7 +522,6 @@ namespace DevExpress.XtraGrid.Views.Base
                     int i = bs.IndexOf(rows[v]);
                     if (i >= 0 && bs.Position != i) bs.Position = i;
                 }
-                FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, v));
             }
         }
 

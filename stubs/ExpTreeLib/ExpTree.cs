@@ -12,7 +12,6 @@ namespace ExpTreeLib
     public class CShItem : IComparable
     {
         public const string strMyComputer = "My Computer";
-        public const string strDesktop = "Desktop";
 
         private readonly FileSystemInfo info;
         private readonly string displayName;

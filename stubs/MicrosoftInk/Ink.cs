@@ -392,7 +392,6 @@ namespace Microsoft.Ink
         public int MarginX { get; set; }
         public int MarginY { get; set; }
         public CollectionMode CollectionMode { get; set; }
-        public bool AutoRedraw { get; set; } = true;
 
         /// <summary>Gestures are never recognised here; the status is accepted.</summary>
         public void SetGestureStatus(ApplicationGesture gesture, bool listen) { }
@@ -472,7 +471,6 @@ namespace Microsoft.Ink
         private readonly Recognizer[] list = { new Recognizer() };
         public int Count { get { return list.Length; } }
         public Recognizer this[int index] { get { return list[index]; } }
-        public Recognizer GetDefaultRecognizer() { return list[0]; }
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 }

@@ -22,7 +22,7 @@ namespace Microsoft.Office.Interop.Excel
         public bool Visible { get; set; }
         public Workbooks Workbooks { get; private set; }
         public Window ActiveWindow { get; private set; }
-        public Workbook ActiveWorkbook { get; internal set; }
+        internal Workbook ActiveWorkbook { get; set; }
         public Sheets Worksheets { get { return ActiveWorkbook.Worksheets; } }
         public void Quit() { }
     }

@@ -96,7 +96,6 @@ namespace Microsoft.Office.Interop.Outlook
         public string SenderEmailAddress { get; set; } = "";
         public string SentOnBehalfOfName { get; set; } = "";
         public DateTime SentOn { get; set; } = new DateTime(4501, 1, 1);
-        public DateTime ReceivedTime { get; set; } = DateTime.Now;
 
         internal override OlDefaultFolders HomeFolder { get { return OlDefaultFolders.olFolderOutbox; } }
 
@@ -282,7 +281,7 @@ namespace Microsoft.Office.Interop.Outlook
     {
         internal MAPIFolder(string name, OlItemType type) { Name = name; DefaultItemType = type; Items = new Items(this); }
         public string Name { get; set; }
-        public OlItemType DefaultItemType { get; private set; }
+        internal OlItemType DefaultItemType { get; private set; }
         public Items Items { get; private set; }
         public Folders Folders { get; } = new Folders();
     }
@@ -328,15 +327,12 @@ namespace Microsoft.Office.Interop.Outlook
     {
         NameSpace Session { get; }
         object CreateItem(OlItemType type);
-        NameSpace GetNamespace(string type);
     }
 
     [ComVisible(true), ProgId("Outlook.Application")]
     public class Application : _Application
     {
         public NameSpace Session { get { return Microsoft.Office.Interop.Outlook.Session.Store; } }
-
-        public NameSpace GetNamespace(string type) { return Session; }
 
         internal static OutlookItem Create(OlItemType type)
         {

@@ -14,19 +14,15 @@ namespace Rebex.Net
 
     public class FtpStateChangedEventArgs : EventArgs
     {
-        public FtpStateChangedEventArgs(FtpState oldState, FtpState newState) { OldState = oldState; NewState = newState; }
-        public FtpState OldState { get; private set; }
-        public FtpState NewState { get; private set; }
+        public FtpState NewState { get; set; }
     }
 
     public class FtpTransferProgressEventArgs : EventArgs
     {
-        public long BytesTransferred { get; set; }
     }
 
     public class FtpResponseReadEventArgs : EventArgs
     {
-        public string Response { get; set; }
     }
 
     public class FtpCommandSentEventArgs : EventArgs

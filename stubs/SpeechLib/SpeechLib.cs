@@ -10,7 +10,7 @@ namespace SpeechLib
     {
         internal ISpeechLexiconWord(string word, int langId) { Word = word; LangId = langId; }
         public string Word { get; private set; }
-        public int LangId { get; private set; }
+        internal int LangId { get; private set; }
     }
 
     public class ISpeechLexiconWords
