@@ -1,9 +1,8 @@
 /* Stand-in for the native IntelHealthcareSDK.dll (the medical tablet's camera, barcode scanner and
-   RFID reader), for Intel.Healthcare (009). There is no device here: the camera shows a blank white
-   picture, the scanner and the reader find nothing within the wait. */
-#include <string.h>
+   RFID reader), for Intel.Healthcare (009). There is no device here: the camera answers that there is
+   no device, the scanner and the reader find nothing within the wait. */
 
-enum { HC_OK = 0, HC_TIMEOUT = 3 };
+enum { HC_OK = 0, HC_NO_DEVICE = 2, HC_TIMEOUT = 3 };
 
 int HC_GetLibraryVersion(unsigned int *major, unsigned int *minor)
 {
@@ -12,15 +11,11 @@ int HC_GetLibraryVersion(unsigned int *major, unsigned int *minor)
     return HC_OK;
 }
 
-int HC_CameraStartPreview(void *window) { return HC_OK; }
+int HC_CameraStartPreview(void *window) { return HC_NO_DEVICE; }
 
-int HC_CameraStopPreview(void) { return HC_OK; }
+int HC_CameraStopPreview(void) { return HC_NO_DEVICE; }
 
-int HC_CameraCapture(int width, int height, void *buffer)
-{
-    memset(buffer, 0xFF, (size_t)width * (size_t)height * 4);
-    return HC_OK;
-}
+int HC_CameraCapture(int width, int height, void *buffer) { return HC_NO_DEVICE; }
 
 int HC_BarcodeStartScan(void) { return HC_OK; }
 
