@@ -1,4 +1,4 @@
--- Tablet database (NorlaVioRO.sdf) of UpdateTablets (010): one table per INSERT in 010 src/Program.cs, with the
+-- Stand-in for the SQL Server Compact tablet database (NorlaVioRO.sdf) of UpdateTablets (010): one table per INSERT in 010 src/Program.cs, with the
 -- columns it names. Types follow the server schema (014 src/Schema/NorlaVio.sql) where the column is there too.
 
 CREATE TABLE [Crews] (
