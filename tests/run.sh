@@ -1,5 +1,6 @@
 #!/usr/bin/env bash
-# Builds the solution and runs every test project under Mono (windows under Xvfb);
+# Builds the solution and runs every test project under Mono (windows under Xvfb, its display looked for from a
+# random number so that runs side by side on one machine do not meet);
 # prints one closing line "N passed, N failed" and exits non-zero on any failure.
 set -u
 cd "$(dirname "$0")/.."
@@ -12,7 +13,7 @@ for proj in $(dotnet sln NorlaVio.sln list | grep "^tests/" | tr '\\' /); do
   name=$(basename "${proj%.*}")
   dll=$(dirname "$proj")/bin/Debug/$name.dll
   [ -f "$dll" ] || { echo "missing $dll"; status=1; continue; }
-  timeout 1500 xvfb-run -a mono "$runner" "$dll" -noshadow -xml "$out/$name.xml" || status=1
+  timeout 1500 xvfb-run -a -n $((100 + RANDOM % 800)) mono "$runner" "$dll" -noshadow -xml "$out/$name.xml" || status=1
 done
 python3 - "$out" <<'PY' || status=1
 import sys, glob, xml.etree.ElementTree as ET

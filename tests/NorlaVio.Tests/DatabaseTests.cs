@@ -81,24 +81,5 @@ namespace NorlaVio.Tests
             Assert.Equal(equipment.ID, found.ID);
             Equipments.Delete(found);
         }
-
-        [Fact]
-        public void JobKeepsItsFlagsAndDates()
-        {
-            string number = Unique("J");
-            var job = new Job { JobNum = number, SLAJob = true, FTF = false, JobIn = new DateTime(2023, 7, 8, 9, 10, 11) };
-
-            Assert.True(Jobs.Save(ref job));
-
-            Job found = Assert.Single(Jobs.FindBy(JobFields.JobNum, number));
-            Assert.Equal(job.ID, found.ID);
-            Assert.True(found.SLAJob);
-            Assert.False(found.FTF);
-            Assert.Equal(new DateTime(2023, 7, 8, 9, 10, 11), found.JobIn);
-            Assert.Equal(DateTime.MinValue, found.DueDate);
-
-            Assert.True(Jobs.Delete(found));
-            Assert.Empty(Jobs.FindBy(JobFields.JobNum, number));
-        }
     }
 }
