@@ -24,16 +24,12 @@ namespace Microsoft.Office.Interop.Outlook
         internal Attachment(string path) { PathName = path; FileName = System.IO.Path.GetFileName(path); }
         public string PathName { get; private set; }
         public string FileName { get; private set; }
-        public string DisplayName { get { return FileName; } }
         public void SaveAsFile(string path) { File.Copy(PathName, path, true); }
     }
 
     public class Attachments : IEnumerable
     {
         private readonly List<Attachment> list = new List<Attachment>();
-        public int Count { get { return list.Count; } }
-        /// <summary>One-based, as in Outlook.</summary>
-        public Attachment this[int index] { get { return list[index - 1]; } }
         public Attachment Add(object source)
         {
             string path = Convert.ToString(source);
@@ -47,15 +43,14 @@ namespace Microsoft.Office.Interop.Outlook
 
     public class Recipient
     {
-        internal Recipient(string name) { Name = name; Address = name; }
-        public string Name { get; private set; }
-        public string Address { get; private set; }
+        internal Recipient(string name) { Address = name; }
+        internal string Address { get; private set; }
     }
 
     public class Recipients : IEnumerable
     {
         private readonly List<Recipient> list = new List<Recipient>();
-        public int Count { get { return list.Count; } }
+        internal int Count { get { return list.Count; } }
         public Recipient Add(string name) { Recipient r = new Recipient(name); list.Add(r); return r; }
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
         public override string ToString() { return string.Join("; ", list.ConvertAll(r => r.Address)); }
@@ -82,15 +77,12 @@ namespace Microsoft.Office.Interop.Outlook
 
         /// <summary>There is no Outlook window: the item is saved where Outlook would keep it.</summary>
         public virtual void Display() { Save(); }
-
-        public void Display(object modal) { Display(); }
     }
 
     [ComVisible(true), ProgId("Outlook.MailItem")]
     public class MailItem : OutlookItem
     {
         public string To { get; set; } = "";
-        public string CC { get; set; } = "";
         public string BCC { get; set; } = "";
         public OlBodyFormat BodyFormat { get; set; } = OlBodyFormat.olFormatPlain;
         public string SenderEmailAddress { get; set; } = "";
@@ -124,7 +116,6 @@ namespace Microsoft.Office.Interop.Outlook
             StringBuilder eml = new StringBuilder();
             string to = To.Length > 0 ? To : Recipients.ToString();
             eml.Append("To: ").Append(to).Append("\r\n");
-            if (CC.Length > 0) eml.Append("Cc: ").Append(CC).Append("\r\n");
             if (BCC.Length > 0) eml.Append("Bcc: ").Append(BCC).Append("\r\n");
             eml.Append("Subject: ").Append(Subject).Append("\r\n");
             eml.Append("Date: ").Append(stamp.ToString("r", CultureInfo.InvariantCulture)).Append("\r\n");
@@ -139,7 +130,6 @@ namespace Microsoft.Office.Interop.Outlook
     {
         public DateTime Start { get; set; } = DateTime.Now;
         public int Duration { get; set; } = 30;
-        public DateTime End { get { return Start.AddMinutes(Duration); } }
         public string Location { get; set; } = "";
         public string RequiredAttendees { get; set; } = "";
         public bool ReminderSet { get; set; }
@@ -156,7 +146,6 @@ namespace Microsoft.Office.Interop.Outlook
     public class TaskItem : OutlookItem
     {
         public DateTime StartDate { get; set; } = new DateTime(4501, 1, 1);
-        public DateTime DueDate { get; set; } = new DateTime(4501, 1, 1);
         internal bool Assigned;
 
         internal override OlDefaultFolders HomeFolder { get { return OlDefaultFolders.olFolderTasks; } }
@@ -188,13 +177,6 @@ namespace Microsoft.Office.Interop.Outlook
         }
 
         internal void Take(OutlookItem item) { list.Remove(item); item.Parent = null; }
-
-        public object Add(object type)
-        {
-            OutlookItem item = Application.Create(type == null ? folder.DefaultItemType : (OlItemType)Convert.ToInt32(type));
-            Put(item);
-            return item;
-        }
 
         public void Sort(string property, object descending = null)
         {
@@ -272,16 +254,14 @@ namespace Microsoft.Office.Interop.Outlook
                 return list[Convert.ToInt32(index) - 1];
             }
         }
-        public MAPIFolder Add(string name) { MAPIFolder f = new MAPIFolder(name, OlItemType.olMailItem); list.Add(f); return f; }
         internal MAPIFolder Add(MAPIFolder f) { list.Add(f); return f; }
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 
     public class MAPIFolder
     {
-        internal MAPIFolder(string name, OlItemType type) { Name = name; DefaultItemType = type; Items = new Items(this); }
-        public string Name { get; set; }
-        internal OlItemType DefaultItemType { get; private set; }
+        internal MAPIFolder(string name) { Name = name; Items = new Items(this); }
+        public string Name { get; private set; }
         public Items Items { get; private set; }
         public Folders Folders { get; } = new Folders();
     }
@@ -300,18 +280,18 @@ namespace Microsoft.Office.Interop.Outlook
 
         internal NameSpace()
         {
-            MAPIFolder root = folders.Add(new MAPIFolder("Personal Folders", OlItemType.olMailItem));
-            Add(root, OlDefaultFolders.olFolderInbox, "Inbox", OlItemType.olMailItem);
-            Add(root, OlDefaultFolders.olFolderOutbox, "Outbox", OlItemType.olMailItem);
-            Add(root, OlDefaultFolders.olFolderSentMail, "Sent Items", OlItemType.olMailItem);
-            Add(root, OlDefaultFolders.olFolderDeletedItems, "Deleted Items", OlItemType.olMailItem);
-            Add(root, OlDefaultFolders.olFolderCalendar, "Calendar", OlItemType.olAppointmentItem);
-            Add(root, OlDefaultFolders.olFolderTasks, "Tasks", OlItemType.olTaskItem);
+            MAPIFolder root = folders.Add(new MAPIFolder("Personal Folders"));
+            Add(root, OlDefaultFolders.olFolderInbox, "Inbox");
+            Add(root, OlDefaultFolders.olFolderOutbox, "Outbox");
+            Add(root, OlDefaultFolders.olFolderSentMail, "Sent Items");
+            Add(root, OlDefaultFolders.olFolderDeletedItems, "Deleted Items");
+            Add(root, OlDefaultFolders.olFolderCalendar, "Calendar");
+            Add(root, OlDefaultFolders.olFolderTasks, "Tasks");
         }
 
-        private void Add(MAPIFolder root, OlDefaultFolders id, string name, OlItemType type)
+        private void Add(MAPIFolder root, OlDefaultFolders id, string name)
         {
-            defaults[id] = root.Folders.Add(new MAPIFolder(name, type));
+            defaults[id] = root.Folders.Add(new MAPIFolder(name));
         }
 
         public Folders Folders { get { return folders; } }
@@ -346,8 +326,6 @@ namespace Microsoft.Office.Interop.Outlook
         }
 
         public object CreateItem(OlItemType type) { return Create(type); }
-
-        public void Quit() { }
     }
 
     [ComVisible(true), ProgId("Outlook.Application")]
