@@ -23,12 +23,7 @@ namespace Microsoft.Ink
     /// <summary>Factoid names (what a field expects to be written).</summary>
     public static class Factoid
     {
-        public const string Default = "DEFAULT";
-        public const string None = "NONE";
         public const string WordList = "WORDLIST";
-        public const string OneChar = "(!IS_ONECHAR)";
-        public const string Number = "NUMBER";
-        public const string Date = "DATE";
     }
 
     public class DrawingAttributes

@@ -77,7 +77,6 @@ namespace Microsoft.Office.Interop.Excel
         }
 
         public Workbook this[object index] { get { return books[Convert.ToInt32(index) - 1]; } }
-        public int Count { get { return books.Count; } }
         public void Close() { books.Clear(); app.ActiveWorkbook = null; }
         public IEnumerator<Workbook> GetEnumerator() { return books.GetEnumerator(); }
         System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() { return books.GetEnumerator(); }
@@ -88,8 +87,7 @@ namespace Microsoft.Office.Interop.Excel
         internal Workbook(Application app) { Application = app; Worksheets = new Sheets(this); }
         public Application Application { get; private set; }
         public Sheets Worksheets { get; private set; }
-        public Sheets Sheets { get { return Worksheets; } }
-        public string FullName { get; internal set; }
+        internal string FullName { get; set; }
         internal Worksheet Active;
         public dynamic ActiveSheet { get { return Active; } }
 
@@ -151,8 +149,6 @@ namespace Microsoft.Office.Interop.Excel
             return sheet;
         }
 
-        public Worksheet this[object index] { get { return sheets[Convert.ToInt32(index) - 1]; } }
-        public int Count { get { return sheets.Count; } }
         public IEnumerator<Worksheet> GetEnumerator() { return sheets.GetEnumerator(); }
         System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() { return sheets.GetEnumerator(); }
     }

@@ -9,7 +9,6 @@ namespace Microsoft.Office.Interop.Word
     {
         public Application() { Documents = new Documents(); }
         public Documents Documents { get; private set; }
-        public void Quit() { }
     }
 
     public class Documents
@@ -18,7 +17,7 @@ namespace Microsoft.Office.Interop.Word
         {
             string path = System.Convert.ToString(FileName);
             if (!File.Exists(path)) throw new FileNotFoundException("The document could not be found.", path);
-            return new Document { FullName = path };
+            return new Document();
         }
     }
 
@@ -29,7 +28,6 @@ namespace Microsoft.Office.Interop.Word
 
     public class Document : _Document
     {
-        public string FullName { get; internal set; }
         public void PrintOut() { }
         public void Close(object SaveChanges = null, object OriginalFormat = null, object RouteDocument = null) { }
     }
