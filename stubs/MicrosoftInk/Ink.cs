@@ -182,7 +182,6 @@ namespace Microsoft.Ink
             return copy;
         }
 
-        public byte[] Save() { return Save(PersistenceFormat.InkSerializedFormat); }
 
         public byte[] Save(PersistenceFormat format)
         {
@@ -283,7 +282,6 @@ namespace Microsoft.Ink
         public InkCollectorGestureEventArgs(Strokes strokes, Gesture[] gestures) { Strokes = strokes; Gestures = gestures; }
         public Strokes Strokes { get; private set; }
         public Gesture[] Gestures { get; private set; }
-        public bool Cancel { get; set; }
     }
 
     public delegate void InkCollectorStrokeEventHandler(object sender, InkCollectorStrokeEventArgs e);
@@ -411,7 +409,6 @@ namespace Microsoft.Ink
         public bool Enabled { get { return enabled; } set { enabled = value; } }
         public Ink Ink { get { return surface.Ink; } set { surface.Ink = value ?? new Ink(); } }
         public Renderer Renderer { get { return surface.Renderer; } set { surface.Renderer = value; } }
-        public DrawingAttributes DefaultDrawingAttributes { get { return surface.DefaultDrawingAttributes; } set { surface.DefaultDrawingAttributes = value; } }
     }
 
     /// <summary>A rich text box that would take handwriting; text is typed.</summary>
@@ -426,7 +423,6 @@ namespace Microsoft.Ink
     {
         private readonly List<string> words = new List<string>();
         public void Add(string word) { if (!words.Contains(word)) words.Add(word); }
-        public void Remove(string word) { words.Remove(word); }
     }
 
     public class RecognitionResult

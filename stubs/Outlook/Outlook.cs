@@ -138,8 +138,6 @@ namespace Microsoft.Office.Interop.Outlook
         public OlMeetingStatus MeetingStatus { get; set; }
 
         internal override OlDefaultFolders HomeFolder { get { return OlDefaultFolders.olFolderCalendar; } }
-
-        public void Send() { Save(); }
     }
 
     [ComVisible(true), ProgId("Outlook.TaskItem")]
@@ -151,7 +149,6 @@ namespace Microsoft.Office.Interop.Outlook
         internal override OlDefaultFolders HomeFolder { get { return OlDefaultFolders.olFolderTasks; } }
 
         public void Assign() { Assigned = true; }
-        public void Send() { Save(); }
     }
 
     /// <summary>
