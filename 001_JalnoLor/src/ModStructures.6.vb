@@ -61,10 +61,11 @@ Partial Module ModStructures
     End Function
 
     ''' <summary>
-    ''' The JalnoLor folder in My Documents, which holds My Folders, My Templates and Attachments.
+    ''' The JalnoLor folder in My Documents, which holds My Folders, My Templates and Attachments;
+    ''' made when it is not there yet.
     ''' </summary>
     Public Function GetMyDocumentsJalnoLorPath() As String
-        Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "JalnoLor")
+        Return Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "JalnoLor")).FullName
     End Function
 
     ''' <summary>

@@ -53,9 +53,8 @@ Partial Public Class SDKMainForm
                 tvTemplates.Nodes.Clear()
                 strPathShort = GetMyDocumentsJalnoLorPath()               'get My Documents JalnoLor folder name without main folder
                 strPath = GetSetting("JalnoLor", "Options", "TemplatePath", "") 'get folder path from system registry
-                ' The default is created only on first use. A saved path that was later removed is
-                ' not recreated.
-                If Len(strPath) = 0 Then                'if first use of program instancego to deafult
+                ' The default is created on first use, and again when the saved folder is gone.
+                If Len(strPath) = 0 OrElse Not IO.Directory.Exists(strPath) Then                'if first use of program instancego to deafult
                     strPath = strPathShort & "\My Templates"
                     SaveSetting("JalnoLor", "Options", "TemplatePath", strPath)
                     Try

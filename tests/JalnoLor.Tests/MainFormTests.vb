@@ -132,6 +132,17 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub EmailAsPdfMailsThePdfOfTheDocument()
+        Dim outbox As Outlook.MAPIFolder = New Outlook.Application().Session.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderOutbox)
+        Dim iBefore As Integer = outbox.Items.Count
+        frm.mnuEmailPDF.PerformClick()
+
+        Assert.Equal(iBefore + 1, outbox.Items.Count)
+        Dim mail As Outlook.MailItem = outbox.Items.Cast(Of Object).Last()
+        Assert.EndsWith("order 1.pdf", mail.Attachments.Cast(Of Outlook.Attachment).Single().PathName)
+    End Sub
+
+    <Fact>
     Public Sub EraserButtonSwitchesThePenToErasing()
         frm.Eraser.Pushed = True
         ClickButton(frm.ToolBar1, frm.Eraser)

@@ -35,6 +35,16 @@ Public Class MainWindowTests
         Assert.Contains("Prestart", texts)
     End Sub
 
+    <Fact>
+    Public Sub ShownWithItsTemplatesWhenTheirFolderIsGone()
+        Directory.CreateDirectory(dir)
+        SaveSetting("JalnoLor", "Options", "TemplatePath", Path.Combine(dir, "gone"))
+        sdk.SetFolderDirectory(dir)
+        sdk.MDIFormVisible = True
+
+        Assert.True(Directory.Exists(sdk.MainForm.tvTemplates.Nodes(0).Tag))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         sdk.CloseSDK()
         Directory.Delete(dir, True)
