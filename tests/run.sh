@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Builds the solution and runs every test project under Mono (windows under Xvfb, its display looked for from a
-# random number so that runs side by side on one machine do not meet);
-# prints one closing line "N passed, N failed" and exits non-zero on any failure.
+# random number so that runs side by side on one machine do not meet), each with HOME a new empty folder so that
+# every run is a first start; prints one closing line "N passed, N failed" and exits non-zero on any failure.
 set -u
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
@@ -13,7 +13,8 @@ for proj in $(dotnet sln NorlaVio.sln list | grep "^tests/" | tr '\\' /); do
   name=$(basename "${proj%.*}")
   dll=$(dirname "$proj")/bin/Debug/$name.dll
   [ -f "$dll" ] || { echo "missing $dll"; status=1; continue; }
-  timeout 1500 xvfb-run -a -n $((100 + RANDOM % 800)) mono "$runner" "$dll" -noshadow -xml "$out/$name.xml" || status=1
+  mkdir "$out/$name.home"
+  HOME="$out/$name.home" timeout 1500 xvfb-run -a -n $((100 + RANDOM % 800)) mono "$runner" "$dll" -noshadow -xml "$out/$name.xml" || status=1
 done
 python3 - "$out" <<'PY' || status=1
 import sys, glob, xml.etree.ElementTree as ET
