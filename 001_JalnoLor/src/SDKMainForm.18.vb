@@ -346,7 +346,8 @@ Partial Public Class SDKMainForm
                 Else
                     ' The file is written only when Valid is 0. Otherwise the window is renamed
                     ' but nothing is saved. In FieldLinking or TabOrder mode this method never
-                    ' writes the file.
+                    ' writes the file. CheckValidation works Valid out first for a form with a script.
+                    ModStructures.CheckValidation()
                     If MYfrmxml.Valid = 0 Then
                         MYfrmxml.SaveActInk("")
                     End If

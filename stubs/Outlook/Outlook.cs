@@ -2,7 +2,8 @@
 // store (Inbox, Sent Items, Outbox, Calendar, Tasks). A mail item that is sent is moved to Sent Items
 // and written out as a file (<My Documents>/Outlook/Sent Items/*.eml). There is no Outlook window:
 // Display keeps a mail in Outbox and writes it out to <My Documents>/Outlook/Outbox/*.eml, as the mail
-// the user would send; Save keeps an item in its folder.
+// the user would send; Save keeps an item in its folder. As in Outlook, an attachment is a copy of the file
+// taken when it is attached; the written mail carries it as a MIME part.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -21,10 +22,11 @@ namespace Microsoft.Office.Interop.Outlook
 
     public class Attachment
     {
-        internal Attachment(string path) { PathName = path; FileName = System.IO.Path.GetFileName(path); }
+        internal Attachment(string path) { PathName = path; FileName = System.IO.Path.GetFileName(path); Content = File.ReadAllBytes(path); }
         public string PathName { get; private set; }
         public string FileName { get; private set; }
-        public void SaveAsFile(string path) { File.Copy(PathName, path, true); }
+        internal byte[] Content { get; private set; }
+        public void SaveAsFile(string path) { File.WriteAllBytes(path, Content); }
     }
 
     public class Attachments : IEnumerable
@@ -119,8 +121,16 @@ namespace Microsoft.Office.Interop.Outlook
             if (BCC.Length > 0) eml.Append("Bcc: ").Append(BCC).Append("\r\n");
             eml.Append("Subject: ").Append(Subject).Append("\r\n");
             eml.Append("Date: ").Append(stamp.ToString("r", CultureInfo.InvariantCulture)).Append("\r\n");
-            foreach (Attachment a in Attachments) eml.Append("X-Attachment: ").Append(a.PathName).Append("\r\n");
-            eml.Append("\r\n").Append(Body);
+            const string part = "--attachment-part";
+            eml.Append("MIME-Version: 1.0\r\nContent-Type: multipart/mixed; boundary=\"attachment-part\"\r\n");
+            eml.Append("\r\n").Append(part).Append("\r\nContent-Type: text/plain; charset=utf-8\r\n\r\n").Append(Body).Append("\r\n");
+            foreach (Attachment a in Attachments)
+            {
+                eml.Append(part).Append("\r\nContent-Type: application/octet-stream; name=\"").Append(a.FileName).Append("\"\r\n");
+                eml.Append("Content-Disposition: attachment; filename=\"").Append(a.FileName).Append("\"\r\nContent-Transfer-Encoding: base64\r\n\r\n");
+                eml.Append(Convert.ToBase64String(a.Content, Base64FormattingOptions.InsertLineBreaks)).Append("\r\n");
+            }
+            eml.Append(part).Append("--\r\n");
             File.WriteAllText(file, eml.ToString());
         }
     }

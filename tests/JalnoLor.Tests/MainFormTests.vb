@@ -124,11 +124,19 @@ Public Class MainFormTests
     Public Sub SendButtonMailsTheDocumentToOutlook()
         Dim outbox As Outlook.MAPIFolder = New Outlook.Application().Session.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderOutbox)
         Dim iBefore As Integer = outbox.Items.Count
+        Dim sMark As String = Guid.NewGuid.ToString("N")
+        sdk.SetElementValue("Name", sMark)
         ClickButton(frm.ToolBar1, frm.Send)
 
         Assert.Equal(iBefore + 1, outbox.Items.Count)
         Dim mail As Outlook.MailItem = outbox.Items.Cast(Of Object).Last()
-        Assert.EndsWith("order 1.ActInk", mail.Attachments.Cast(Of Outlook.Attachment).Single().PathName)
+        Dim sTemp As String = mail.Attachments.Cast(Of Outlook.Attachment).Single().PathName
+        Assert.EndsWith("order 1.ActInk", sTemp)
+        Assert.False(File.Exists(sTemp))
+        ' The mail written out to the Outbox folder carries the document itself.
+        Dim sOutbox As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook", "Outbox")
+        Assert.Contains(Directory.GetFiles(sOutbox, "*.eml"), Function(f) Text.RegularExpressions.Regex.Matches(File.ReadAllText(f), "base64\r\n\r\n([^-]+)").Cast(Of Text.RegularExpressions.Match).Any(
+            Function(m) Text.Encoding.UTF8.GetString(Convert.FromBase64String(m.Groups(1).Value)).Contains(sMark)))
     End Sub
 
     <Fact>

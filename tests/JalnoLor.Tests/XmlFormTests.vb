@@ -138,16 +138,32 @@ Public Class XmlFormTests
         Assert.Equal("Bo", sdk.PageForm.RunBatchProcess1())
     End Sub
 
-    <Fact>
-    Public Sub RequiredFieldFailsValidationUntilFilled()
-        sdk.LoadForm(Template("valid"), "doc")
+    ''' <summary>Save As through the main window's file dialog, answered with sFile.</summary>
+    Private Sub SaveAsInTheDialog(ByVal sFile As String)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Dim dlg As System.Windows.Forms.Form = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Last(Function(f) f.Modal)
+                               dlg.ActiveControl.Text = sFile
+                               dlg.Controls.OfType(Of System.Windows.Forms.Button).First(Function(b) b.Text = "Save").PerformClick()
+                           End Sub
+        t.Start()
+        sdk.SaveAs()
+    End Sub
 
-        sdk.PageForm.RunValidationScript()
+    <Fact>
+    Public Sub ScriptedFormWithARequiredFieldEmptyIsNotSaved()
+        sdk.LoadForm(Template("valid", Script), "doc")
+        Dim sDoc As String = Path.Combine(dir, "valid 1.ActInk")
+
+        SaveAsInTheDialog(sDoc)
+        Assert.False(File.Exists(sDoc))
         Assert.Equal(1, sdk.Valid)
         Assert.Contains("Signer is missing", sdk.ValidationMessage)
 
         sdk.SetElementValue("Signer", "Dr Who")
-        sdk.PageForm.RunValidationScript()
+        SaveAsInTheDialog(sDoc)
+        Assert.True(File.Exists(sDoc))
         Assert.Equal(0, sdk.Valid)
     End Sub
 
