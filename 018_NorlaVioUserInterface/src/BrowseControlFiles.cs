@@ -43,8 +43,14 @@ namespace NorlaVio.UserInterface
     public class BrowseJobStatuses : BrowseLookup<BE.JobStatuses>
     {
         public BrowseJobStatuses()
-            : base("Job Status", "Job Status", BLL.JobStatuses.Find, BLL.JobStatuses.FindByID, BLL.JobStatuses.Save, BLL.JobStatuses.Delete, "StatusCode", "JobStatus", "IsActive", "OpenJobsList")
+            : base("Job Status", "Job Status", BLL.JobStatuses.Find, BLL.JobStatuses.FindByID, BLL.JobStatuses.Save, BLL.JobStatuses.Delete, "StatusCode", "JobStatus", "IsActive", "OpenJobsList", "BackColor1", "BackColor2", "ForeColor", "Font")
         {
+        }
+
+        // The table takes the ID its caller gives (the job list treats statuses below 300 as open).
+        protected override Form CreateEditor(int id)
+        {
+            return new CRUDLookup<BE.JobStatuses>("Job Status", id, BLL.JobStatuses.FindByID, BLL.JobStatuses.Save, BLL.JobStatuses.Delete, "ID", "StatusCode", "JobStatus", "IsActive", "OpenJobsList", "BackColor1", "BackColor2", "ForeColor", "Font");
         }
     }
 
