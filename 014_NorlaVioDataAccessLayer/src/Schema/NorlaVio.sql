@@ -3176,8 +3176,9 @@ INSERT INTO [JalnoLor_Sys] ([AIFormPath], [AIDataPath], [AIFormName], [DefaultFi
 VALUES ('', '', '', '', '', 0, 0, 0, 0, 0)
 GO
 
+-- JobForm 1 (not the entity's 0): jobs open in the first job editor, CRUD1Job; with 0 a job opens as a blank BaseJob
 INSERT INTO [Job_Prefs] ([TradingAs], [LastJobNum], [LastJobDate], [JobPrefix], [AutoJobNum], [JobIsTask], [RoundHours], [DefaultRate], [BillingInterval], [AutoEscalate], [EscalateRate], [TATTarget], [FTFTarget], [RRUWTarget], [AutoEmail], [EveryChange], [ClientNotif], [CustNotif], [SuperNotif], [TechNotif], [OrderLimit], [DefaultOrderNote], [GoodsTime], [JobConditions], [JobForm], [TaskUpdatesJob], [UpdateUser], [Updated], [UnifyInspectionJobs], [NewJobStatus], [EnforcePartsPOs], [CheckPartStocks], [DefaultTab], [FillAddressPriority], [UseSWMS])
-VALUES ('', '0', NULL, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, '', 0, 0, '', NULL, 0, 0, 0, 0, '', 0, 0)
+VALUES ('', '0', NULL, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, '', 1, 0, '', NULL, 0, 0, 0, 0, '', 0, 0)
 GO
 
 INSERT INTO [Map_Prefs] ([AutoCalcGeo], [UseAssetAddress], [UseCustomerAddress], [MapZoomLevel], [MapProvider], [MapCentreLocation], [MapMarkerImage])
