@@ -144,8 +144,12 @@ namespace NorlaVio
                 barMainManager.SaveLayoutToRegistry(regkey);
             }
             // Passing false lowers the count of logged-in users that the login dialog checks
-            // against the licence (see the Abort result in Login).
-            NorlaVio_Sys.UpdateLoginCount(false);
+            // against the licence (see the Abort result in Login). Only a session that logged in
+            // raised it; a refused or cancelled login leaves it as it was.
+            if (lSuccess)
+            {
+                NorlaVio_Sys.UpdateLoginCount(false);
+            }
             NorlaVioSys = null;
             NorlaVioPrefs = null;
             CommsPrefs = null;
