@@ -200,7 +200,7 @@ namespace DevExpress.XtraGrid
         {
             if (Condition == FormatConditionEnum.Expression) return Criteria.Test(Expression, field);
             if (v == null || v == DBNull.Value) return Condition == FormatConditionEnum.Equal && Value1 == null;
-            int C(object o) { try { return o is IComparable c ? c.CompareTo(Convert.ChangeType(v is IComparable ? o : o, v.GetType())) : 0; } catch { return 0; } }
+            int C(object o) { try { return o is IComparable c ? c.CompareTo(Convert.ChangeType(v, o.GetType())) : 0; } catch { return 0; } }
             int c1 = -C(Value1), c2 = Value2 == null ? 0 : -C(Value2);
             switch (Condition)
             {
