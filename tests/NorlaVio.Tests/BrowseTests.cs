@@ -1,7 +1,10 @@
+using System;
 using System.Collections;
 using System.Linq;
+using System.Reflection;
 using System.Windows.Forms;
 using DevExpress.XtraBars;
+using DevExpress.XtraEditors;
 using DevExpress.XtraGrid;
 using DevExpress.XtraGrid.Views.Grid;
 using NorlaVio.BusinessEntities;
@@ -9,6 +12,8 @@ using NorlaVio.BusinessEntities.Constants;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.UserInterface;
 using Xunit;
+using BE = NorlaVio.BusinessEntities;
+using BLL = NorlaVio.BusinessLogicLayer;
 
 namespace NorlaVio.Tests
 {
@@ -80,6 +85,95 @@ namespace NorlaVio.Tests
                 BarEditItem showInactive = Screens.BarItems(list).OfType<BarEditItem>().Single(i => i.Caption == "Show inactive");
                 showInactive.EditValue = true;
                 Assert.Contains(Screens.Rows(list).Cast<Customer>(), c => c.ID == inactive.ID);
+            }
+        }
+
+        /// <summary>
+        /// Adds a job status as Control Files > Jobs > Job Status does: New, the editor's fields, Save. Its ID is a free
+        /// status number below 300, as the job list shows only those unless All Jobs is ticked.
+        /// </summary>
+        internal static BE.JobStatuses AddJobStatus(string name)
+        {
+            int id = Enumerable.Range(1, 299).Except(BLL.JobStatuses.Find().Select(s => s.ID)).First();
+            string[] fields = { "ID", "StatusCode", "JobStatus", "BackColor1", "BackColor2", "ForeColor", "Font" };
+            string[] values = { id.ToString(), "S" + id, name, "LightBlue", "White", "Black", "Tahoma" };
+            using (BrowseJobStatuses list = new BrowseJobStatuses())
+            {
+                list.Show();
+                Application.DoEvents();
+                var timer = new Timer { Interval = 200 };
+                timer.Tick += (s, e) =>
+                {
+                    var editor = Application.OpenForms.OfType<CRUDLookup<BE.JobStatuses>>().FirstOrDefault();
+                    if (editor == null) return;
+                    timer.Stop();
+                    for (int i = 0; i < fields.Length; i++) Screens.Find<TextEdit>(editor, "edt" + fields[i]).EditValue = values[i];
+                    editor.SaveRecord();
+                    editor.Close();
+                };
+                timer.Start();
+                Screens.Field<BarItem>(list, "btnNew").PerformClick();
+                timer.Dispose();
+            }
+            return BLL.JobStatuses.FindByID(id);
+        }
+
+        private static Job NewJob(int status)
+        {
+            Job job = new Job { JobNum = "J" + Guid.NewGuid().ToString("N").Substring(0, 6), Descrip = "Pump service " + Guid.NewGuid().ToString("N"), JobStatus = status };
+            Assert.True(Jobs.Save(ref job));
+            return job;
+        }
+
+        private static int RowOf(GridView view, int id)
+        {
+            return Enumerable.Range(0, view.RowCount).Single(h => Convert.ToInt32(view.GetRowCellValue(h, "ID")) == id);
+        }
+
+        [Fact]
+        public void JobStatusListSavesEachNewStatusWithItsIdAndColours()
+        {
+            BE.JobStatuses first = AddJobStatus("Open"), second = AddJobStatus("Waiting on parts");
+
+            Assert.Equal("Open", first.JobStatus);
+            Assert.Equal("Waiting on parts", second.JobStatus);
+            Assert.Equal(new[] { "LightBlue", "White", "Black", "Tahoma" }, new[] { second.BackColor1, second.BackColor2, second.ForeColor, second.Font });
+        }
+
+        [Fact]
+        public void JobListShowsTheSavedJobsWithTheirStatuses()
+        {
+            BE.JobStatuses open = AddJobStatus("Open"), waiting = AddJobStatus("Waiting on parts");
+            Job first = NewJob(open.ID), second = NewJob(waiting.ID);
+
+            using (BrowseJobs2 list = new BrowseJobs2())
+            {
+                list.Show();
+                GridView view = Screens.Field<GridView>(list.ucBrowseJobs, "gvwJobs");
+                DataGridView cells = Screens.All(list).OfType<DataGridView>().First();
+                int status = cells.Columns.Cast<DataGridViewColumn>().Single(c => c.HeaderText == "JobStatus").Index;
+                Assert.Equal("Open", cells.Rows[RowOf(view, first.ID)].Cells[status].FormattedValue);
+                Assert.Equal("Waiting on parts", cells.Rows[RowOf(view, second.ID)].Cells[status].FormattedValue);
+            }
+        }
+
+        [Fact]
+        public void DoubleClickedJobOpensInTheJobEditorWithItsValues()
+        {
+            Job job = NewJob(0);
+
+            using (BrowseJobs2 list = new BrowseJobs2())
+            {
+                list.Show();
+                GridView view = Screens.Field<GridView>(list.ucBrowseJobs, "gvwJobs");
+                view.FocusedRowHandle = RowOf(view, job.ID);
+                typeof(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic | BindingFlags.Instance)
+                    .Invoke(Screens.All(list).OfType<DataGridView>().First(), new object[] { EventArgs.Empty });
+            }
+            using (BaseJob editor = Application.OpenForms.OfType<BaseJob>().Last())
+            {
+                Assert.Equal(job.JobNum, Screens.Field<TextEdit>(editor, "txtJobNum").Text);
+                Assert.Equal(job.Descrip, Screens.Field<MemoEdit>(editor, "memoDescription").Text);
             }
         }
     }

@@ -177,7 +177,7 @@ namespace NorlaVio.Tests
             var equipment = new Equipment { PlantID = Unique("P").ToUpper() };
             Assert.True(Equipments.Save(ref equipment));
             // Job status IDs are the status numbers the user gives, not identities.
-            var status = new NorlaVio.BusinessEntities.JobStatuses { ID = new Random().Next(100000, 1000000), StatusCode = "IMP", JobStatus = Unique("Waiting ") };
+            var status = new NorlaVio.BusinessEntities.JobStatuses { ID = new Random().Next(100000, 1000000), StatusCode = "IMP", JobStatus = Unique("Waiting "), BackColor1 = "White", BackColor2 = "White", ForeColor = "Black", Font = "Tahoma" };
             Assert.True(NorlaVio.BusinessLogicLayer.JobStatuses.Save(ref status));
             var tech = new Employee { EmpCode = Unique("E"), AKA = Unique("Tech") };
             Assert.True(Employees.Save(ref tech));

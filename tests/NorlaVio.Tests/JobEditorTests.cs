@@ -58,7 +58,7 @@ namespace NorlaVio.Tests
         public void NewJobSavesWithTheNextNumberAndOpensWithItsValues()
         {
             string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
-            var status = new NorlaVio.BusinessEntities.JobStatuses { ID = new Random().Next(100000, 1000000), StatusCode = "OPN", JobStatus = "Open " + tag };
+            var status = new NorlaVio.BusinessEntities.JobStatuses { ID = new Random().Next(100000, 1000000), StatusCode = "OPN", JobStatus = "Open " + tag, BackColor1 = "White", BackColor2 = "White", ForeColor = "Black", Font = "Tahoma" };
             Assert.True(NorlaVio.BusinessLogicLayer.JobStatuses.Save(ref status));
             var type = new JobType { TypeCode = "J" + tag.Substring(0, 4), Description = "Pump service " + tag };
             Assert.True(JobTypes.Save(ref type));

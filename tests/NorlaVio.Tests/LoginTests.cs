@@ -100,6 +100,44 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void RefusedStartLeavesTheLoginCountAsItWas()
+        {
+            int licenses = Convert.ToInt32(NorlaVio.BusinessLogicLayer.Account_Prefs.GetField(Account_PrefsFields.Licenses));
+            SetLogins(licenses);
+            try
+            {
+                // Started as Program.Main starts it, on a thread of its own, since the refusal ends the application.
+                var start = new System.Threading.Thread(() =>
+                {
+                    var timer = new Timer { Interval = 200 };
+                    timer.Tick += (s, e) =>
+                    {
+                        foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Visible && !(f is NorlaVioMain)).ToList())
+                        {
+                            if (!(f is Login)) { f.Close(); continue; }
+                            DataConnection.DefaultConnectionString = Database.ConnectionString;
+                            var edits = f.Controls.OfType<TextEdit>().ToList();
+                            edits[0].Text = edits[1].Text = "admin";
+                            f.Controls.OfType<SimpleButton>().First(b => b.Text == "OK").PerformClick();
+                        }
+                    };
+                    timer.Start();
+                    // Mono's Run then shows the main window that Application.Exit disposed during its Load.
+                    try { Application.Run(new NorlaVioMain()); } catch (ObjectDisposedException) { }
+                });
+                start.SetApartmentState(System.Threading.ApartmentState.STA);
+                start.Start();
+                Assert.True(start.Join(60000));
+
+                Assert.Equal(licenses, NorlaVio_Sys.FindByID(1).CurrentLogins);
+            }
+            finally
+            {
+                SetLogins(0);
+            }
+        }
+
+        [Fact]
         public void LoginFillsTheGlobalsAndCountsTheUser()
         {
             SetLogins(0);
@@ -147,6 +185,19 @@ namespace NorlaVio.Tests
                 sys.TradingAs = before;
                 NorlaVio_Sys.Save(ref sys);
             }
+        }
+
+        [Fact]
+        public void PreferencesSaveWithAStatusAddedInTheJobStatusList()
+        {
+            var status = BrowseTests.AddJobStatus("On hold");
+            using (var prefs = new Preferences())
+            {
+                prefs.Show();
+                FindBarItem(prefs, "btnEdit").PerformClick();
+                FindBarItem(prefs, "btnSave").PerformClick();
+            }
+            Assert.Equal("On hold", NorlaVio.BusinessLogicLayer.JobStatuses.FindByID(status.ID).JobStatus);
         }
 
         private static Control FindControl(Control parent, string name)
