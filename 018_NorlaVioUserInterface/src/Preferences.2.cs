@@ -284,7 +284,7 @@ namespace NorlaVio.UserInterface
             this.btnSave.Id = 1;
             this.btnSave.LargeGlyph = global::NorlaVio.UserInterface.Properties.Resources.save_32x32;
             this.btnSave.Name = "btnSave";
-            this.btnSave.Visibility = DevExpress.XtraBars.BarItemVisibility.Never;
+            this.btnSave.Visibility = DevExpress.XtraBars.BarItemVisibility.Always;
             this.btnSave.ItemClick += new DevExpress.XtraBars.ItemClickEventHandler(this.btnSave_ItemClick);
             // 
             // btnClose
