@@ -166,9 +166,11 @@ namespace NorlaVio.Tests
             NorlaVio_Sy sys = NorlaVio_Sys.FindByID(1);
             string before = sys.TradingAs;
             string tradingAs = "Trading " + Guid.NewGuid().ToString("N").Substring(0, 6);
+            var status = BrowseTests.AddJobStatus("On hold");
             using (var prefs = new Preferences())
             {
                 prefs.Show();
+                FindBarItem(prefs, "btnEdit").PerformClick();
                 TextEdit txtTradingAs = (TextEdit)FindControl(prefs, "txtTradingAs");
                 Assert.Equal(before ?? string.Empty, txtTradingAs.Text);
 
@@ -178,6 +180,7 @@ namespace NorlaVio.Tests
             try
             {
                 Assert.Equal(tradingAs, NorlaVio_Sys.FindByID(1).TradingAs);
+                Assert.Equal("On hold", NorlaVio.BusinessLogicLayer.JobStatuses.FindByID(status.ID).JobStatus);
             }
             finally
             {
@@ -185,19 +188,6 @@ namespace NorlaVio.Tests
                 sys.TradingAs = before;
                 NorlaVio_Sys.Save(ref sys);
             }
-        }
-
-        [Fact]
-        public void PreferencesSaveWithAStatusAddedInTheJobStatusList()
-        {
-            var status = BrowseTests.AddJobStatus("On hold");
-            using (var prefs = new Preferences())
-            {
-                prefs.Show();
-                FindBarItem(prefs, "btnEdit").PerformClick();
-                FindBarItem(prefs, "btnSave").PerformClick();
-            }
-            Assert.Equal("On hold", NorlaVio.BusinessLogicLayer.JobStatuses.FindByID(status.ID).JobStatus);
         }
 
         private static Control FindControl(Control parent, string name)
