@@ -85,7 +85,7 @@ namespace NorlaVio
         private void mnuSites_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new CRUDSite(0)); }
         private void mnuStockStores_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new CRUDStockLocation(0)); }
         private void mnuTips_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new CRUDTip(0)); }
-        private void mnuUoM_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new CRUDUOM(0)); }
+        private void mnuUoM_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new CRUDUnit(0)); }
         private void mnuCertCategories_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseCertificationCategories()); }
         private void mnuCertGroups_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseCertificationGroups()); }
         private void mnuCertTypes_ItemClick(object sender, ItemClickEventArgs e) { ControlFile(Permissions.DATABASE_MAINTENANCE, () => new BrowseCertificationTypes()); }

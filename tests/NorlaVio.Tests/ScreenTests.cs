@@ -105,6 +105,38 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void UnitMadeThroughControlFilesIsASellUnitOfTheStockItem()
+        {
+            string unit = "Unit " + Guid.NewGuid().ToString("N").Substring(0, 6);
+            using (var main = new NorlaVioMain())
+            {
+                var timer = new Timer { Interval = 200 };
+                timer.Tick += (s, e) =>
+                {
+                    foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Modal).ToList())
+                    {
+                        if (f is CRUDUnit)
+                        {
+                            Field<TextEdit>(f, "txtUnitDesc").Text = unit;
+                            Field<DevExpress.XtraBars.BarItem>(f, "btnSave").PerformClick();
+                        }
+                        f.Close();
+                    }
+                };
+                timer.Start();
+                Field<DevExpress.XtraBars.BarItem>(main, "mnuUoM").PerformClick();
+                timer.Stop();
+                timer.Dispose();
+            }
+            using (var stock = new CRUDStockItem(0))
+            {
+                stock.Show();
+                ComboBox sellUnits = Screens.All(Field<LookUpEdit>(stock, "xcbSellUnits")).OfType<ComboBox>().Single();
+                Assert.Contains(unit, sellUnits.Items.Cast<object>().Select(i => i.ToString()));
+            }
+        }
+
+        [Fact]
         public void AuditLogListShowsTheAuditRows()
         {
             Utils.UpdateAudit("Screen test " + Guid.NewGuid().ToString("N"), 1);
