@@ -177,7 +177,7 @@ namespace NorlaVio.UserInterface
             AddDetail("Quote Items",
                 quoteID => BLL.QuoteItems.FindBy(QuoteItemFields.QuoteID, quoteID),
                 itemID => new CRUDLookup<BE.QuoteItem>("Quote Item", itemID, BLL.QuoteItems.FindByID, SaveQuoteItem, BLL.QuoteItems.Delete,
-                    "Quantity", "ItemCost", "ItemPrice", "DateRequiredBy", "ItemNotes"),
+                    "Quantity", "ItemCost", "DateRequiredBy", "ItemNotes"),
                 itemID => BLL.QuoteItems.Delete(BLL.QuoteItems.FindByID(itemID)),
                 "StockItemID", "Quantity", "ItemCost", "ItemPrice", "ItemNotes");
         }
@@ -190,8 +190,9 @@ namespace NorlaVio.UserInterface
 
         private bool SaveQuoteItem(ref BE.QuoteItem item)
         {
-            // A line added here belongs to this quote.
+            // A line added here belongs to this quote; its price is the line total, as the stock list keeps it.
             item.QuoteID = RecordID;
+            item.ItemPrice = item.Quantity * item.ItemCost;
             return BLL.QuoteItems.Save(ref item);
         }
 

@@ -146,6 +146,40 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void QuoteLineKeepsItsTotalAndTheQuoteSumsTheLines()
+        {
+            using (CRUDQuote editor = new CRUDQuote(0))
+            {
+                editor.Show();
+                AddQuoteLine(editor, "1", "1250");
+                Application.DoEvents();
+                AddQuoteLine(editor, "10", "95.50");
+                Assert.True(editor.SaveRecord());
+                Assert.Equal(2205m, Quotes.FindByID(editor.Quote.ID).QuoteValue);
+            }
+        }
+
+        /// <summary>Presses the quote's Add, types the line into its editor and saves it.</summary>
+        private static void AddQuoteLine(CRUDQuote quote, string quantity, string cost)
+        {
+            var timer = new Timer { Interval = 200 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (var line in Application.OpenForms.OfType<CRUDLookup<QuoteItem>>().Where(f => f.Visible).ToList())
+                {
+                    Screens.Find<TextEdit>(line, "edtQuantity").Text = quantity;
+                    Screens.Find<TextEdit>(line, "edtItemCost").Text = cost;
+                    line.SaveRecord();
+                    line.Close();
+                }
+            };
+            timer.Start();
+            Screens.All(quote).OfType<SimpleButton>().First(b => b.Text == "Add").PerformClick();
+            timer.Stop();
+            timer.Dispose();
+        }
+
+        [Fact]
         public void ProcessJobPartsRaisesOneOrderPerSupplierForTheJob()
         {
             Supplier first = new Supplier { SupplierName = "First", Active = true };
