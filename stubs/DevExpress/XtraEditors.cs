@@ -494,7 +494,7 @@ namespace DevExpress.XtraEditors
     /// A spin box of numbers; EditValue is a decimal (Value).
     public class BaseSpinEdit : ButtonEdit
     {
-        internal readonly NumericUpDown spin = new NumericUpDown { Minimum = decimal.MinValue, Maximum = decimal.MaxValue, DecimalPlaces = 0 };
+        internal readonly NumericUpDown spin = new SpinBox { Minimum = decimal.MinValue, Maximum = decimal.MaxValue, DecimalPlaces = 0 };
 
         public BaseSpinEdit()
         {
@@ -502,12 +502,23 @@ namespace DevExpress.XtraEditors
             Host(spin);
             spin.ValueChanged += (s, e) => { if (!updating) SetValueFromUser(spin.Value); };
         }
+
+        /// Mono's NumericUpDown leaves ChangingText set when it writes the text already shown (a whole
+        /// number, say), and then takes the next typed text for its own and never parses it; WinForms
+        /// clears the flag once the text is written, as this does.
+        sealed class SpinBox : NumericUpDown
+        {
+            protected override void UpdateEditText() { base.UpdateEditText(); ChangingText = false; }
+        }
     }
 
     public class SpinEdit : BaseSpinEdit
     {
         public SpinEdit() { EditValue = 0m; }
         internal override RepositoryItem CreateProperties() => new RepositoryItemSpinEdit();
+
+        /// Text typed and not yet left counts once it is read, as NumericUpDown.Value parses it.
+        public override object EditValue { get { if (!updating) _ = spin.Value; return base.EditValue; } set => base.EditValue = value; }
         public new RepositoryItemSpinEdit Properties => (RepositoryItemSpinEdit)properties;
 
         public decimal Value

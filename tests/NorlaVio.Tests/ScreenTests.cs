@@ -137,6 +137,21 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void WholeNumberTypedIntoASpinEditIsSaved()
+        {
+            string unit = "Unit " + Guid.NewGuid().ToString("N").Substring(0, 6);
+            using (var editor = new CRUDUnit(0))
+            {
+                editor.Show();
+                Field<TextEdit>(editor, "txtUnitDesc").Text = unit;
+                // Typed into the box of the whole-number spin edit, then saved without leaving it.
+                Screens.All(Field<SpinEdit>(editor, "spinReferUnit")).OfType<TextBox>().Single().Text = "12";
+                Click(editor, "btnSave");
+            }
+            Assert.Equal(12, Assert.Single(Units.FindBy(UnitFields.UnitDesc, unit)).ReferUnit);
+        }
+
+        [Fact]
         public void AuditLogListShowsTheAuditRows()
         {
             Utils.UpdateAudit("Screen test " + Guid.NewGuid().ToString("N"), 1);
