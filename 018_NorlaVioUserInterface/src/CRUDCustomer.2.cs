@@ -578,6 +578,15 @@ namespace NorlaVio.UserInterface
                 boolPhoneCalls = true;
             }
         }
+        private void GetOpportunityData()
+        {
+            if (boolOpportunities == false)
+            {
+                opportunities = Opportunitys.FindBy(Constants.OpportunityFields.CustomerID, this.Customer.ID);
+                this.bsOpportunities.DataSource = opportunities;
+                boolOpportunities = true;
+            }
+        }
         #endregion
         /// <summary>
         /// One format condition is added per job status. Each colours only the status cell whose

@@ -35,7 +35,7 @@ namespace NorlaVio.UserInterface
             this.bsSiteCondition.DataSource = siteConditions;
 
             // The tab lists are read again when their tab is next shown.
-            boolAssets = boolJobs = boolProjects = boolInvoices = boolCOs = boolPhoneCalls = boolContacts = boolDocs = false;
+            boolAssets = boolJobs = boolProjects = boolInvoices = boolCOs = boolPhoneCalls = boolContacts = boolDocs = boolOpportunities = false;
         }
 
         private void BindDataToControls()
@@ -311,6 +311,7 @@ namespace NorlaVio.UserInterface
             else if (e.Page == xtabOrders) GetCOData();
             else if (e.Page == xtabActivities) GetActivityData();
             else if (e.Page == xtabCommunications) GetCallData();
+            else if (e.Page == xtabOpportunities) GetOpportunityData();
         }
 
         private void xcbClients_EditValueChanged(object sender, EventArgs e)

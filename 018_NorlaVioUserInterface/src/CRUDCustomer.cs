@@ -45,6 +45,7 @@ namespace NorlaVio.UserInterface
         private bool boolPhoneCalls;
         private bool boolContacts;
         private bool boolDocs;
+        private bool boolOpportunities;
         /// <summary>
         /// Set only by the two-argument constructor and applied once on load.
         /// </summary>

@@ -152,6 +152,23 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void OpportunitiesTabListsTheCustomersOpportunities()
+        {
+            var customer = new Customer { MainName = "Customer " + Guid.NewGuid().ToString("N").Substring(0, 6) };
+            Customers.Save(ref customer);
+            var opportunity = new Opportunity { CustomerID = customer.ID, OpportunityType = "Pump upgrade" };
+            Opportunitys.Save(ref opportunity);
+            using (var editor = new CRUDCustomer(customer.ID))
+            {
+                editor.Show();
+                Field<DevExpress.XtraTab.XtraTabControl>(editor, "xTabCustomers").SelectedTabPage = Field<DevExpress.XtraTab.XtraTabPage>(editor, "xtabOpportunities");
+                Application.DoEvents();
+                var listed = (Opportunity)Assert.Single(Field<BindingSource>(editor, "bsOpportunities").List);
+                Assert.Equal(opportunity.ID, listed.ID);
+            }
+        }
+
+        [Fact]
         public void AuditLogListShowsTheAuditRows()
         {
             Utils.UpdateAudit("Screen test " + Guid.NewGuid().ToString("N"), 1);
