@@ -105,6 +105,70 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void UnitMadeThroughControlFilesIsASellUnitOfTheStockItem()
+        {
+            string unit = "Unit " + Guid.NewGuid().ToString("N").Substring(0, 6);
+            using (var main = new NorlaVioMain())
+            {
+                var timer = new Timer { Interval = 200 };
+                timer.Tick += (s, e) =>
+                {
+                    foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Modal).ToList())
+                    {
+                        if (f is CRUDUnit)
+                        {
+                            Field<TextEdit>(f, "txtUnitDesc").Text = unit;
+                            Field<DevExpress.XtraBars.BarItem>(f, "btnSave").PerformClick();
+                        }
+                        f.Close();
+                    }
+                };
+                timer.Start();
+                Field<DevExpress.XtraBars.BarItem>(main, "mnuUoM").PerformClick();
+                timer.Stop();
+                timer.Dispose();
+            }
+            using (var stock = new CRUDStockItem(0))
+            {
+                stock.Show();
+                ComboBox sellUnits = Screens.All(Field<LookUpEdit>(stock, "xcbSellUnits")).OfType<ComboBox>().Single();
+                Assert.Contains(unit, sellUnits.Items.Cast<object>().Select(i => i.ToString()));
+            }
+        }
+
+        [Fact]
+        public void WholeNumberTypedIntoASpinEditIsSaved()
+        {
+            string unit = "Unit " + Guid.NewGuid().ToString("N").Substring(0, 6);
+            using (var editor = new CRUDUnit(0))
+            {
+                editor.Show();
+                Field<TextEdit>(editor, "txtUnitDesc").Text = unit;
+                // Typed into the box of the whole-number spin edit, then saved without leaving it.
+                Screens.All(Field<SpinEdit>(editor, "spinReferUnit")).OfType<TextBox>().Single().Text = "12";
+                Click(editor, "btnSave");
+            }
+            Assert.Equal(12, Assert.Single(Units.FindBy(UnitFields.UnitDesc, unit)).ReferUnit);
+        }
+
+        [Fact]
+        public void OpportunitiesTabListsTheCustomersOpportunities()
+        {
+            var customer = new Customer { MainName = "Customer " + Guid.NewGuid().ToString("N").Substring(0, 6) };
+            Customers.Save(ref customer);
+            var opportunity = new Opportunity { CustomerID = customer.ID, OpportunityType = "Pump upgrade" };
+            Opportunitys.Save(ref opportunity);
+            using (var editor = new CRUDCustomer(customer.ID))
+            {
+                editor.Show();
+                Field<DevExpress.XtraTab.XtraTabControl>(editor, "xTabCustomers").SelectedTabPage = Field<DevExpress.XtraTab.XtraTabPage>(editor, "xtabOpportunities");
+                Application.DoEvents();
+                var listed = (Opportunity)Assert.Single(Field<BindingSource>(editor, "bsOpportunities").List);
+                Assert.Equal(opportunity.ID, listed.ID);
+            }
+        }
+
+        [Fact]
         public void AuditLogListShowsTheAuditRows()
         {
             Utils.UpdateAudit("Screen test " + Guid.NewGuid().ToString("N"), 1);
