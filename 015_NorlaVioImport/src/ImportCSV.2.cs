@@ -288,6 +288,7 @@ namespace NorlaVio.Import
                     xdgCustomers.RefreshDataSource();
                 }
 
+                lineCounter++;
                 // StreamReader.Peek returns -1 at end of stream, and its ToString is "-1". This
                 // stops the loop after the last line instead of reading past it.
                 if (srSIMS.Peek().ToString().Trim() == "-1")
@@ -297,7 +298,6 @@ namespace NorlaVio.Import
 
                 pbImport.PerformStep();
                 pbImport.Update();
-                lineCounter++;
             }
 
             MessageBox.Show(lineCounter + " records from " + openFileDialogSIMS.FileName +
@@ -549,6 +549,7 @@ namespace NorlaVio.Import
                     {
                         continue;
                     }
+                    lineCounter++;
                 }
 
                 // Peek gives -1 once the last line has been read, which ends the loop.
@@ -559,7 +560,6 @@ namespace NorlaVio.Import
 
                 pbImport.PerformStep();
                 pbImport.Update();
-                lineCounter++;
             }
 
             MessageBox.Show(lineCounter + " records from " + openFileDialogSIMS.FileName +
@@ -690,6 +690,7 @@ namespace NorlaVio.Import
 
                         Utils.UpdateAudit("Imported EQUIP: " + lineCounter + " " + thisKey, GlobalVars.gintUserID);
                     }
+                    lineCounter++;
                 }
 
                 if (srSIMS.Peek().ToString().Trim() == "-1")
@@ -703,7 +704,6 @@ namespace NorlaVio.Import
                 // they are saved. This costs one full query per line.
                 equipment = Equipments.Find();
                 bsEquipment.DataSource = equipment;
-                lineCounter++;
             }
 
             MessageBox.Show(lineCounter + " records from " + openFileDialogSIMS.FileName +

@@ -196,6 +196,7 @@ namespace NorlaVio.Import
                     xdgProjects.RefreshDataSource();
                 }
 
+                n = n + 1;
                 // Peek returns -1 at end of stream, so its text form "-1" ends the loop. The check
                 // comes after the row is handled, so the last line is still imported. If the file
                 // ends on a blank line, that blank read is counted too.
@@ -206,7 +207,6 @@ namespace NorlaVio.Import
 
                 pbImport.PerformStep();
                 pbImport.Update();
-                n = n + 1;
             }
             System.Windows.Forms.MessageBox.Show(n.ToString() + " records from " + openFileDialogSIMS.FileName + " have been successfully imported", "Import completed");
             srSIMS.Close();
@@ -319,6 +319,7 @@ namespace NorlaVio.Import
                     NorlaVio.BusinessLogicLayer.Employees.Save(ref newEmp);
                 }
 
+                n = n + 1;
                 if (srSIMS.Peek().ToString().Trim() == "-1")
                 {
                     break;
@@ -326,7 +327,6 @@ namespace NorlaVio.Import
 
                 pbImport.PerformStep();
                 pbImport.Update();
-                n = n + 1;
             }
 
             System.Windows.Forms.MessageBox.Show(n.ToString() + " records from " + openFileDialogSIMS.FileName + " have been successfully imported", "Import completed");
@@ -481,6 +481,7 @@ namespace NorlaVio.Import
                             }
                         }
                     }
+                    n = n + 1;
                 }
 
                 if (srSIMS.Peek().ToString().Trim() == "-1")
@@ -490,7 +491,6 @@ namespace NorlaVio.Import
 
                 pbImport.PerformStep();
                 pbImport.Update();
-                n = n + 1;
             }
             System.Windows.Forms.MessageBox.Show(n + " records imported");
         }

@@ -821,6 +821,7 @@ namespace NorlaVio.Import
                     #endregion
                 }
                 #endregion
+                nCount++;
                 //check for end of file
                 if (sr.Peek().ToString().Trim() == "-1")
                 {
@@ -830,7 +831,6 @@ namespace NorlaVio.Import
                 {
                     this.pbImport.PerformStep();
                     pbImport.Update();
-                    nCount++;
                 }
             }
         }

@@ -610,7 +610,7 @@ namespace NorlaVio.UserInterface
         {
             string coOrd;
             List<string> coOrds = new List<string>();
-            int row = 0;
+            int row = -1;
             while ((row = this.gvw.GetNextVisibleRow(row)) != DevExpress.XtraGrid.GridControl.InvalidRowHandle)
             {
                 coOrd = string.Empty;
@@ -622,8 +622,6 @@ namespace NorlaVio.UserInterface
                     coOrd = equip.Latitude + "," + equip.Longtitude;
                     coOrds.Add(coOrd);
                 }
-
-                row++;
             }
 
             Map frm = new Map(coOrds);

@@ -263,6 +263,7 @@ namespace NorlaVio.UserInterface
                 // The service dates are updated in the database after the save, and RefreshData
                 // then reloads the asset so the form shows those values.
                 Equipments.UpdateServiceDate(Equipment.ID);
+                intID = Equipment.ID;
                 RefreshData();
                 // The customer button is hidden for unsaved assets in Load, and it is shown once a
                 // saved ID exists.

@@ -82,5 +82,26 @@ namespace NorlaVio.Tests
                 Assert.Contains(Screens.Rows(list).Cast<Customer>(), c => c.ID == inactive.ID);
             }
         }
+
+        [Fact]
+        public void MapShowsEveryListedAssetWithCoordinates()
+        {
+            Equipment rig = new Equipment { PlantID = "MAP1", Latitude = "-33.86", Longtitude = "151.20" };
+            Equipment grader = new Equipment { PlantID = "MAP2", Latitude = "-33.90", Longtitude = "151.25" };
+            Equipments.Save(ref rig);
+            Equipments.Save(ref grader);
+
+            using (BrowseAssets list = new BrowseAssets())
+            {
+                list.Show();
+                Screens.Field<BarItem>(list, "btnMap").PerformClick();
+                using (Form map = Application.OpenForms.OfType<NorlaVio.UserInterface.Maps.Map>().Single())
+                {
+                    ListBox points = Screens.Field<ListBox>(map, "lstPoints");
+                    Assert.Contains("-33.86,151.20", points.Items.Cast<string>());
+                    Assert.Contains("-33.90,151.25", points.Items.Cast<string>());
+                }
+            }
+        }
     }
 }

@@ -120,6 +120,42 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void PersonSavedWithoutACodeGetsTheInitialsOfTheName()
+        {
+            string surname = "Doe" + Guid.NewGuid().ToString("N");
+            using (CRUDEmployee editor = new CRUDEmployee(0))
+            {
+                editor.Show();
+                Screens.Find<TextEdit>(editor, "txtFirstNames").EditValue = "Jane";
+                Screens.Find<TextEdit>(editor, "txtSurname").EditValue = surname;
+                Screens.Find<LookUpEdit>(editor, "xcbRole").EditValue = Roles.Find()[0].ID;
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+            }
+
+            Assert.Equal("JD", Employees.FindBy(EmployeeFields.Surname, surname).Single().EmpCode);
+        }
+
+        [Fact]
+        public void AssetEditedAfterItsFirstSaveIsUpdatedNotAddedAgain()
+        {
+            Customer owner = new Customer { MainName = "Owner", Active = true };
+            Customers.Save(ref owner);
+            string plant = "P" + Guid.NewGuid().ToString("N").Substring(0, 10).ToUpper();
+            using (CRUDEquipment editor = new CRUDEquipment(0))
+            {
+                editor.Show();
+                Screens.Find<TextEdit>(editor, "txtPlantID").EditValue = plant;
+                Screens.Find<LookUpEdit>(editor, "xcbOwners").EditValue = owner.ID;
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+                Screens.Field<BarItem>(editor, "btnEdit").PerformClick();
+                Screens.Find<TextEdit>(editor, "txtDescrip").EditValue = "Water cart";
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+            }
+
+            Assert.Equal("Water cart", Equipments.FindBy(EquipmentFields.PlantID, plant).Single().Descrip);
+        }
+
+        [Fact]
         public void PurchaseOrderForAStockItemStartsWithItsLineAndTotalsIt()
         {
             Supplier supplier = new Supplier { SupplierName = "Parts Co", Active = true };

@@ -113,7 +113,7 @@ namespace NorlaVio.Tests
             {
                 Field<OpenFileDialog>(form, "openFileDialogSIMS").FileName = file;
                 List<string> shown = Answering(DialogResult.OK, () => Call(form, "GetEquipData"));
-                Assert.Contains(shown, s => s.StartsWith("Import completed"));
+                Assert.Contains(shown, s => s.StartsWith("Import completed: 2 records from"));
             }
 
             Assert.Equal("Water cart", Equipments.FindByID(existing.ID).Descrip);
@@ -134,7 +134,7 @@ namespace NorlaVio.Tests
         public void StockImportStripsQuotesAndSkipsDeletedCodes()
         {
             string code = Unique("s"), deleted = "DELETED" + Unique("");
-            RunImporter("GetStockData", Csv(code + ",\"Hose clamp 20mm\"", deleted + ",Old item"));
+            Assert.Contains(RunImporter("GetStockData", Csv(code + ",\"Hose clamp 20mm\"", deleted + ",Old item")), s => s.EndsWith(": 1 records imported"));
 
             StockItem item = Assert.Single(StockItems.FindBy(Constants.StockItemFields.StockCode, code.ToUpper()));
             Assert.Equal("Hose clamp 20mm", item.Description);
@@ -145,12 +145,13 @@ namespace NorlaVio.Tests
         public void EmployeeImportJoinsSuburbAndState()
         {
             string surname = Unique("Lee");
-            RunImporter("GetEmployeeData", Csv("Ann," + surname + ",1 High St,Dubbo,NSW,2830,0400111222,0268000000,ann@example.com"));
+            List<string> shown = RunImporter("GetEmployeeData", Csv("Ann," + surname + ",1 High St,Dubbo,NSW,2830,0400111222,0268000000,ann@example.com"));
 
             Employee employee = Assert.Single(Employees.FindBy(Constants.EmployeeFields.Surname, surname));
             Assert.Equal("Ann", employee.AKA);
             Assert.Equal("Dubbo NSW", employee.Suburb);
             Assert.Equal("ann@example.com", employee.Email);
+            Assert.Contains(shown, s => s.StartsWith("Import completed: 1 records from"));
         }
 
         [Fact]
@@ -198,7 +199,7 @@ namespace NorlaVio.Tests
 
         /// <summary>
         /// Steps the wizard through its pages for a CSV mapped onto Suppliers: welcome (file), table, mapping, options,
-        /// import. Returns the message boxes shown.
+        /// import. Returns the message boxes shown, then the count the last page shows.
         /// </summary>
         private static List<string> ImportSuppliers(string file, params string[] csvToSql)
         {
@@ -223,7 +224,9 @@ namespace NorlaVio.Tests
                 }
                 pages.PerformNext();
                 pages.PerformNext();
-                return Answering(DialogResult.OK, () => pages.PerformNext());
+                List<string> shown = Answering(DialogResult.OK, () => pages.PerformNext());
+                shown.Add(Field<DevExpress.XtraEditors.TextEdit>(wizard, "txtImportedNum").Text);
+                return shown;
             }
         }
 
@@ -233,7 +236,7 @@ namespace NorlaVio.Tests
             string name = Unique("Supplier ");
             string file = Csv("Trading Name,Town,Phone No", name + ",Mudgee,0263720000");
 
-            ImportSuppliers(file, "Trading Name>SupplierName", "Town>Suburb", "Phone No>Phone");
+            Assert.Equal("1 rows processed", ImportSuppliers(file, "Trading Name>SupplierName", "Town>Suburb", "Phone No>Phone").Last());
 
             Supplier supplier = Assert.Single(Suppliers.FindBy(Constants.SupplierFields.SupplierName, name));
             Assert.Equal("Mudgee", supplier.Suburb);

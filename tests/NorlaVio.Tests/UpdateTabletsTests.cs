@@ -50,6 +50,9 @@ namespace NorlaVio.Tests
             Assert.True(Equipments.Save(ref elsewhere));
             var link = new ProjectEquipment { ProjectID = project.ID, EquipID = onSite.ID };
             Assert.True(ProjectEquipments.Save(ref link));
+            // The first user the schema script creates is on the project too.
+            var first = new ProjectEmployee { ProjectID = project.ID, EmpID = Employees.GetIDByEmpCode("admin") };
+            Assert.True(ProjectEmployees.Save(ref first));
             var active = new Employee { Surname = "Active", Active = true };
             var left = new Employee { Surname = "Left", Active = false };
             foreach (Employee employee in new[] { active, left })
@@ -67,7 +70,7 @@ namespace NorlaVio.Tests
 
             string file = folder + "NorlaVioRO.sdf";
             Assert.Equal(new[] { onSite.PlantID }, Column(file, "SELECT PlantID FROM Equipment"));
-            Assert.Equal(new[] { active.EmpCode }, Column(file, "SELECT EmpCode FROM Employees"));
+            Assert.Equal(new[] { "admin", active.EmpCode }, Column(file, "SELECT EmpCode FROM Employees ORDER BY ID"));
             Assert.Contains(project.ProjectNum, Column(file, "SELECT ProjectNum FROM Projects"));
         }
     }

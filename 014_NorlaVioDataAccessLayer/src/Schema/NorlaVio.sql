@@ -3230,8 +3230,10 @@ INSERT INTO [Roles] ([Description], [Permissions])
 VALUES ('Administrator', 67108864)
 GO
 
-INSERT INTO [Employees] ([EmpCode], [AKA], [Surname], [FirstNames], [Active], [Password], [Permissions], [RoleID])
-VALUES ('admin', 'admin', 'Administrator', '', 1, 'admin', 67108864, 1)
+INSERT INTO [Employees] ([EmpCode], [AKA], [Surname], [FirstNames], [Active], [Password], [Permissions], [RoleID],
+	[Sex], [Email], [Mobile], [Home], [Skype], [Twitter], [Facebook], [LinkedIn], [Address], [Suburb], [PostCode], [TerminationReason], [PostalAddress], [PostalSuburb], [PostalPostCode], [NextOfKin], [KinRelationship], [KinHome], [KinMobile], [KinWork], [KinAddress], [Doctor], [Dentist], [HealthInsurance], [Allergies], [Medications])
+VALUES ('admin', 'admin', 'Administrator', '', 1, 'admin', 67108864, 1,
+	'', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '')
 GO
 
 -- The document category the SWMS screen files its documents under (CRUDSWMS reads the category named 'SWMS')

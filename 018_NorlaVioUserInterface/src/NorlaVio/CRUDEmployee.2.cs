@@ -203,7 +203,7 @@ namespace NorlaVio
                 // gets a generated one.
                 if (string.IsNullOrWhiteSpace(txtEmpCode.Text))
                 {
-                    NorlaVio.BusinessLogicLayer.Employees.CreateEmpCode(Employee);
+                    Employee.EmpCode = NorlaVio.BusinessLogicLayer.Employees.CreateEmpCode(Employee);
                 }
                 NorlaVio.BusinessEntities.Employee employeeToSave = Employee;
                 // Save takes the employee by ref. The audit entry is written only on success, but
