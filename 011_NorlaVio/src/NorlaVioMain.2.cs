@@ -567,6 +567,7 @@ namespace NorlaVio
             barSubItem22.LinksPersistInfo.AddRange(new DevExpress.XtraBars.LinkPersistInfo[] {
             new DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, this.mnuLayouts, "", false, true, true, 0, null, DevExpress.XtraBars.BarItemPaintStyle.Standard, "", ""),
             new DevExpress.XtraBars.LinkPersistInfo(this.mnuPrefs),
+            new DevExpress.XtraBars.LinkPersistInfo(this.muPermissions),
             new DevExpress.XtraBars.LinkPersistInfo(this.mnuTips),
             new DevExpress.XtraBars.LinkPersistInfo(this.mnuRawPrint)});
             barSubItem22.Name = "barSubItem22";
@@ -590,6 +591,10 @@ namespace NorlaVio
             mnuPrefs.ImageIndex = 75;
             mnuPrefs.Name = "mnuPrefs";
             mnuPrefs.ItemClick += new ItemClickEventHandler(btnPrefs_ItemClick);
+            muPermissions.Caption = "Permissions";
+            muPermissions.Id = 347;
+            muPermissions.Name = "muPermissions";
+            muPermissions.ItemClick += new ItemClickEventHandler(muPermissions_ItemClick);
             mnuTips.Caption = "Tips";
             mnuTips.Glyph = global::NorlaVio.Properties.Resources.Exclamation16;
             mnuTips.Id = 161;

@@ -130,6 +130,7 @@ namespace NorlaVio
             this.mnuLayouts = new DevExpress.XtraBars.BarButtonItem();
             this.mnuPrefs = new DevExpress.XtraBars.BarButtonItem();
             this.mnuTips = new DevExpress.XtraBars.BarButtonItem();
+            this.muPermissions = new DevExpress.XtraBars.BarButtonItem();
             this.mnuRawPrint = new DevExpress.XtraBars.BarButtonItem();
             this.barSubItem9 = new DevExpress.XtraBars.BarSubItem();
             this.barSubItem3 = new DevExpress.XtraBars.BarSubItem();
@@ -513,6 +514,7 @@ namespace NorlaVio
             this.mnuSatisfactions,
             this.mnuShifts,
             this.mnuTips,
+            this.muPermissions,
             this.mnuUoM,
             this.barSubItem17,
             this.mnuPreStartIssue,
@@ -670,7 +672,7 @@ namespace NorlaVio
             this.btnSafetyHierarchy,
             this.btnCorrectiveActions});
             this.barMainManager.MainMenu = this.barMainMenu;
-            this.barMainManager.MaxItemId = 347;
+            this.barMainManager.MaxItemId = 348;
             this.barMainManager.RepositoryItems.AddRange(new DevExpress.XtraEditors.Repository.RepositoryItem[] {
             this.repositoryItemComboBox1,
             this.repositoryItemComboBox2,

@@ -266,6 +266,7 @@ namespace NorlaVio
         private DevExpress.XtraBars.BarButtonItem mnuSatisfactions;
         private DevExpress.XtraBars.BarButtonItem mnuShifts;
         private DevExpress.XtraBars.BarButtonItem mnuTips;
+        private DevExpress.XtraBars.BarButtonItem muPermissions;
         private DevExpress.XtraBars.BarButtonItem mnuUoM;
         private DevExpress.XtraNavBar.NavBarItem navProjectSchedule;
         private DevExpress.XtraBars.BarSubItem barSubItem17;

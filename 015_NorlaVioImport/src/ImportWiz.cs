@@ -1588,7 +1588,7 @@ namespace NorlaVio.Import
             this.chkAutoMap.Properties.Caption = "Auto-map all fields";
             this.chkAutoMap.Size = new System.Drawing.Size(131, 19);
             this.chkAutoMap.TabIndex = 1;
-            this.chkAutoMap.Visible = false;
+            this.chkAutoMap.CheckedChanged += new System.EventHandler(this.chkAutoMap_CheckedChanged);
             // 
             // cbCSV
             // 

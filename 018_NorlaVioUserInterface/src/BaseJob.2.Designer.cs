@@ -130,6 +130,9 @@ namespace NorlaVio.UserInterface
             mnuReports.Id = 7;
             mnuReports.LinksPersistInfo.AddRange(new LinkPersistInfo[] { new LinkPersistInfo(mnuJobProfile), 
             new LinkPersistInfo(mnuWorkPack),
+            new LinkPersistInfo(mnuPartsAvailability),
+            new LinkPersistInfo(mnuHistory),
+            new LinkPersistInfo(mnuServicesList),
             new LinkPersistInfo(btnCreateDocs)});
             mnuReports.Name = "mnuReports";
 
@@ -148,6 +151,30 @@ namespace NorlaVio.UserInterface
             mnuWorkPack.Id = 11;
             mnuWorkPack.Name = "mnuWorkPack";
             mnuWorkPack.ItemClick += new  ItemClickEventHandler(mnuWorkPack_ItemClick);
+
+            // 
+            // mnuPartsAvailability
+            // 
+            mnuPartsAvailability.Caption = "Parts Availability";
+            mnuPartsAvailability.Id = 15;
+            mnuPartsAvailability.Name = "mnuPartsAvailability";
+            mnuPartsAvailability.ItemClick += new  ItemClickEventHandler(mnuPartsAvailability_ItemClick);
+
+            // 
+            // mnuHistory
+            // 
+            mnuHistory.Caption = "History";
+            mnuHistory.Id = 16;
+            mnuHistory.Name = "mnuHistory";
+            mnuHistory.ItemClick += new  ItemClickEventHandler(mnuHistory_ItemClick);
+
+            // 
+            // mnuServicesList
+            // 
+            mnuServicesList.Caption = "Services List";
+            mnuServicesList.Id = 17;
+            mnuServicesList.Name = "mnuServicesList";
+            mnuServicesList.ItemClick += new  ItemClickEventHandler(mnuServicesList_ItemClick);
 
             // 
             // btnClose

@@ -53,6 +53,9 @@ namespace NorlaVio.UserInterface
             this.mnuReports = new DevExpress.XtraBars.BarSubItem();
             this.mnuJobProfile = new DevExpress.XtraBars.BarButtonItem();
             this.mnuWorkPack = new DevExpress.XtraBars.BarButtonItem();
+            this.mnuPartsAvailability = new DevExpress.XtraBars.BarButtonItem();
+            this.mnuHistory = new DevExpress.XtraBars.BarButtonItem();
+            this.mnuServicesList = new DevExpress.XtraBars.BarButtonItem();
             this.btnClose = new DevExpress.XtraBars.BarButtonItem();
             this.barDockControlTop = new DevExpress.XtraBars.BarDockControl();
             this.barDockControlBottom = new DevExpress.XtraBars.BarDockControl();
@@ -678,10 +681,13 @@ namespace NorlaVio.UserInterface
             this.btnCommAll,
             this.btnInvoice,
             this.mnuWorkPack,
+            this.mnuPartsAvailability,
+            this.mnuHistory,
+            this.mnuServicesList,
             this.mnuJobProfile,
             this.btnRaisePO,
             this.btnCreateDocs});
-            this.barManager.MaxItemId = 15;
+            this.barManager.MaxItemId = 18;
             // 
             // bar2
             // 

@@ -420,6 +420,9 @@ namespace NorlaVio.UserInterface
         private DevExpress.XtraBars.BarButtonItem btnInvoice;
         private DevExpress.XtraBars.BarButtonItem mnuJobProfile;
         private DevExpress.XtraBars.BarButtonItem mnuWorkPack;
+        private DevExpress.XtraBars.BarButtonItem mnuPartsAvailability;
+        private DevExpress.XtraBars.BarButtonItem mnuHistory;
+        private DevExpress.XtraBars.BarButtonItem mnuServicesList;
         private DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit lupTaskEmps;
         private DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit lupInvPO;
         private DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit lupDocEmps;

@@ -272,6 +272,26 @@ namespace NorlaVio.UserInterface
             GetTasksData();
         }
 
+        private void btnAddEmployees_Click(object sender, EventArgs e)
+        {
+            using (AddProjectEmployees frm = new AddProjectEmployees(projectID))
+            {
+                if (frm.ShowDialog() == DialogResult.OK) RefreshData();
+            }
+            GetPeopleData();
+        }
+
+        /// <summary>
+        /// A double-click in the asset list puts that asset on this project (BrowseAssets.AddToProject);
+        /// the list disposes itself on Close, and the assets are shown again then.
+        /// </summary>
+        private void btnAddMachinery_Click(object sender, EventArgs e)
+        {
+            BrowseAssets frm = new BrowseAssets(this);
+            frm.Disposed += delegate { GetEquipmentData(); };
+            frm.Show();
+        }
+
         private void btnClose_ItemClick(object sender, ItemClickEventArgs e)
         {
             this.DialogResult = DialogResult.Cancel;

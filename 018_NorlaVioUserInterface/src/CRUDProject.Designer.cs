@@ -887,6 +887,8 @@ namespace NorlaVio.UserInterface
             this.barLayout.EditValueChanged += new System.EventHandler(this.barLayout_EditValueChanged);
             this.barRpt.ButtonClick += new DevExpress.XtraEditors.Controls.ButtonPressedEventHandler(this.barFilterMgr_ButtonClick);
             this.btnAddInvoices.Click += new System.EventHandler(this.btnAddInvoices_Click);
+            this.btnAddEmployees.Click += new System.EventHandler(this.btnAddEmployees_Click);
+            this.btnAddMachinery.Click += new System.EventHandler(this.btnAddMachinery_Click);
             this.btnSchedule.ItemClick += new DevExpress.XtraBars.ItemClickEventHandler(this.btnSchedule_ItemClick);
             this.btnPrint.ItemClick += new DevExpress.XtraBars.ItemClickEventHandler(this.btnPrint_ItemClick);
             this.btnCreateCMS.ItemClick += new DevExpress.XtraBars.ItemClickEventHandler(this.btnCreateCMS_ItemClick);

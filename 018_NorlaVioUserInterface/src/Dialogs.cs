@@ -478,6 +478,31 @@ namespace NorlaVio.UserInterface
         }
     }
 
+    /// <summary>
+    /// The project editor's Add Employees: each person chosen from the active staff is put on the
+    /// project, as a double-click in the project's asset list puts an asset on it.
+    /// </summary>
+    public class AddProjectEmployees : DialogForm
+    {
+        public AddProjectEmployees(int projectID)
+        {
+            this.Text = "Add Employees";
+            GridView gvwEmps = AddGrid(BLL.Employees.FindBy(EmployeeFields.Active, true), 300, "EmpCode", "AKA", "FirstNames", "Surname");
+            gvwEmps.OptionsSelection.MultiSelect = true;
+            AddButton("Add", DialogResult.OK, delegate
+            {
+                foreach (int row in gvwEmps.GetSelectedRows())
+                {
+                    BE.ProjectEmployee pe = new BE.ProjectEmployee();
+                    pe.EmpID = Convert.ToInt32(gvwEmps.GetRowCellValue(row, "ID"));
+                    pe.ProjectID = projectID;
+                    BLL.ProjectEmployees.Save(ref pe);
+                }
+            });
+            AddButton("Cancel", DialogResult.Cancel, null);
+        }
+    }
+
     /// <summary>Asks why a rostered shift was moved; reason stays empty when cancelled.</summary>
     public class RosterPopup : DialogForm
     {

@@ -562,6 +562,7 @@ namespace NorlaVio.UserInterface
             this.btnRego.Size = new System.Drawing.Size(121, 23);
             this.btnRego.TabIndex = 1;
             this.btnRego.Text = "Confirm Registration";
+            this.btnRego.Click += new System.EventHandler(this.btnRego_Click);
             // 
             // txtRegoCode
             // 

@@ -713,6 +713,9 @@ namespace NorlaVio.UserInterface
                 txtMarkerImage.Properties.ReadOnly = true;
                 txtMDFPath.Properties.ReadOnly = true;
 
+                //the activation key is typed in edit mode
+                txtRegoCode.Properties.ReadOnly = false;
+
                 //disable the lookup editors for the corresponding checkedit boxes
                 xcbInvGL.Enabled = false;
                 

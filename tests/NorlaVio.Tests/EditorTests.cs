@@ -7,6 +7,7 @@ using System.Windows.Forms;
 using DevExpress.XtraBars;
 using DevExpress.XtraEditors;
 using DevExpress.XtraGrid;
+using DevExpress.XtraGrid.Views.Grid;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessEntities.Constants;
 using NorlaVio.BusinessLogicLayer;
@@ -81,6 +82,36 @@ namespace NorlaVio.Tests
         {
             return Field<BarManager>(form, "barManager").Items.Cast<BarItem>();
         }
+
+        /// <summary>The bar item shown on the form's tool bars (or their drop-downs) with this caption.</summary>
+        public static BarItem Shown(Form form, string caption)
+        {
+            Func<IEnumerable<ToolStripItem>, IEnumerable<ToolStripItem>> flat = null;
+            flat = items => items.SelectMany(i => new[] { i }.Concat(i is ToolStripDropDownItem d ? flat(d.DropDownItems.Cast<ToolStripItem>()) : new ToolStripItem[0]));
+            return (BarItem)flat(All(form).OfType<ToolStrip>().SelectMany(s => s.Items.Cast<ToolStripItem>())).Single(i => i.Text == caption).Tag;
+        }
+
+        /// <summary>Runs the action; each modal window it opens is closed, and its caption (and message) returned.</summary>
+        public static List<string> Closing(Action action)
+        {
+            var shown = new List<string>();
+            var timer = new Timer { Interval = 100 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Modal && f.Visible).ToList())
+                {
+                    FieldInfo text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance);
+                    shown.Add(f.Text + (text == null ? "" : ": " + text.GetValue(f)));
+                    f.Close();
+                }
+            };
+            timer.Start();
+            action();
+            Application.DoEvents();
+            timer.Stop();
+            timer.Dispose();
+            return shown;
+        }
     }
 
     /// <summary>The editors and dialogs of 018, driven through their own controls over the stand-in database.</summary>
@@ -117,6 +148,72 @@ namespace NorlaVio.Tests
                 Assert.Equal("Acme Supplies", name.Text);
                 Assert.True(name.Properties.ReadOnly);
             }
+        }
+
+        [Fact]
+        public void PersonEditorShowsTheHoursWorkedReport()
+        {
+            var person = new Employee { EmpCode = "H" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Hours", Surname = "Worker", Active = true };
+            Assert.True(Employees.Save(ref person));
+            using (NorlaVio.CRUDEmployee editor = new NorlaVio.CRUDEmployee(person.ID))
+            {
+                editor.Show();
+                Assert.Equal(new[] { "Preview" }, Screens.Closing(() => Screens.Shown(editor, "Hours Worked").PerformClick()));
+            }
+        }
+
+        /// <summary>The focused row of a grid view, found by its ID.</summary>
+        private static void FocusID(GridView view, int id)
+        {
+            view.FocusedRowHandle = Enumerable.Range(0, view.RowCount).Single(h => Convert.ToInt32(view.GetRowCellValue(h, "ID")) == id);
+        }
+
+        [Fact]
+        public void ProjectEditorPutsTheChosenAssetAndPersonOnTheProject()
+        {
+            string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
+            var rig = new Equipment { PlantID = "R" + tag, Descrip = "Drill rig", Active = true };
+            Assert.True(Equipments.Save(ref rig));
+            var hand = new Employee { EmpCode = "H" + tag, AKA = "Hand " + tag, Surname = "Hand", Active = true };
+            Assert.True(Employees.Save(ref hand));
+            var client = new Customer { MainName = "Client " + tag };
+            Assert.True(Customers.Save(ref client));
+            var project = new Project { ProjectNum = "P" + tag, Description = "Bridge works", ClientID = client.ID };
+            Assert.True(Projects.Save(ref project));
+
+            using (CRUDProject editor = new CRUDProject(project.ID))
+            {
+                editor.Show();
+                var tabs = Screens.Field<DevExpress.XtraTab.XtraTabControl>(editor, "xtabProjects");
+                // Add Machinery opens the asset list for the project: a double-click puts the asset on it, Close shows it.
+                tabs.SelectedTabPage = Screens.Field<DevExpress.XtraTab.XtraTabPage>(editor, "xtabEquipment");
+                Screens.Field<SimpleButton>(editor, "btnAddMachinery").PerformClick();
+                BrowseAssets assets = Application.OpenForms.OfType<BrowseAssets>().Single();
+                FocusID(Screens.Field<GridView>(assets, "gvw"), rig.ID);
+                typeof(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic | BindingFlags.Instance)
+                    .Invoke(Screens.All(assets).OfType<DataGridView>().First(), new object[] { EventArgs.Empty });
+                Screens.Field<BarItem>(assets, "btnClose").PerformClick();
+                Assert.Equal(rig.ID, Assert.IsType<Equipment>(Assert.Single(Screens.Field<BindingSource>(editor, "bsEquipment").List)).ID);
+
+                // Add Employees: the person chosen in the dialog joins the project's staff.
+                var timer = new Timer { Interval = 100 };
+                timer.Tick += (s, e) =>
+                {
+                    foreach (AddProjectEmployees dialog in Application.OpenForms.OfType<AddProjectEmployees>().ToList())
+                    {
+                        FocusID((GridView)Screens.All(dialog).OfType<GridControl>().Single().MainView, hand.ID);
+                        Screens.All(dialog).OfType<SimpleButton>().Single(b => b.Text == "Add").PerformClick();
+                    }
+                };
+                timer.Start();
+                tabs.SelectedTabPage = Screens.Field<DevExpress.XtraTab.XtraTabPage>(editor, "xtabPeople");
+                Screens.Field<SimpleButton>(editor, "btnAddEmployees").PerformClick();
+                timer.Stop();
+                timer.Dispose();
+                Assert.Equal(hand.ID, Assert.IsType<Employee>(Assert.Single(Screens.Field<BindingSource>(editor, "bsEmployees").List)).ID);
+            }
+            Assert.Equal(rig.ID, Assert.Single(ProjectEquipments.FindBy(ProjectEquipmentFields.ProjectID, project.ID)).EquipID);
+            Assert.Equal(hand.ID, Assert.Single(ProjectEmployees.FindBy(ProjectEmployeeFields.ProjectID, project.ID)).EmpID);
         }
 
         [Fact]

@@ -197,8 +197,8 @@ namespace NorlaVio.Tests
         }
 
         /// <summary>
-        /// Steps the wizard through its pages for a CSV mapped onto Suppliers: welcome (file), table, mapping, options,
-        /// import. Returns the message boxes shown.
+        /// Steps the wizard through its pages for a CSV mapped onto Suppliers (auto-mapped when no pairs are given):
+        /// welcome (file), table, mapping, options, import. Returns the message boxes shown.
         /// </summary>
         private static List<string> ImportSuppliers(string file, params string[] csvToSql)
         {
@@ -214,6 +214,7 @@ namespace NorlaVio.Tests
                 pages.PerformNext();
                 Field<DevExpress.XtraEditors.RadioGroup>(wizard, "rgImportTables").EditValue = "S";
                 pages.PerformNext();
+                Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkAutoMap").Checked = csvToSql.Length == 0;
                 var schema = (System.Data.DataTable)Field<DevExpress.XtraGrid.GridControl>(wizard, "xdg").DataSource;
                 foreach (string pair in csvToSql)
                 {
@@ -238,6 +239,15 @@ namespace NorlaVio.Tests
             Supplier supplier = Assert.Single(Suppliers.FindBy(Constants.SupplierFields.SupplierName, name));
             Assert.Equal("Mudgee", supplier.Suburb);
             Assert.Equal("0263720000", supplier.Phone);
+        }
+
+        [Fact]
+        public void WizardAutoMapsColumnsNamedAsTheTableFields()
+        {
+            string name = Unique("Supplier ");
+            ImportSuppliers(Csv("SupplierName,Suburb", name + ",Orange"));
+
+            Assert.Equal("Orange", Assert.Single(Suppliers.FindBy(Constants.SupplierFields.SupplierName, name)).Suburb);
         }
 
         [Fact]

@@ -100,5 +100,21 @@ namespace NorlaVio.Tests
             }
             Assert.True(Jobs.Delete(saved));
         }
+
+        [Fact]
+        public void ReportsMenuShowsPartsAvailabilityHistoryAndServicesList()
+        {
+            var job = new Job { JobNum = "R" + Guid.NewGuid().ToString("N").Substring(0, 8), Descrip = "Pump service" };
+            Assert.True(Jobs.Save(ref job));
+            using (var editor = new CRUD1Job(job.ID))
+            {
+                editor.Show();
+                foreach (string report in new[] { "Parts Availability", "History", "Services List" })
+                {
+                    Assert.Equal(new[] { "Preview" }, Screens.Closing(() => Screens.Shown(editor, report).PerformClick()));
+                }
+            }
+            Assert.True(Jobs.Delete(job));
+        }
     }
 }

@@ -149,6 +149,23 @@ namespace NorlaVio.Tests
             }
         }
 
+        [Fact]
+        public void RegistrationCodeTypedInEditModeIsRefusedWithItsMessage()
+        {
+            using (var prefs = new Preferences())
+            {
+                prefs.Show();
+                FindBarItem(prefs, "btnEdit").PerformClick();
+                TextEdit code = (TextEdit)FindControl(prefs, "txtRegoCode");
+                Assert.False(code.Properties.ReadOnly);
+                code.Text = "ABCD-1234-EFGH";
+                var rego = (DevExpress.XtraTab.XtraTabPage)FindControl(prefs, "xtabRego");
+                ((DevExpress.XtraTab.XtraTabControl)rego.Parent).SelectedTabPage = rego;
+                var shown = Screens.Closing(() => ((SimpleButton)FindControl(prefs, "btnRego")).PerformClick());
+                Assert.Equal(new[] { "Registration error: Invalid Registration or expired code." }, shown);
+            }
+        }
+
         private static Control FindControl(Control parent, string name)
         {
             return parent.Controls.Find(name, true).First();

@@ -559,6 +559,13 @@ namespace NorlaVio
             ((System.ComponentModel.ISupportInitialize)this.bsEmpAllowances).BeginInit();
             ((System.ComponentModel.ISupportInitialize)this.bsBodyParts).BeginInit();
             base.SuspendLayout();
+            this.mnuHoursWorked = new DevExpress.XtraBars.BarButtonItem();
+            this.mnuHoursWorked.Caption = "Hours Worked";
+            this.mnuHoursWorked.Id = 12;
+            this.mnuHoursWorked.Name = "mnuHoursWorked";
+            this.mnuHoursWorked.ItemClick += new DevExpress.XtraBars.ItemClickEventHandler(this.mnuHoursWorked_ItemClick);
+            this.barManager.Items.Add(this.mnuHoursWorked);
+            this.barTools.LinksPersistInfo.Insert(8, new DevExpress.XtraBars.LinkPersistInfo(this.mnuHoursWorked));
             this.securityLevelLabel.AutoSize = true;
             this.securityLevelLabel.Location = new Point(8, 0x38);
             this.securityLevelLabel.Name = "securityLevelLabel";

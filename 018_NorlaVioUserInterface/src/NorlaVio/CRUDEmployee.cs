@@ -23,6 +23,7 @@ namespace NorlaVio{
         private DevExpress.XtraEditors.TextEdit txtSurname;
         private DevExpress.XtraEditors.TextEdit txtFirstNames;
         private DevExpress.XtraTab.XtraTabControl xTabEmployee;
+        private DevExpress.XtraBars.BarButtonItem mnuHoursWorked;
         private DevExpress.XtraTab.XtraTabPage xtabDetails;
         private DevExpress.XtraEditors.RadioGroup grpSex;
         private DevExpress.XtraEditors.TextEdit txtCostRate;

@@ -1,0 +1,31 @@
+using System;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using DevExpress.XtraBars;
+using Xunit;
+
+namespace NorlaVio.Tests
+{
+    /// <summary>The main window's menus (011 NorlaVioMain), built as the program builds them, without logging in.</summary>
+    [Collection("NorlaVio screens")]
+    public class MainWindowTests
+    {
+        [Fact]
+        public void ConfigurationsMenuOpensThePermissionsBesidePreferences()
+        {
+            using (var main = new NorlaVioMain())
+            {
+                var configurations = Screens.All(main).OfType<MenuStrip>().SelectMany(m => m.Items.OfType<ToolStripMenuItem>())
+                    .Single(i => i.Text == "Control Files").DropDownItems.OfType<ToolStripMenuItem>().Single(i => i.Text == "Configurations");
+                var captions = configurations.DropDownItems.Cast<ToolStripItem>().Select(i => i.Text).ToList();
+                Assert.Equal(captions.IndexOf("Preferences") + 1, captions.IndexOf("Permissions"));
+
+                // The permission list it opens takes minutes to fill its tree under Mono, so the handler is read, not run.
+                var permissions = (BarItem)configurations.DropDownItems.Cast<ToolStripItem>().Single(i => i.Text == "Permissions").Tag;
+                var click = (Delegate)typeof(BarItem).GetField("ItemClick", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(permissions);
+                Assert.Equal("muPermissions_ItemClick", click.Method.Name);
+            }
+        }
+    }
+}
