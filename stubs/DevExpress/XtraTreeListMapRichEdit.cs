@@ -73,6 +73,16 @@ namespace DevExpress.XtraTreeList
             return new TreeListHitInfo(tn?.Tag as TreeListNode);
         }
 
+        /// Nodes added one by one are laid out once, after the caller's loop (TreeView lays out every node on each add).
+        bool batching;
+        internal void Batch()
+        {
+            if (batching || !tree.IsHandleCreated) return;
+            batching = true;
+            tree.BeginUpdate();
+            tree.BeginInvoke((MethodInvoker)(() => { batching = false; tree.EndUpdate(); }));
+        }
+
         public void BeginUpdate() { tree.BeginUpdate(); }
         public void EndUpdate() { tree.EndUpdate(); }
         public void BeginUnboundLoad() { tree.BeginUpdate(); }
@@ -114,6 +124,7 @@ namespace DevExpress.XtraTreeList.Nodes
         internal void Add(TreeListNode n)
         {
             items.Add(n);
+            owner.Batch();
             (parent == null ? owner.tree.Nodes : parent.View.Nodes).Add(n.View);
             owner.tree.CheckBoxes = owner.OptionsView.ShowCheckBoxes;
         }

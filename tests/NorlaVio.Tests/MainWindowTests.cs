@@ -1,6 +1,5 @@
 using System;
 using System.Linq;
-using System.Reflection;
 using System.Windows.Forms;
 using DevExpress.XtraBars;
 using Xunit;
@@ -21,10 +20,8 @@ namespace NorlaVio.Tests
                 var captions = configurations.DropDownItems.Cast<ToolStripItem>().Select(i => i.Text).ToList();
                 Assert.Equal(captions.IndexOf("Preferences") + 1, captions.IndexOf("Permissions"));
 
-                // The permission list it opens takes minutes to fill its tree under Mono, so the handler is read, not run.
                 var permissions = (BarItem)configurations.DropDownItems.Cast<ToolStripItem>().Single(i => i.Text == "Permissions").Tag;
-                var click = (Delegate)typeof(BarItem).GetField("ItemClick", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(permissions);
-                Assert.Equal("muPermissions_ItemClick", click.Method.Name);
+                Assert.Equal(new[] { "CRUDPermissions" }, Screens.Closing(() => permissions.PerformClick()));
             }
         }
     }
