@@ -1,7 +1,8 @@
 // Stand-in for DevExpress (DevExpress.XtraScheduler): the storage reads appointments and resources from their
-// DataSources through the field mappings; the scheduler control lists the appointments (start, end, resource, subject)
-// in a ListView, keeps the selected ones, and raises EditAppointmentFormShowing on a double click. View settings
-// are plain properties.
+// DataSources through the field mappings and inserts new appointments as new rows; the scheduler control shows the
+// appointments on a grid of resources and time slots, keeps the selected ones, and on a double click raises
+// EditAppointmentFormShowing (with a new appointment on an empty slot), then opens its appointment form unless a
+// handler took the edit. The resource list controls show the scheduler's resources. View settings are plain properties.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -130,16 +131,19 @@ namespace DevExpress.XtraScheduler
     public class AppointmentCustomFieldMapping { public AppointmentCustomFieldMapping(string name, string member) { } }
     public class ResourceCustomFieldMapping { public ResourceCustomFieldMapping(string name, string member) { } }
 
-    /// An appointment read from one DataSource row through the mappings; changes are written back to the row.
+    /// An appointment read from one DataSource row through the mappings; changes are written back to the row. A new
+    /// appointment (row null) keeps its values by mapped member until the storage inserts it, and has no Id.
     public class Appointment
     {
         readonly AppointmentStorage storage;
-        internal readonly object Row;
+        internal object Row;
+        readonly Dictionary<string, object> values = new Dictionary<string, object>();
         internal Appointment(AppointmentStorage storage, object row) { this.storage = storage; Row = row; }
 
-        object Get(string member) => XtraReports.UI.XtraReport.PathValue(Row, member);
+        object Get(string member) => Row != null ? XtraReports.UI.XtraReport.PathValue(Row, member) : member != null && values.TryGetValue(member, out var v) ? v : null;
         void Put(string member, object value)
         {
+            if (Row == null) { if (!string.IsNullOrEmpty(member)) values[member] = value; return; }
             var pd = string.IsNullOrEmpty(member) ? null : TypeDescriptor.GetProperties(Row).Find(member, true);
             if (pd != null && !pd.IsReadOnly) pd.SetValue(Row, value);
         }
@@ -157,6 +161,13 @@ namespace DevExpress.XtraScheduler
         public int LabelId { get => Int(Get(storage.Mappings.Label)); set => Put(storage.Mappings.Label, value); }
         public int StatusId { get => Int(Get(storage.Mappings.Status)); set => Put(storage.Mappings.Status, value); }
         static int Int(object v) => v == null || v == DBNull.Value ? 0 : Convert.ToInt32(v);
+
+        /// Makes the row this new appointment's and writes its values into it.
+        internal void WriteTo(object row)
+        {
+            Row = row;
+            foreach (var kv in values) Put(kv.Key, kv.Value);
+        }
     }
 
     public class AppointmentStorage
@@ -169,6 +180,16 @@ namespace DevExpress.XtraScheduler
 
         /// The appointments of the DataSource's rows.
         internal List<Appointment> Items => ListData.Rows(DataSource).Cast<object>().Select(r => new Appointment(this, r)).ToList();
+
+        /// Adds a new appointment as a new row of the DataSource (its AddNew), then raises AppointmentsInserted.
+        internal void Insert(Appointment apt)
+        {
+            if (!(ListData.Rows(DataSource) is IBindingList rows) || !rows.AllowNew) return;
+            apt.WriteTo(rows.AddNew());
+            // The new row is the current one, as AddNew leaves it under .NET (Mono's leaves the position where it was).
+            if (rows is BindingSource bs) bs.Position = bs.IndexOf(apt.Row);
+            Owner?.Inserted(apt);
+        }
 
         public Appointment GetAppointmentById(object id) => Items.FirstOrDefault(a => Equals(Convert.ToString(a.Id), Convert.ToString(id)));
 
@@ -183,20 +204,19 @@ namespace DevExpress.XtraScheduler
         }
     }
 
+    /// The resources; a change of its DataSource's list refreshes the storage's schedulers.
     public class ResourceStorage
     {
-        public object DataSource { get; set; }
+        internal SchedulerStorage Owner;
+        object dataSource; Action unwatch;
+        public object DataSource { get => dataSource; set { unwatch?.Invoke(); dataSource = value; unwatch = ListData.Watch(value, () => Owner?.RefreshData()); Owner?.RefreshData(); } }
         public ResourceMappingInfo Mappings { get; } = new ResourceMappingInfo();
         public List<ResourceCustomFieldMapping> CustomFieldMappings { get; } = new List<ResourceCustomFieldMapping>();
         public ColorSavingType ColorSaving { get; set; }
 
-        /// The caption of the resource with this id.
-        internal string Caption(object id)
-        {
-            foreach (var r in ListData.Rows(DataSource))
-                if (ListData.Same(XtraReports.UI.XtraReport.PathValue(r, Mappings.Id), id)) return Convert.ToString(XtraReports.UI.XtraReport.PathValue(r, Mappings.Caption));
-            return Convert.ToString(id);
-        }
+        /// The id and caption of each resource of the DataSource.
+        internal List<(object Id, string Caption)> Items => ListData.Rows(DataSource).Cast<object>()
+            .Select(r => (XtraReports.UI.XtraReport.PathValue(r, Mappings.Id), Convert.ToString(XtraReports.UI.XtraReport.PathValue(r, Mappings.Caption)))).ToList();
     }
 
     public class PersistentObjectsEventArgs : EventArgs
@@ -213,7 +233,7 @@ namespace DevExpress.XtraScheduler
 
     public class SchedulerStorage : Component, ISupportInitialize
     {
-        public SchedulerStorage() { Appointments.Owner = this; }
+        public SchedulerStorage() { Appointments.Owner = this; Resources.Owner = this; }
         public SchedulerStorage(IContainer container) : this() { container?.Add(this); }
 
         public AppointmentStorage Appointments { get; } = new AppointmentStorage();
@@ -228,6 +248,7 @@ namespace DevExpress.XtraScheduler
         internal bool Deleting(Appointment a) { var e = new PersistentObjectCancelEventArgs(); AppointmentDeleting?.Invoke(this, e); return !e.Cancel; }
         internal void Deleted(Appointment a) { AppointmentsDeleted?.Invoke(this, new PersistentObjectsEventArgs()); RefreshData(); }
         internal void Changed(Appointment a) { AppointmentsChanged?.Invoke(this, new PersistentObjectsEventArgs()); RefreshData(); }
+        internal void Inserted(Appointment a) { AppointmentsInserted?.Invoke(this, new PersistentObjectsEventArgs()); RefreshData(); }
 
         public void RefreshData() { DataChanged?.Invoke(this, EventArgs.Empty); }
         void ISupportInitialize.BeginInit() { }
@@ -256,20 +277,36 @@ namespace DevExpress.XtraScheduler
     }
     public delegate void AppointmentDragEventHandler(object sender, AppointmentDragEventArgs e);
 
-    /// Lists the storage's appointments that end on or after Start, one line each.
+    /// The storage's appointments on a grid: a row per resource (one row in all when not grouped by resource or without
+    /// resources), a column per time slot of the active view from Start (an hour in the Day view, a day in the others);
+    /// a cell shows the subjects of its resource's appointments in its slot, and the current cell's appointments are the
+    /// selected ones. A double click on a cell edits its first appointment or, on an empty slot, a new appointment of
+    /// that slot and resource: EditAppointmentFormShowing first, then, unless a handler took it, the appointment form,
+    /// whose OK inserts the new appointment into the storage or tells the storage the old one changed. Delete removes
+    /// the selected appointments.
     public class SchedulerControl : UserControl, ISupportInitialize
     {
-        readonly ListView list = new ListView { Dock = DockStyle.Fill, View = View.Details, FullRowSelect = true, HideSelection = false };
+        readonly DataGridView grid = new DataGridView
+        {
+            Dock = DockStyle.Fill, ReadOnly = true, AllowUserToAddRows = false, AllowUserToDeleteRows = false, RowHeadersVisible = false,
+            MultiSelect = false, SelectionMode = DataGridViewSelectionMode.CellSelect, AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells,
+        };
         SchedulerStorage storage;
         DateTime start = DateTime.Today;
-        List<Appointment> shown = new List<Appointment>();
+        SchedulerViewType viewType;
+        SchedulerGroupType groupType;
+        List<(object Id, string Caption)> lanes = new List<(object Id, string Caption)>();
+        List<Appointment> items = new List<Appointment>(), selected = new List<Appointment>();
+        TimeSpan step;
+        bool building;
 
         public SchedulerControl()
         {
-            list.Columns.Add("Start", 120); list.Columns.Add("End", 120); list.Columns.Add("Resource", 120); list.Columns.Add("Subject", 300);
-            Controls.Add(list);
-            list.DoubleClick += (s, e) => { var a = SelectedAppointments.FirstOrDefault(); if (a != null) EditAppointmentFormShowing?.Invoke(this, new AppointmentFormEventArgs(a)); };
-            list.KeyDown += (s, e) => { if (e.KeyCode == Keys.Delete) foreach (var a in SelectedAppointments.ToList()) storage?.Appointments.Remove(a); };
+            grid.DefaultCellStyle.WrapMode = DataGridViewTriState.True;
+            Controls.Add(grid);
+            grid.CurrentCellChanged += (s, e) => { if (!building) selected = CellAppointments(grid.CurrentCellAddress); };
+            grid.CellDoubleClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex > 0) Edit(e.RowIndex, e.ColumnIndex - 1); };
+            grid.KeyDown += (s, e) => { if (e.KeyCode == Keys.Delete) foreach (var a in SelectedAppointments) storage?.Appointments.Remove(a); };
         }
 
         public SchedulerStorage Storage
@@ -279,8 +316,8 @@ namespace DevExpress.XtraScheduler
         }
 
         public DateTime Start { get => start; set { start = value; RefreshList(); } }
-        public SchedulerViewType ActiveViewType { get; set; }
-        public SchedulerGroupType GroupType { get; set; }
+        public SchedulerViewType ActiveViewType { get => viewType; set { viewType = value; RefreshList(); } }
+        public SchedulerGroupType GroupType { get => groupType; set { groupType = value; RefreshList(); } }
         public SchedulerViewRepository Views { get; } = new SchedulerViewRepository();
         public SchedulerViewBase DayView => Views.DayView;
         public SchedulerViewBase WorkWeekView => Views.WorkWeekView;
@@ -294,26 +331,121 @@ namespace DevExpress.XtraScheduler
         public IDXMenuManager MenuManager { get; set; }
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
 
-        public List<Appointment> SelectedAppointments => list.SelectedIndices.Cast<int>().Select(i => shown[i]).ToList();
+        public List<Appointment> SelectedAppointments => selected.ToList();
 
         public event AppointmentFormEventHandler EditAppointmentFormShowing;
         public event DeleteRecurrentAppointmentFormEventHandler DeleteRecurrentAppointmentFormShowing;
         public event AppointmentDragEventHandler AppointmentDrop;
 
+        /// Raised when the grid is rebuilt, for the resource list controls.
+        internal event Action ResourcesChanged;
+        internal List<(object Id, string Caption)> Resources => storage?.Resources.Items ?? new List<(object Id, string Caption)>();
+
         public override void Refresh() { RefreshList(); base.Refresh(); }
+
+        DateTime SlotStart(int slot) => start.Date + TimeSpan.FromTicks(step.Ticks * slot);
+
+        List<Appointment> CellAppointments(Point cell)
+        {
+            if (cell.Y < 0 || cell.Y >= lanes.Count || cell.X < 1) return new List<Appointment>();
+            DateTime from = SlotStart(cell.X - 1), to = from + step;
+            return items.Where(a => a.Start < to && (a.End > from || a.Start >= from) && (lanes[cell.Y].Id == null || ListData.Same(a.ResourceId, lanes[cell.Y].Id))).OrderBy(a => a.Start).ToList();
+        }
 
         void RefreshList()
         {
-            list.BeginUpdate();
-            list.Items.Clear();
-            shown = storage == null ? new List<Appointment>() : storage.Appointments.Items.Where(a => a.End >= start.Date || a.End == DateTime.MinValue).OrderBy(a => a.Start).ToList();
-            foreach (var a in shown)
-                list.Items.Add(new ListViewItem(new[] { a.Start.ToString("g"), a.End.ToString("g"), storage.Resources.Caption(a.ResourceId), a.Subject }));
-            list.EndUpdate();
+            var resources = Resources;
+            lanes = groupType == SchedulerGroupType.Resource && resources.Count > 0 ? resources : new List<(object Id, string Caption)> { (null, "") };
+            items = storage == null ? new List<Appointment>() : storage.Appointments.Items;
+            step = viewType == SchedulerViewType.Day ? TimeSpan.FromHours(1) : TimeSpan.FromDays(1);
+            int slots = viewType == SchedulerViewType.Day ? 24 : viewType == SchedulerViewType.Month ? 35 : 7;
+            var at = grid.CurrentCellAddress;
+            building = true;
+            grid.Rows.Clear();
+            grid.Columns.Clear();
+            grid.Columns.Add("Resource", start.ToString("d"));
+            grid.Columns[0].Frozen = true;
+            for (int i = 0; i < slots; i++)
+                grid.Columns[grid.Columns.Add("Slot" + i, SlotStart(i).ToString(step.Days == 1 ? "ddd d MMM" : "HH:mm"))].Width = step.Days == 1 ? 110 : 60;
+            for (int r = 0; r < lanes.Count; r++)
+            {
+                grid.Rows.Add();
+                grid[0, r].Value = lanes[r].Caption;
+                for (int i = 1; i <= slots; i++) grid[i, r].Value = string.Join("\n", CellAppointments(new Point(i, r)).Select(a => a.Subject));
+            }
+            if (at.X >= 0 && at.X < grid.ColumnCount && at.Y >= 0 && at.Y < grid.RowCount) grid.CurrentCell = grid[at.X, at.Y];
+            building = false;
+            selected = CellAppointments(grid.CurrentCellAddress);
+            ResourcesChanged?.Invoke();
+        }
+
+        /// Edits the first appointment of the slot or, on an empty slot, a new one of that slot and resource.
+        void Edit(int lane, int slot)
+        {
+            if (storage == null) return;
+            selected = CellAppointments(new Point(slot + 1, lane));
+            var apt = selected.FirstOrDefault() ?? new Appointment(storage.Appointments, null)
+                { Start = SlotStart(slot), End = SlotStart(slot + 1), AllDay = step.Days == 1, ResourceId = lanes[lane].Id };
+            var e = new AppointmentFormEventArgs(apt);
+            EditAppointmentFormShowing?.Invoke(this, e);
+            if (e.Handled) return;
+            using (var form = new AppointmentForm(apt, Resources))
+                if (form.ShowDialog(FindForm()) != DialogResult.OK) return;
+            if (apt.Row == null) storage.Appointments.Insert(apt);
+            else storage.Changed(apt);
         }
 
         void ISupportInitialize.BeginInit() { }
         void ISupportInitialize.EndInit() { RefreshList(); }
+    }
+
+    /// The control's own appointment form: subject, location, start, end, all day, resource and description; OK writes
+    /// them to the appointment.
+    internal class AppointmentForm : Form
+    {
+        public AppointmentForm(Appointment apt, List<(object Id, string Caption)> resources)
+        {
+            Text = "Appointment";
+            StartPosition = FormStartPosition.CenterParent;
+            MinimizeBox = MaximizeBox = false;
+            ClientSize = new Size(440, 330);
+            string format = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern + " HH:mm";
+            var subject = new TextBox { Name = "Subject", Text = apt.Subject };
+            var location = new TextBox { Name = "Location", Text = apt.Location };
+            var from = new DateTimePicker { Name = "Start", Format = DateTimePickerFormat.Custom, CustomFormat = format, Value = apt.Start < DateTimePicker.MinimumDateTime ? DateTime.Today : apt.Start };
+            var to = new DateTimePicker { Name = "End", Format = DateTimePickerFormat.Custom, CustomFormat = format, Value = apt.End < DateTimePicker.MinimumDateTime ? DateTime.Today : apt.End };
+            var allDay = new CheckBox { Name = "AllDay", Text = "All day event", Checked = apt.AllDay };
+            var resource = new ComboBox { Name = "Resource", DropDownStyle = ComboBoxStyle.DropDownList };
+            foreach (var r in resources) resource.Items.Add(r.Caption);
+            resource.SelectedIndex = resources.FindIndex(r => ListData.Same(r.Id, apt.ResourceId));
+            var description = new TextBox { Name = "Description", Multiline = true, Height = 100, ScrollBars = ScrollBars.Vertical, Text = apt.Description };
+            var table = new TableLayoutPanel { Dock = DockStyle.Fill, ColumnCount = 2, Padding = new Padding(8) };
+            foreach (var (caption, c) in new (string, Control)[] { ("Subject:", subject), ("Location:", location), ("Start time:", from), ("End time:", to), ("", allDay), ("Resource:", resource), ("Description:", description) })
+            {
+                c.Dock = DockStyle.Fill;
+                table.Controls.Add(new Label { Text = caption, AutoSize = true, Anchor = AnchorStyles.Left });
+                table.Controls.Add(c);
+            }
+            var ok = new Button { Text = "OK", DialogResult = DialogResult.OK };
+            var cancel = new Button { Text = "Cancel", DialogResult = DialogResult.Cancel };
+            ok.Click += (s, e) =>
+            {
+                apt.Subject = subject.Text;
+                apt.Location = location.Text;
+                apt.Start = from.Value;
+                apt.End = to.Value;
+                apt.AllDay = allDay.Checked;
+                if (resource.SelectedIndex >= 0) apt.ResourceId = resources[resource.SelectedIndex].Id;
+                apt.Description = description.Text;
+            };
+            var buttons = new FlowLayoutPanel { Dock = DockStyle.Bottom, FlowDirection = FlowDirection.RightToLeft, Height = 36 };
+            buttons.Controls.Add(cancel);
+            buttons.Controls.Add(ok);
+            Controls.Add(table);
+            Controls.Add(buttons);
+            AcceptButton = ok;
+            CancelButton = cancel;
+        }
     }
 
     /// A month calendar; DateTime is the date picked.
@@ -355,20 +487,38 @@ namespace DevExpress.XtraScheduler.UI
     /// A combo of the scheduler's resources.
     public class ResourcesComboBoxControl : ComboBoxEdit
     {
-        public SchedulerControl SchedulerControl { get; set; }
+        SchedulerControl scheduler;
+        public SchedulerControl SchedulerControl { get => scheduler; set { scheduler = value; value.ResourcesChanged += Fill; Fill(); } }
+
+        void Fill()
+        {
+            Properties.Items.Clear();
+            Properties.Items.AddRange(scheduler.Resources.Select(r => r.Caption).ToList());
+        }
     }
 
     /// A checked list of the scheduler's resources.
     public class ResourcesCheckedListBoxControl : CheckedListBox, ISupportInitialize
     {
-        public SchedulerControl SchedulerControl { get; set; }
+        SchedulerControl scheduler;
+        public SchedulerControl SchedulerControl { get => scheduler; set { scheduler = value; value.ResourcesChanged += Fill; Fill(); } }
         void ISupportInitialize.BeginInit() { }
         void ISupportInitialize.EndInit() { }
+
+        void Fill()
+        {
+            Items.Clear();
+            foreach (var r in scheduler.Resources) SetItemChecked(Items.Add(r.Caption), true);
+        }
     }
 
+    /// A tree of the scheduler's resources, a node per resource showing its columns' fields.
     public class ResourcesTree : XtraTreeList.TreeList
     {
-        public SchedulerControl SchedulerControl { get; set; }
+        SchedulerControl scheduler;
+        public SchedulerControl SchedulerControl { get => scheduler; set { scheduler = value; value.ResourcesChanged += Fill; Fill(); } }
+
+        void Fill() { DataSource = scheduler.Storage?.Resources.DataSource; }
     }
 }
 
