@@ -1,11 +1,14 @@
 using System;
 using System.Collections;
 using System.ComponentModel;
+using System.Drawing;
 using System.Linq;
+using System.Windows.Forms;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.UserInterface;
 using Xunit;
+using ZXing;
 using PE = NorlaVio.Presentation.PE;
 
 namespace NorlaVio.Tests
@@ -97,6 +100,33 @@ namespace NorlaVio.Tests
                 PE.EquipmentProfile asset = (PE.EquipmentProfile)report.DataSource;
                 Assert.Equal(stock.StockCode, Value(Assert.Single(asset.approvedParts), "StockItem.StockCode"));
             }
+        }
+
+        [Fact]
+        public void QRCodeLabelShowsThePlantIDAsAQRSymbol()
+        {
+            var equipment = new Equipment { PlantID = Unique("P"), Descrip = "Diesel pump" };
+            Assert.True(Equipments.Save(ref equipment));
+
+            string read = null;
+            var timer = new Timer { Interval = 200 };
+            timer.Tick += (s, e) =>
+            {
+                Form preview = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Text == "Preview" && f.Visible);
+                if (preview == null) return;
+                timer.Stop();
+                PictureBox page = preview.Controls.Cast<Control>().SelectMany(c => c.Controls.OfType<PictureBox>()).First();
+                read = new BarcodeReader().Decode((Bitmap)page.Image)?.Text;
+                preview.Close();
+            };
+            timer.Start();
+            using (var report = new rptEquipmentQR(equipment.ID))
+            {
+                report.ShowPreviewDialog();
+            }
+            timer.Dispose();
+
+            Assert.Equal(equipment.PlantID, read);
         }
 
         [Fact]

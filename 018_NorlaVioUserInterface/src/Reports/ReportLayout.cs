@@ -1,4 +1,5 @@
 using System.Drawing;
+using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
 
 namespace NorlaVio.UserInterface
@@ -12,6 +13,7 @@ namespace NorlaVio.UserInterface
     {
         private const float LineHeight = 18f;
         private const float PageWidth = 750f;
+        private const float QRSize = 100f;
         private static readonly Font TitleFont = new Font("Tahoma", 14f, FontStyle.Bold);
         private static readonly Font CaptionFont = new Font("Tahoma", 8f, FontStyle.Bold);
         private static readonly Font TextFont = new Font("Tahoma", 8f, FontStyle.Regular);
@@ -47,6 +49,21 @@ namespace NorlaVio.UserInterface
             }
             band.HeightF = y;
             return band;
+        }
+
+        /// <summary>
+        /// Adds the QR symbol of the row's value at the path under the band's lines, in line
+        /// with their values.
+        /// </summary>
+        public static void QRCode(Band band, string path)
+        {
+            XRBarCode code = new XRBarCode();
+            code.Symbology = new QRCodeGenerator();
+            code.DataBindings.Add("Text", null, path);
+            code.LocationF = new PointF(150f, band.HeightF);
+            code.SizeF = new SizeF(QRSize, QRSize);
+            band.Controls.Add(code);
+            band.HeightF += QRSize + LineHeight;
         }
 
         /// <summary>

@@ -12,7 +12,9 @@ namespace NorlaVio.UserInterface
         public rptBulkEquipmentQR(List<Equipment> equipment)
         {
             DataSource = equipment;
-            Bands.Add(ReportLayout.Fields("Plant ID|PlantID", "Description|Descrip", "Serial No|SerialNum"));
+            DetailBand label = ReportLayout.Fields("Plant ID|PlantID", "Description|Descrip", "Serial No|SerialNum");
+            ReportLayout.QRCode(label, "PlantID");
+            Bands.Add(label);
         }
     }
 }

@@ -7,7 +7,7 @@ namespace NorlaVio.UserInterface
 {
     /// <summary>
     /// The code label of one asset, for the label printer: the plant ID (the code the asset is
-    /// found by) printed as text, with the description and serial number.
+    /// found by) printed as its QR symbol and as text, with the description and serial number.
     /// </summary>
     public class rptEquipmentQR : XtraReport
     {
@@ -20,7 +20,9 @@ namespace NorlaVio.UserInterface
                 labels.Add(equipment);
             }
             DataSource = labels;
-            Bands.Add(ReportLayout.Fields("Plant ID|PlantID", "Description|Descrip", "Serial No|SerialNum"));
+            DetailBand label = ReportLayout.Fields("Plant ID|PlantID", "Description|Descrip", "Serial No|SerialNum");
+            ReportLayout.QRCode(label, "PlantID");
+            Bands.Add(label);
         }
     }
 }
