@@ -20,6 +20,14 @@ namespace DevExpress.XtraEditors
     {
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+
+        /// A modal form that is disposed ends its dialog first, as on .NET (Mono's dialog loop otherwise leaves the
+        /// other windows disabled when the form is disposed before it is closed).
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing && Modal) Close();
+            base.Dispose(disposing);
+        }
     }
 
     public static class XtraMessageBox

@@ -292,6 +292,25 @@ namespace NorlaVio.Tests
             }
         }
 
+        [Fact]
+        public void QuoteIsUsableAgainAfterItsStockListIsClosed()
+        {
+            using (CRUDQuote editor = new CRUDQuote(0))
+            {
+                editor.Show();
+                var timer = new Timer { Interval = 200 };
+                timer.Tick += (s, e) =>
+                {
+                    foreach (var stock in Application.OpenForms.OfType<BrowseStockItems>().Where(f => f.Visible).ToList())
+                        Screens.Field<BarItem>(stock, "btnClose").PerformClick();
+                };
+                timer.Start();
+                Screens.All(editor).OfType<SimpleButton>().First(b => b.Text == "Add Stock Items...").PerformClick();
+                timer.Dispose();
+                Assert.True(editor.Enabled);
+            }
+        }
+
         /// <summary>Presses the quote's Add, types the line into its editor and saves it.</summary>
         private static void AddQuoteLine(CRUDQuote quote, string quantity, string cost)
         {
