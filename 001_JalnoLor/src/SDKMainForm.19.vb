@@ -444,10 +444,10 @@ skip:
             If MYfrmxml Is Nothing Then Exit Sub
             Dim myI As Integer, sExt As String
             Dim gr As Graphics, II As Integer
-            ' A dot counts as the extension separator only past position 3. For example,
+            ' The last dot counts as the extension separator only past position 3. For example,
             ' "C:\a.png" has its dot at 5 and gives "png". Otherwise the saved extension, or
             ' "jpg", is appended.
-            myI = InStr(sFilename, ".")
+            myI = InStrRev(sFilename, ".")
             If myI > 3 Then
                 sExt = Mid(sFilename, myI + 1)
             Else

@@ -194,23 +194,25 @@ Partial Public Class SDKMainForm
         End Try
     End Sub
 
-    Public Sub SendFileThroughOutlook(ByVal sTo As String, ByVal sBody As String, ByVal sSubject As String, Optional ByVal sFileName As String = "")
+    Public Sub SendFileThroughOutlook(ByVal sTo As String, ByVal sBody As String, ByVal sSubject As String, ByVal ParamArray aFileNames() As String)
         Try
             Dim mail As Outlook.MailItem
             Dim oApp As New Outlook.Application
             Dim xAttach As Outlook.Attachment
 
             mail = oApp.CreateItem(Outlook.OlItemType.olMailItem)
-            If Len(sFileName) > 0 Then
-                If IO.File.Exists(sFileName) = True Then
-                    With mail
-                        xAttach = .Attachments.Add(sFileName)
-                    End With
-                Else
-                    MsgBox("Could not find the attachment", MsgBoxStyle.Critical, "File not Found Error")
-                    Exit Sub
+            For Each sFileName As String In aFileNames
+                If Len(sFileName) > 0 Then
+                    If IO.File.Exists(sFileName) = True Then
+                        With mail
+                            xAttach = .Attachments.Add(sFileName)
+                        End With
+                    Else
+                        MsgBox("Could not find the attachment", MsgBoxStyle.Critical, "File not Found Error")
+                        Exit Sub
+                    End If
                 End If
-            End If
+            Next
 
             If Len(sSubject) > 0 Then
                 mail.Subject = sSubject

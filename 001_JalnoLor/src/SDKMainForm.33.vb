@@ -28,6 +28,9 @@ Partial Public Class SDKMainForm
             MYfrmxml = frm
             SaveAs()
         Else
+            ' As in Save As, the form is written only when Valid is 0; a form with a script works it out first.
+            If Len(frm.FormScript) > 0 Then frm.RunValidationScript()
+            If frm.Valid <> 0 Then Exit Sub
             frm.SaveActInk(frm.MyFileName)
             frm.bDirty = False
         End If

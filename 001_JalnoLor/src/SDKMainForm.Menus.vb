@@ -142,7 +142,10 @@ Partial Public Class SDKMainForm
         If MYfrmxml Is Nothing Then Exit Sub
         Dim sFile As String = Path.Combine(GetMyDocumentsJalnoLorPath(), DocumentName() & sExtension)
         If sExtension = ".pdf" Then MYfrmxml.MakePDF(sFile, 0, Nothing) Else SaveAsPicture(sFile)
-        SendFileThroughOutlook("", "", DocumentName(), sFile)
+        ' SaveAsPicture writes a form of several pages as one picture per page: Form(1).jpg, Form(2).jpg ...
+        Dim aFiles() As String = {sFile}
+        If sExtension = ".jpg" AndAlso MYfrmxml.Pages > 1 Then aFiles = Enumerable.Range(1, MYfrmxml.Pages).Select(Function(i) Replace(sFile, ".jpg", "(" & i & ").jpg", , , CompareMethod.Text)).ToArray()
+        SendFileThroughOutlook("", "", DocumentName(), aFiles)
     End Sub
 
     Private Sub mnuPDF_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPDF.Click

@@ -151,6 +151,30 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub EmailAsImageMailsThePictureOfEveryPage()
+        Dim outbox As Outlook.MAPIFolder = New Outlook.Application().Session.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderOutbox)
+        Dim iBefore As Integer = outbox.Items.Count
+        frm.mnuEmailAsImage.PerformClick()
+        Dim mail As Outlook.MailItem = outbox.Items.Cast(Of Object).Last()
+        Assert.EndsWith("order 1.jpg", mail.Attachments.Cast(Of Outlook.Attachment).Single().PathName)
+
+        sdk.AddPageToForm(Path.Combine(dir, "order.ActFrm"), 0)
+        sdk.PageNumber = 2
+        sdk.SetElementValue("Name", "second page")
+        frm.mnuEmailAsImage.PerformClick()
+
+        Assert.Equal(iBefore + 2, outbox.Items.Count)
+        mail = outbox.Items.Cast(Of Object).Last()
+        Dim aFiles() As String = mail.Attachments.Cast(Of Outlook.Attachment).Select(Function(a) a.PathName).ToArray()
+        Assert.Equal({"order 1(1).jpg", "order 1(2).jpg"}, aFiles.Select(Function(f) Path.GetFileName(f)))
+        ' The mail written out to the Outbox folder carries both page pictures as they were written.
+        Dim sOutbox As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook", "Outbox")
+        Dim parts = Text.RegularExpressions.Regex.Matches(File.ReadAllText(Directory.GetFiles(sOutbox, "*.eml").Max()), "base64\r\n\r\n([^-]+)")
+        Assert.Equal(aFiles.Select(Function(f) File.ReadAllBytes(f)), parts.Cast(Of Text.RegularExpressions.Match).Select(Function(m) Convert.FromBase64String(m.Groups(1).Value)))
+        Assert.NotEqual(File.ReadAllBytes(aFiles(0)), File.ReadAllBytes(aFiles(1)))
+    End Sub
+
+    <Fact>
     Public Sub EraserButtonSwitchesThePenToErasing()
         frm.Eraser.Pushed = True
         ClickButton(frm.ToolBar1, frm.Eraser)

@@ -168,6 +168,27 @@ Public Class XmlFormTests
     End Sub
 
     <Fact>
+    Public Sub FileSaveOfAScriptedFormWithARequiredFieldEmptyKeepsTheFile()
+        sdk.MDIFormVisible = True
+        sdk.LoadForm(Template("valid", Script), "doc")
+        Dim sDoc As String = Path.Combine(dir, "valid 1.ActInk")
+        sdk.SetElementValue("Signer", "Dr Who")
+        SaveAsInTheDialog(sDoc)
+        Dim sSaved As String = File.ReadAllText(sDoc)
+
+        sdk.SetElementValue("Signer", "")
+        sdk.MainForm.mnuSaveTemplate.PerformClick()
+        Assert.Equal(sSaved, File.ReadAllText(sDoc))
+        Assert.Equal(1, sdk.Valid)
+        Assert.Contains("Signer is missing", sdk.ValidationMessage)
+
+        sdk.SetElementValue("Signer", "Dr Jones")
+        sdk.MainForm.mnuSaveTemplate.PerformClick()
+        Assert.Contains("Dr Jones", File.ReadAllText(sDoc))
+        Assert.Equal(0, sdk.Valid)
+    End Sub
+
+    <Fact>
     Public Sub InkOnThePageIsKeptInTheDocument()
         sdk.LoadForm(Template("ink"), "doc")
         Page().Ink.CreateStroke({New System.Drawing.Point(150, 105), New System.Drawing.Point(300, 110)})
