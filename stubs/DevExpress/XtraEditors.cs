@@ -283,8 +283,13 @@ namespace DevExpress.XtraEditors
             catch { return new object[0]; }
         }
 
+        /// The fields of the source's rows: none for a source that is not a list; for a list of plain values (strings,
+        /// numbers) one field, "Column", the value itself, as the grid shows such a list.
         public static PropertyDescriptorCollection Fields(object dataSource, IList rows)
         {
+            if (!(ListBindingHelper.GetList(dataSource) is IList)) return PropertyDescriptorCollection.Empty;
+            var type = ListBindingHelper.GetListItemType(dataSource);
+            if (Type.GetTypeCode(type) != TypeCode.Object) return new PropertyDescriptorCollection(new PropertyDescriptor[] { new ValueField(type) });
             var p = ListBindingHelper.GetListItemProperties(dataSource);
             if ((p == null || p.Count == 0) && rows.Count > 0 && rows[0] != null) p = TypeDescriptor.GetProperties(rows[0]);
             return p ?? PropertyDescriptorCollection.Empty;
@@ -317,6 +322,21 @@ namespace DevExpress.XtraEditors
         }
 
         static bool IsNumber(object o) => o is int || o is long || o is short || o is decimal || o is double || o is float || o is byte;
+
+        /// The one field of a plain value: the value itself.
+        sealed class ValueField : PropertyDescriptor
+        {
+            readonly Type type;
+            public ValueField(Type type) : base("Column", null) { this.type = type; }
+            public override Type ComponentType => type;
+            public override Type PropertyType => type;
+            public override bool IsReadOnly => true;
+            public override object GetValue(object component) => component;
+            public override void SetValue(object component, object value) { }
+            public override bool CanResetValue(object component) => false;
+            public override void ResetValue(object component) { }
+            public override bool ShouldSerializeValue(object component) => false;
+        }
     }
 
     /// The base of LookUpEdit and GridLookUpEdit: a drop-down list of DataSource rows shown by DisplayMember;

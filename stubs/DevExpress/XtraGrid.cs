@@ -116,7 +116,7 @@ namespace DevExpress.XtraGrid
             (mainView as ColumnView)?.Populate();
         }
 
-        internal IList SourceRows() => dataSource is StreamReader ? new object[0] : ListData.Rows(dataSource);
+        internal IList SourceRows() => ListData.Rows(dataSource);
         internal object Source => dataSource;
 
         void ISupportInitialize.BeginInit() { init++; }
@@ -550,7 +550,9 @@ namespace DevExpress.XtraGrid.Views.Base
         internal object CellShown(int row, int col)
         {
             var g = GridControl.grid;
-            if (row < 0 || row >= rows.Count || col < 0 || col >= g.Columns.Count || !(g.Columns[col].Tag is GridColumn column)) return null;
+            // A cell painted after the data changed shows nothing until the pending refresh: reading the data again here
+            // would clear the columns being painted (Mono then throws from DataGridViewCell.GetInheritedState).
+            if (dirty || row < 0 || row >= rows.Count || col < 0 || col >= g.Columns.Count || !(g.Columns[col].Tag is GridColumn column)) return null;
             if (g.Columns[col] is DataGridViewCheckBoxColumn) return GetRowCellValue(row, column) is bool b && b;
             var text = GetRowCellDisplayText(row, column);
             if (g.Columns[col] is DataGridViewComboBoxColumn cc && !cc.Items.Contains(text)) cc.Items.Add(text);

@@ -89,10 +89,15 @@ namespace NorlaVio.Tests
 
             using (var form = new ImportCSV())
             {
+                form.Show();
                 Field<DevExpress.XtraEditors.CheckEdit>(form, "chkHeader").Checked = true;
                 Field<OpenFileDialog>(form, "openFileDialogSIMS").FileName = file;
                 List<string> shown = Answering(DialogResult.OK, () => Call(form, "GetClientData"));
                 Assert.Contains(shown, s => s.StartsWith("Import completed"));
+                // The customers grid, bound to the file's reader (not a list), shows nothing of it.
+                DataGridView grid = Field<DevExpress.XtraGrid.GridControl>(form, "xdgCustomers").Controls.OfType<DataGridView>().Single();
+                form.Refresh();
+                Assert.Equal(0, grid.ColumnCount + grid.RowCount);
             }
 
             Customer customer = Assert.Single(Customers.FindBy(Constants.CustomerFields.MainName, company));
@@ -197,24 +202,32 @@ namespace NorlaVio.Tests
             Assert.Equal("Imported comment", job.JobComments);
         }
 
-        /// <summary>
-        /// Steps the wizard through its pages for a CSV mapped onto Suppliers (auto-mapped when no pairs are given):
-        /// welcome (file), table, mapping, options, import. Returns the message boxes shown, then the count the last page shows.
-        /// </summary>
-        private static List<string> ImportSuppliers(string file, params string[] csvToSql)
+        /// <summary>The wizard stepped to its mapping page for a CSV (with a header line) onto Suppliers: welcome (file), table, mapping.</summary>
+        private static ImportWiz WizardMappingSuppliers(string file)
         {
             GlobalVars.gstrDatabaseName = "NorlaVio";
             GlobalVars.gstrDatabaseUserID = "sa";
             GlobalVars.gstrDatabasePassword = "test";
-            using (var wizard = new ImportWiz())
+            var wizard = new ImportWiz();
+            var pages = Field<DevExpress.XtraWizard.WizardControl>(wizard, "wizardControl");
+            Field<OpenFileDialog>(wizard, "ofdCSV").FileName = file;
+            Field<DevExpress.XtraEditors.ButtonEdit>(wizard, "btnImportFile").Text = file;
+            Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkHeader").Checked = true;
+            pages.PerformNext();
+            Field<DevExpress.XtraEditors.RadioGroup>(wizard, "rgImportTables").EditValue = "S";
+            pages.PerformNext();
+            return wizard;
+        }
+
+        /// <summary>
+        /// Maps a CSV onto Suppliers (auto-mapped when no pairs are given) and steps the wizard on through options and
+        /// import. Returns the message boxes shown, then the count the last page shows.
+        /// </summary>
+        private static List<string> ImportSuppliers(string file, params string[] csvToSql)
+        {
+            using (var wizard = WizardMappingSuppliers(file))
             {
                 var pages = Field<DevExpress.XtraWizard.WizardControl>(wizard, "wizardControl");
-                Field<OpenFileDialog>(wizard, "ofdCSV").FileName = file;
-                Field<DevExpress.XtraEditors.ButtonEdit>(wizard, "btnImportFile").Text = file;
-                Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkHeader").Checked = true;
-                pages.PerformNext();
-                Field<DevExpress.XtraEditors.RadioGroup>(wizard, "rgImportTables").EditValue = "S";
-                pages.PerformNext();
                 Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkAutoMap").Checked = csvToSql.Length == 0;
                 var schema = (System.Data.DataTable)Field<DevExpress.XtraGrid.GridControl>(wizard, "xdg").DataSource;
                 foreach (string pair in csvToSql)
@@ -251,6 +264,19 @@ namespace NorlaVio.Tests
             ImportSuppliers(Csv("SupplierName,Suburb", name + ",Orange"));
 
             Assert.Equal("Orange", Assert.Single(Suppliers.FindBy(Constants.SupplierFields.SupplierName, name)).Suburb);
+        }
+
+        [Fact]
+        public void WizardListsTheAutoMappedFieldsByTheirText()
+        {
+            using (var wizard = WizardMappingSuppliers(Csv("SupplierName,Suburb", "Tip Top,Orange")))
+            {
+                wizard.Show();
+                Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkAutoMap").Checked = true;
+
+                DataGridView mapped = Field<DevExpress.XtraGrid.GridControl>(wizard, "xdgMap").Controls.OfType<DataGridView>().Single();
+                Assert.Equal(new[] { "SupplierName -> SupplierName", "Suburb -> Suburb" }, mapped.Rows.Cast<DataGridViewRow>().Select(r => r.Cells[0].FormattedValue));
+            }
         }
 
         [Fact]
