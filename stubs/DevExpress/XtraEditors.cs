@@ -489,7 +489,11 @@ namespace DevExpress.XtraEditors
         {
             Controls.Remove(box);
             Host(picker);
-            picker.ValueChanged += (s, e) => { if (!updating) SetValueFromUser(picker.Checked ? (object)picker.Value : null); };
+            EventHandler changed = (s, e) => { if (!updating) SetValueFromUser(picker.Checked ? (object)picker.Value : null); };
+            picker.ValueChanged += changed;
+            // Mono's picker raises no ValueChanged when a click or the space key ticks or unticks its box (WinForms does).
+            picker.MouseDown += (s, e) => { if (picker.Checked != (DateTime != DateTime.MinValue)) changed(s, e); };
+            picker.KeyPress += (s, e) => { if (picker.Checked != (DateTime != DateTime.MinValue)) changed(s, e); };
             picker.CloseUp += (s, e) => Properties.RaiseClosed(this, new ClosedEventArgs());
         }
 

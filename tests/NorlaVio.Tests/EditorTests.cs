@@ -331,6 +331,38 @@ namespace NorlaVio.Tests
             timer.Dispose();
         }
 
+        /// <summary>Clicks the box of a date editor, as a user ticks or unticks it.</summary>
+        private static void ClickDateBox(CRUDOpportunity editor, string name)
+        {
+            DateTimePicker picker = Screens.Find<DateEdit>(editor, name).Controls.OfType<DateTimePicker>().Single();
+            typeof(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic | BindingFlags.Instance)
+                .Invoke(picker, new object[] { new MouseEventArgs(MouseButtons.Left, 1, 8, picker.Height / 2, 0) });
+        }
+
+        [Fact]
+        public void OpportunityKeepsTheVisitDateTickedAndDropsItUnticked()
+        {
+            string type = "Visit " + Guid.NewGuid().ToString("N");
+            using (CRUDOpportunity editor = new CRUDOpportunity(0))
+            {
+                editor.Show();
+                Screens.Find<TextEdit>(editor, "txtOpportunityType").EditValue = type;
+                ClickDateBox(editor, "dateVisitDate");
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+            }
+            Opportunity saved = Opportunitys.FindBy(OpportunityFields.OpportunityType, type).Single();
+            Assert.Equal(DateTime.Today, saved.VisitDate.Date);
+
+            using (CRUDOpportunity editor = new CRUDOpportunity(saved.ID))
+            {
+                editor.Show();
+                Screens.Field<BarItem>(editor, "btnEdit").PerformClick();
+                ClickDateBox(editor, "dateVisitDate");
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+            }
+            Assert.Equal(DateTime.MinValue, Opportunitys.FindByID(saved.ID).VisitDate);
+        }
+
         [Fact]
         public void ProcessJobPartsRaisesOneOrderPerSupplierForTheJob()
         {
