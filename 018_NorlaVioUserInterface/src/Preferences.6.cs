@@ -418,7 +418,7 @@ namespace NorlaVio.UserInterface
             operationPrefs.DisplayLicenses = chkLicenses.Checked;
             operationPrefs.DisplayProjects = chkProjects.Checked;
             operationPrefs.DisplaySafety = chkSafety.Checked;
-            operationPrefs.DisplayServices = chkCertifications.Checked;
+            operationPrefs.DisplayServices = chkServices.Checked;
             operationPrefs.DisplaySOPs = chkSOPs.Checked;
 
         }

@@ -164,6 +164,7 @@ namespace NorlaVio.Tests
         public void PreferencesLoadTheSettingsRowsAndSaveTheEdits()
         {
             NorlaVio_Sy sys = NorlaVio_Sys.FindByID(1);
+            var ops = NorlaVio.BusinessLogicLayer.Operations_Prefs.FindByID(1);
             string before = sys.TradingAs;
             string tradingAs = "Trading " + Guid.NewGuid().ToString("N").Substring(0, 6);
             var status = BrowseTests.AddJobStatus("On hold");
@@ -175,10 +176,18 @@ namespace NorlaVio.Tests
                 Assert.Equal(before ?? string.Empty, txtTradingAs.Text);
 
                 txtTradingAs.Text = tradingAs;
+                ((CheckEdit)FindControl(prefs, "chkServices")).Checked = true;
+                ((CheckEdit)FindControl(prefs, "chkCertifications")).Checked = false;
                 FindBarItem(prefs, "btnSave").PerformClick();
+            }
+            using (var prefs = new Preferences())
+            {
+                prefs.Show();
+                Assert.True(((CheckEdit)FindControl(prefs, "chkServices")).Checked);
             }
             try
             {
+                Assert.True(NorlaVio.BusinessLogicLayer.Operations_Prefs.FindByID(1).DisplayServices);
                 Assert.Equal(tradingAs, NorlaVio_Sys.FindByID(1).TradingAs);
                 Assert.Equal("On hold", NorlaVio.BusinessLogicLayer.JobStatuses.FindByID(status.ID).JobStatus);
             }
@@ -187,6 +196,7 @@ namespace NorlaVio.Tests
                 sys = NorlaVio_Sys.FindByID(1);
                 sys.TradingAs = before;
                 NorlaVio_Sys.Save(ref sys);
+                NorlaVio.BusinessLogicLayer.Operations_Prefs.Save(ref ops);
             }
         }
 
