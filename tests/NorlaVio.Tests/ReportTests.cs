@@ -3,7 +3,9 @@ using System.Collections;
 using System.ComponentModel;
 using System.Drawing;
 using System.Linq;
+using System.Reflection;
 using System.Windows.Forms;
+using DevExpress.XtraReports.UI;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.UserInterface;
@@ -71,6 +73,27 @@ namespace NorlaVio.Tests
                 Assert.Equal(stock.StockCode, Value(line, "StockItem.StockCode"));
                 Assert.Equal(2m, Value(line, "Part.Qty"));
                 Assert.Equal("Customer called", Value(Assert.Single(sheet.History), "History.Details"));
+            }
+        }
+
+        [Fact]
+        public void PartsAvailabilityShowsTheStockItemOfEachPartPickedFromStock()
+        {
+            var job = new Job { JobNum = Unique("J"), Descrip = "Pump rebuild" };
+            Assert.True(Jobs.Save(ref job));
+            foreach (string description in new[] { "Impeller", "Oil filter" })
+            {
+                var stock = new StockItem { StockCode = Unique("S"), Description = description };
+                Assert.True(StockItems.Save(ref stock));
+                var part = new Part { JobID = job.ID, StockItemID = stock.ID, Qty = 1m };
+                Assert.True(Parts.Save(ref part));
+            }
+
+            using (var report = new rptJobPartsAvailability(job.ID, job.JobNum))
+            {
+                MethodInfo printed = typeof(XRControl).GetMethod("TextFor", BindingFlags.NonPublic | BindingFlags.Instance);
+                XRControl description = report.Bands.OfType<DetailBand>().Single().Controls[1];
+                Assert.Equal(new[] { "Impeller", "Oil filter" }, Rows(report.DataSource).Select(row => (string)printed.Invoke(description, new[] { row })).OrderBy(d => d));
             }
         }
 

@@ -16,7 +16,7 @@ namespace NorlaVio.UserInterface
             DataSource = job.Parts;
             Bands.Add(ReportLayout.Title("Parts Availability", "Job " + jobNum));
             Bands.Add(ReportLayout.ColumnHeads("Code", "Description", "Needed", "On Hand", "Reserved", "On Order"));
-            Bands.Add(ReportLayout.Row("Code|StockItem.StockCode", "Description|Part.Descrip", "Needed|Part.Qty",
+            Bands.Add(ReportLayout.Row("Code|StockItem.StockCode", "Description|StockItem.Description", "Needed|Part.Qty",
                 "On Hand|StockItem.OnHandQty", "Reserved|StockItem.ReservedQty", "On Order|StockItem.OnOrderQty"));
         }
     }
