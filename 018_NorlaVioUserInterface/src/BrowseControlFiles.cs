@@ -47,10 +47,11 @@ namespace NorlaVio.UserInterface
         {
         }
 
-        // The table takes the ID its caller gives (the job list treats statuses below 300 as open).
+        // The table takes the ID its caller gives (the job list treats statuses below 300 as open); the data layer
+        // finds no status with an ID of 0 or less again, so such a status is not saved.
         protected override Form CreateEditor(int id)
         {
-            return new CRUDLookup<BE.JobStatuses>("Job Status", id, BLL.JobStatuses.FindByID, BLL.JobStatuses.Save, BLL.JobStatuses.Delete, "ID", "StatusCode", "JobStatus", "IsActive", "OpenJobsList", "BackColor1", "BackColor2", "ForeColor", "Font");
+            return new CRUDLookup<BE.JobStatuses>("Job Status", id, BLL.JobStatuses.FindByID, (ref BE.JobStatuses s) => s.ID > 0 && BLL.JobStatuses.Save(ref s), BLL.JobStatuses.Delete, "ID", "StatusCode", "JobStatus", "IsActive", "OpenJobsList", "BackColor1", "BackColor2", "ForeColor", "Font");
         }
     }
 

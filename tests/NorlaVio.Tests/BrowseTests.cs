@@ -131,13 +131,23 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
-        public void JobStatusListSavesEachNewStatusWithItsIdAndColours()
+        public void JobStatusListSavesEachNewStatusWithItsIdAndColoursAndRefusesOneWithNoId()
         {
             BE.JobStatuses first = AddJobStatus("Open"), second = AddJobStatus("Waiting on parts");
 
             Assert.Equal("Open", first.JobStatus);
             Assert.Equal("Waiting on parts", second.JobStatus);
             Assert.Equal(new[] { "LightBlue", "White", "Black", "Tahoma" }, new[] { second.BackColor1, second.BackColor2, second.ForeColor, second.Font });
+
+            // The data layer finds no status with an ID of 0 or less, so Preferences would insert it again on each save.
+            using (var list = new BrowseJobStatuses())
+            using (var editor = (CRUDLookup<BE.JobStatuses>)typeof(BrowseJobStatuses).GetMethod("CreateEditor", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(list, new object[] { 0 }))
+            {
+                editor.Show();
+                Screens.Find<TextEdit>(editor, "edtJobStatus").EditValue = "No ID";
+                Assert.Equal(new[] { "Small problem: The Job Status could not be saved." }, Screens.Closing(() => editor.SaveRecord()));
+            }
+            Assert.DoesNotContain(BLL.JobStatuses.Find(), s => s.ID <= 0);
         }
 
         [Fact]
