@@ -196,6 +196,13 @@ namespace NorlaVio
 				mnuControlCertifs.Visibility = BarItemVisibility.Never;
 			}
 
+			//Equipment Servicing check
+			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplayServices)) == false)
+			{
+				mnuEquipServices.Visibility = BarItemVisibility.Never;
+				mnuTemplates.Visibility = BarItemVisibility.Never;
+			}
+
 			//SOPs check
 			if (Convert.ToBoolean(Operations_Prefs.GetField(Constants.Operations_PrefsFields.DisplaySOPs)) == false)
 			{

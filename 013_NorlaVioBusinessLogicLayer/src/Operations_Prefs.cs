@@ -231,6 +231,9 @@ namespace NorlaVio.BusinessLogicLayer
                 case Constants.Operations_PrefsFields.DisplaySOPs:
                     retval = oper_pref.DisplaySOPs;
                     break;
+                case Constants.Operations_PrefsFields.DisplayServices:
+                    retval = oper_pref.DisplayServices;
+                    break;
                 case Constants.Operations_PrefsFields.EQPCheckServiceRequirements:
                     retval = oper_pref.EQPCheckServiceRequirements;
                     break;

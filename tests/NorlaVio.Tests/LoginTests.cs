@@ -163,6 +163,7 @@ namespace NorlaVio.Tests
         [Fact]
         public void PreferencesLoadTheSettingsRowsAndSaveTheEdits()
         {
+            Screens.LogInAsAdmin();
             NorlaVio_Sy sys = NorlaVio_Sys.FindByID(1);
             var ops = NorlaVio.BusinessLogicLayer.Operations_Prefs.FindByID(1);
             string before = sys.TradingAs;
@@ -188,6 +189,7 @@ namespace NorlaVio.Tests
             try
             {
                 Assert.True(NorlaVio.BusinessLogicLayer.Operations_Prefs.FindByID(1).DisplayServices);
+                Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Always, ServicesMenuAfterLoadPrefs());
                 Assert.Equal(tradingAs, NorlaVio_Sys.FindByID(1).TradingAs);
                 Assert.Equal("On hold", NorlaVio.BusinessLogicLayer.JobStatuses.FindByID(status.ID).JobStatus);
             }
@@ -198,6 +200,7 @@ namespace NorlaVio.Tests
                 NorlaVio_Sys.Save(ref sys);
                 NorlaVio.BusinessLogicLayer.Operations_Prefs.Save(ref ops);
             }
+            if (!ops.DisplayServices) Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Never, ServicesMenuAfterLoadPrefs());
         }
 
         [Fact]
@@ -214,6 +217,17 @@ namespace NorlaVio.Tests
                 ((DevExpress.XtraTab.XtraTabControl)rego.Parent).SelectedTabPage = rego;
                 var shown = Screens.Closing(() => ((SimpleButton)FindControl(prefs, "btnRego")).PerformClick());
                 Assert.Equal(new[] { "Registration error: Invalid Registration or expired code." }, shown);
+            }
+        }
+
+        /// <summary>The main window's Asset Services item once its LoadPrefs has read the module flags.</summary>
+        private static DevExpress.XtraBars.BarItemVisibility ServicesMenuAfterLoadPrefs()
+        {
+            using (var main = new NorlaVioMain())
+            {
+                typeof(NorlaVioMain).GetField("NorlaVioSys", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).SetValue(main, NorlaVio_Sys.FindByID(1));
+                typeof(NorlaVioMain).GetMethod("LoadPrefs", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(main, null);
+                return FindBarItem(main, "mnuEquipServices").Visibility;
             }
         }
 
