@@ -49,6 +49,8 @@ namespace DevExpress.XtraEditors
 
     public class LabelControl : Label
     {
+        /// The default auto-size mode sizes the label to its text, as Horizontal does.
+        public LabelControl() { AutoSize = true; }
         public SuperToolTip SuperTip { get; set; }
         public Color LineColor { get; set; }
         public bool LineVisible { get; set; }
@@ -633,7 +635,7 @@ namespace DevExpress.XtraEditors
     /// A group of radio buttons, one per Properties.Items entry; EditValue is the chosen item's Value.
     public class RadioGroup : BaseEdit
     {
-        readonly FlowLayoutPanel panel = new FlowLayoutPanel();
+        readonly Panel panel = new Panel();
         readonly List<RadioButton> buttons = new List<RadioButton>();
 
         public RadioGroup()
@@ -663,13 +665,23 @@ namespace DevExpress.XtraEditors
             buttons.Clear();
             foreach (RadioGroupItem item in Properties.Items)
             {
-                var rb = new RadioButton { Text = item.Description, AutoSize = true, Enabled = !Properties.ReadOnly && item.Enabled };
+                var rb = new RadioButton { Text = item.Description, Enabled = !Properties.ReadOnly && item.Enabled };
                 var it = item;
                 rb.CheckedChanged += (s, e) => { if (rb.Checked && !updating) SetValueFromUser(it.Value); };
+                rb.Click += (s, e) => { OnClick(e); Properties.RaiseClick(this, e); };
                 buttons.Add(rb);
                 panel.Controls.Add(rb);
             }
             ShowValue();
+            PerformLayout();
+        }
+
+        /// As Columns 0 does: as many rows as the height holds, the items in cells of one size, down then across.
+        protected override void OnLayout(LayoutEventArgs e)
+        {
+            base.OnLayout(e);
+            int rows = Math.Max(1, Math.Min(buttons.Count, panel.Height / (Font.Height + 4))), cols = Math.Max(1, (buttons.Count + rows - 1) / rows);
+            for (int i = 0; i < buttons.Count; i++) buttons[i].SetBounds(i / rows * panel.Width / cols, i % rows * panel.Height / rows, panel.Width / cols, panel.Height / rows);
         }
 
         protected override void ShowValue()

@@ -237,9 +237,12 @@ namespace DevExpress.XtraWizard
 
     public class WelcomeWizardPage : BaseWizardPage { }
 
+    /// The last page; its FinishText is shown at its foot.
     public class CompletionWizardPage : BaseWizardPage
     {
-        public string FinishText { get; set; }
+        readonly Label finish = new Label { Dock = DockStyle.Bottom, Height = 40 };
+        public CompletionWizardPage() { Controls.Add(finish); }
+        public string FinishText { get => finish.Text; set => finish.Text = value; }
     }
 
     public class WizardPageCollection : CollectionBase
@@ -328,7 +331,8 @@ namespace DevExpress.XtraWizard
             }
             var page = SelectedPage;
             back.Enabled = selected > 0;
-            next.Enabled = page?.AllowNext ?? true;
+            // On the last page the button is Finish, allowed by the page's own allow-finish setting (on by default), not AllowNext.
+            next.Enabled = IsLast || (page?.AllowNext ?? true);
             next.Text = IsLast ? "Finish" : "Next >";
             cancel.Enabled = page?.AllowCancel ?? true;
         }

@@ -4,6 +4,7 @@ using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using DevExpress.XtraBars;
+using DevExpress.XtraEditors;
 using DevExpress.XtraScheduler;
 using DevExpress.XtraScheduler.UI;
 using NorlaVio.BusinessEntities;
@@ -16,7 +17,8 @@ namespace NorlaVio.Tests
 {
     /// <summary>
     /// The scheduling screens under Xvfb against the SQL Server stand-in: the work schedule (Scheduler) booking a person
-    /// on an empty slot, and the roster schedule (ManageRosters) laid out from its resources.
+    /// on an empty slot, the roster schedule (ManageRosters) laid out from its resources and switched between its views,
+    /// and the roster wizard (CRRoster) finished on its last page.
     /// </summary>
     [Collection("NorlaVio screens")]
     public class SchedulerTests
@@ -104,6 +106,52 @@ namespace NorlaVio.Tests
                 var bars = (BarManager)typeof(ManageRosters).GetField("barManager", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(form);
                 Assert.All(bars.Items.Cast<BarItem>(), i => Assert.NotEqual("", i.Caption));
             }
+        }
+
+        [Fact]
+        public void RosterScheduleViewItemSwitchesTheView()
+        {
+            using (var form = new ManageRosters())
+            {
+                form.Show();
+                Application.DoEvents();
+                // The toolbar's last items may sit in its overflow, outside the form's controls.
+                List<RadioButton> views = All(form).OfType<ToolStrip>().SelectMany(t => t.Items.OfType<ToolStripControlHost>())
+                    .SelectMany(h => All(h.Control)).OfType<RadioButton>().ToList();
+                Assert.Equal(new[] { "Day", "Work Week", "Week", "Month", "Timeline" }, views.Select(v => v.Text));
+                Assert.All(views, v => Assert.True(v.Parent.ClientRectangle.Contains(v.Bounds)));
+                views[3].PerformClick();
+                Assert.Equal(SchedulerViewType.Month, All(form).OfType<SchedulerControl>().Single().ActiveViewType);
+            }
+        }
+
+        [Fact]
+        public void RosterWizardFinishesOnItsLastPage()
+        {
+            var shift = new Shift { ShiftName = "Day " + Guid.NewGuid().ToString("N").Substring(0, 6), ShiftStart = DateTime.Today.AddHours(7), ShiftEnd = DateTime.Today.AddHours(15), Active = true };
+            Assert.True(Shifts.Save(ref shift));
+            var employee = new Employee { EmpCode = "E" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Aka " + Guid.NewGuid().ToString("N").Substring(0, 8), Surname = "Smith", FirstNames = "Bo", Active = true };
+            Assert.True(Employees.Save(ref employee));
+
+            using (var form = new CRRoster(0))
+            {
+                form.Show();
+                Application.DoEvents();
+                Func<string, Button> button = text => All(form).OfType<Button>().Single(b => b.Text == text);
+                Screens.Field<SpinEdit>(form, "spinNumDays").EditValue = 1m;
+                Screens.Field<DateEdit>(form, "dteStartDate").EditValue = DateTime.Today;
+                Screens.Field<LookUpEdit>(form, "xcbEmployees").EditValue = employee.ID;
+                button("Next >").PerformClick();
+                BaseEdit day = All(form).OfType<BaseEdit>().Single(c => c.Name.EndsWith("Day1"));
+                Assert.DoesNotContain(day.Parent.Controls.OfType<LabelControl>(), l => l.Bounds.IntersectsWith(day.Bounds));
+                day.EditValue = shift.ID;
+                button("Next >").PerformClick();
+                Application.DoEvents();
+                Assert.Contains(All(form).OfType<Label>(), l => l.Visible && l.Text == "You have successfully setup your roster. Click Finish to view the roster.");
+                button("Finish").PerformClick();
+                Assert.True(form.IsDisposed);
+            }
+            Assert.Equal(shift.ID, Assert.Single(Rosters.FindBy(RosterFields.EmployeeID, employee.ID)).ShiftID);
         }
     }
 }
