@@ -28,6 +28,9 @@ namespace NorlaVio.UserInterface
             this.schedulerControl.Dock = DockStyle.Fill;
             this.schedulerControl.Storage = this.schedulerStorage;
             this.schedulerControl.GroupType = SchedulerGroupType.Resource;
+            // A view of the bookings the job, task and project editors make: nothing is entered, moved or changed here.
+            var allow = this.schedulerControl.OptionsCustomization;
+            allow.AllowAppointmentCreate = allow.AllowAppointmentEdit = allow.AllowAppointmentDelete = allow.AllowAppointmentDrag = allow.AllowAppointmentResize = UsedAppointmentType.None;
             this.schedulerStorage.Appointments.DataSource = bsAppointments;
             this.schedulerStorage.Resources.DataSource = bsResources;
             this.Controls.Add(this.schedulerControl);
@@ -75,13 +78,13 @@ namespace NorlaVio.UserInterface
         }
     }
 
-    /// <summary>Assets and the job tasks booked on them.</summary>
+    /// <summary>Assets and the job tasks booked on them, each shown by its details (the task editor sets no JobNum).</summary>
     public class AssetScheduler : BookingScheduler
     {
         public AssetScheduler()
         {
             this.Text = "Asset Scheduler";
-            MapAppointments("ID", "StartDateTime", "EndDateTime", "JobNum", "Details", "EquipID");
+            MapAppointments("ID", "StartDateTime", "EndDateTime", "Details", "Details", "EquipID");
             MapResources("ID", "PlantID");
         }
 
@@ -96,7 +99,7 @@ namespace NorlaVio.UserInterface
         }
     }
 
-    /// <summary>Employees and their project bookings.</summary>
+    /// <summary>Projects and their bookings (the project editor books each on the project's own ID).</summary>
     public class ProjectScheduler : BookingScheduler
     {
         public ProjectScheduler()
@@ -105,12 +108,12 @@ namespace NorlaVio.UserInterface
             MapAppointments("ScheduleID", "StartTime", "EndTime", "Subject", "Description", "ResourceID");
             this.schedulerStorage.Appointments.Mappings.Location = "Location";
             this.schedulerStorage.Appointments.Mappings.AllDay = "AllDay";
-            MapResources("ID", "AKA");
+            MapResources("ID", "ProjectNum");
         }
 
         protected override IList FindResources()
         {
-            return BLL.Employees.FindBy(EmployeeFields.Active, true);
+            return BLL.Projects.Find();
         }
 
         protected override IList FindAppointments()

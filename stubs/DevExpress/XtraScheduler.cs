@@ -2,7 +2,8 @@
 // DataSources through the field mappings and inserts new appointments as new rows; the scheduler control shows the
 // appointments on a grid of resources and time slots, keeps the selected ones, and on a double click raises
 // EditAppointmentFormShowing (with a new appointment on an empty slot), then opens its appointment form unless a
-// handler took the edit. The resource list controls show the scheduler's resources. View settings are plain properties.
+// handler took the edit, as far as OptionsCustomization allows; a scroll bar moves its dates. The resource list
+// controls show the scheduler's resources. View settings are plain properties.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -22,6 +23,7 @@ namespace DevExpress.XtraScheduler
     public enum RecurrentAppointmentAction { Ask, Series, Occurrence, Cancel }
     public enum AppointmentTimeVisibility { Auto, Always, Never }
     public enum ColorSavingType { OleColor, ArgbColor, Color }
+    public enum UsedAppointmentType { None, Recurring, NonRecurring, All, Custom }
     [Flags] public enum WeekDays { None = 0, Sunday = 1, Monday = 2, Tuesday = 4, Wednesday = 8, Thursday = 16, Friday = 32, Saturday = 64, WorkDays = 62, WeekendDays = 65, EveryDay = 127 }
 
     public static class TimeZoneId
@@ -81,7 +83,17 @@ namespace DevExpress.XtraScheduler
         public bool ShowRemindersForm { get; set; } = true;
     }
 
-    public class SchedulerOptionsCustomization { public bool AllowAppointmentMultiSelect { get; set; } = true; }
+    /// What a user may do with appointments; the stand-in offers no dragging or resizing, so those two are plain settings.
+    public class SchedulerOptionsCustomization
+    {
+        public bool AllowAppointmentMultiSelect { get; set; } = true;
+        public UsedAppointmentType AllowAppointmentCreate { get; set; } = UsedAppointmentType.All;
+        public UsedAppointmentType AllowAppointmentEdit { get; set; } = UsedAppointmentType.All;
+        public UsedAppointmentType AllowAppointmentDelete { get; set; } = UsedAppointmentType.All;
+        public UsedAppointmentType AllowAppointmentDrag { get; set; } = UsedAppointmentType.All;
+        public UsedAppointmentType AllowAppointmentResize { get; set; } = UsedAppointmentType.All;
+        internal static bool Allows(UsedAppointmentType allow, Appointment a) => allow == UsedAppointmentType.All || allow == (a.IsRecurring ? UsedAppointmentType.Recurring : UsedAppointmentType.NonRecurring);
+    }
 
     public class WeekDaysWorkDay
     {
@@ -140,7 +152,7 @@ namespace DevExpress.XtraScheduler
         readonly Dictionary<string, object> values = new Dictionary<string, object>();
         internal Appointment(AppointmentStorage storage, object row) { this.storage = storage; Row = row; }
 
-        object Get(string member) => Row != null ? XtraReports.UI.XtraReport.PathValue(Row, member) : member != null && values.TryGetValue(member, out var v) ? v : null;
+        object Get(string member) => string.IsNullOrEmpty(member) ? null : Row != null ? XtraReports.UI.XtraReport.PathValue(Row, member) : values.TryGetValue(member, out var v) ? v : null;
         void Put(string member, object value)
         {
             if (Row == null) { if (!string.IsNullOrEmpty(member)) values[member] = value; return; }
@@ -283,7 +295,8 @@ namespace DevExpress.XtraScheduler
     /// selected ones. A double click on a cell edits its first appointment or, on an empty slot, a new appointment of
     /// that slot and resource: EditAppointmentFormShowing first, then, unless a handler took it, the appointment form,
     /// whose OK inserts the new appointment into the storage or tells the storage the old one changed. Delete removes
-    /// the selected appointments.
+    /// the selected appointments. Each only as far as OptionsCustomization allows. The scroll bar under the grid moves
+    /// Start a day a step, a week a page, as a user scrolls the control's timeline.
     public class SchedulerControl : UserControl, ISupportInitialize
     {
         readonly DataGridView grid = new DataGridView
@@ -291,6 +304,8 @@ namespace DevExpress.XtraScheduler
             Dock = DockStyle.Fill, ReadOnly = true, AllowUserToAddRows = false, AllowUserToDeleteRows = false, RowHeadersVisible = false,
             MultiSelect = false, SelectionMode = DataGridViewSelectionMode.CellSelect, AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells,
         };
+        readonly HScrollBar dates = new HScrollBar { Dock = DockStyle.Bottom, Minimum = -3650, Maximum = 3656, LargeChange = 7 };
+        int shown;
         SchedulerStorage storage;
         DateTime start = DateTime.Today;
         SchedulerViewType viewType;
@@ -304,9 +319,11 @@ namespace DevExpress.XtraScheduler
         {
             grid.DefaultCellStyle.WrapMode = DataGridViewTriState.True;
             Controls.Add(grid);
+            Controls.Add(dates);
+            dates.ValueChanged += (s, e) => { Start = start.AddDays(dates.Value - shown); shown = dates.Value; };
             grid.CurrentCellChanged += (s, e) => { if (!building) selected = CellAppointments(grid.CurrentCellAddress); };
             grid.CellDoubleClick += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex > 0) Edit(e.RowIndex, e.ColumnIndex - 1); };
-            grid.KeyDown += (s, e) => { if (e.KeyCode == Keys.Delete) foreach (var a in SelectedAppointments) storage?.Appointments.Remove(a); };
+            grid.KeyDown += (s, e) => { if (e.KeyCode == Keys.Delete) foreach (var a in SelectedAppointments) if (SchedulerOptionsCustomization.Allows(OptionsCustomization.AllowAppointmentDelete, a)) storage?.Appointments.Remove(a); };
         }
 
         public SchedulerStorage Storage
@@ -372,6 +389,8 @@ namespace DevExpress.XtraScheduler
                 grid.Rows.Add();
                 grid[0, r].Value = lanes[r].Caption;
                 for (int i = 1; i <= slots; i++) grid[i, r].Value = string.Join("\n", CellAppointments(new Point(i, r)).Select(a => a.Subject));
+                // As tall as its cells' lines: Mono's grid does not grow its rows to them.
+                grid.Rows[r].Height = Math.Max(grid.RowTemplate.Height, Enumerable.Range(1, slots).Max(i => TextRenderer.MeasureText((string)grid[i, r].Value, grid.Font).Height) + 4);
             }
             if (at.X >= 0 && at.X < grid.ColumnCount && at.Y >= 0 && at.Y < grid.RowCount) grid.CurrentCell = grid[at.X, at.Y];
             building = false;
@@ -386,6 +405,7 @@ namespace DevExpress.XtraScheduler
             selected = CellAppointments(new Point(slot + 1, lane));
             var apt = selected.FirstOrDefault() ?? new Appointment(storage.Appointments, null)
                 { Start = SlotStart(slot), End = SlotStart(slot + 1), AllDay = step.Days == 1, ResourceId = lanes[lane].Id };
+            if (!SchedulerOptionsCustomization.Allows(apt.Row == null ? OptionsCustomization.AllowAppointmentCreate : OptionsCustomization.AllowAppointmentEdit, apt)) return;
             var e = new AppointmentFormEventArgs(apt);
             EditAppointmentFormShowing?.Invoke(this, e);
             if (e.Handled) return;

@@ -16,7 +16,8 @@ namespace NorlaVio.Tests
 {
     /// <summary>
     /// The scheduling screens under Xvfb against the SQL Server stand-in: the work schedule (Scheduler) booking a person
-    /// on an empty slot, and the roster schedule (ManageRosters) laid out from its resources.
+    /// on an empty slot, the roster schedule (ManageRosters) laid out from its resources and scrolled, and the asset and
+    /// project schedules as views of the editors' bookings.
     /// </summary>
     [Collection("NorlaVio screens")]
     public class SchedulerTests
@@ -37,12 +38,12 @@ namespace NorlaVio.Tests
             }
         }
 
-        /// <summary>The slot grid of the form's scheduler and the row of the person.</summary>
-        private static DataGridView Slots(Scheduler form, string person, out int row)
+        /// <summary>The slot grid of the form's scheduler and the row of the resource (person, asset, project).</summary>
+        private static DataGridView Slots(Form form, string resource, out int row)
         {
-            var scheduler = (SchedulerControl)typeof(Scheduler).GetField("schedulerControl", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(form);
+            SchedulerControl scheduler = All(form).OfType<SchedulerControl>().Single();
             DataGridView slots = All(scheduler).OfType<DataGridView>().Single();
-            row = Enumerable.Range(0, slots.RowCount).Single(r => (string)slots[0, r].Value == person);
+            row = Enumerable.Range(0, slots.RowCount).Single(r => (string)slots[0, r].Value == resource);
             return slots;
         }
 
@@ -104,6 +105,70 @@ namespace NorlaVio.Tests
                 var bars = (BarManager)typeof(ManageRosters).GetField("barManager", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(form);
                 Assert.All(bars.Items.Cast<BarItem>(), i => Assert.NotEqual("", i.Caption));
             }
+        }
+
+        [Fact]
+        public void RosterScheduleShowsTheLinesOfTodaysRosterAndScrollsToNextWeek()
+        {
+            var employee = new Employee { EmpCode = "R" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Crew " + Guid.NewGuid().ToString("N").Substring(0, 8), Surname = "Roe", Active = true };
+            Assert.True(Employees.Save(ref employee));
+            foreach (int day in new[] { 0, 8 })
+            {
+                // As the roster wizard writes them: the crew name (none), the shift and the roster name, a line each.
+                var roster = new Roster { RosterName = "Week", EmployeeID = employee.ID, RosterDate = DateTime.Today.AddDays(day), StartTime = DateTime.Today.AddDays(day), EndTime = DateTime.Today.AddDays(day), Subject = " \nDAY \nWeek " + day };
+                Assert.True(Rosters.Save(ref roster));
+            }
+            int row;
+
+            using (var form = new ManageRosters())
+            {
+                form.Show();
+                Application.DoEvents();
+                DataGridView slots = Slots(form, employee.AKA, out row);
+                Assert.Equal(" \nDAY \nWeek 0", slots[1, row].Value);
+                // Taller than its three lines, which leaves room for the cell's borders.
+                Assert.True(slots.Rows[row].Height > TextRenderer.MeasureText(" \nDAY \nWeek 0", slots.Font).Height, "row height " + slots.Rows[row].Height);
+                HScrollBar dates = All(form).OfType<SchedulerControl>().Single().Controls.OfType<HScrollBar>().Single();
+                dates.Value += dates.LargeChange;
+                Assert.Equal(" \nDAY \nWeek 8", Slots(form, employee.AKA, out row)[2, row].Value);
+            }
+        }
+
+        [Fact]
+        public void AssetAndProjectSchedulesShowTheEditorsBookingsAndTakeNoEntry()
+        {
+            string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
+            DateTime tomorrow = DateTime.Today.AddDays(1);
+            var rig = new Equipment { PlantID = "R" + tag, Descrip = "Drill rig", Active = true };
+            Assert.True(Equipments.Save(ref rig));
+            // As the task editor writes it: its details, no job number.
+            var task = new Task { Details = "Service " + tag, EquipID = rig.ID, StartDateTime = tomorrow.AddHours(8), EndDateTime = tomorrow.AddHours(12) };
+            Assert.True(Tasks.Save(ref task));
+            var project = new Project { ProjectNum = "P" + tag, Description = "Bridge works" };
+            Assert.True(Projects.Save(ref project));
+            // As the project editor's Schedule writes it: keyed to the project.
+            var booking = new ProjectBooking { ResourceID = project.ID, JobID = project.ID, Subject = project.ProjectNum, StartTime = tomorrow, EndTime = tomorrow.AddHours(12), AllDay = true };
+            Assert.True(ProjectBookings.Save(ref booking));
+
+            foreach (var (form, lane) in new (Form, string)[] { (new AssetScheduler(), rig.PlantID), (new ProjectScheduler(), project.ProjectNum) })
+                using (form)
+                {
+                    form.Show();
+                    Application.DoEvents();
+                    int row;
+                    DataGridView slots = Slots(form, lane, out row);
+                    Assert.Equal(lane == rig.PlantID ? task.Details : project.ProjectNum, slots[2, row].Value);
+                    bool offered = false;
+                    var timer = new Timer { Interval = 200 };
+                    timer.Tick += (s, e) => { foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Text == "Appointment" && f.Visible).ToList()) { offered = true; f.Close(); } };
+                    timer.Start();
+                    // A double click on the booking or on an empty slot.
+                    foreach (int slot in new[] { 2, 4 })
+                        typeof(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance | BindingFlags.NonPublic)
+                            .Invoke(slots, new object[] { new DataGridViewCellEventArgs(slot, row) });
+                    timer.Dispose();
+                    Assert.False(offered, form.Text + " offered to enter or change a booking");
+                }
         }
     }
 }
