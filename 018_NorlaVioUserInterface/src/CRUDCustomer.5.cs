@@ -9,8 +9,8 @@ namespace NorlaVio.UserInterface
     public partial class CRUDCustomer : DevExpress.XtraEditors.XtraForm
     {
         /// <summary>
-        /// Loads the customer and the lookup lists of its detail fields; the tab lists load when
-        /// their tab is chosen.
+        /// Loads the customer and the lookup lists of its detail fields and the shown tab's list; the
+        /// other tab lists load when their tab is chosen.
         /// </summary>
         private void RefreshData()
         {
@@ -34,8 +34,9 @@ namespace NorlaVio.UserInterface
             this.bsPayTypes.DataSource = payTypes;
             this.bsSiteCondition.DataSource = siteConditions;
 
-            // The tab lists are read again when their tab is next shown.
+            // The shown tab's list is read again now, the others when their tab is next shown.
             boolAssets = boolJobs = boolProjects = boolInvoices = boolCOs = boolPhoneCalls = boolContacts = boolDocs = boolOpportunities = false;
+            xTabCustomers_SelectedPageChanged(xTabCustomers, new DevExpress.XtraTab.TabPageChangedEventArgs(null, xTabCustomers.SelectedTabPage));
         }
 
         private void BindDataToControls()

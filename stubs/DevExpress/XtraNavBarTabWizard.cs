@@ -136,7 +136,7 @@ namespace DevExpress.XtraTab
 {
     public class TabPageChangedEventArgs : EventArgs
     {
-        internal TabPageChangedEventArgs(XtraTabPage page) { Page = page; }
+        public TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { Page = page; }
         public XtraTabPage Page { get; }
     }
     public delegate void TabPageChangedEventHandler(object sender, TabPageChangedEventArgs e);
@@ -209,7 +209,7 @@ namespace DevExpress.XtraTab
             if (now == prev) return;
             var was = prev;
             prev = now;
-            SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(now));
+            SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(was, now));
         }
     }
 }

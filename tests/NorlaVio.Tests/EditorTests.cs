@@ -364,6 +364,46 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void ContactAndOpportunitySavedFromTheCustomerShowInTheShownTab()
+        {
+            Customer customer = new Customer { MainName = "Customer " + Guid.NewGuid().ToString("N").Substring(0, 6) };
+            Customers.Save(ref customer);
+            var timer = new Timer { Interval = 100 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (CRUDContact d in Application.OpenForms.OfType<CRUDContact>().Where(f => f.Visible).ToList())
+                {
+                    Screens.Find<TextEdit>(d, "edtAKA").EditValue = "Jane Doe";
+                    d.SaveRecord();
+                    d.Close();
+                }
+                foreach (CRUDOpportunity d in Application.OpenForms.OfType<CRUDOpportunity>().Where(f => f.Visible).ToList())
+                {
+                    Screens.Find<TextEdit>(d, "txtOpportunityType").EditValue = "Pump upgrade";
+                    Screens.Find<LookUpEdit>(d, "xcbCustomers").EditValue = customer.ID;
+                    Screens.Field<BarItem>(d, "btnSave").PerformClick();
+                }
+            };
+            timer.Start();
+            using (CRUDCustomer editor = new CRUDCustomer(customer.ID))
+            {
+                editor.Show();
+                var tabs = Screens.Field<DevExpress.XtraTab.XtraTabControl>(editor, "xTabCustomers");
+                tabs.SelectedTabPage = Screens.Field<DevExpress.XtraTab.XtraTabPage>(editor, "xtabContacts");
+                Screens.Field<BarItem>(editor, "btnAddContact").PerformClick();
+                Assert.Equal("Jane Doe", ((Contact)Assert.Single(Screens.Field<BindingSource>(editor, "bsContacts").List)).AKA);
+
+                // A double-click on the empty opportunity grid opens a new opportunity.
+                tabs.SelectedTabPage = Screens.Field<DevExpress.XtraTab.XtraTabPage>(editor, "xtabOpportunities");
+                DataGridView rows = Screens.All(Screens.Field<GridControl>(editor, "xdgOpportunities")).OfType<DataGridView>().Single();
+                typeof(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(rows, new object[] { EventArgs.Empty });
+                Assert.Equal("Pump upgrade", ((Opportunity)Assert.Single(Screens.Field<BindingSource>(editor, "bsOpportunities").List)).OpportunityType);
+            }
+            timer.Stop();
+            timer.Dispose();
+        }
+
+        [Fact]
         public void ProcessJobPartsRaisesOneOrderPerSupplierForTheJob()
         {
             Supplier first = new Supplier { SupplierName = "First", Active = true };
