@@ -438,6 +438,10 @@ skip:
         End Try
         ABC.MenuPostClickEvent((sender.Text))
     End Sub
+    ' The picture of one page of a form of several pages, as SaveAsPicture names it: its number before the extension.
+    Friend Shared Function PagePictureFile(ByVal sFilename As String, ByVal sExt As String, ByVal iPage As Integer) As String
+        Return Replace(sFilename, "." & sExt, "(" & iPage & ")." & sExt, , , CompareMethod.Text)
+    End Function
     Friend Sub SaveAsPicture(ByVal sFilename As String)
         Try
             Dim sFile As String
@@ -467,7 +471,7 @@ skip:
                     ' Each page gets its number before the extension. For example, "scan.jpg" with
                     ' 3 pages is saved as scan(1).jpg, scan(2).jpg and scan(3).jpg. The match on
                     ' the extension ignores case.
-                    sFile = Replace(sFilename, "." & sExt, "(" & II & ")." & sExt, , , CompareMethod.Text)
+                    sFile = PagePictureFile(sFilename, sExt, II)
                     MYfrmxml.LoadFromStructure(gr, sFile)
                 Next II
                 ' The page shown before saving is restored, because the loop leaves the last page

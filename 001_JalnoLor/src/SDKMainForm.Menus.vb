@@ -144,7 +144,7 @@ Partial Public Class SDKMainForm
         If sExtension = ".pdf" Then MYfrmxml.MakePDF(sFile, 0, Nothing) Else SaveAsPicture(sFile)
         ' SaveAsPicture writes a form of several pages as one picture per page: Form(1).jpg, Form(2).jpg ...
         Dim aFiles() As String = {sFile}
-        If sExtension = ".jpg" AndAlso MYfrmxml.Pages > 1 Then aFiles = Enumerable.Range(1, MYfrmxml.Pages).Select(Function(i) Replace(sFile, ".jpg", "(" & i & ").jpg", , , CompareMethod.Text)).ToArray()
+        If sExtension = ".jpg" AndAlso MYfrmxml.Pages > 1 Then aFiles = Enumerable.Range(1, MYfrmxml.Pages).Select(Function(i) PagePictureFile(sFile, "jpg", i)).ToArray()
         SendFileThroughOutlook("", "", DocumentName(), aFiles)
     End Sub
 
