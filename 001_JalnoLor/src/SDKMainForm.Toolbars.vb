@@ -58,7 +58,7 @@ Partial Public Class SDKMainForm
                 SaveTheForm(MYfrmxml)
             Case "SaveClear"
                 SaveTheForm(MYfrmxml)
-                MYfrmxml.ClearForm(True)
+                If Not MYfrmxml.bDirty Then MYfrmxml.ClearForm(True)
             Case "ClearForm"
                 MYfrmxml.ClearForm(True)
             Case "HiLighter"

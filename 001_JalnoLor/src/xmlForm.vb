@@ -2074,6 +2074,8 @@ Partial Public Class xmlForm
             Select Case MsgBox("Save the changes to " & Me.Text & "?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Close")
                 Case MsgBoxResult.Yes
                     MyMDIForm.SaveTheForm(Me)
+                    ' A refused or cancelled save leaves the document dirty: it stays open with its input.
+                    If bDirty Then e.Cancel = True : Exit Sub
                 Case MsgBoxResult.Cancel
                     e.Cancel = True
                     Exit Sub

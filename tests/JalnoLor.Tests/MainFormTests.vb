@@ -35,7 +35,7 @@ Public Class MainFormTests
     End Sub
 
     ''' <summary>A toolbar button click as the toolbar raises it.</summary>
-    Private Shared Sub ClickButton(ByVal tb As ToolBar, ByVal btn As ToolBarButton)
+    Friend Shared Sub ClickButton(ByVal tb As ToolBar, ByVal btn As ToolBarButton)
         GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tb, New Object() {New ToolBarButtonClickEventArgs(btn)})
     End Sub
 

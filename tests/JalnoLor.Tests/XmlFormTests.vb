@@ -188,6 +188,63 @@ Public Class XmlFormTests
         Assert.Equal(0, sdk.Valid)
     End Sub
 
+    ''' <summary>A saved scripted document whose required field is then emptied and another field typed in.</summary>
+    Private Function RefusedDocument(ByVal sDoc As String) As String
+        sdk.MDIFormVisible = True
+        sdk.LoadForm(Template("valid", Script), "doc")
+        sdk.SetElementValue("Signer", "Dr Who")
+        SaveAsInTheDialog(sDoc)
+        sdk.SetElementValue("Signer", "")
+        sdk.SetElementValue("Name", "typed")
+        Return File.ReadAllText(sDoc)
+    End Function
+
+    ''' <summary>Closes the document and answers Yes to "Save the changes?".</summary>
+    Private Sub CloseAnsweringYes(ByVal doc As xmlForm)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Dim box As System.Windows.Forms.Form = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Last(Function(f) f.Modal)
+                               box.Controls.OfType(Of System.Windows.Forms.Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
+                           End Sub
+        t.Start()
+        doc.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ClosingPromptYesKeepsARefusedDocumentOpenAndClosesAValidOne()
+        Dim sDoc As String = Path.Combine(dir, "valid 1.ActInk")
+        Dim sSaved As String = RefusedDocument(sDoc)
+        Dim doc As xmlForm = sdk.MainForm.MYfrmxml
+
+        CloseAnsweringYes(doc)
+        Assert.False(doc.IsDisposed)
+        Assert.Equal("typed", sdk.ES("Name"))
+        Assert.Equal(sSaved, File.ReadAllText(sDoc))
+
+        sdk.SetElementValue("Signer", "Dr Jones")
+        CloseAnsweringYes(doc)
+        Assert.True(doc.IsDisposed)
+        Assert.Contains("Dr Jones", File.ReadAllText(sDoc))
+    End Sub
+
+    <Fact>
+    Public Sub SaveAndClearKeepsTheInputOfARefusedDocument()
+        Dim sDoc As String = Path.Combine(dir, "valid 1.ActInk")
+        Dim sSaved As String = RefusedDocument(sDoc)
+        Dim tb As System.Windows.Forms.ToolBar = sdk.MainForm.ToolBar1
+        Dim btn As System.Windows.Forms.ToolBarButton = tb.Buttons.Cast(Of System.Windows.Forms.ToolBarButton).First(Function(b) b.Tag & "" = "SaveClear")
+
+        MainFormTests.ClickButton(tb, btn)
+        Assert.Equal("typed", sdk.ES("Name"))
+        Assert.Equal(sSaved, File.ReadAllText(sDoc))
+
+        sdk.SetElementValue("Signer", "Dr Jones")
+        MainFormTests.ClickButton(tb, btn)
+        Assert.Equal("", sdk.ES("Name"))
+        Assert.Contains("Dr Jones", File.ReadAllText(sDoc))
+    End Sub
+
     <Fact>
     Public Sub InkOnThePageIsKeptInTheDocument()
         sdk.LoadForm(Template("ink"), "doc")
