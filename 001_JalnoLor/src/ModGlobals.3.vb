@@ -232,9 +232,9 @@ Partial Module ModGlobals
     ''' The value of the field FileNameSeedIndex of the current form, which names a new document
     ''' ("" when the form names none).
     ''' </summary>
-    Public Function GetFileNameSeed(ByVal iIndex As Integer) As String
-        If iIndex < 0 OrElse frmxml Is Nothing Then Return ""
-        Dim sSeed As String = frmxml.ES(iIndex) & ""
+    Public Function GetFileNameSeed(ByVal sIndex As String) As String
+        If Len(sIndex) = 0 OrElse Val(sIndex) < 0 OrElse frmxml Is Nothing Then Return ""
+        Dim sSeed As String = frmxml.ES(CInt(sIndex)) & ""
         For Each c As Char In Path.GetInvalidFileNameChars()
             sSeed = sSeed.Replace(c, "")
         Next

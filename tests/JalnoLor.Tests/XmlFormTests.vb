@@ -140,15 +140,33 @@ Public Class XmlFormTests
 
     ''' <summary>Save As through the main window's file dialog, answered with sFile.</summary>
     Private Sub SaveAsInTheDialog(ByVal sFile As String)
+        WhenADialogOpens(Sub(dlg)
+                             dlg.ActiveControl.Text = sFile
+                             dlg.Controls.OfType(Of System.Windows.Forms.Button).First(Function(b) b.Text = "Save").PerformClick()
+                         End Sub)
+        sdk.SaveAs()
+    End Sub
+
+    ''' <summary>Hands the modal window that the next step opens to answer.</summary>
+    Private Shared Sub WhenADialogOpens(ByVal answer As Action(Of System.Windows.Forms.Form))
         Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                t.Stop()
-                               Dim dlg As System.Windows.Forms.Form = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Last(Function(f) f.Modal)
-                               dlg.ActiveControl.Text = sFile
-                               dlg.Controls.OfType(Of System.Windows.Forms.Button).First(Function(b) b.Text = "Save").PerformClick()
+                               answer(System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Last(Function(f) f.Modal))
                            End Sub
         t.Start()
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsOffersATemplateWithoutSeedsUnderItsOwnNameAsADocument()
+        sdk.LoadForm(Template("seedless"), "doc")
+        Dim sOffered As String = ""
+        WhenADialogOpens(Sub(dlg)
+                             sOffered = dlg.ActiveControl.Text
+                             dlg.DialogResult = System.Windows.Forms.DialogResult.Cancel
+                         End Sub)
         sdk.SaveAs()
+        Assert.Equal("seedless.ActInk", Path.GetFileName(sOffered))
     End Sub
 
     <Fact>
@@ -200,14 +218,8 @@ Public Class XmlFormTests
     End Function
 
     ''' <summary>Closes the document and answers Yes to "Save the changes?".</summary>
-    Private Sub CloseAnsweringYes(ByVal doc As xmlForm)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
-                               Dim box As System.Windows.Forms.Form = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Last(Function(f) f.Modal)
-                               box.Controls.OfType(Of System.Windows.Forms.Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
-                           End Sub
-        t.Start()
+    Private Shared Sub CloseAnsweringYes(ByVal doc As xmlForm)
+        WhenADialogOpens(Sub(box) box.Controls.OfType(Of System.Windows.Forms.Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick())
         doc.Close()
     End Sub
 
