@@ -12,6 +12,7 @@ using NorlaVio.BusinessEntities.Constants;
 using NorlaVio.BusinessLogicLayer;
 using NorlaVio.UserInterface;
 using Xunit;
+using static NorlaVio.Tests.Screens;
 
 namespace NorlaVio.Tests
 {
@@ -29,15 +30,6 @@ namespace NorlaVio.Tests
             Database.Start();
             GlobalVars.gcEffectivePermissions = Permissions.Administrator;
             GlobalVars.gintSecurityLevel = 5;
-        }
-
-        private static IEnumerable<Control> All(Control parent)
-        {
-            foreach (Control c in parent.Controls)
-            {
-                yield return c;
-                foreach (Control child in All(c)) yield return child;
-            }
         }
 
         /// <summary>The slot grid of the form's scheduler and the row of the resource (person, asset, project).</summary>
