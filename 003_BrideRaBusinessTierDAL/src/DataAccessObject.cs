@@ -71,7 +71,7 @@ namespace BrideRa.BusinessTier.DAL
 
 				// Only an exact Bitmap type matches this check. Other Image subclasses pass
 				// through unconverted.
-				if (value.GetType() == typeof(Bitmap))
+				if (value != null && value.GetType() == typeof(Bitmap))
 				{
 					value = imageToByteArray((Image)(value));
 				}
@@ -86,10 +86,10 @@ namespace BrideRa.BusinessTier.DAL
                 parameter.Value = value;
             }
 
-			// The SqlDbType member is cast to DbType by its number, and the two enums do not share
-			// numbering. For example, the member numbered 0 in SqlDbType is BigInt, but 0 in
-			// DbType is AnsiString.
-			parameter.DbType = (DbType)databaseType;
+			// The SqlDbType member is mapped to its matching DbType through a SqlParameter, since the
+			// two enums do not share numbering. For example, the member numbered 0 in SqlDbType is
+			// BigInt, but 0 in DbType is AnsiString.
+			parameter.DbType = new SqlParameter { SqlDbType = databaseType }.DbType;
 			
 			command.Parameters.Add(parameter);
 		}
