@@ -187,7 +187,7 @@ namespace BrideRa.PresentationLayer.UserInterface
 			// get owned form names
 			foreach (Form frm in this.OwnedForms)
 			{
-				mail.Body = string.Format("{1}{2}{1}{1}", mail.Body, Environment.NewLine, frm.Name);
+				mail.Body = string.Format("{0}{2}{1}{1}", mail.Body, Environment.NewLine, frm.Name);
 			}
 			mail.Body = string.Format("{0}COMMENTS{1}{2}{1}{1}", mail.Body, Environment.NewLine, txtComments.Text.Trim());
 			mail.Body = string.Format("{0}SOURCE{1}{2}{1}{1}", mail.Body, Environment.NewLine, ex.Exception.Source);
