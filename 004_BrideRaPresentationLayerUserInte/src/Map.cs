@@ -33,12 +33,13 @@ namespace BrideRa.PresentationLayer.UserInterface
 			webBrowser.Navigate(urlAddress);
 		}
 		/// <summary>
-		/// Called through a Map reference, this disposes only the browser; through a Form reference
-		/// the base Dispose runs instead.
+		/// Called through a Map reference, this disposes the browser and then the form itself; through
+		/// a Form reference the base Dispose runs instead.
 		/// </summary>
 		public virtual void Dispose() 
 		{
 			webBrowser.Dispose();
+			base.Dispose();
 		}
 
 		/// <summary>
