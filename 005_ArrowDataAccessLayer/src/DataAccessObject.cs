@@ -24,7 +24,7 @@ namespace Arrow.DataAccessLayer
                 // default DateTime reaches the database as NULL rather than year 1.
                 if (value.GetType() == typeof(System.DateTime))
                 {
-                    if (DateTime.Parse(value.ToString()) <= DateTime.Parse("1/01/1990 12:00:00 AM"))
+                    if ((DateTime)value <= new DateTime(1990, 1, 1, 0, 0, 0))
                     {
                         value = null;
                     }
@@ -61,7 +61,7 @@ namespace Arrow.DataAccessLayer
 
                 if (value.GetType() == typeof(System.DateTime))
                 {
-                    if (DateTime.Parse(value.ToString()) <= DateTime.Parse("1/01/1990 12:00:00 AM"))
+                    if ((DateTime)value <= new DateTime(1990, 1, 1, 0, 0, 0))
                     {
                         value = null;
                     }
