@@ -562,7 +562,12 @@ namespace NorlaVio
 
         private void muPermissions_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            // Permission editing opens here with no permission check of its own.
+            // Permission editing uses the same gate as the Preferences form.
+            if (!Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.ManageSetup) && GlobalVars.gintSecurityLevel <= 3)
+            {
+                MessageBox.Show("You do not have permission to use this module", "Small problem");
+                return;
+            }
             using (UserInterface.CRUDPermissions frm = new UserInterface.CRUDPermissions())
             {
                 frm.ShowDialog();
@@ -900,11 +905,16 @@ namespace NorlaVio
         }
 
         /// <summary>
-        /// This opens certifications modally without the ViewSafety gate used by
+        /// This opens certifications modally, behind the same ViewSafety gate used by
         /// ViewCertifications.
         /// </summary>
         private void btnCertifications_ItemClick_1(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
+            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.ViewSafety) == false && GlobalVars.gintSecurityLevel <= 3)
+            {
+                MessageBox.Show("You do not have authority to access this information", "Small Problem");
+                return;
+            }
             using (UserInterface.BrowseCertifications frm = new UserInterface.BrowseCertifications())
             {
                 frm.ShowDialog();
