@@ -146,9 +146,12 @@ namespace NorlaVio.BusinessLogicLayer
 		    object ret = null;
 		    
 		    // GetField always reads the record with ID 1, whatever the caller wants, so its
-		    // results only make sense when that record exists. The switch dereferences it without
-		    // a null check.
+		    // results only make sense when that record exists. When it is missing, null is returned.
 		    NorlaVio.BusinessEntities.CorrectiveActionType correctiveactiontype = FindByID(1);  //need to provde one ID to load this object
+		    if (correctiveactiontype == null)
+		    {
+		        return ret;
+		    }
 		    
 		    // Only ID, ActionCode and Description are handled. Any other field of the enum falls
 		    // through and the method returns null.
