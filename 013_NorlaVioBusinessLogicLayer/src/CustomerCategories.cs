@@ -143,9 +143,13 @@ namespace NorlaVio.BusinessLogicLayer
 		{
 		    object ret = null;
 		    
-		    // GetField always loads the record with ID 1, whatever the caller needs. The switch
-		    // below dereferences it without a null check, so that record has to exist.
+		    // GetField always loads the record with ID 1, whatever the caller needs. When that
+		    // record does not exist, the result is null.
 		    NorlaVio.BusinessEntities.CustomerCategory customercategory = FindByID(1);  //need to provde one ID to load this object
+		    if (customercategory == null)
+		    {
+		        return ret;
+		    }
 		    
 		    // Only ID, Description and CustomerType are handled. Any other enum value leaves the
 		    // result null.
