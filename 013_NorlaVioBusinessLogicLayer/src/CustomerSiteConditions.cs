@@ -142,9 +142,13 @@ namespace NorlaVio.BusinessLogicLayer
 		{
 		    object ret = null;
 		    
-		    // GetField always reads the record with ID 1. The switch dereferences it directly, so
-		    // it needs that record to exist.
+		    // GetField always reads the record with ID 1 and returns null if that record does
+		    // not exist.
 		    NorlaVio.BusinessEntities.CustomerSiteCondition customersitecondition = FindByID(1);  //need to provde one ID to load this object
+		    if (customersitecondition == null)
+		    {
+		        return ret;
+		    }
 		    
 		    // Only ID and Description are mapped. Any other enum value returns null.
 		    switch (fieldName)
