@@ -196,6 +196,10 @@ namespace NorlaVio.BusinessLogicLayer
 
             // Get the object associated with the field passed in
             NorlaVio.BusinessEntities.DamageType record = NorlaVio.BusinessLogicLayer.DamageTypes.FindByID(1);
+            if(record == null)
+            {
+                return returnValue;
+            }
 
             // Return the appropriate field
             switch(fieldName)
@@ -204,7 +208,7 @@ namespace NorlaVio.BusinessLogicLayer
                 // Boxed to object; callers must cast.
                 case NorlaVio.BusinessEntities.Constants.DamageTypeFields.ID:
       
-                    // Reads from row ID 1 with no null check; throws if that row is missing.
+                    // Reads from row ID 1; gives null if that row is missing.
                     returnValue = record.ID;
                     break;
       
