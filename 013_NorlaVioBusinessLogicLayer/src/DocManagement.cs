@@ -371,9 +371,13 @@ namespace NorlaVio.BusinessLogicLayer
 
             DM = new NorlaVio.BusinessEntities.DocManagement();
 
-            // DateIn is set only when Dateby converts to 2 through 7. The values "24" or a
-            // four-digit year leave it unset. A non-numeric Dateby makes Convert.ToInt32 throw.
-            if (Convert.ToInt32(Dateby) > 1 & Convert.ToInt32(Dateby) < 8)
+            // In the fallback, DateIn is the creation date. Otherwise it is set only when Dateby
+            // converts to 2 through 7; the value "24" leaves it unset.
+            if (Dateby.Length == 4)
+            {
+                    DM.DateIn = fi.CreationTime.Date;
+            }
+            else if (Convert.ToInt32(Dateby) > 1 & Convert.ToInt32(Dateby) < 8)
             {
                     // The text is built as day/month/year, so Convert.ToDateTime reads it
                     // according to the current culture.
@@ -404,17 +408,20 @@ namespace NorlaVio.BusinessLogicLayer
             // project 123.
             if ((indexPos != -1) && (indexPos2 != -1))
             {
-                Project project;
+                Project project = null;
+                int projectNo;
                 if (indexPos2 < indexPos)
                 {
-                    // A prefix that is not numeric throws a FormatException, and nothing is saved.
-                    project = Projects.FindByID(Convert.ToInt32(fi.Name.Substring(0, indexPos2)));
+                    // A prefix that is not numeric leaves the project unset.
+                    if (int.TryParse(fi.Name.Substring(0, indexPos2), out projectNo))
+                        project = Projects.FindByID(projectNo);
                 }
                 else
                 {
-                    project = Projects.FindByID(Convert.ToInt32(fi.Name.Substring(0, indexPos)));
+                    if (int.TryParse(fi.Name.Substring(0, indexPos), out projectNo))
+                        project = Projects.FindByID(projectNo);
                 }
-                DM.ProjectID = project.ID;
+                DM.ProjectID = project != null ? project.ID : 0;
             }
             else
             {
