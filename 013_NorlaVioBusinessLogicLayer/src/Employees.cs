@@ -175,7 +175,7 @@ namespace NorlaVio.BusinessLogicLayer
         /// <returns></returns>
         public static bool Authorise(NorlaVio.BusinessEntities.Employee user, NorlaVio.BusinessEntities.Constants.Permissions requiredPermission)
         {
-            return Authorise(user.Permissions, requiredPermission);
+            return Authorise(Roles.FindByID(user.RoleID) == null ? user.Permissions : FindEffectivePermissions(user), requiredPermission);
         }
 
         /// <summary>
