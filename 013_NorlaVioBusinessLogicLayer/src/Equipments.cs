@@ -445,6 +445,11 @@ namespace NorlaVio.BusinessLogicLayer
                             Jobs.Save(ref newJob);
                             Utils.UpdateAudit("Save Job: " + newJob.ID, GlobalVars.gintUserID);
 
+                            // Link the service record to the job raised for it.
+                            EquipmentService linkedService = myService;
+                            linkedService.JobID = newJob.ID;
+                            EquipmentServices.Save(ref linkedService);
+
                             // see if we need to add Parts
                             if (myService.PartsRequired)
                             {
@@ -539,11 +544,11 @@ namespace NorlaVio.BusinessLogicLayer
                         {
                             sCycle = equip.MaintIntervalHours;
                             decSched = equip.CurrentHours;
-                            // Rounds to the nearest whole multiple of the interval, not up.
+                            // Rounds up to the next whole multiple of the interval.
                             // Example: 1180 h with interval 250 gives 4.72, so 5, so 1250. Adding
                             // a flag of 50 gives 1230, which is below 1250, so false. At 1120 h it
-                            // rounds down to 1000, and 1170 >= 1000 gives true.
-                            decNext = Math.Round(decSched / sCycle);
+                            // also rounds up to 1250, and 1170 < 1250 gives false.
+                            decNext = Math.Ceiling(decSched / sCycle);
                             decNotif = decSched + theEquipmentType.HourNotifFlag;
                             decNext *= sCycle;
 
@@ -562,7 +567,7 @@ namespace NorlaVio.BusinessLogicLayer
                             decSched = equip.CurrentKilometres;
                             // Same rounding as hours, applied to kilometres and the type's
                             // kilometre flag.
-                            decNext = Math.Round(decSched / sCycle);
+                            decNext = Math.Ceiling(decSched / sCycle);
                             decNotif = decSched + theEquipmentType.KilometreNotifFlag;
                             decNext *= sCycle;
 
@@ -624,9 +629,9 @@ namespace NorlaVio.BusinessLogicLayer
                 decimal decTotalKlms = decKlm2 - decKlm1;
                 int nDays = 0;
 
-                // First date minus last date. Work continues only when this is at least one whole
+                // Last date minus first date. Work continues only when this is at least one whole
                 // day positive.
-                TimeSpan span = myPreStarts[0].PreStartDate - myPreStarts[nCount - 1].PreStartDate;
+                TimeSpan span = myPreStarts[nCount - 1].PreStartDate - myPreStarts[0].PreStartDate;
                 nTotalDays = span.Days;
                 if (nTotalDays > 0)
                 {
@@ -640,10 +645,9 @@ namespace NorlaVio.BusinessLogicLayer
                             {
                                 decHrsCycle = (decimal)decTotalHrs / nTotalDays;
                                 nDays = (asset.LastServiced - DateTime.Today).Days;
-                                // Convert.ToInt32 rounds to nearest, with halves going to even.
-                                // Example: 2.5 per day gives 2. nDays is negative when
-                                // LastServiced is in the past.
-                                asset.ServiceDate = asset.LastServiced.AddDays(Convert.ToInt32(decHrsCycle) * nDays);
+                                // The interval divided by the daily rate gives the days from the
+                                // last service to the next.
+                                asset.ServiceDate = asset.LastServiced.AddDays(Convert.ToDouble(asset.MaintIntervalHours / decHrsCycle));
                             }
                         }
                         if (decTotalKlms > 0)
@@ -654,7 +658,7 @@ namespace NorlaVio.BusinessLogicLayer
                                 nDays = (asset.LastServiced - DateTime.Today).Days;
                                 // When both meters rose, the kilometre result replaces the hours
                                 // result.
-                                asset.ServiceDate = asset.LastServiced.AddDays(Convert.ToInt32(decKlmsCycle) * nDays);
+                                asset.ServiceDate = asset.LastServiced.AddDays(Convert.ToDouble(asset.MaintIntervalKilometres / decKlmsCycle));
                             }
                         }
 
