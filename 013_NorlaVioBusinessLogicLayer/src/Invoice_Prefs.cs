@@ -82,24 +82,31 @@ namespace NorlaVio.BusinessLogicLayer
 		#endregion
 
 
+        private static readonly object invoiceNumLock = new object();
+
         /// <summary>
         /// Get the next number to use for an invoice number
         /// </summary>
         public static string GetNextInvoiceNum()
         {
-            // Preferences live in the row with ID 1; if that row is missing, p is null and the
-            // next line throws.
-            Invoice_Pref p = Invoice_Prefs.FindByID(1);
-            // A stored value of 41 gives 42 below, which is both saved and returned.
-            int nNum = Convert.ToInt32(p.LastInvoiceNum);
-            nNum++;
-            p.LastInvoiceNum = nNum;
+            lock (invoiceNumLock)
+            {
+                // Preferences live in the row with ID 1; if that row is missing, p is null and the
+                // next line throws.
+                Invoice_Pref p = Invoice_Prefs.FindByID(1);
+                // A stored value of 41 gives 42 below, which is both saved and returned.
+                int nNum = Convert.ToInt32(p.LastInvoiceNum);
+                nNum++;
+                p.LastInvoiceNum = nNum;
 
-            // The read, increment and save are separate steps with no lock, so two callers running
-            // at once can get the same number. The result of Save is ignored, so the number is
-            // returned even when the save fails.
-            Invoice_Prefs.Save(ref p);
-            return nNum.ToString();
+                // The read, increment and save run under one lock, so two callers in this process
+                // cannot get the same number. The number is returned only when the save succeeds.
+                if (!Invoice_Prefs.Save(ref p))
+                {
+                    throw new InvalidOperationException("The next invoice number could not be saved.");
+                }
+                return nNum.ToString();
+            }
         }
 
 
