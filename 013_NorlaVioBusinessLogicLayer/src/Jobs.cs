@@ -106,11 +106,12 @@ namespace NorlaVio.BusinessLogicLayer
                 foreach (SupplierInvoice si in colSI)
                 {
                     List<SupplierInvoiceItem> colSII = SupplierInvoiceItems.FindBy(SupplierInvoiceItemFields.InvoiceID, si.ID);
-                    // The tally is rebuilt for each supplier invoice, with one row per invoice
-                    // item plus one spare row. Column 0 holds the stock item ID and column 1 holds
-                    // the quantity delivered.
-                    arrPartsTally = new decimal[colSII.Count + 1, 2];
-                    intPartsArrayCounter = 0;
+                    // The tally is grown for each supplier invoice, keeping earlier rows and adding
+                    // one row per invoice item plus one spare row. Column 0 holds the stock item ID
+                    // and column 1 holds the quantity delivered.
+                    decimal[,] arrPrevTally = arrPartsTally;
+                    arrPartsTally = new decimal[intPartsArrayCounter + colSII.Count + 1, 2];
+                    Array.Copy(arrPrevTally, arrPartsTally, intPartsArrayCounter * 2);
                     foreach (SupplierInvoiceItem sii in colSII)
                     {
                         StockItem stockitem = StockItems.FindByID(sii.StockItemID);
