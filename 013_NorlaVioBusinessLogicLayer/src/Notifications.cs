@@ -226,9 +226,11 @@ namespace NorlaVio.BusinessLogicLayer
 
             System.Net.Mail.MailMessage SingleMailMessage = new System.Net.Mail.MailMessage();
             System.Net.Mail.MailAddress from = new System.Net.Mail.MailAddress(senderALias, "NorlaVio");
-            // The whole address string is added as one To address, so a list containing ';' will
-            // fail to parse here before the split below is reached.
-            SingleMailMessage.To.Add(new System.Net.Mail.MailAddress(email.NotificationAddress));
+            // A single address is added as the To address; a list containing ';' goes to Bcc below.
+            if (!email.NotificationAddress.Contains(";"))
+            {
+                SingleMailMessage.To.Add(new System.Net.Mail.MailAddress(email.NotificationAddress));
+            }
             if (email.NotificationAddress.Contains(";"))
             {
                 SingleMailMessage.From = from;
