@@ -66,25 +66,31 @@ namespace NorlaVio.BusinessLogicLayer
             return NorlaVio.DataAccessLayer.Operations_Prefs.Delete(operations_pref);
         }
 
+        private static readonly object numLock = new object();
+
         /// <summary>
         /// Increments the stored last timesheet number, records the time and saves it. The read and
-        /// the save are separate steps, so two concurrent callers can get the same number.
+        /// the save run under a lock, so callers in this process get distinct numbers.
         /// </summary>
         public static string GetNextTimesheetNum()
         {
-            NorlaVio.BusinessEntities.Operations_Prefs operprefs = Operations_Prefs.FindByID(1);
-            // The stored value must be numeric text; Convert.ToInt32 returns 0 for null, so the
-            // first number issued is then 1. Non-numeric text throws FormatException, and
-            // int.MaxValue overflows on the add.
-            int nextNum = Convert.ToInt32(operprefs.LastTimesheetNum);
-            nextNum += 1;
-            operprefs.LastTimesheetNum = nextNum.ToString();
-            operprefs.LastTimesheetDate = DateTime.Now;
-            // The save result is not checked; the number is returned even if it was not persisted.
-            Operations_Prefs.Save(ref operprefs);
+            lock (numLock)
+            {
+                NorlaVio.BusinessEntities.Operations_Prefs operprefs = Operations_Prefs.FindByID(1);
+                // The stored value must be numeric text; Convert.ToInt32 returns 0 for null, so the
+                // first number issued is then 1. Non-numeric text throws FormatException, and
+                // int.MaxValue overflows on the add.
+                int nextNum = Convert.ToInt32(operprefs.LastTimesheetNum);
+                nextNum += 1;
+                operprefs.LastTimesheetNum = nextNum.ToString();
+                operprefs.LastTimesheetDate = DateTime.Now;
+                // A failed save throws, so no number is returned unless it was persisted.
+                if (!Operations_Prefs.Save(ref operprefs))
+                    throw new InvalidOperationException("The timesheet number could not be saved.");
 
-            // The prefix is not applied; callers add TimesheetPrefix themselves if needed.
-            return nextNum.ToString();
+                // The prefix is not applied; callers add TimesheetPrefix themselves if needed.
+                return nextNum.ToString();
+            }
         }
 
         /// <summary>
@@ -93,14 +99,18 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static string GetNextPrestartNum()
         {
-            NorlaVio.BusinessEntities.Operations_Prefs operprefs = Operations_Prefs.FindByID(1);
-            int nextNum = Convert.ToInt32(operprefs.LastPrestartNum);
-            nextNum += 1;
-            operprefs.LastPrestartNum = nextNum.ToString();
-            operprefs.LastPrestartDate = DateTime.Now;
-            Operations_Prefs.Save(ref operprefs);
+            lock (numLock)
+            {
+                NorlaVio.BusinessEntities.Operations_Prefs operprefs = Operations_Prefs.FindByID(1);
+                int nextNum = Convert.ToInt32(operprefs.LastPrestartNum);
+                nextNum += 1;
+                operprefs.LastPrestartNum = nextNum.ToString();
+                operprefs.LastPrestartDate = DateTime.Now;
+                if (!Operations_Prefs.Save(ref operprefs))
+                    throw new InvalidOperationException("The prestart number could not be saved.");
 
-            return nextNum.ToString();
+                return nextNum.ToString();
+            }
         }
 
         /// <summary>
