@@ -180,6 +180,7 @@ namespace NorlaVio.BusinessLogicLayer
                                     {
                                         #region Construct formula string
                                         strFormula = String.Empty;
+                                        ResetFormula();
                                         int numberPos = 0;
 
                                         var query = from p in projForm
@@ -228,7 +229,7 @@ namespace NorlaVio.BusinessLogicLayer
                                                     field1 = bigger.ToString();
                                                 }
 
-                                                if (Convert.ToDecimal(field1) <= 0)
+                                                if (pcrs.Count > 0 && Convert.ToDecimal(field1) <= 0)
                                                 {
                                                     ChargeGroup grpObj = DataAccessLayer.ChargeGroups.SelectById(pcrs[0].ChargeGroup);
                                                     if (grpObj != null)
@@ -336,7 +337,7 @@ namespace NorlaVio.BusinessLogicLayer
                                             }
                                             #endregion
 
-                                            if (projForm.Count == 1)
+                                            if (query.Count() == 1)
                                             {
                                                 strFormula += String.Format("return ({0} {1} {2}); ", field1, f.Operand, param);
                                             }
