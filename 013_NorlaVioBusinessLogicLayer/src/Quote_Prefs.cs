@@ -101,32 +101,37 @@ namespace NorlaVio.BusinessLogicLayer
 	//---------------------------------------------------------------------
 	//	Business-specific methods would go below...
     //---------------------------------------------------------------------
+    private static readonly object _quoteNumLock = new object();
+
     //Compute the next Quote Number, store it in the field, and increment it
     public static string GetNextQuoteNum()
     {
-        // Numbering depends on a settings row with ID 1; if it is absent, reading its fields
-        // throws.
-        Quote_Pref quote_pref = FindByID(1);
-        //__________ Convert Text value to integer, add 1, convert to Text
-        int nextQuoteNumber = Convert.ToInt32(quote_pref.LastQuoteNum);
-        // At Int32.MaxValue this wraps to a negative number, since the code is not checked.
-        nextQuoteNumber++;
-        quote_pref.LastQuoteNum = nextQuoteNumber.ToString();
-        quote_pref.LastQuoteDate = DateTime.Now;
-        // The new number is saved before it is returned, but the save result is ignored and
-        // nothing stops two callers from reading the same last value and getting the same number.
-        Save(ref quote_pref);
+        lock (_quoteNumLock)
+        {
+            // Numbering depends on a settings row with ID 1; if it is absent, reading its fields
+            // throws.
+            Quote_Pref quote_pref = FindByID(1);
+            //__________ Convert Text value to integer, add 1, convert to Text
+            int nextQuoteNumber = Convert.ToInt32(quote_pref.LastQuoteNum);
+            // At Int32.MaxValue this wraps to a negative number, since the code is not checked.
+            nextQuoteNumber++;
+            quote_pref.LastQuoteNum = nextQuoteNumber.ToString();
+            quote_pref.LastQuoteDate = DateTime.Now;
+            // The new number is saved before it is returned, but the save result is ignored; the lock
+            // keeps callers in this process from reading the same last value and getting the same number.
+            Save(ref quote_pref);
 
-        // The prefix is added only when it holds more than white space, e.g. prefix "Q" and last
-        // number 41 give "Q42", while an empty prefix gives "42". The stored LastQuoteNum never
-        // carries the prefix.
-        if (!String.IsNullOrWhiteSpace(quote_pref.QuotePrefix))
-        {
-            return quote_pref.QuotePrefix + nextQuoteNumber.ToString();
-        }
-        else
-        {
-            return nextQuoteNumber.ToString();
+            // The prefix is added only when it holds more than white space, e.g. prefix "Q" and last
+            // number 41 give "Q42", while an empty prefix gives "42". The stored LastQuoteNum never
+            // carries the prefix.
+            if (!String.IsNullOrWhiteSpace(quote_pref.QuotePrefix))
+            {
+                return quote_pref.QuotePrefix + nextQuoteNumber.ToString();
+            }
+            else
+            {
+                return nextQuoteNumber.ToString();
+            }
         }
     }
     
