@@ -11,6 +11,8 @@ namespace NorlaVio.BusinessLogicLayer
     /// </summary>
     public class StockControl_Prefs
     {
+        private static readonly object poNumLock = new object();
+
         #region Methods (10)
 
         // Public Methods (10) 
@@ -70,20 +72,23 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static string GetNextPONum()
         {
-            // If row 1 does not exist, prefs is null and the next line throws.
-            StockControl_Pref prefs = FindByID(1);
-            // LastPONum is held as a string. Convert.ToInt32 gives 0 for null, so the first number
-            // issued is then "1". Non-numeric text throws FormatException, and values above
-            // Int32.MaxValue throw OverflowException.
-            int X = Convert.ToInt32(prefs.LastPONum);
-            // There is no lock between this read-increment and the save, so two callers at once
-            // can be given the same number.
-            X++;
-            prefs.LastPONum = X.ToString();
-            prefs.LastPODate = DateTime.Now;
-            // The Save result is ignored, so the number is returned even if it was not stored.
-            Save(ref prefs);
-            return X.ToString();
+            lock (poNumLock)
+            {
+                // If row 1 does not exist, prefs is null and the next line throws.
+                StockControl_Pref prefs = FindByID(1);
+                // LastPONum is held as a string. Convert.ToInt32 gives 0 for null, so the first number
+                // issued is then "1". Non-numeric text throws FormatException, and values above
+                // Int32.MaxValue throw OverflowException.
+                int X = Convert.ToInt32(prefs.LastPONum);
+                // The read-increment and the save run under a lock, so callers in this process
+                // are given distinct numbers.
+                X++;
+                prefs.LastPONum = X.ToString();
+                prefs.LastPODate = DateTime.Now;
+                // The Save result is ignored, so the number is returned even if it was not stored.
+                Save(ref prefs);
+                return X.ToString();
+            }
         }
 
         /// <summary>
