@@ -121,6 +121,8 @@ namespace NorlaVio.BusinessLogicLayer
 			object retVal = null;
 			// The record is always read by the fixed ID 1, never by a parameter.
 			var tList = ToDoLists.FindByID(1);
+			if (tList == null)
+				return retVal;
 
 			switch (fieldName)
 			{
