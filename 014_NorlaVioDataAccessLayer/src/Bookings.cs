@@ -181,9 +181,9 @@ namespace NorlaVio.DataAccessLayer
 			List<Booking> bookings = new List<Booking>();
 			using (IDbConnection con = DataConnection.Connection())
 			{
-				// operatorType is put into the SQL text as it stands, so it must be a valid SQL
-				// comparison such as "<" or "LIKE"; only the value is sent as a parameter.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				// operatorType must be one of the allowed SQL comparisons such as "<" or "LIKE";
+				// only the value is sent as a parameter.
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				IDbCommand com = DataConnection.Command(con, sql);
 				AddParameter(com, "@value", value);
@@ -229,9 +229,9 @@ namespace NorlaVio.DataAccessLayer
 			List<Booking> bookings = new List<Booking>();
 			using (IDbConnection con = DataConnection.Connection())
 			{
-				// Combines the free operator text with an ORDER BY on an enum column; both names
+				// Combines the allowed operator text with an ORDER BY on an enum column; both names
 				// and the operator are built into the SQL string, and only the value is bound.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
 				IDbCommand com = DataConnection.Command(con, sql);
 				AddParameter(com, "@value", value);
@@ -486,6 +486,24 @@ namespace NorlaVio.DataAccessLayer
 				collection.Add(LoadObject(b));
 			}
 			return collection;
+		}
+
+		/// <summary>
+		/// Comparison operators accepted by the SelectBy overloads
+		/// </summary>
+		private static readonly string[] _allowedOperators = { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" };
+
+		/// <summary>
+		/// Returns the operator if it is an allowed SQL comparison; throws otherwise
+		/// </summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = operatorType == null ? null : operatorType.Trim().ToUpperInvariant();
+			if (op == null || Array.IndexOf(_allowedOperators, op) < 0)
+			{
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			}
+			return op;
 		}
 		#endregion
 	}
