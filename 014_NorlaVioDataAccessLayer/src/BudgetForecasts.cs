@@ -293,7 +293,8 @@ namespace NorlaVio.DataAccessLayer
                 // null into 0. A database NULL arrives as DBNull instead, for example from an
                 // aggregate over no matching rows. Convert.ToDecimal does not map DBNull to 0; it
                 // throws InvalidCastException.
-                total = Convert.ToDecimal(command.ExecuteScalar());
+                object scalar = command.ExecuteScalar();
+                total = scalar == DBNull.Value ? 0 : Convert.ToDecimal(scalar);
             }
             return total;
         }
