@@ -129,9 +129,9 @@ namespace NorlaVio.DataAccessLayer
             List<Category> categorys = new List<Category>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				// The operator text is placed into the SQL as given, for example "=", "<>" or
-				// "LIKE". Only the value is passed as a parameter.
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				// The operator text must be one of the supported comparison operators, for example
+				// "=", "<>" or "LIKE". Only the value is passed as a parameter.
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand command = DataConnection.Command(conn, query);
 				AddParameter(command, "@value", value);
 				conn.Open();
@@ -189,7 +189,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// This combines the operator form and the sort form above, with the same rules for
 				// the column names and the operator text.
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand command = DataConnection.Command(conn, query);
 				AddParameter(command, "@value", value);
 				conn.Open();
@@ -297,6 +297,22 @@ namespace NorlaVio.DataAccessLayer
 		#endregion
 
 		#region Protected Methods
+
+		/// <summary>
+		/// Returns the comparison operator if it is one of the supported ones
+		/// </summary>
+		/// <param name="string operatorType"></param>
+		/// <returns>string</returns>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = operatorType == null ? string.Empty : operatorType.Trim().ToUpperInvariant();
+			string[] allowed = { "=", "<>", "!=", "<", ">", "<=", ">=", "LIKE", "NOT LIKE" };
+			if (!allowed.Contains(op))
+			{
+				throw new ArgumentException("Unsupported operator.", "operatorType");
+			}
+			return op;
+		}
 		
 		/// <summary>
 		/// Get object Categorys from data reader
