@@ -146,7 +146,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 // Setup the query text.
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, commandText);
 
@@ -216,7 +216,7 @@ namespace NorlaVio.DataAccessLayer
                 // Setup the query text.
                 string commandText = "SELECT * FROM " + _tableName + 
                                     " WHERE " + fieldName.ToString() + 
-                                    " " + operatorType + 
+                                    " " + CheckOperator(operatorType) + 
                                     " @value" + 
                                     " ORDER BY " + sortField.ToString();
 
@@ -399,6 +399,21 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return _chargetypes;
+        }
+
+        /// <summary>
+        /// Accepts only known comparison operators for use in query text.
+        /// </summary>
+        /// <param name="operatorType">The comparison operator supplied by the caller.</param>
+        /// <returns>The operator, trimmed.</returns>
+        private static string CheckOperator(string operatorType)
+        {
+            string[] allowed = { "=", "<", ">", "<=", ">=", "<>", "!=", "LIKE", "NOT LIKE" };
+            if (operatorType == null || !allowed.Contains(operatorType.Trim().ToUpperInvariant()))
+            {
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            }
+            return operatorType.Trim();
         }
     }
 }
