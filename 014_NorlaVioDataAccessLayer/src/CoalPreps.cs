@@ -110,10 +110,10 @@ namespace NorlaVio.DataAccessLayer
             List<CoalPrep> coalpreps = new List<CoalPrep>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                // operatorType is placed verbatim between the column and @value. It must be a SQL
+                // operatorType is placed between the column and @value. It must be a SQL
                 // comparison operator such as "<", ">=" or "<>". For example, (PlantFeed, ">",
                 // 100) produces "WHERE PlantFeed > @value".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -160,10 +160,10 @@ namespace NorlaVio.DataAccessLayer
             List<CoalPrep> coalpreps = new List<CoalPrep>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                // This combines the verbatim operator with an ascending sort on sortField. For
+                // This combines the comparison operator with an ascending sort on sortField. For
                 // example, (Shift, "=", 2, PrepDate) returns the second-shift rows, earliest date
                 // first.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -339,6 +339,19 @@ namespace NorlaVio.DataAccessLayer
                 coalpreptemps.Add(LoadObject(coalprep));
             }
             return coalpreptemps;
+        }
+
+        /// <summary>
+        /// Returns the operator when it is one of the supported SQL comparison operators
+        /// </summary>
+        /// <param name="operatorType">Operator</param>
+        /// <returns>Operator text</returns>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            string[] allowed = { "=", "<>", "!=", "<", ">", "<=", ">=", "LIKE", "NOT LIKE" };
+            if (!allowed.Contains(op)) { throw new ArgumentException("Unsupported comparison operator.", "operatorType"); }
+            return op;
         }
 
         #endregion
