@@ -147,10 +147,10 @@ namespace NorlaVio.DataAccessLayer
 
             using(var connection = DataConnection.Connection())
             {
-                // operatorType is placed in the SQL text as written, between the column and
-                // @value. For example, Shift with ">=" gives "WHERE Shift >= @value". Only value
-                // is passed as a parameter.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                // operatorType must be a comparison operator accepted by CheckOperator, and is placed
+                // in the SQL text between the column and @value. For example, Shift with ">=" gives
+                // "WHERE Shift >= @value". Only value is passed as a parameter.
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -236,7 +236,7 @@ namespace NorlaVio.DataAccessLayer
                 // This builds the same text as the operator overload, with "ORDER BY" and the sort
                 // column appended. For example, Department "<" @value gives "... WHERE Department
                 // < @value ORDER BY ReportDate".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value" + " ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" + " ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, sql);
 
@@ -497,6 +497,28 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return dailyreportObjs;
+        }
+
+        /// <summary>
+        /// Returns the operator if it is a supported SQL comparison operator; otherwise throws.
+        /// </summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = operatorType == null ? string.Empty : operatorType.Trim().ToUpperInvariant();
+            switch (op)
+            {
+                case "=":
+                case "<>":
+                case "!=":
+                case "<":
+                case ">":
+                case "<=":
+                case ">=":
+                case "LIKE":
+                case "NOT LIKE":
+                    return op;
+            }
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
         #endregion
     }
