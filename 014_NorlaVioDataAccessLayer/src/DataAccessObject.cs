@@ -70,9 +70,9 @@ namespace NorlaVio.DataAccessLayer
 			{
 				if (value.GetType() == typeof(DateTime))
 				{
-					// This overload uses a later cut-off than the one without a DbType, so the
-					// same date can become NULL here but be kept there.
-					if(DateTime.Parse(value.ToString()) <= DateTime.Parse("1/01/1990 12:00:00 AM"))
+					// This overload uses the same cut-off as the one without a DbType, so a
+					// date is treated the same by both.
+					if(DateTime.Parse(value.ToString()) <= DateTime.Parse("1/01/1901 12:00:00 AM"))
 					{
 						value = null;
 					}
