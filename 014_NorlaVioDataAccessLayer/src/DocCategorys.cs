@@ -102,9 +102,9 @@ namespace NorlaVio.DataAccessLayer
             List<DocCategory> doccategorys = new List<DocCategory>();
             using (IDbConnection connection = DataAccessLayer.DataConnection.Connection())
             {
-                // operatorType is placed into the SQL text as given, so it must be a valid SQL
-                // comparison such as "<" or "LIKE".
-                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                // operatorType must be one of the SQL comparisons accepted by CheckOperator,
+                // such as "<" or "LIKE".
+                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataAccessLayer.DataConnection.Command(connection, commandstring);
 
                 AddParameter(command, "@value", value);
@@ -143,9 +143,9 @@ namespace NorlaVio.DataAccessLayer
             List<DocCategory> doccategorys = new List<DocCategory>();
             using (IDbConnection connection = DataAccessLayer.DataConnection.Connection())
             {
-                // Combines a caller-supplied operator with a sort; operatorType goes into the SQL
-                // text unchanged like the three-argument overload.
-                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                // Combines a caller-supplied operator with a sort; operatorType is checked
+                // like the three-argument overload.
+                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataAccessLayer.DataConnection.Command(connection, commandstring);
 
                 AddParameter(command, "@value", value);
@@ -272,6 +272,20 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return objdoccategorys;
+        }
+
+        // Returns the comparison operator if it is a known SQL comparison, otherwise throws
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            switch (op)
+            {
+                case "=": case "<": case ">": case "<=": case ">=":
+                case "<>": case "!=": case "!<": case "!>":
+                case "LIKE": case "NOT LIKE":
+                    return op;
+            }
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
         #endregion
 
