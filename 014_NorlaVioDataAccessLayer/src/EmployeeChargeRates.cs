@@ -154,7 +154,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 // Setup the query text.
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, commandText);
 
@@ -227,7 +227,7 @@ namespace NorlaVio.DataAccessLayer
                 // Setup the query text.
                 string commandText = "SELECT * FROM " + _tableName + 
                                     " WHERE " + fieldName.ToString() + 
-                                    " " + operatorType + 
+                                    " " + CheckOperator(operatorType) + 
                                     " @value" + 
                                     " ORDER BY " + sortField.ToString();
 
@@ -417,6 +417,19 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return _chargerates;
+        }
+
+        /// <summary>
+        /// Returns the comparison operator if it is one of the supported operators.
+        /// </summary>
+        /// <param name="operatorType">Comparison operator such as "=", "<", ">", etc.</param>
+        /// <returns>The operator text to place in the query.</returns>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            string[] allowed = { "=", "<", ">", "<=", ">=", "<>", "!=", "LIKE", "NOT LIKE" };
+            if (!allowed.Contains(op)) { throw new ArgumentException("Unsupported comparison operator.", "operatorType"); }
+            return op;
         }
 
     }
