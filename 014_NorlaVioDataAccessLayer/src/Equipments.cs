@@ -353,8 +353,8 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection conn = DataConnection.Connection())
 			{
 				string sql = "SELECT " + QuoteFieldList(select) + " FROM " + _tableName
-					+ " WHERE " + fieldName1.ToString() + CheckOperator(operatorType1) + " @value1 AND " 
-						+ fieldName2.ToString() + CheckOperator(operatorType2) + " @value2";
+					+ " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " 
+						+ fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				
 				IDbCommand command = DataConnection.Command(conn, sql);
 				
@@ -367,7 +367,7 @@ namespace NorlaVio.DataAccessLayer
 				
 				while (reader.Read())
 				{
-					equipments.Add(ToObject(reader));
+					equipments.Add(ToObjectReduced(reader, select));
 				}
 			}
 			
@@ -1409,8 +1409,8 @@ namespace NorlaVio.DataAccessLayer
             var equipment = new Equipment();
             var colCnt = reader.FieldCount;
             string dataType;
-            // Spaces are removed so that a name like "Brand" matches the property name exactly
-            // when the values are assigned by reflection.
+            // Spaces are removed from the requested list. Values are matched to properties by the
+            // column names that the reader returns.
             fieldList = fieldList.Replace(" ", "");
 
             string[] fieldArray = fieldList.Split(',');
@@ -1420,10 +1420,10 @@ namespace NorlaVio.DataAccessLayer
                 if ((reader[i] != System.DBNull.Value))
                 {
                     // populate a comparison table for Load field iteration
-                    equipmentData.Add("reader." + fieldArray[i]);
+                    equipmentData.Add("reader." + reader.GetName(i));
                     // The database type name decides how the raw value is converted before it is
                     // assigned to the property.
-                    dataType = reader.GetDataTypeName(reader.GetOrdinal(fieldArray[i]));
+                    dataType = reader.GetDataTypeName(i);
                     switch (dataType)
                     {
                         case "nvarchar":
@@ -1453,8 +1453,13 @@ namespace NorlaVio.DataAccessLayer
                         case "datetime":
                             equipmentData[i] = (DateTime.Parse(reader[i].ToString()));
                             break;
+                        case "image":
+                        case "varbinary":
                         case "byte[]":
                             equipmentData[i] = DataAccessObject.byteArrayToImage((byte[])reader[i]);
+                            break;
+                        default:
+                            equipmentData[i] = reader[i];
                             break;
                     }
                 }
@@ -1471,7 +1476,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Values are assigned by property name through reflection. A name with no matching
                 // writable property is skipped quietly.
-                PropertySet(equipment, fieldArray[i], equipmentData[i]);
+                PropertySet(equipment, reader.GetName(i), equipmentData[i]);
             }
 
             return equipment;
