@@ -242,7 +242,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(command, "FontStyle", hazardsnohsc.FontStyle);
                 // The symbol is sent with DbType.Binary so the image column receives raw bytes.
                 // The value comes from the entity's Symbol property.
-                AddParameter(command, "Symbol", hazardsnohsc.Symbol, DbType.Binary);
+                AddParameter(command, "Symbol", imageToByteArray(hazardsnohsc.Symbol), DbType.Binary);
                 // Output parameter that is filled once the statement has run. No input value is
                 // needed.
                 AddParameter(command, "ID", null, DbType.Int32, ParameterDirection.Output);
@@ -284,7 +284,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(command, "FontStyle", hazardsnohsc.FontStyle);
                 // The symbol is bound as binary, the same way as on insert, so the stored form
                 // stays consistent between insert and update.
-                AddParameter(command, "Symbol", hazardsnohsc.Symbol, DbType.Binary);
+                AddParameter(command, "Symbol", imageToByteArray(hazardsnohsc.Symbol), DbType.Binary);
                 connection.Open();
                 // The count is 0 when no row has this ID, and the method then returns false.
                 result = command.ExecuteNonQuery();
