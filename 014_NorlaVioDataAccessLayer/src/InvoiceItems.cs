@@ -101,8 +101,8 @@ namespace NorlaVio.DataAccessLayer
         }
 
         /// <summary>
-        /// The operator text is placed directly into the SQL, so it must be a valid SQL comparison
-        /// such as "&lt;", "&gt;=" or "LIKE", with the value still passed as a parameter.
+        /// The operator text must be one of the accepted SQL comparisons such as "&lt;", "&gt;="
+        /// or "LIKE", with the value still passed as a parameter.
         /// </summary>
         public static List<NorlaVio.BusinessEntities.InvoiceItem> SelectBy(NorlaVio.BusinessEntities.Constants.InvoiceItemFields fieldName, string operatorType, object value)
         {            
@@ -111,7 +111,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Example: fieldName Qty, operatorType ">" and value 5 give "SELECT * FROM
                 // InvoiceItems WHERE Qty > @value".
-                string storedProcedure = "SELECT * FROM " + DataAccessLayer.InvoiceItems._tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string storedProcedure = "SELECT * FROM " + DataAccessLayer.InvoiceItems._tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, storedProcedure);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -151,7 +151,7 @@ namespace NorlaVio.DataAccessLayer
             List<NorlaVio.BusinessEntities.InvoiceItem> invoiceitems = new List<NorlaVio.BusinessEntities.InvoiceItem>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string storedProcedure = "SELECT * FROM " + DataAccessLayer.InvoiceItems._tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string storedProcedure = "SELECT * FROM " + DataAccessLayer.InvoiceItems._tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, storedProcedure);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -300,6 +300,25 @@ namespace NorlaVio.DataAccessLayer
         {
             NorlaVio.BusinessEntities.InvoiceItem returnInvoiceItem = invoiceitem;
             return returnInvoiceItem;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            switch (op)
+            {
+                case "=":
+                case "<>":
+                case "!=":
+                case "<":
+                case ">":
+                case "<=":
+                case ">=":
+                case "LIKE":
+                case "NOT LIKE":
+                    return op;
+            }
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
 
         /// <summary>
