@@ -642,16 +642,16 @@ namespace NorlaVio.DataAccessLayer
         }
 
         /// <summary>
-        /// Reads the truck number column of a data reader into an int
+        /// Reads the first column of a data reader into an int
         /// </summary>
         private static int ReturnID(IDataReader reader)
         {
             int intID = 0;
             // A DBNull value leaves the result at 0. So 0 stands for "no value", which callers
             // cannot tell apart from a real 0.
-            if (reader[_TruckNumber] != System.DBNull.Value)
+            if (reader[0] != System.DBNull.Value)
             {
-                intID = int.Parse(reader[_TruckNumber].ToString());
+                intID = int.Parse(reader[0].ToString());
             }
             
             return intID;
