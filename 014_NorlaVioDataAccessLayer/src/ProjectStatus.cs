@@ -136,7 +136,7 @@ namespace NorlaVio.DataAccessLayer
 			using (System.Data.IDbConnection conn = DataConnection.Connection())
 			{
 				string sql = "SELECT * FROM " + _tableName +
-					" WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+					" WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				System.Data.IDbCommand cmd = DataConnection.Command(conn, sql);
 				AddParameter(cmd, "@value", value);
@@ -199,7 +199,7 @@ namespace NorlaVio.DataAccessLayer
 			using (System.Data.IDbConnection conn = DataConnection.Connection())
 			{
 				string sql = "SELECT * FROM " + _tableName +
-				" WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				" WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
 				System.Data.IDbCommand cmd = DataConnection.Command(conn, sql);
 				AddParameter(cmd, "@value", value);
@@ -321,6 +321,30 @@ namespace NorlaVio.DataAccessLayer
 
 			return (result > 0);
 		} // Delete
+
+		/// <summary>
+		/// Returns the comparison operator if it is one of the supported SQL operators
+		/// </summary>
+		/// <param name="operatorType">Expression Operator</param>
+		/// <returns>The operator text to place in the SQL statement</returns>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			switch (op)
+			{
+				case "=":
+				case "<>":
+				case "!=":
+				case "<":
+				case ">":
+				case "<=":
+				case ">=":
+				case "LIKE":
+				case "NOT LIKE":
+					return op;
+			}
+			throw new System.ArgumentException("Unsupported operator.", "operatorType");
+		} // CheckOperator
 
 		#endregion
 		#region -   Hydrators   -
