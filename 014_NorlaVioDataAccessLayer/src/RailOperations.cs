@@ -123,9 +123,9 @@ namespace NorlaVio.DataAccessLayer
         }
 
         /// <summary>
-        /// The operator text is placed into the SQL as it is given, between the column and the
-        /// parameter, for example "&lt;" or "&gt;=". The caller must pass a valid SQL comparison
-        /// operator.
+        /// The operator text is checked against the supported comparison operators and placed into
+        /// the SQL between the column and the parameter, for example "&lt;" or "&gt;=". The caller
+        /// must pass a valid SQL comparison operator.
         /// </summary>
         public static List<RailOperation> SelectBy(Constants.RailOperationFields fieldName, string operatorType, object value)
         {
@@ -133,7 +133,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cnn = DataConnection.Connection())
             {
-                string stmt = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string stmt = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(cnn, stmt);
                 AddParameter(cmd, "@value", value);
@@ -184,7 +184,7 @@ namespace NorlaVio.DataAccessLayer
             List<RailOperation> items = new List<RailOperation>();
             using (IDbConnection cnn = DataConnection.Connection())
             {
-                string stmt = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string stmt = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(cnn, stmt);
                 AddParameter(cmd, "@value", value);
@@ -348,6 +348,18 @@ namespace NorlaVio.DataAccessLayer
                 railoperation.DelayReason = reader[_DelayReason].ToString();
 
             return railoperation;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = operatorType == null ? string.Empty : operatorType.Trim().ToUpperInvariant();
+            switch (op)
+            {
+                case "=": case "<>": case "!=": case "<": case ">": case "<=": case ">=":
+                case "!<": case "!>": case "LIKE": case "NOT LIKE":
+                    return op;
+            }
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
 
         private static RailOperation LoadObject(RailOperation railoperation)
