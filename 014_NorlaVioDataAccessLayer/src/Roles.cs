@@ -123,14 +123,14 @@ namespace NorlaVio.DataAccessLayer
             List<Role> roles = new List<Role>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                // operatorType is inserted into the SQL text unchanged, and only the value is
+                // operatorType must be one of the allowed comparison operators, and only the value is
                 // parameterised.
                 var queryString = "SELECT * FROM "
                                  + _tableName
                                  + " WHERE "
                                  + fieldName
 		                         + " "
-		                         + operatorType
+		                         + CheckOperator(operatorType)
 		                         + " @value";
                 IDbCommand command = DataConnection.Command(connection, queryString);
                 AddParameter(command, "@value", value);
@@ -188,7 +188,7 @@ namespace NorlaVio.DataAccessLayer
                                  + " WHERE "
                                  + fieldName
 		                         + " "
-		                         + operatorType
+		                         + CheckOperator(operatorType)
 		                         + " @value"
                                  + " ORDER BY " + sortField;
                 IDbCommand command = DataConnection.Command(connection, queryString);
@@ -295,6 +295,26 @@ namespace NorlaVio.DataAccessLayer
         #endregion CUD methods
 
         #region Helper methods
+
+        /// <summary>
+        /// Comparison operators accepted in the WHERE clause.
+        /// </summary>
+        private static readonly string[] _allowedOperators = { "=", "<>", "!=", "<", ">", "<=", ">=", "LIKE", "NOT LIKE" };
+
+        /// <summary>
+        /// Returns the operator if it is one of the accepted comparison operators.
+        /// </summary>
+        /// <param name="operatorType">Comparison operator</param>
+        /// <returns>The trimmed operator</returns>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = operatorType == null ? null : operatorType.Trim();
+            if (op == null || !_allowedOperators.Contains(op, System.StringComparer.OrdinalIgnoreCase))
+            {
+                throw new System.ArgumentException("Unsupported operator.", "operatorType");
+            }
+            return op;
+        }
 
         /// <summary>
         /// Creates and populates a role object
