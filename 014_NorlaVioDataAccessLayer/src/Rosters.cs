@@ -702,44 +702,47 @@ namespace NorlaVio.DataAccessLayer
         {
             Roster roster = new Roster();
 
-            // ID is read without a DBNull check, so every row must carry it, and the reader must
-            // include the ID column. A SelectDynamic column list that leaves out ID, or any other
-            // column read below, makes the indexer fail. In practice the column list must always
-            // be "*" or include every column.
-            roster.ID = Int32.Parse(reader[_ID].ToString());
-            if (reader[_RosterName] != System.DBNull.Value)
+            // Only columns present in the reader are read, so a SelectDynamic column list may name
+            // any subset of the columns; properties for absent columns keep their defaults. ID is
+            // read without a DBNull check, so every row that carries the ID column must have it set.
+            HashSet<string> fields = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+            for (int i = 0; i < reader.FieldCount; i++)
+                fields.Add(reader.GetName(i));
+            if (fields.Contains(_ID))
+                roster.ID = Int32.Parse(reader[_ID].ToString());
+            if (fields.Contains(_RosterName) && reader[_RosterName] != System.DBNull.Value)
                 roster.RosterName = reader[_RosterName].ToString();
-            if (reader[_RosterDate] != System.DBNull.Value)
+            if (fields.Contains(_RosterDate) && reader[_RosterDate] != System.DBNull.Value)
                 roster.RosterDate = DateTime.Parse(reader[_RosterDate].ToString());
-            if (reader[_EmployeeID] != System.DBNull.Value)
+            if (fields.Contains(_EmployeeID) && reader[_EmployeeID] != System.DBNull.Value)
                 roster.EmployeeID = Int32.Parse(reader[_EmployeeID].ToString());
-            if (reader[_ShiftID] != System.DBNull.Value)
+            if (fields.Contains(_ShiftID) && reader[_ShiftID] != System.DBNull.Value)
                 roster.ShiftID = Int32.Parse(reader[_ShiftID].ToString());
-            if (reader[_CrewID] != System.DBNull.Value)
+            if (fields.Contains(_CrewID) && reader[_CrewID] != System.DBNull.Value)
                 roster.CrewID = Int32.Parse(reader[_CrewID].ToString());
-            if (reader[_StartTime] != System.DBNull.Value)
+            if (fields.Contains(_StartTime) && reader[_StartTime] != System.DBNull.Value)
                 roster.StartTime = DateTime.Parse(reader[_StartTime].ToString());
-            if (reader[_EndTime] != System.DBNull.Value)
+            if (fields.Contains(_EndTime) && reader[_EndTime] != System.DBNull.Value)
                 roster.EndTime = DateTime.Parse(reader[_EndTime].ToString());
-            if (reader[_Label] != System.DBNull.Value)
+            if (fields.Contains(_Label) && reader[_Label] != System.DBNull.Value)
                 roster.Label = Int32.Parse(reader[_Label].ToString());
-            if (reader[_Subject] != System.DBNull.Value)
+            if (fields.Contains(_Subject) && reader[_Subject] != System.DBNull.Value)
                 roster.Subject = reader[_Subject].ToString();
-            if (reader[_Description] != System.DBNull.Value)
+            if (fields.Contains(_Description) && reader[_Description] != System.DBNull.Value)
                 roster.Description = reader[_Description].ToString();
-            if (reader[_Status] != System.DBNull.Value)
+            if (fields.Contains(_Status) && reader[_Status] != System.DBNull.Value)
                 roster.Status = Int32.Parse(reader[_Status].ToString());
-            if (reader[_Location] != System.DBNull.Value)
+            if (fields.Contains(_Location) && reader[_Location] != System.DBNull.Value)
                 roster.Location = reader[_Location].ToString();
             // bool.Parse needs "True" or "False"; a bit column comes back as a boolean whose
             // ToString gives exactly that, but a numeric column would throw here.
-            if (reader[_AllDay] != System.DBNull.Value)
+            if (fields.Contains(_AllDay) && reader[_AllDay] != System.DBNull.Value)
                 roster.AllDay = bool.Parse(reader[_AllDay].ToString());
-            if (reader[_EventType] != System.DBNull.Value)
+            if (fields.Contains(_EventType) && reader[_EventType] != System.DBNull.Value)
                 roster.EventType = Int32.Parse(reader[_EventType].ToString());
-            if (reader[_RecurrenceInfo] != System.DBNull.Value)
+            if (fields.Contains(_RecurrenceInfo) && reader[_RecurrenceInfo] != System.DBNull.Value)
                 roster.RecurrenceInfo = reader[_RecurrenceInfo].ToString();
-            if (reader[_ReminderInfo] != System.DBNull.Value)
+            if (fields.Contains(_ReminderInfo) && reader[_ReminderInfo] != System.DBNull.Value)
                 roster.ReminderInfo = reader[_ReminderInfo].ToString();
            
 
