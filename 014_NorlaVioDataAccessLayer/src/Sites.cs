@@ -132,13 +132,13 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                // operatorType is placed into the SQL text as given, for example "<" or "LIKE",
-                // and must be a valid SQL comparison operator that takes one right-hand value.
+                // operatorType, for example "<" or "LIKE", must be one of the SQL comparison
+                // operators accepted by CheckOperator, each taking one right-hand value.
                 string selectStatement =
                     "SELECT * " +
                     "FROM " + _tableName +
                     " WHERE " + fieldName.ToString() +
-                    " " + operatorType + " @value";
+                    " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand selectCommand =
                     DataConnection.Command(connection, selectStatement);
@@ -201,7 +201,7 @@ namespace NorlaVio.DataAccessLayer
                     "SELECT * " +
                     "FROM " + _tableName +
                     " WHERE " + fieldName.ToString() +
-                    " " + operatorType +
+                    " " + CheckOperator(operatorType) +
                     " @value" +
                     " ORDER BY " + sortField.ToString();
 
@@ -324,6 +324,22 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return rowsAffected > 0;
+        }
+
+        /// <summary>
+        /// Returns the comparison operator in upper case if it is a supported SQL comparison
+        /// operator taking one right-hand value; otherwise throws ArgumentException.
+        /// </summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? "").Trim().ToUpperInvariant();
+            switch (op)
+            {
+                case "=": case "<>": case "!=": case "<": case ">": case "<=": case ">=":
+                case "!<": case "!>": case "LIKE": case "NOT LIKE":
+                    return op;
+            }
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
 
         /// <summary>
