@@ -53,6 +53,7 @@ namespace NorlaVio.Import
         {
             if (openFileDialogMIS.ShowDialog() == DialogResult.OK)
             {
+                openFileDialogSIMS.FileName = openFileDialogMIS.FileName;
                 GetCustomerData();
                 RefreshData();
             }
