@@ -60,37 +60,34 @@ namespace NorlaVio.Import
 
                     string FirstName = String.Empty;
                     string LastName = String.Empty;
-                    // The space is searched in the trimmed name, but the Substring calls below
-                    // work on the untrimmed field. A leading space therefore shifts the split.
-                    // LastName keeps the space it starts with, e.g. "Jo Smith" gives "Jo" and "
-                    // Smith".
+                    // The space is searched in the trimmed name, and the Substring calls below
+                    // work on the same trimmed text. LastName is trimmed, e.g. "Jo Smith" gives
+                    // "Jo" and "Smith".
                     int nSpace = parts[6].Trim().IndexOf(" ");
                     // A space at index 0 or 1 is not taken as a split, so one-letter first names
                     // such as "J Smith" stay whole in FirstName.
                     if (nSpace > 1)
                     {
-                        FirstName = parts[6].Substring(0, nSpace);
-                        LastName = parts[6].Substring(nSpace);
+                        FirstName = parts[6].Trim().Substring(0, nSpace);
+                        LastName = parts[6].Trim().Substring(nSpace).Trim();
                     }
                     else
                     {
                         FirstName = parts[6];
                     }
 
-                    // A contact is only created when there is no surname. When there is a surname,
-                    // the first match by surname is reused. If nothing matches, newContact stays
-                    // unsaved and its ID goes into ContactName.
+                    // When there is a surname, the first match by surname is reused. A contact is
+                    // created when there is no surname or nothing matches.
                     if (!String.IsNullOrEmpty(LastName))
                     {
-                        // LastName still carries its leading space here, so the lookup value is "
-                        // Smith" and not "Smith".
+                        // LastName is trimmed here, so the lookup value is "Smith".
                         var conts = NorlaVio.BusinessLogicLayer.Contacts.FindBy(NorlaVio.BusinessEntities.Constants.ContactFields.Surname, LastName);
                         if (conts.Count > 0)
                         {
                             newContact = conts[0];
                         }
                     }
-                    else
+                    if (newContact.ID == 0)
                     {
                         newContact.Addr1 = String.Empty;
                         newContact.Addr2 = String.Empty;
@@ -387,9 +384,9 @@ namespace NorlaVio.Import
                         continue;
                     }
                     thisLine = line.Split(',');
-                    // Both the code and description columns must be present. The Length check
-                    // below comes after this index, so a line with no comma throws here.
-                    if (String.IsNullOrEmpty(thisLine[0].Trim()) || String.IsNullOrEmpty(thisLine[1].Trim()))
+                    // Both the code and description columns must be present. A line with no
+                    // comma is skipped here.
+                    if (thisLine.Length < 2 || String.IsNullOrEmpty(thisLine[0].Trim()) || String.IsNullOrEmpty(thisLine[1].Trim()))
                     {
                         continue;
                     }
@@ -425,7 +422,7 @@ namespace NorlaVio.Import
                             else
                             {
                                 // A code that already exists is updated in place, and its cost and
-                                // price are reset to zero below.
+                                // price are kept.
                                 item = items[0];
                                 System.Console.WriteLine("Existing item: " + code);
                             }
@@ -458,8 +455,11 @@ namespace NorlaVio.Import
                                 item.PrintDesc = itemName.Trim();
                             }
                             item.BuyUnit = 1;
-                            item.ProductCost = 0.00m;
-                            item.SellPrice = 0.00m;
+                            if (items.Count <= 0)
+                            {
+                                item.ProductCost = 0.00m;
+                                item.SellPrice = 0.00m;
+                            }
 
                             NorlaVio.BusinessLogicLayer.StockItems.Save(ref item);
                             // itemID keeps the last saved item, for the continuation-row branch
