@@ -235,6 +235,7 @@ namespace NorlaVio.Import
 						// Returning without a table leaves SQLTableName unset, so the schema read
 						// below is not reached.
 						XtraMessageBox.Show("Please select a data table prior to continuing.", "Small problem");
+						e.Handled = true;
 						return;
 					}
 					
@@ -373,6 +374,8 @@ namespace NorlaVio.Import
                     // The focused row of the mapping grid is the display string "CSV -> SQL" added
                     // by doMapping.
                     string sRow = gvwMap.GetFocusedRow().ToString();
+                    int nIndex = mappings.IndexOf(sRow);
+                    if (nIndex >= 0) wiMappings.RemoveAt(nIndex);
                     mappings.Remove(sRow);
                     e.Handled = true;
                 }
@@ -507,6 +510,7 @@ namespace NorlaVio.Import
             //read the CSV file line by line
             {
                 line = sr.ReadLine();
+                if (string.IsNullOrEmpty(line)) { linesLeft = sr.Peek() >= 0; continue; }
                 if (line.Length > 0)
                 {
                     // Asterisks are removed before splitting. The split is a plain comma split, so
@@ -530,7 +534,7 @@ namespace NorlaVio.Import
                                 // CSVData held from the previous row.
                                 if (entry.Key >= strs.Length || string.IsNullOrEmpty(strs[entry.Key]))
                                 {
-                                    if (wiMapping.SQLFieldDataType == "System.Boolean") { wiMapping.CSVData = "0"; }
+                                    if (wiMapping.SQLFieldDataType == "System.Boolean") { wiMapping.CSVData = "False"; }
                                     if (wiMapping.SQLFieldDataType == "System.Byte") { wiMapping.CSVData = "0"; }
                                     if (wiMapping.SQLFieldDataType == "System.Int16") { wiMapping.CSVData = "0"; }
                                     if (wiMapping.SQLFieldDataType == "System.Int32") { wiMapping.CSVData = "0"; }
