@@ -15,8 +15,8 @@ namespace NorlaVio.Presentation.PL
     public class EmployeeRoster
     {
         /// <summary>
-        /// Both fields are static and shared by all calls, so two calls running at the same time
-        /// would overwrite each other's results.
+        /// Both fields are static and shared by all calls, so GetEmployeeRosters keeps its
+        /// working employee and results in locals instead.
         /// </summary>
         private static List<NorlaVio.Presentation.PE.EmployeeRoster> employeeRosters;
 
@@ -31,7 +31,7 @@ namespace NorlaVio.Presentation.PL
             Shift offShift = new Shift();
             if (shifts.Count != 0) offShift = shifts[0];
 
-            employeeRosters = new List<NorlaVio.Presentation.PE.EmployeeRoster>();
+            List<NorlaVio.Presentation.PE.EmployeeRoster> employeeRosters = new List<NorlaVio.Presentation.PE.EmployeeRoster>();
 
             List<NorlaVio.BusinessEntities.Roster> rosters = Rosters.FindBy(RosterFields.RosterName, "=", rosterName);
 
@@ -41,7 +41,7 @@ namespace NorlaVio.Presentation.PL
 
             foreach (int empID in employeeID)
             {
-                Employee = Employees.FindByID(empID);
+                NorlaVio.BusinessEntities.Employee Employee = Employees.FindByID(empID);
 
                 NorlaVio.Presentation.PE.EmployeeRoster employeeRoster = new NorlaVio.Presentation.PE.EmployeeRoster();
 
