@@ -130,8 +130,9 @@ namespace NorlaVio.Presentation.PL
                           // the project's equipment tier.
                           if (ts.EquipmentUsedID > 0)
                           {
-                              // The result is not checked for null before its rates are read.
+                              // Equipment that cannot be found adds nothing.
                               BusinessEntities.Equipment equip = BusinessLogicLayer.Equipments.FindByID(ts.EquipmentUsedID);
+                              if (equip != null)
                               switch (p.EquipChargeRate)
                               {
                                   case 1:
