@@ -148,11 +148,11 @@ namespace NorlaVio.Presentation.PL
         {
             List<NorlaVio.Presentation.PE.ProjectProfile> TSProfiles = new List<NorlaVio.Presentation.PE.ProjectProfile>();
             
-            // Gives one empty profile per project; the project itself is not set on it.
+            // Gives one full profile per project, built the same way as FindByID.
             List<Project> oTimeSheets = Projects.Find();
             foreach (Project oTimeSheet in oTimeSheets)
             {
-                NorlaVio.Presentation.PE.ProjectProfile tsProfile = new NorlaVio.Presentation.PE.ProjectProfile();
+                NorlaVio.Presentation.PE.ProjectProfile tsProfile = FindByID(oTimeSheet.ID);
                 TSProfiles.Add(tsProfile);
             }
             return TSProfiles;
