@@ -20,7 +20,7 @@ namespace NorlaVio.Presentation.PL
             }
 
             // Get the Customer
-            Customer client = Customers.FindByID(jobs.ClientID);
+            Customer client = jobs != null ? Customers.FindByID(jobs.ClientID) : null;
             if (client != null)
             {
                 job.Customer = client;
@@ -43,7 +43,7 @@ namespace NorlaVio.Presentation.PL
             }
 
             // Get the Customer
-            Customer client = Customers.FindByID(jobs.ClientID);
+            Customer client = jobs != null ? Customers.FindByID(jobs.ClientID) : null;
             if (client != null)
             {
                 job.Customer = client;
