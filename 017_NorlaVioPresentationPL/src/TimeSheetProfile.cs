@@ -35,7 +35,7 @@ namespace NorlaVio.Presentation.PL {
 				// The employee profile is used without a null check, so only its inner Employee is
 				// guarded here.
 				if (emp.Employee != null) {
-					int chargeRate = proj.LabourChargeRate;
+					int chargeRate = proj != null ? proj.LabourChargeRate : 0;
 
 					// The project's LabourChargeRate selects one of the employee's eight rates;
 					// any value outside 1 to 8, including 0, falls back to ChargeRate1.
@@ -77,7 +77,7 @@ namespace NorlaVio.Presentation.PL {
 				profile.Equipment = eqp;
 
 				if (eq != null) {
-					int chargeRate = proj.EquipChargeRate;
+					int chargeRate = proj != null ? proj.EquipChargeRate : 0;
 
 					// Same 1 to 8 selection as labour, driven by the project's EquipChargeRate,
 					// with ChargeRate1 as fallback.
