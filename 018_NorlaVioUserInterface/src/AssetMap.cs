@@ -29,8 +29,7 @@
                      assets.Clear();
                      assets = null;
                      // The early return skips all layer and pin setup for a declined load.
-                     this.Dispose();
-                     this.Close();
+                     this.BeginInvoke(new MethodInvoker(this.Close));
                      return;
                  }
              }
