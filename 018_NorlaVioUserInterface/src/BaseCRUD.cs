@@ -86,7 +86,7 @@ namespace NorlaVio.UserInterface
 		
 		protected virtual void BaseCRUD_Load(object sender, EventArgs e)
 		{
-			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, this.editPermission))
+			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, this.readPermission))
 			{
 				LoadForm();
 			}
@@ -223,7 +223,7 @@ namespace NorlaVio.UserInterface
 
 		protected virtual void DeleteRecord()
 		{
-            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, BusinessEntities.Constants.Permissions.Approve))
+            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, this.delPermission))
             {
 				return;
             }
@@ -272,7 +272,7 @@ namespace NorlaVio.UserInterface
 					btnAdd.Visibility = BarItemVisibility.Always;
 					btnCopy.Visibility = BarItemVisibility.Always;
 					btnEdit.Visibility = BarItemVisibility.Always;
-					btnDelete.Visibility = BarItemVisibility.Always;
+					btnDelete.Visibility = Employees.Authorise(GlobalVars.gcEffectivePermissions, this.delPermission) ? BarItemVisibility.Always : BarItemVisibility.Never;
 					btnSaveAdd.Visibility = BarItemVisibility.Never;
 					btnSave.Visibility = BarItemVisibility.Never;
 					btnAddDoc.Visibility = BarItemVisibility.Always;
@@ -288,7 +288,7 @@ namespace NorlaVio.UserInterface
 					btnAddDoc.Visibility = BarItemVisibility.Never;
 				}
 			}
-			else
+			else if (!boolLock)
 			{
                 XtraMessageBox.Show("You do not have permission to edit. Please see your supervisor", "Small problem");
                 LockControls(true);	
