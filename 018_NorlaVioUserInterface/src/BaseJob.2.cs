@@ -174,7 +174,7 @@ namespace NorlaVio.UserInterface
             {
                 btnNew.Visibility = BarItemVisibility.Never;
             }
-            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.JobCreate))
+            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, editPermission))
             {
                 btnEdit.Visibility = BarItemVisibility.Always;
             }
@@ -297,7 +297,8 @@ namespace NorlaVio.UserInterface
                     memoActivity.Text = "Job created from Equipment Service record " + equipService.ID;
                     xcbCause.EditValue = BusinessLogicLayer.JobCauses.GetJobCause("WSR");
                     xcbBookedInBy.EditValue = Employees.GetIDByEmpCode("WMA");
-                    var cust = Customers.FindByID(equipService.EquipID);
+                    var serviceAsset = Equipments.FindByID(equipService.EquipID);
+                    var cust = serviceAsset != null ? Customers.FindByID(serviceAsset.CustomerID) : null;
                     if (cust != null)
                         xcbCustomer.EditValue = cust.ID;
                     chkSM.Checked = true;
