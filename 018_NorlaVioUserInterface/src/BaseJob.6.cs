@@ -63,7 +63,7 @@ namespace NorlaVio.UserInterface
                 //retrieve previous equipment notes only when creating a new item, otherwise this just reprocesses the equip text field
                 if (boolNew && !string.IsNullOrWhiteSpace(Equipment.Notes))
                 {
-                    memoDescription.Text += Environment.NewLine + Equipment.Comments;
+                    memoDescription.Text += Environment.NewLine + Equipment.Notes;
                 }
                 if (string.IsNullOrWhiteSpace(xcbCustomer.Text) && Equipment.CustomerID > 0)
                 {
@@ -109,9 +109,8 @@ namespace NorlaVio.UserInterface
                 int k;
                 foreach (PreStart preStart in preStarts)
                 {
-                    // ToUpper runs before the blank check, so a null Notes value throws here
-                    // instead of being skipped.
-                    string notes = preStart.Notes.ToUpper();
+                    // A null Notes value is treated as empty, so the blank check below skips it.
+                    string notes = (preStart.Notes ?? string.Empty).ToUpper();
                     if (!string.IsNullOrWhiteSpace (notes))
                     {
                         k = notes.IndexOf("MINOR");
@@ -151,7 +150,7 @@ namespace NorlaVio.UserInterface
         }
         /// <summary>
         /// Appends one heading per unsynced pre-start to the safety notes. The first entry, written
-        /// while the memo is empty, gets only its heading and not its notes text.
+        /// while the memo is empty, gets no leading line break.
         /// </summary>
         private void AddIssuesToJob()
         {
@@ -162,6 +161,7 @@ namespace NorlaVio.UserInterface
                 if (string.IsNullOrWhiteSpace(memoSafetyNotes.Text))
                 {
                     memoSafetyNotes.Text += "Inspection: " + preStart.FormNum + " (" + preStart.PreStartDate + " )";
+                    memoSafetyNotes.Text += Environment.NewLine + preStart.Notes + Environment.NewLine;
                 }
                 else
                 {
