@@ -45,6 +45,7 @@ namespace NorlaVio.UserInterface
                                 // Word prints the document using its own default print settings.
                                 wordDoc.PrintOut();
                                 ((Word._Document)wordDoc).Close();
+                                ((Word._Application)wordApp).Quit();
                                 // Nulling these locals only drops the managed references to the
                                 // COM objects. It does not itself end the Word process.
                                 wordDoc = null;
@@ -68,6 +69,7 @@ namespace NorlaVio.UserInterface
                                 // through 10 of it; later pages and other sheets are left out.
                                 worksheet.PrintOutEx(1, 10, missing, missing, missing, missing, missing, missing, missing);
                                 workbook.Close(missing, missing, missing);
+                                excelApp.Quit();
                                 worksheet = null;
                                 workbook = null;
                                 excelApp = null;
@@ -121,6 +123,7 @@ namespace NorlaVio.UserInterface
                                 Word.Document wordDoc = wordApp.Documents.Open(docSWMS.DocPath);
                                 wordDoc.PrintOut();
                                 ((Word._Document)wordDoc).Close();
+                                ((Word._Application)wordApp).Quit();
                                 wordDoc = null;
                                 wordApp = null;
                                 break;
@@ -192,6 +195,7 @@ namespace NorlaVio.UserInterface
                                 Excel.Worksheet worksheet = (Excel.Worksheet)workbook.ActiveSheet;
                                 worksheet.PrintOutEx(1, 10, missing, missing, missing, missing, missing, missing, missing);
                                 workbook.Close(missing, missing, missing);
+                                excelApp.Quit();
                                 worksheet = null;
                                 workbook = null;
                                 excelApp = null;
