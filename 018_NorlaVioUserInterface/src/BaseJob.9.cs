@@ -120,9 +120,9 @@ namespace NorlaVio.UserInterface
         {
             string strURL = "http://jobs.example/JobFormBase.aspx?";
 
-            // A message is built only when Tech1.Email is not blank, but it is sent to
+            // A message is built only when Tech1.Mobile is not blank, and it is sent to
             // Tech1.Mobile.
-            if (!String.IsNullOrWhiteSpace(Tech1.Email)) 
+            if (!String.IsNullOrWhiteSpace(Tech1.Mobile)) 
             {
                 Notification SMS = new Notification();
                 // Year, month, day, minute and second are joined with no padding and no hour, so
