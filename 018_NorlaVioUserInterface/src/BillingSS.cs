@@ -53,8 +53,8 @@ namespace NorlaVio.UserInterface
             xlbook = xlapp.Workbooks.Add(System.Reflection.Missing.Value);
             xlapp.Visible = true;
 
-            // Every project gets a sheet, not only the one passed to the form.
-            List<Project> projects = Projects.Find();
+            // Every project gets a sheet, unless a project is passed to the form, which then gets the only sheet.
+            List<Project> projects = Project != null ? new List<Project> { Project } : Projects.Find();
             Worksheet xlsheet;
             foreach (Project p in projects)
             {
