@@ -95,7 +95,7 @@ namespace NorlaVio.UserInterface
                 this.btnAdd.Visibility = BarItemVisibility.Never;
             }
 
-            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CanCreateAssetRegister))
+            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CanDeleteAssetRegister))
             {
                 this.btnDelete.Visibility = BarItemVisibility.Always;
             }
@@ -265,8 +265,11 @@ namespace NorlaVio.UserInterface
                         if (pes.Count <= 0)
                         {
                             Equipment asset = Equipments.FindByID(id);
-                            Equipments.Delete(asset);
-                            Utils.UpdateAudit("Delete Asset: " + asset.PlantID);
+                            if (asset != null)
+                            {
+                                Equipments.Delete(asset);
+                                Utils.UpdateAudit("Delete Asset: " + asset.PlantID);
+                            }
                         }
                         else
                         {
@@ -450,6 +453,10 @@ namespace NorlaVio.UserInterface
             // The focused row object is the bound Equipment, so its ID is the asset saved against
             // the calling project.
             equip = (Equipment)this.gvw.GetFocusedRow();
+            if (equip == null)
+            {
+                return;
+            }
 
             //Create the ProjectEquipment
             ProjectEquipment projEquip = new ProjectEquipment();
@@ -476,7 +483,7 @@ namespace NorlaVio.UserInterface
                 // Math.Round on a decimal rounds halves to the even number. So 375/250 = 1.5
                 // becomes 2, but 625/250 = 2.5 also becomes 2. A zero interval throws
                 // DivideByZeroException, which the catch turns into false.
-                decimal rndInterval = Math.Round(currHours / maintIntHours);
+                decimal rndInterval = Math.Max(1m, Math.Round(currHours / maintIntHours));
                 // A type that is not found gives a null here, and the catch turns it into false.
                 decimal hoursAndAlert = currHours + (decimal)type.HourNotifFlag;
                 decimal hoursToBeService = rndInterval * maintIntHours;
