@@ -157,9 +157,9 @@ namespace NorlaVio.UserInterface
             Layout layout = Layouts.FindByID(intLayoutID);
             if (layout != null)
             {
-                    // The layout XML is stored as a string and turned back into bytes as ASCII, so
-                    // any character outside ASCII reaches the grid as '?'.
-                    byte[] bytes = System.Text.Encoding.ASCII.GetBytes(layout.XMLFile);
+                    // The layout XML is stored as a string and turned back into bytes as UTF-8,
+                    // matching the encoding used when the layout was read for saving.
+                    byte[] bytes = System.Text.Encoding.UTF8.GetBytes(layout.XMLFile);
                     MemoryStream stream = new MemoryStream(bytes);
                     xdg.MainView.RestoreLayoutFromStream(stream, OptionsLayoutBase.FullLayout);
             }
