@@ -46,6 +46,7 @@ namespace NorlaVio.UserInterface
                 // Modal, so this handler returns only after the dialog closes.
                 aPhonePriority.ShowDialog();
             }            
+            RefreshData();
         }
 
         private void btnDelete_ItemClick(object sender, ItemClickEventArgs e)
