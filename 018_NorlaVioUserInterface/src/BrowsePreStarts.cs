@@ -306,12 +306,14 @@ namespace NorlaVio.UserInterface
             this.equipment = NorlaVio.BusinessLogicLayer.Equipments.Find();
             this.jobs = NorlaVio.BusinessLogicLayer.Jobs.Find();
             this.asssetTypes = NorlaVio.BusinessLogicLayer.EquipmentTypes.Find();
+            List<Project> projects = NorlaVio.BusinessLogicLayer.Projects.Find();
             // Rebinding happens only after every list has been fetched.
             this.bsPreStarts.DataSource = this.PreStarts;
             this.bsEmployees.DataSource = this.employees;
             this.bsEquipment.DataSource = this.equipment;
             this.bsJobs.DataSource = this.jobs;
             this.bsAssetTypes.DataSource = this.asssetTypes;
+            this.bsProjects.DataSource = projects;
         }
 
         protected override void Dispose(bool disposing)
