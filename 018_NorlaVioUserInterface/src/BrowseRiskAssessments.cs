@@ -417,7 +417,7 @@ namespace NorlaVio.UserInterface
             styleFormatCondition1.Appearance.Options.UseBackColor = true;
             styleFormatCondition1.Appearance.Options.UseForeColor = true;
             styleFormatCondition1.ApplyToRow = true;
-            styleFormatCondition1.Condition = FormatConditionEnum.LessOrEqual;
+            styleFormatCondition1.Condition = FormatConditionEnum.Expression;
             styleFormatCondition1.Expression = "([ConsequenceRisk]  *  [LikelyRisk])  <= 3";
             styleFormatCondition2.Appearance.BackColor = Color.FromArgb(255, 255, 192);
             styleFormatCondition2.Appearance.BackColor2 = Color.Yellow;
@@ -443,11 +443,14 @@ namespace NorlaVio.UserInterface
             styleFormatCondition4.Appearance.Options.UseForeColor = true;
             styleFormatCondition4.ApplyToRow = true;
             styleFormatCondition4.Expression = "(([ConsequenceRisk]  *  [LikelyRisk])   >=  15) AND (([ConsequenceRisk]  *  [LikelyRisk])   <= 19)";
+            styleFormatCondition5.Appearance.BackColor = Color.Red;
             styleFormatCondition5.Appearance.BackColor2 = Color.Red;
             styleFormatCondition5.Appearance.ForeColor = Color.Yellow;
             styleFormatCondition5.Appearance.GradientMode = LinearGradientMode.Vertical;
+            styleFormatCondition5.Appearance.Options.UseBackColor = true;
             styleFormatCondition5.Appearance.Options.UseForeColor = true;
             styleFormatCondition5.ApplyToRow = true;
+            styleFormatCondition5.Condition = FormatConditionEnum.Expression;
             styleFormatCondition5.Expression = "([ConsequenceRisk]  *  [LikelyRisk])   >=  20";
             this.gvw.FormatConditions.AddRange(new StyleFormatCondition[] {
                 styleFormatCondition1,
