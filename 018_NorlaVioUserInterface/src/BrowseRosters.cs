@@ -252,6 +252,8 @@ namespace NorlaVio.UserInterface
 		    int noc = 0;
 		    bool sm = false;
 		    bool em = false;
+            if (employeeRosters == null)
+                return;
             foreach (PE.EmployeeRoster er in employeeRosters)
             {
                 // Rows already flagged as notified are skipped entirely, even when Resend is set,
@@ -616,7 +618,6 @@ namespace NorlaVio.UserInterface
                                 }
                                 noc = 0;
                             }
-                            else
                             {
                                 if (BLL.GlobalVars.gboolSMS)
                                 {
