@@ -39,6 +39,9 @@ namespace NorlaVio.UserInterface
 
         private int quoteID = 0 ;
 
+        //products already added in the current linked chain
+        private readonly HashSet<int> linkedVisited = new HashSet<int>();
+
         //calling form - CRUDEquipmentService -> no return info required
         private readonly CRUDEquipmentService callingForm;
 
@@ -291,7 +294,7 @@ namespace NorlaVio.UserInterface
                 toolTransferQty.Visibility = BarItemVisibility.Always;
             }
 
-            if (isJob)
+            if (isJob || isTask)
             {
                 toolTransferQty.Visibility = BarItemVisibility.Always;
             }
@@ -717,6 +720,11 @@ namespace NorlaVio.UserInterface
                 //find the item if it already exists at the destination
                 var toitem = NorlaVio.BusinessLogicLayer.StockItems.FindBy(StockItemFields.StockLocation, "=", toStoreID, StockItemFields.StockCode, "=", sItem.StockCode);
 
+                if (fromitem.Count == 0)
+                {
+                    return;
+                }
+
                 //reduce the number of items on hand in the from location
                 var fromStoreItem = fromitem[0];
 
@@ -811,7 +819,9 @@ namespace NorlaVio.UserInterface
             }
             // A linked product is added automatically as another quote line, using its own LinkQty
             // rather than the quantity entered here.
-            if (item.LinkQty > 0 && item.LinkedProductID > 0)
+            linkedVisited.Clear();
+            linkedVisited.Add(item.ID);
+            if (item.LinkQty > 0 && item.LinkedProductID > 0 && linkedVisited.Add(item.LinkedProductID))
             {
                 AddToQuote(item.LinkedProductID, item.LinkQty, quoteItem.QuoteID);
             }
@@ -819,7 +829,8 @@ namespace NorlaVio.UserInterface
 
         /// <summary>
         /// Adds a linked product to the quote, then follows that product's own link. The chain
-        /// stops at the first item whose LinkQty or LinkedProductID is zero or less.
+        /// stops at the first item whose LinkQty or LinkedProductID is zero or less, or whose
+        /// linked product is already in the chain.
         /// </summary>
         private void AddToQuote(int stockID, decimal linkedQty, int qteID)
         {
@@ -840,7 +851,7 @@ namespace NorlaVio.UserInterface
             {
                 ocallingQuote.ReloadItems();
             }
-            if (item.LinkQty > 0 && item.LinkedProductID > 0)
+            if (item.LinkQty > 0 && item.LinkedProductID > 0 && linkedVisited.Add(item.LinkedProductID))
             {
                 AddToQuote(item.LinkedProductID, item.LinkQty, qteID);
             }
