@@ -124,6 +124,8 @@ namespace NorlaVio.UserInterface
                 {
                     crud.ShowDialog();
                 }
+
+                RefreshData();
             }
         }
 
