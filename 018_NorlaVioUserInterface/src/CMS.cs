@@ -120,6 +120,13 @@ namespace NorlaVio.UserInterface
         }
 
 
+        private static string SafeSheetName(string name)
+        {
+            foreach (char c in new[] { ':', '\\', '/', '?', '*', '[', ']' })
+                name = name.Replace(c, '-');
+            return name.Length > 31 ? name.Substring(0, 31) : name;
+        }
+
         private void WriteXLS(Worksheet xlsheet, EquipmentType eType)
         {
             // Worksheets.Add with no Before or After argument inserts the new sheet in front of
@@ -132,8 +139,8 @@ namespace NorlaVio.UserInterface
 
             // Excel rejects a sheet name that is longer than 31 characters, holds characters such
             // as : \ / ? * [ ], or matches an existing sheet name, and this assignment then
-            // throws. The type description is used unchanged.
-            xlsheet.Name = eType.Description;
+            // throws. The type description has those characters replaced and is cut to 31.
+            xlsheet.Name = SafeSheetName(eType.Description);
             nRow = 2;
             nCol = 1;
             
