@@ -104,6 +104,12 @@ namespace NorlaVio.UserInterface
                     #region Save the Roster
                     // The template is saved before the calendar entries, and both use the controls
                     // as they are on this page.
+                    if (!AllDaysHaveShift())
+                    {
+                        XtraMessageBox.Show("Please choose a shift for every day.");
+                        e.Handled = true;
+                        break;
+                    }
                     if (chkSaveTemplate.Checked)
                     {
                        SaveRosterTemplate();
@@ -121,6 +127,22 @@ namespace NorlaVio.UserInterface
         }
 
         /// <summary>
+        /// Returns false when any day's radio group has no shift selected.
+        /// </summary>
+        private bool AllDaysHaveShift()
+        {
+            for (int i = 1; i < aShifts.Count; i++)
+            {
+                var rgpShift = aShifts[i] as DevExpress.XtraEditors.RadioGroup;
+                if (rgpShift != null && rgpShift.SelectedIndex < 0)
+                {
+                    return false;
+                }
+            }
+            return true;
+        }
+
+        /// <summary>
         /// This method create the number of radiogroup choices programitally_
         /// depending on the number of shifts loaded in the database or_
         /// the value entered in the spinNumDays spincontrol.
@@ -130,6 +152,17 @@ namespace NorlaVio.UserInterface
             // The day count is read from the spin edit's text, so an empty or non-numeric value
             // throws here.
             int numberOfDays = Convert.ToInt32(spinNumDays.Text);
+
+            aShifts.Clear();
+            for (int c = this.grpDays.Controls.Count - 1; c >= 0; c--)
+            {
+                Control old = this.grpDays.Controls[c];
+                if (old.Name.StartsWith("lblDay") || old.Name.StartsWith("rgpDay") || old.Name.StartsWith("xcbDay"))
+                {
+                    this.grpDays.Controls.RemoveAt(c);
+                    old.Dispose();
+                }
+            }
              
             if (numberOfDays > 0)
             {
@@ -146,6 +179,7 @@ namespace NorlaVio.UserInterface
                     string tabIndex = Convert.ToString(i);
                     DevExpress.XtraEditors.LabelControl lblDay = new DevExpress.XtraEditors.LabelControl();
 
+                    lblDay.Name = string.Format("lblDay{0}", tabIndex);
                     lblDay.Text = "Day " + i + ": ";
                     lblDay.Appearance.Font = new Font("Tahoma", 8.25F, FontStyle.Bold);
                     // Three shifts or fewer get a radio group per day, and more shifts get a
@@ -256,6 +290,10 @@ namespace NorlaVio.UserInterface
                 {
                     // DayNum is used as an index into aShifts, so a stored day beyond the current
                     // number of days cannot be placed.
+                    if (rD.DayNum >= aShifts.Count)
+                    {
+                        continue;
+                    }
                     if (aShifts[rD.DayNum].GetType() == typeof(DevExpress.XtraEditors.LookUpEdit))
                     {
                         xcbShifts = (DevExpress.XtraEditors.LookUpEdit)aShifts[rD.DayNum];
@@ -389,9 +427,13 @@ namespace NorlaVio.UserInterface
                             roster.StartTime = Convert.ToDateTime(startTime);
 
                             // The end time is placed on the same date as the start. A shift that
-                            // ends after midnight gets an end time earlier than its start time.
+                            // ends after midnight has its end time moved to the next day.
                             string endTime = startDateTime.Date.ToShortDateString() + " " + s.ShiftEnd.TimeOfDay.ToString();
                             roster.EndTime = Convert.ToDateTime(endTime);
+                            if (roster.EndTime < roster.StartTime)
+                            {
+                                roster.EndTime = roster.EndTime.AddDays(1);
+                            }
                             roster.Label = s.ID;
                         }
                     }
