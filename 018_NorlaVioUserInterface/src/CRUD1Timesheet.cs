@@ -187,6 +187,7 @@ namespace NorlaVio.UserInterface {
 			Timesheet.ID = 0;
 			Timesheet.TimeSheetNum = Operations_Prefs.GetNextTimesheetNum();
 			SaveTime();
+			isCopy = false;
 			// The configured timesheet layout decides which form opens the new copy. Any value
 			// other than 1 or 2 opens no form.
 			int sID = System.Convert.ToInt32(Operations_Prefs.GetField(Operations_PrefsFields.TimesheetForm));
@@ -1416,6 +1417,7 @@ namespace NorlaVio.UserInterface {
 			this.xcbEquipment.SuperTip = superToolTip2;
 			this.xcbEquipment.TabIndex = 0;
 			this.xcbEquipment.ProcessNewValue += new DevExpress.XtraEditors.Controls.ProcessNewValueEventHandler(this.xcbEquipment_ProcessNewValue);
+			this.xcbEquipment.Leave += new System.EventHandler(this.xcbEquipment_Leave);
 			// 
 			// lupCustomer
 			// 
@@ -2314,6 +2316,7 @@ namespace NorlaVio.UserInterface {
 			this.btnMap.Size = new System.Drawing.Size(26, 45);
 			this.btnMap.TabIndex = 3;
 			this.btnMap.Text = "M";
+			this.btnMap.Click += new System.EventHandler(this.btnMap_Click);
 			// 
 			// txtLong
 			// 
