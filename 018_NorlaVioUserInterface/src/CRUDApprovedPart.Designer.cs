@@ -147,6 +147,7 @@ namespace NorlaVio.UserInterface
             this.Text = "ApprovedPart Details";
             this.Load += new System.EventHandler(this.CRUDApprovedPart_Load);
             ((System.ComponentModel.ISupportInitialize)(this.bsApprovedPart)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.bsiMenu)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.xcbEquipment.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.xcbStockItems.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.bsEquipment)).EndInit();
