@@ -61,7 +61,7 @@ namespace NorlaVio.UserInterface
             LoadForm();
             // Runs after LoadForm so the employee passed to the constructor replaces any employee
             // LoadForm may have set; the single-argument constructor leaves this at 0.
-            xcbEmployees.EditValue = empID;
+            if (empID != 0) xcbEmployees.EditValue = empID;
         }
 
         public override void RefreshData()
