@@ -493,7 +493,7 @@ namespace NorlaVio.UserInterface
             new DevExpress.XtraEditors.Controls.LookUpColumnInfo("Approved", "Approved", 100, DevExpress.Utils.FormatType.None, "", true, DevExpress.Utils.HorzAlignment.Near),
             new DevExpress.XtraEditors.Controls.LookUpColumnInfo("ApprovalDate", "Approval Date", 75, DevExpress.Utils.FormatType.DateTime, "d/MM/yyyy", true, DevExpress.Utils.HorzAlignment.Near)});
             this.xcbMSDS.Properties.DataSource = this.bsMSDS;
-            this.xcbMSDS.Properties.DisplayMember = "TrainingCode";
+            this.xcbMSDS.Properties.DisplayMember = "ID";
             this.xcbMSDS.Properties.DropDownRows = 20;
             this.xcbMSDS.Properties.NullText = "";
             this.xcbMSDS.Properties.PopupWidth = 450;
