@@ -193,7 +193,8 @@ namespace NorlaVio.UserInterface
             // The expiry date is recomputed only while editing and only for a positive warranty
             // duration in months. This handler and txtWarrantyDuration_Leave share the same logic,
             // so leaving either field updates the expiry.
-            if (boolEditMode && int.Parse(txtWarrantyDuration.Text) > 0)
+            int months;
+            if (boolEditMode && int.TryParse(txtWarrantyDuration.Text, out months) && months > 0)
             {
                 // When the acquired date is 20 years or more before today, the existing expiry
                 // date is left unchanged.
@@ -209,7 +210,8 @@ namespace NorlaVio.UserInterface
 
         private void txtWarrantyDuration_Leave(object sender, EventArgs e)
         {
-            if (boolEditMode && int.Parse(txtWarrantyDuration.Text) > 0)
+            int months;
+            if (boolEditMode && int.TryParse(txtWarrantyDuration.Text, out months) && months > 0)
             {
                 if (dteAcquired.DateTime > DateTime.Today.AddYears(-20))
                 {
