@@ -149,7 +149,7 @@ namespace NorlaVio.UserInterface
             }
 
             // Controls are locked whether or not the save succeeded.
-            base.LockControls(true);
+            LockControls(true);
 
             btnStockItem.Visible = true;
             lblDescrip.Visible = false;
@@ -237,10 +237,7 @@ namespace NorlaVio.UserInterface
             Part.OutConsignmentNote = txtOutConsignmentNote.Text;
             Part.Qty = Convert.ToDecimal(spinQty.EditValue);
             Part.VehicleID = Convert.ToInt32(xcbVehicle.EditValue);
-            // Descrip and PartCode are blanked on every read from the controls, so the save audit
-            // line uses that blank value.
-            Part.Descrip = string.Empty;
-            Part.PartCode = string.Empty;
+            // Descrip and PartCode are not read from the controls, so their stored values are kept.
 
             base.GetDataFromControls();
         }
@@ -259,9 +256,9 @@ namespace NorlaVio.UserInterface
 
         private void btnStockItem_Click(object sender, EventArgs e)
         {
-            // Opens the stock item held on the Part, not the lookup's current value. The using
+            // Opens the stock item currently selected in the lookup. The using
             // block disposes the modal dialog when it closes.
-            using (CRUDStockItem f = new CRUDStockItem(Part.StockItemID))
+            using (CRUDStockItem f = new CRUDStockItem(Convert.ToInt32(xcbStockItem.EditValue)))
             {
                 f.ShowDialog();
             }
