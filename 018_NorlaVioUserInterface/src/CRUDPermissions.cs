@@ -35,7 +35,7 @@ namespace NorlaVio.UserInterface
             }
             bsPermissions.DataSource = items;
 
-            var columns = new DevExpress.XtraGrid.Columns.GridColumn { Name = "Permission", Visible = true, VisibleIndex = 0, Width = 200 };
+            var columns = new DevExpress.XtraGrid.Columns.GridColumn { Name = "Permission", FieldName = "Column", Caption = "Permission", Visible = true, VisibleIndex = 0, Width = 200 };
             gvw.Columns.AddRange(new DevExpress.XtraGrid.Columns.GridColumn[] { columns });
 
 
@@ -50,7 +50,8 @@ namespace NorlaVio.UserInterface
                 {
                     // lastNode stays null, so every node is appended at the root level of the
                     // tree.
-                    treeList.AppendNode(new object[] { item }, lastNode);
+                    if (item.Equals(enumValue))
+                        treeList.AppendNode(new object[] { item }, lastNode);
                 }
             }
         }
