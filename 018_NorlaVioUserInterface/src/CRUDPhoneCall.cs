@@ -332,7 +332,7 @@ namespace NorlaVio.UserInterface
             if (!String.IsNullOrWhiteSpace(xcbCustomers.Text) && String.IsNullOrWhiteSpace(txtCallParty.Text))
             {
                 txtCallParty.Text = xcbCustomers.Text;
-                txtPhoneNumber.Text = xcbCustomers.GetColumnValue("WorkPhone").ToString();
+                txtPhoneNumber.Text = Convert.ToString(xcbCustomers.GetColumnValue("WorkPhone"));
             }
         }
 
