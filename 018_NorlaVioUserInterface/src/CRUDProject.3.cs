@@ -99,6 +99,7 @@ namespace NorlaVio.UserInterface
                     ProjectType pt = ProjectTypes.FindByID(Project.TypeID);
 
                     string AddOnForm;
+                    short addOnPages = 0;
                     // A missing add-on form only raises a warning; the send goes on without that
                     // page, and the page-2 entries then land on whatever page is second.
                     if (!string.IsNullOrEmpty(pt.AIForm1))
@@ -111,6 +112,7 @@ namespace NorlaVio.UserInterface
                         else
                         {
                             client.AddPageToForm(AddOnForm, -1);
+                            addOnPages++;
                         }
                     }
                     if (!string.IsNullOrEmpty(pt.AIForm2))
@@ -123,6 +125,7 @@ namespace NorlaVio.UserInterface
                         else
                         {
                             client.AddPageToForm(AddOnForm, -1);
+                            addOnPages++;
                         }
                     }
                     client.SetElementValue("ReportType", pt.TypeCode);
@@ -193,10 +196,10 @@ namespace NorlaVio.UserInterface
                     client.PageForm.set_EFromPage(432, 2, op.ShiftHours.ToString());
                     client.PageForm.set_EFromPage(433, 2, op.ShiftMaxHours.ToString());
                     string form = JalnoLor_Sys.GetField(Constants.JalnoLor_SyFields.AIFormPath) + "Prestart.ActFrm";
-                    // Pre-start pages start at page 3, after the template and the page-2 entries
+                    // Pre-start pages start after the template and any add-on pages loaded
                     // above; c goes up by one for every plant page added, so page numbers line up
                     // only if each loop pass adds exactly one page.
-                    short c = 3;
+                    short c = (short)(2 + addOnPages);
                     List<ProjectEquipment> projEquip = ProjectEquipments.FindBy(Constants.ProjectEquipmentFields.ProjectID, Project.ID);
                     if (projEquip != null)
                     {
