@@ -78,7 +78,11 @@ namespace NorlaVio.UserInterface
             }
             else
             {
-                string[] vals = SWMS.Equipment.Split(Convert.ToChar(","));
+                string[] vals = (SWMS.Equipment ?? string.Empty).Split(Convert.ToChar(","));
+                chkHiViz.Checked = Array.IndexOf(vals, "1") >= 0;
+                chkBoots.Checked = Array.IndexOf(vals, "2") >= 0;
+                chkEye.Checked = Array.IndexOf(vals, "3") >= 0;
+                chkEar.Checked = Array.IndexOf(vals, "4") >= 0;
             }
         }
 
@@ -154,6 +158,7 @@ namespace NorlaVio.UserInterface
                 newEquip += ",3";
             if (chkEar.Checked)
                 newEquip += ",4";
+            SWMS.Equipment = newEquip;
 
             // Save takes a ref argument and a property cannot be passed by ref, so the record goes
             // through a local variable.
