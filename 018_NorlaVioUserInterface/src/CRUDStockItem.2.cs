@@ -171,9 +171,9 @@ namespace NorlaVio.UserInterface
 
             if (chkOnSpecial.CheckState == CheckState.Checked)
             {
-                // Convert.ToDecimal throws on text that is not a number, so an empty Special price
-                // here raises an exception rather than showing the message.
-                if (System.Convert.ToDecimal(spinSpecialPrice.Text) <= 0.00M)
+                // Text that is not a number, such as an empty Special price, is treated as missing
+                // and shows the message.
+                if (!decimal.TryParse(spinSpecialPrice.Text, out decimal specialPrice) || specialPrice <= 0.00M)
                 {
                     XtraMessageBox.Show("You have indicated this product is on special, but have not entered a Special price. Please enter a Special price greater than zero.", "Small Problem");
                     spinSpecialPrice.Focus();
@@ -183,9 +183,8 @@ namespace NorlaVio.UserInterface
 
             if (chkDisplayOnWeb.CheckState == CheckState.Checked)
             {
-                // Same conversion rule as the Special price: an empty Web price throws instead of
-                // failing validation.
-                if (System.Convert.ToDecimal(spinWebPrice.Text) <= 0.00M)
+                // Same conversion rule as the Special price: an empty Web price fails validation.
+                if (!decimal.TryParse(spinWebPrice.Text, out decimal webPrice) || webPrice <= 0.00M)
                 {
                     XtraMessageBox.Show("You have indicated this is a web product, but have not entered a Web price. Please enter a Web price greater than zero.", "Small Problem");
                     spinWebPrice.Focus();
@@ -291,15 +290,20 @@ namespace NorlaVio.UserInterface
 
         private void btnCopy_ItemClick(object sender, ItemClickEventArgs e)
         {
-            // This is the same object as StockItem, not a copy, so clearing ID and StockCode here
-            // also changes the item this form is showing. Saving with ID 0 gets a new ID back
+            // This is the same object as StockItem, not a copy, so its ID and StockCode are kept
+            // and put back after the save. Saving with ID 0 gets a new ID back
             // through the ref parameter, which the new form then opens.
+            var originalID = StockItem.ID;
+            var originalStockCode = StockItem.StockCode;
             var newStockItem = StockItem;
             newStockItem.ID = 0;
             newStockItem.StockCode = string.Empty;
             StockItems.Save(ref newStockItem);
+            var newID = newStockItem.ID;
+            StockItem.ID = originalID;
+            StockItem.StockCode = originalStockCode;
 
-            using (var frmStockItem = new CRUDStockItem(newStockItem.ID))
+            using (var frmStockItem = new CRUDStockItem(newID))
             {
                 frmStockItem.ShowDialog();
             }
