@@ -473,9 +473,9 @@ namespace NorlaVio.UserInterface
             // whose ID equals intID.
             stockLocations = StockLocations.FindBy(StockLocationFields.StockItemID, this.intID);
 
-            // Transfers are matched on the stock code, not on the numeric id that the other child
-            // lists use. A change of stock code therefore changes which transfers appear here.
-            stockTransfers = StockTransfers.FindBy(StockTransferFields.StockItemID, stock.StockCode);
+            // Transfers are matched on the numeric id, the same key that the other child lists
+            // use.
+            stockTransfers = StockTransfers.FindBy(StockTransferFields.StockItemID, stock.ID);
 
             // MSDS rows for this item go into msdsStocks, but bsMSDS is bound below to the full
             // register in msds.
