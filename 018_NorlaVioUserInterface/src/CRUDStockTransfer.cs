@@ -137,11 +137,16 @@ namespace NorlaVio.UserInterface
         protected override void btnSave_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             // The return prompt appears only when the destination's displayed name is exactly
-            // "External Supplier". Only Yes opens the return form; No and Cancel both fall
-            // through, so the transfer is saved either way.
-            if (this.xcbToLocation.Text == "External Supplier" && XtraMessageBox.Show("Is this item being returned? Do you need to raise " +
+            // "External Supplier". Only Yes opens the return form; No falls through to the
+            // save and Cancel leaves without saving.
+            DialogResult returnAnswer = this.xcbToLocation.Text == "External Supplier" ? XtraMessageBox.Show("Is this item being returned? Do you need to raise " +
                                                                                         "a Return Allowance number?", "Returned item?", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Asterisk)
-                                                                                        == DialogResult.Yes)
+                                                                                        : DialogResult.No;
+            if (returnAnswer == DialogResult.Cancel)
+            {
+                return;
+            }
+            if (returnAnswer == DialogResult.Yes)
             {
                 // Passes StockID, which is set only by the two-argument constructor and is 0
                 // otherwise.
@@ -151,6 +156,11 @@ namespace NorlaVio.UserInterface
                 }
             }
 
+            bool isExisting = StockTransfer.ID != 0;
+            int oldItemID = StockTransfer.StockItemID;
+            int oldFromID = StockTransfer.FromLocation;
+            int oldToID = StockTransfer.ToLocation;
+            decimal oldQty = StockTransfer.QtyTransferred;
             // Controls are copied into StockTransfer before saving, so edits made in the form
             // reach the record.
             GetDataFromControls();
@@ -160,6 +170,16 @@ namespace NorlaVio.UserInterface
             if (StockTransfers.Save(ref transfer))
             {
                 Utils.UpdateAudit("Save Stock Transfer: " + StockTransfer.StockCode);
+            }
+            else
+            {
+                return;
+            }
+
+            if (isExisting)
+            {
+                AdjustStockLocation(oldItemID, oldFromID, oldQty);
+                AdjustStockLocation(oldItemID, oldToID, -oldQty);
             }
 
             //update the stock - remove from FromLocation and add to ToLocation
@@ -252,6 +272,20 @@ namespace NorlaVio.UserInterface
 	          StockTransfer.ActivityType = this.txtActivityType.Text;
 
             base.GetDataFromControls();
+        }
+
+        private void AdjustStockLocation(int stockItemID, int locationID, decimal change)
+        {
+            List<StockLocation> stock = StockLocations.FindBy(StockLocationFields.LocationID, "=", locationID, StockLocationFields.StockItemID, "=", stockItemID);
+            if (stock.Count > 0)
+            {
+                StockLocation sStock = stock[0];
+                sStock.Qty = sStock.Qty + change;
+                if (StockLocations.Save(ref sStock))
+                {
+                    Utils.UpdateAudit("Save Stock Location: " + sStock.ID, GlobalVars.gintUserID);
+                }
+            }
         }
 
         #endregion
