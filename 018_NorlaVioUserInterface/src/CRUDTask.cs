@@ -358,6 +358,11 @@ namespace NorlaVio.UserInterface
                         else
                         {
                             Job job = Jobs.FindByID(Convert.ToInt32(xcbJobNum.EditValue));
+                            if (job == null)
+                            {
+                                XtraMessageBox.Show("This task needs a project or job to be scheduled", "Small problem");
+                                return;
+                            }
                             projBooking.CustomerID = job.ClientID;
                             projBooking.Description = job.Descrip;
                             projBooking.JobID = job.ID;
