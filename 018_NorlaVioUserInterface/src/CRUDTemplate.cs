@@ -7,7 +7,6 @@ using DevExpress.XtraEditors;
 using DevExpress.Utils;
 using System.Linq;
 using System.ComponentModel;
-using System.IO;
 
 namespace NorlaVio.UserInterface
 {
@@ -54,14 +53,8 @@ namespace NorlaVio.UserInterface
             {
                 try
                 {
-                    // this is not really used as we open the doc bypassing this
-                    byte[] byteArray = File.ReadAllBytes(Doc.DocPath);
-                    using (var stream = new System.IO.MemoryStream())
-                    {
-                        System.IO.File.WriteAllBytes(@"C:\data\newFileName.docx", stream.ToArray());
-                    }
                     // The false argument is passed straight to OpenDocument; a false return shows
-                    // the "not stored" warning, while any exception from the file calls or
+                    // the "not stored" warning, while any exception from
                     // OpenDocument shows the "missing or open" warning instead.
                     if (!NorlaVio.BusinessLogicLayer.DocManagement.OpenDocument(Doc, false))
                         MessageBox.Show("The document is not stored inside the database", "Small problem");
