@@ -547,7 +547,7 @@ namespace NorlaVio.UserInterface
             // CRUDToDoList
             this.AutoScaleDimensions = new System.Drawing.SizeF(6F, 13F);
             this.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
-            this.ClientSize = new System.Drawing.Size(443, 251);
+            this.ClientSize = new System.Drawing.Size(443, 419);
             this.ControlBox = false;
             this.Controls.Add(this.txtItemName);
             this.Controls.Add(this.lblItemName);
