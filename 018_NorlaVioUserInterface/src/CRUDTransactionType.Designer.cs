@@ -97,6 +97,7 @@ namespace NorlaVio.UserInterface
             this.Text = "TransactionType Details";
             this.Load += new System.EventHandler(this.CRUDTransactionType_Load);
             ((System.ComponentModel.ISupportInitialize)(this.bsTransactionType)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.barManager1)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.txtTransactionTypeGroup.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.txtTransactionTypeDescrip.Properties)).EndInit();
             this.ResumeLayout(false);
