@@ -97,6 +97,7 @@ namespace NorlaVio.UserInterface
             this.Text = "UOM Details";
             this.Load += new System.EventHandler(this.CRUDUOM_Load);
             ((System.ComponentModel.ISupportInitialize)(this.bsUOM)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.barManager1)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.txtUOMCode.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.txtUOMDescrip.Properties)).EndInit();
             this.ResumeLayout(false);
