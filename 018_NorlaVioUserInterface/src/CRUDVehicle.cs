@@ -1200,6 +1200,8 @@ namespace NorlaVio.UserInterface
             this.JobLUP.AutoHeight = false;
             this.JobLUP.Buttons.AddRange(new DevExpress.XtraEditors.Controls.EditorButton[] {
             new DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)});
+            this.JobLUP.DataSource = this.bsJobs;
+            this.JobLUP.DisplayMember = "JobNum";
             this.JobLUP.DropDownRows = 30;
             this.JobLUP.Name = "JobLUP";
             this.JobLUP.NullText = "";
