@@ -408,20 +408,22 @@ namespace NorlaVio.UserInterface
                         operand = match.Value.Trim();
 
                         int fieldStartLoc = formulae[x].IndexOf('(');
-                        int fieldEndLoc = formulae[x].IndexOf(operand);
                         int paraEndLoc = formulae[x].IndexOf(')');
+                        int fieldEndLoc = match.Success ? match.Index + 1 : (paraEndLoc > 0 ? paraEndLoc : formulae[x].Length);
 
+                        // Field1 keeps the opening parenthesis and Parameter the closing one; the formula
+                        // evaluation in Projects strips them.
                         if (fieldStartLoc > 0)
-                            pf.Field1 = formulae[x].Substring(fieldStartLoc, fieldEndLoc - (fieldStartLoc + 1)).Trim();
+                            pf.Field1 = formulae[x].Substring(fieldStartLoc, fieldEndLoc - fieldStartLoc).Trim();
                         else
                             pf.Field1 = formulae[x].Substring(0, fieldEndLoc).Trim();
 
                         pf.Operand = operand;
 
                         if (paraEndLoc > 0)
-                            pf.Parameter = formulae[x].Substring(fieldEndLoc + 2, paraEndLoc - (fieldEndLoc + 1)).Trim();
+                            pf.Parameter = formulae[x].Substring(fieldEndLoc + operand.Length, paraEndLoc + 1 - (fieldEndLoc + operand.Length)).Trim();
                         else
-                            pf.Parameter = formulae[x].Substring(fieldEndLoc + 2, formulae[x].Length - (fieldEndLoc + 2)).Trim();
+                            pf.Parameter = formulae[x].Substring(fieldEndLoc + operand.Length).Trim();
 
                         // Lines are chained in order. The first saved line has Parent 0, and each
                         // later line points to the ID that Save returned for the line before it.
