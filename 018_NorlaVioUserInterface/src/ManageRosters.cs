@@ -207,6 +207,7 @@ namespace NorlaVio.UserInterface
 
         private void schedulerControl_AppointmentDrop(object sender, AppointmentDragEventArgs e)
         {
+            fromApptDrop = false;
             if (!e.EditedAppointment.IsRecurring)
             {
                 int EmpID = Convert.ToInt32(e.SourceAppointment.ResourceId);
@@ -226,7 +227,8 @@ namespace NorlaVio.UserInterface
                     {
                         foreach (Roster ro in r)
                         {
-                            NorlaVio.BusinessLogicLayer.Rosters.Delete(ro);
+                            if (ro.ID != Convert.ToInt32(e.EditedAppointment.Id))
+                                NorlaVio.BusinessLogicLayer.Rosters.Delete(ro);
                         }
                         // The moved roster is saved at its new slot before the reason popup
                         // appears. Cancelling the popup therefore still keeps the move, but leaves
@@ -262,6 +264,7 @@ namespace NorlaVio.UserInterface
         {
             Roster r = NorlaVio.BusinessLogicLayer.Rosters.FindByID(Convert.ToInt32(appointment.Id));
 
+            r.RosterDate = newStart;
             r.StartTime = newStart;
             r.EmployeeID = resourceId;
             r.EndTime = endTime;
@@ -340,6 +343,10 @@ namespace NorlaVio.UserInterface
                 r.ReminderInfo = string.Empty;
                 NorlaVio.BusinessLogicLayer.Rosters.Save(ref r);
             }
+            else
+            {
+                fromApptDrop = false;
+            }
         }
 
         private void schedulerStorage_AppointmentsDeleted(object sender, PersistentObjectsEventArgs e)
@@ -349,9 +356,11 @@ namespace NorlaVio.UserInterface
             if (!bBulkDelete)
             {
                 // Delete Roster
-                Appointment a = schedulerControl.SelectedAppointments[0];
-                Roster r = NorlaVio.BusinessLogicLayer.Rosters.FindByID(Convert.ToInt32(a.Id));
-                NorlaVio.BusinessLogicLayer.Rosters.Delete(r);
+                foreach (Appointment a in e.Objects)
+                {
+                    Roster r = NorlaVio.BusinessLogicLayer.Rosters.FindByID(Convert.ToInt32(a.Id));
+                    NorlaVio.BusinessLogicLayer.Rosters.Delete(r);
+                }
             }
         }
 

@@ -233,7 +233,8 @@ namespace DevExpress.XtraScheduler
 
     public class PersistentObjectsEventArgs : EventArgs
     {
-        internal PersistentObjectsEventArgs() { }
+        internal PersistentObjectsEventArgs(params Appointment[] objects) { Objects = objects; }
+        public IList Objects { get; }
     }
     public delegate void PersistentObjectsEventHandler(object sender, PersistentObjectsEventArgs e);
 
@@ -258,9 +259,9 @@ namespace DevExpress.XtraScheduler
         internal event EventHandler DataChanged;
 
         internal bool Deleting(Appointment a) { var e = new PersistentObjectCancelEventArgs(); AppointmentDeleting?.Invoke(this, e); return !e.Cancel; }
-        internal void Deleted(Appointment a) { AppointmentsDeleted?.Invoke(this, new PersistentObjectsEventArgs()); RefreshData(); }
-        internal void Changed(Appointment a) { AppointmentsChanged?.Invoke(this, new PersistentObjectsEventArgs()); RefreshData(); }
-        internal void Inserted(Appointment a) { AppointmentsInserted?.Invoke(this, new PersistentObjectsEventArgs()); RefreshData(); }
+        internal void Deleted(Appointment a) { AppointmentsDeleted?.Invoke(this, new PersistentObjectsEventArgs(a)); RefreshData(); }
+        internal void Changed(Appointment a) { AppointmentsChanged?.Invoke(this, new PersistentObjectsEventArgs(a)); RefreshData(); }
+        internal void Inserted(Appointment a) { AppointmentsInserted?.Invoke(this, new PersistentObjectsEventArgs(a)); RefreshData(); }
 
         public void RefreshData() { DataChanged?.Invoke(this, EventArgs.Empty); }
         void ISupportInitialize.BeginInit() { }
