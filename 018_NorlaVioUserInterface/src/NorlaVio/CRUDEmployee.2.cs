@@ -344,9 +344,9 @@ namespace NorlaVio
             txtAddress.Text = Employee.Address;
             txtPostCode.Text = Employee.PostCode;
             txtSuburb.Text = Employee.Suburb;
-            txtPostalAddress.Text = Employee.Address;
-            txtPostalPostCode.Text = Employee.PostCode;
-            txtPostalSuburb.Text = Employee.Suburb;
+            txtPostalAddress.Text = Employee.PostalAddress;
+            txtPostalPostCode.Text = Employee.PostalPostCode;
+            txtPostalSuburb.Text = Employee.PostalSuburb;
 
             #region Benefits
             // Rates are shown with decimal.ToString in the current culture, and
@@ -438,9 +438,9 @@ namespace NorlaVio
             Employee.Address = txtAddress.Text.Trim();
             Employee.PostCode = txtPostCode.Text.Trim();
             Employee.Suburb = txtSuburb.Text.Trim();
-            Employee.PostalAddress = txtAddress.Text.Trim();
-            Employee.PostalSuburb = txtSuburb.Text.Trim();
-            Employee.PostalPostCode = txtPostCode.Text.Trim();
+            Employee.PostalAddress = txtPostalAddress.Text.Trim();
+            Employee.PostalSuburb = txtPostalSuburb.Text.Trim();
+            Employee.PostalPostCode = txtPostalPostCode.Text.Trim();
 
             Employee.TerminationReason = txtTerminationReason.Text.Trim();
             Employee.NextOfKin = txtNextofKin.Text.Trim();
@@ -457,17 +457,16 @@ namespace NorlaVio
             Employee.Medications = memoMeds.Text.Trim();
             Employee.Allergies = memoAllergies.Text.Trim();
 
-            // Convert.ToDecimal throws on empty or non-numeric text, so every rate box must hold a
-            // number before saving.
-            Employee.ChargeRate1 = Convert.ToDecimal(txtChargeRate1.Text);
-            Employee.ChargeRate2 = Convert.ToDecimal(txtChargeRate2.Text);
-            Employee.ChargeRate3 = Convert.ToDecimal(txtChargeRate3.Text);
-            Employee.ChargeRate4 = Convert.ToDecimal(txtChargeRate4.Text);
-            Employee.ChargeRate5 = Convert.ToDecimal(txtChargeRate5.Text);
-            Employee.ChargeRate6 = Convert.ToDecimal(txtChargeRate6.Text);
-            Employee.ChargeRate7 = Convert.ToDecimal(txtChargeRate7.Text);
-            Employee.ChargeRate8 = Convert.ToDecimal(txtChargeRate8.Text);
-            Employee.CostRate = Convert.ToDecimal(txtCostRate.Text);
+            // A rate box holding empty or non-numeric text keeps the employee's current rate.
+            Employee.ChargeRate1 = ParseRate(txtChargeRate1.Text, Employee.ChargeRate1);
+            Employee.ChargeRate2 = ParseRate(txtChargeRate2.Text, Employee.ChargeRate2);
+            Employee.ChargeRate3 = ParseRate(txtChargeRate3.Text, Employee.ChargeRate3);
+            Employee.ChargeRate4 = ParseRate(txtChargeRate4.Text, Employee.ChargeRate4);
+            Employee.ChargeRate5 = ParseRate(txtChargeRate5.Text, Employee.ChargeRate5);
+            Employee.ChargeRate6 = ParseRate(txtChargeRate6.Text, Employee.ChargeRate6);
+            Employee.ChargeRate7 = ParseRate(txtChargeRate7.Text, Employee.ChargeRate7);
+            Employee.ChargeRate8 = ParseRate(txtChargeRate8.Text, Employee.ChargeRate8);
+            Employee.CostRate = ParseRate(txtCostRate.Text, Employee.CostRate);
 
             // Updated is stamped with local time on every copy from the controls.
             Employee.Updated = DateTime.Now;
@@ -494,6 +493,12 @@ namespace NorlaVio
 
             // The base class copies its own fields after the employee fields are set.
             base.GetDataFromControls();
+        }
+
+        private static decimal ParseRate(string text, decimal current)
+        {
+            decimal value;
+            return decimal.TryParse(text, out value) ? value : current;
         }
 
         private bool CheckMandatory()
