@@ -82,13 +82,13 @@ namespace NorlaVio
             }
         }
         /// <summary>
-        /// Unlike the other grids, this handler does not check the sender. It also calls ToString
-        /// on the type cell, so a missing type value throws.
+        /// Unlike the other grids, this handler does not check the sender. A missing type value
+        /// reads as empty text, so the row opens as a non-SMS notification.
         /// </summary>
         private void gvwNotifications_DoubleClick(Object sender, EventArgs e)
         {
             int _instanceId = Convert.ToInt32(gvwNotifications.GetFocusedRowCellValue("ID"));
-            string _type = gvwNotifications.GetFocusedRowCellValue("NotificationType").ToString();
+            string _type = Convert.ToString(gvwNotifications.GetFocusedRowCellValue("NotificationType"));
             // An SMS row passes its ID as the second constructor argument, and any other type
             // passes it as the first. The unused slot gets 0.
             if (_type == "SMS")
