@@ -48,7 +48,7 @@ namespace NorlaVio.UserInterface
             {
                 // Excel is shown before writing, so rows appear as they are filled in.
                 xlapp.Visible = true;
-                Microsoft.Office.Interop.Excel.Worksheet xlsheetVechicle = new Microsoft.Office.Interop.Excel.Worksheet();
+                Microsoft.Office.Interop.Excel.Worksheet xlsheetVechicle = null;
                 xlsheetVechicle = (Microsoft.Office.Interop.Excel.Worksheet)xlbook.ActiveSheet;
                 WriteXLS(xlsheetVechicle, true);
                 nRow = 7;
@@ -59,7 +59,7 @@ namespace NorlaVio.UserInterface
                 // This branch runs on No, the default button, and lists items whose IsVehicle is
                 // false.
                 xlapp.Visible = true;
-                Microsoft.Office.Interop.Excel.Worksheet xlsheetEquipment = new Microsoft.Office.Interop.Excel.Worksheet();
+                Microsoft.Office.Interop.Excel.Worksheet xlsheetEquipment = null;
                 xlsheetEquipment = (Microsoft.Office.Interop.Excel.Worksheet)xlbook.ActiveSheet;
                 WriteXLS(xlsheetEquipment, false);
                 nRow = 7;
