@@ -459,8 +459,8 @@ namespace NorlaVio.UserInterface
             txtCustomerEmails.Text = WAPsys.CustomerEmails;
             // Each text box is filled from the WAPsys property on the same line. Any change must
             // keep each control paired with the list it is meant to show.
-            txtEquipmentEmails.Text = WAPsys.EmployeeEmails;
-            txtEmployeeEmails.Text = WAPsys.EquipmentEmails;
+            txtEquipmentEmails.Text = WAPsys.EquipmentEmails;
+            txtEmployeeEmails.Text = WAPsys.EmployeeEmails;
             txtQuoteEmails.Text = WAPsys.QuoteEmails;
             txtStockPartsEmails.Text = WAPsys.StockEmails;
             txtWorkshopEmails.Text = WAPsys.WorkshopEmails;
