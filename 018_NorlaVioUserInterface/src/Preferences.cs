@@ -929,6 +929,11 @@ namespace NorlaVio.UserInterface
             public string Name { get; set; }
             public string SkinName { get; set; }
 
+            public override string ToString()
+            {
+                return Name;
+            }
+
         }
 
         #endregion
