@@ -107,6 +107,14 @@ namespace NorlaVio.UserInterface
                     // matches any day.
                     if (timeSheet.TimeSheet.FormDate == date)
                     {
+                        // Rate rows with no activity in earlier timesheets get blank pairs, so
+                        // every row lines up with the label rows before this timesheet's pair.
+                        for (int loop = 2; loop < projectFigures.Count; loop++)
+                        {
+                            while (((ArrayList)projectFigures[loop]).Count < ((ArrayList)projectFigures[1]).Count)
+                                ((ArrayList)projectFigures[loop]).Add("");
+                        }
+
                         Site site = Sites.FindByID(timeSheet.TimeSheet.SiteID);
                         // A missing site still adds a blank pair, so row 0 grows by the same two
                         // cells as row 1 for every timesheet.
@@ -167,17 +175,23 @@ namespace NorlaVio.UserInterface
             nCol = 3;
             DateTime fromDate = new DateTime(2012, 07, 01);
             DateTime toDate = fromDate.AddMonths(1).AddDays(-1);
-            // Writes two header cells per day, starting at column C. For 31 days that fills
-            // columns 3 to 64, which is C to BL.
+            // Writes two header cells per timesheet, in the same order as BuildDataCollection,
+            // starting at column C. For 31 timesheets that fills columns 3 to 64, which is C to BL.
             for (DateTime date = fromDate; date <= toDate; date = date.AddDays(1))
             {
-                xlsheet.Cells[nRow, nCol] = "Qty";
-                nCol++;
-                xlsheet.Cells[nRow, nCol] = date.ToString("dd-MMM-yyyy");
-                nCol++;
+                foreach (TimeSheetProfile timeSheet in projectChargingProfile.TimeSheetProfiles)
+                {
+                    if (timeSheet.TimeSheet.FormDate == date)
+                    {
+                        xlsheet.Cells[nRow, nCol] = "Qty";
+                        nCol++;
+                        xlsheet.Cells[nRow, nCol] = date.ToString("dd-MMM-yyyy");
+                        nCol++;
+                    }
+                }
             }
 
-            // BL is the last header column for a 31-day month (2 + 2 × 31 = 64).
+            // BL is the last header column for 31 timesheets (2 + 2 × 31 = 64).
             Excel.Range range = xlsheet.get_Range("A1", "BL3");
             range.Interior.Color = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.LightGray);
             // EntireColumn applies this setting to whole columns A to BL, not just rows 1 to 3.
@@ -380,7 +394,7 @@ namespace NorlaVio.UserInterface
                 // column A, the rate to column B, and the pairs to C onward.
                 for (int loop2 = 1; loop2 < ((ArrayList)projectFigures[loop]).Count; loop2++)
                 {
-                    // Rows have different lengths. A rate row only gets cells for timesheets that
+                    // Rows have different lengths. A rate row stops after the last timesheet that
                     // had a matching activity.
                     xlsheet.Cells[nRow, nCol] = ((ArrayList)projectFigures[loop])[loop2].ToString();
                     nCol++;
