@@ -78,10 +78,10 @@ namespace NorlaVio.UserInterface
         private void schedulerStorage_AppointmentsChanged(object sender, DevExpress.XtraScheduler.PersistentObjectsEventArgs e)
         {
             // Multi-select is turned off in the designer, so the selected appointment is the one
-            // that changed. A new Booking is built from all of its fields and saved.
+            // that changed. The stored booking is reloaded, updated from its fields and saved.
             DevExpress.XtraScheduler.Appointment apt = schedulerControl.SelectedAppointments[0];
             bsBooking.EndEdit();
-            Booking b = new Booking();
+            Booking b = Bookings.FindByID(Convert.ToInt32(apt.Id)) ?? new Booking();
             b.ScheduleID = Convert.ToInt32(apt.Id);
             b.AllDay = apt.AllDay;
             b.Description = apt.Description;
@@ -203,7 +203,7 @@ namespace NorlaVio.UserInterface
                     // After Trim, the offset of 7 is counted from the first non-blank character.
                     string strDesc = schedulerControl.SelectedAppointments[0].Description.Trim();
                     int pos = strDesc.IndexOf("\r\n");
-                    if (pos > 0)
+                    if (pos > 7)
                     {
                         // The job ID is the text from character 7 of the trimmed description up to
                         // its first line break. For example, with pos = 10, Substring(7, 3) takes
@@ -230,10 +230,9 @@ namespace NorlaVio.UserInterface
                         }
                         crudJob.ShowDialog();
                         schedulerControl.Refresh();
+                        e.Handled = true;
                     }
-                    // For jobs the default editor is suppressed even when the description has no
-                    // line break, so then no form opens at all.
-                    e.Handled = true;
+                    // When the description holds no job ID, the scheduler's own editor opens.
                 }
             }
         }
@@ -523,7 +522,7 @@ namespace NorlaVio.UserInterface
             this.weekDaysCheckEdit.Name = "weekDaysCheckEdit";
             this.weekDaysCheckEdit.Size = new Size(182, 105);
             this.weekDaysCheckEdit.TabIndex = 2;
-            this.weekDaysCheckEdit.Click += new EventHandler(this.weekDaysCheckEdit_WeekDaysChanged);
+            this.weekDaysCheckEdit.WeekDaysChanged += new EventHandler(this.weekDaysCheckEdit_WeekDaysChanged);
             // 
             // cbResources
             // 

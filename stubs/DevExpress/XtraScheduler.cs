@@ -479,9 +479,10 @@ namespace DevExpress.XtraScheduler
         void ISupportInitialize.EndInit() { }
     }
 
-    /// Seven check boxes, one per week day; WeekDays is the set checked.
+    /// Seven check boxes, one per week day; WeekDays is the set checked, and a box's change raises WeekDaysChanged.
     public class WeekDaysCheckEdit : FlowLayoutPanel, ISupportInitialize
     {
+        public event EventHandler WeekDaysChanged;
         void ISupportInitialize.BeginInit() { }
         void ISupportInitialize.EndInit() { }
         public Utils.AppearanceObject Appearance { get; } = new Utils.AppearanceObject();
@@ -491,6 +492,7 @@ namespace DevExpress.XtraScheduler
             foreach (var d in new[] { WeekDays.Sunday, WeekDays.Monday, WeekDays.Tuesday, WeekDays.Wednesday, WeekDays.Thursday, WeekDays.Friday, WeekDays.Saturday })
             {
                 var cb = new CheckBox { Text = d.ToString().Substring(0, 3), Tag = d, AutoSize = true };
+                cb.CheckedChanged += (s, e) => WeekDaysChanged?.Invoke(this, EventArgs.Empty);
                 boxes.Add(cb);
                 Controls.Add(cb);
             }
