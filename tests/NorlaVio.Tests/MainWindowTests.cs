@@ -13,6 +13,8 @@ namespace NorlaVio.Tests
         [Fact]
         public void ConfigurationsMenuOpensThePermissionsBesidePreferences()
         {
+            // The Permissions item is gated like Preferences; the first user (admin) holds the administrator permission.
+            NorlaVio.BusinessLogicLayer.GlobalVars.gcEffectivePermissions = NorlaVio.BusinessEntities.Constants.Permissions.Administrator;
             using (var main = new NorlaVioMain())
             {
                 var configurations = Screens.All(main).OfType<MenuStrip>().SelectMany(m => m.Items.OfType<ToolStripMenuItem>())
