@@ -62,9 +62,8 @@ namespace BrideRa.BusinessTier.DAL
 
             if (value != null)
             {
-                // The DateTime is round-tripped through its string form before the comparison, so
-                // the result depends on the current culture being able to parse both strings.
-                if (value.GetType() == typeof(DateTime) && DateTime.Parse(value.ToString()) <= DateTime.Parse("1/01/1990 12:00:00 AM"))
+                // The DateTime is compared as it is, so the result does not depend on the current culture.
+                if (value.GetType() == typeof(DateTime) && (DateTime)value <= new DateTime(1990, 1, 1, 0, 0, 0))
                 {
                     value = null;
                 }
