@@ -32,7 +32,7 @@ namespace NorlaVio.DataAccessLayer
 				{
 					// Dates on or before the cut-off are stored as NULL, so a default
 					// DateTime.MinValue becomes a database NULL rather than an out-of-range date.
-					if ((DateTime.Parse(value.ToString())).Ticks <= (DateTime.Parse("1/01/1901 12:00:00 AM")).Ticks)
+					if ((DateTime)value <= new DateTime(1901, 1, 1, 0, 0, 0))
 					{
 						value = null;
 					}
@@ -72,7 +72,7 @@ namespace NorlaVio.DataAccessLayer
 				{
 					// This overload uses the same cut-off as the one without a DbType, so a
 					// date is treated the same by both.
-					if(DateTime.Parse(value.ToString()) <= DateTime.Parse("1/01/1901 12:00:00 AM"))
+					if((DateTime)value <= new DateTime(1901, 1, 1, 0, 0, 0))
 					{
 						value = null;
 					}
