@@ -147,6 +147,19 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void StockImportKeepsThePricesOfAnExistingItem()
+        {
+            var existing = new StockItem { StockCode = Unique("S").ToUpper(), Description = "Old", ProductCost = 12.50m, SellPrice = 19.95m };
+            Assert.True(StockItems.Save(ref existing));
+            RunImporter("GetStockData", Csv(existing.StockCode + ",Hose clamp 25mm"));
+
+            StockItem item = StockItems.FindByID(existing.ID);
+            Assert.Equal("Hose clamp 25mm", item.Description);
+            Assert.Equal(12.50m, item.ProductCost);
+            Assert.Equal(19.95m, item.SellPrice);
+        }
+
+        [Fact]
         public void EmployeeImportJoinsSuburbAndState()
         {
             string surname = Unique("Lee");
