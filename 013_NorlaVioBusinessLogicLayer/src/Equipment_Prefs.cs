@@ -138,39 +138,43 @@ namespace NorlaVio.BusinessLogicLayer
 
 		#endregion DELETE
 
+		private static readonly object plantIDLock = new object();
+
 		/// <summary>
 		/// Issues the next plant identifier from the counter stored on preferences row 1. The
 		/// prefix, if any, is prepended.
 		/// </summary>
 		public static string GetNextPlantID()
 		{
-			string PlantID = "";
-			// Row 1 holds the settings. If that row is missing, the next line fails on a null
-			// reference.
-			Equipment_Pref EquipPref = FindByID(1);
+			lock (plantIDLock)
+			{
+				string PlantID = "";
+				// Row 1 holds the settings. If that row is missing, the next line fails on a null
+				// reference.
+				Equipment_Pref EquipPref = FindByID(1);
 
-			// The counter is stored as text. Convert.ToInt32 turns null into 0 and throws
-			// FormatException for non-numeric text.
-			int lastPlantId = Convert.ToInt32(EquipPref.LastPlantID);
+				// The counter is stored as text. Convert.ToInt32 turns null into 0 and throws
+				// FormatException for non-numeric text.
+				int lastPlantId = Convert.ToInt32(EquipPref.LastPlantID);
 
-			// The issued number is one past the stored value, so a stored "41" issues 42.
-			lastPlantId++;
-			EquipPref.LastPlantID = lastPlantId.ToString();
-			// The new counter is written back before the identifier is built, so the number counts
-			// as used even if the caller discards the result.
-			Save(ref EquipPref);
+				// The issued number is one past the stored value, so a stored "41" issues 42.
+				lastPlantId++;
+				EquipPref.LastPlantID = lastPlantId.ToString();
+				// The new counter is written back before the identifier is built, so the number counts
+				// as used even if the caller discards the result.
+				Save(ref EquipPref);
 
-			// A prefix that is null, empty or only whitespace is ignored. For example, prefix "PL"
-			// with counter 42 gives "PL42", and a blank prefix gives "42".
-			if (string.IsNullOrWhiteSpace(EquipPref.PlantPrefix))
-				PlantID = lastPlantId.ToString();
-			else
-				PlantID = EquipPref.PlantPrefix + lastPlantId.ToString();
+				// A prefix that is null, empty or only whitespace is ignored. For example, prefix "PL"
+				// with counter 42 gives "PL42", and a blank prefix gives "42".
+				if (string.IsNullOrWhiteSpace(EquipPref.PlantPrefix))
+					PlantID = lastPlantId.ToString();
+				else
+					PlantID = EquipPref.PlantPrefix + lastPlantId.ToString();
 
-			// The prefix is added only to the returned text. The stored counter stays purely
-			// numeric.
-			return PlantID;
-
+				// The prefix is added only to the returned text. The stored counter stays purely
+				// numeric.
+				return PlantID;
+			}
 		}
 
 		/// <summary>

@@ -79,6 +79,8 @@ namespace NorlaVio.BusinessLogicLayer
         }
         #endregion
 
+        private static readonly object jobNumLock = new object();
+
         /// <summary>
         /// Issues the next job number and records it along with the time it was issued. The counter
         /// is saved before the number is returned, so the next call continues from the new value.
@@ -87,23 +89,26 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static string GetNextJobNum()
         {
-            //1. Get the Job_Pref
-            Job_Pref job_pref = Job_Prefs.FindByID(1);
-            //2. Make increment on the LastJobNum
-            int i = Convert.ToInt32(job_pref.LastJobNum);
-            i++;
-            job_pref.LastJobNum = i.ToString();
-            job_pref.LastJobDate = DateTime.Now;
-            //3. Save
-            Job_Prefs.Save(ref job_pref);
-            //4. Return the info
-            if (! String.IsNullOrWhiteSpace(job_pref.JobPrefix))
+            lock (jobNumLock)
             {
-                return job_pref.JobPrefix + i.ToString();
-            }
-            else
-            {
-                return i.ToString();
+                //1. Get the Job_Pref
+                Job_Pref job_pref = Job_Prefs.FindByID(1);
+                //2. Make increment on the LastJobNum
+                int i = Convert.ToInt32(job_pref.LastJobNum);
+                i++;
+                job_pref.LastJobNum = i.ToString();
+                job_pref.LastJobDate = DateTime.Now;
+                //3. Save
+                Job_Prefs.Save(ref job_pref);
+                //4. Return the info
+                if (! String.IsNullOrWhiteSpace(job_pref.JobPrefix))
+                {
+                    return job_pref.JobPrefix + i.ToString();
+                }
+                else
+                {
+                    return i.ToString();
+                }
             }
         }
 

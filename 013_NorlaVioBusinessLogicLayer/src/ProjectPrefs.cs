@@ -84,30 +84,35 @@ namespace NorlaVio.BusinessLogicLayer
             return DataAccessLayer.ProjectPrefs.Delete(projectpref);
         }
 
+        private static readonly object projectNumLock = new object();
+
         /// <summary>
         /// Increments and stores the last project number, then returns the new value; for example
         /// "41" becomes 42 and the method returns "42".
         /// </summary>
         public static String GetNextProjectNum()
         {
-            // Row 1 must exist, or the next line dereferences null.
-            ProjectPref projpref = ProjectPrefs.FindByID(1);
+            lock (projectNumLock)
+            {
+                // Row 1 must exist, or the next line dereferences null.
+                ProjectPref projpref = ProjectPrefs.FindByID(1);
 
-            // LastProjectNum is stored as text and must parse as an int; a non-numeric value
-            // throws a FormatException. Convert.ToInt32 of null gives 0, so the first number
-            // issued is "1".
-            int projektnum = Convert.ToInt32(projpref.LastProjectNum);
-            projektnum++;
-            projpref.LastProjectNum = projektnum.ToString();
-            // The date of the last issued number is recorded along with it.
-            projpref.LastProjectDate = DateTime.Now;
-            // Read, increment and save are separate steps with no lock here, so two simultaneous
-            // callers can read the same value and both return the same number. The save result is
-            // not checked, so the number is returned even if it was not stored.
-            ProjectPrefs.Save(ref projpref);
+                // LastProjectNum is stored as text and must parse as an int; a non-numeric value
+                // throws a FormatException. Convert.ToInt32 of null gives 0, so the first number
+                // issued is "1".
+                int projektnum = Convert.ToInt32(projpref.LastProjectNum);
+                projektnum++;
+                projpref.LastProjectNum = projektnum.ToString();
+                // The date of the last issued number is recorded along with it.
+                projpref.LastProjectDate = DateTime.Now;
+                // Read, increment and save run under a lock, so callers in this process get distinct
+                // numbers. The save result is not checked, so the number is returned even if it was
+                // not stored.
+                ProjectPrefs.Save(ref projpref);
 
 
-            return projektnum.ToString();
+                return projektnum.ToString();
+            }
         }
 
         /// <summary>
