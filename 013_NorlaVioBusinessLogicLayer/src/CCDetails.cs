@@ -134,8 +134,10 @@ namespace NorlaVio.BusinessLogicLayer
 		{
 			object output = null;
 			// Always reads the record with ID 1, no matter which rows exist. If that lookup
-			// returns null, every named field below throws a NullReferenceException.
+			// returns null, so does this method.
 			BusinessEntities.CCDetails ccDetail = FindByID(1);
+			if (ccDetail == null)
+				return output;
 			switch (fieldName)
 			{
 				case BusinessEntities.Constants.CCDetailsFields.ID:

@@ -232,8 +232,10 @@ namespace NorlaVio.BusinessLogicLayer
             Object o = null;
 
             // Always reads the customer with ID 1, whichever customer the caller has in mind. If
-            // that row is missing, every case throws a NullReferenceException.
+            // that row is missing, the result is null.
             NorlaVio.BusinessEntities.Customer aCustomer = Customers.FindByID(1);
+            if (aCustomer == null)
+                return o;
             // Each value is boxed into an object; callers cast back to the property's type, for
             // example bool for AccountOnHold.
             switch (fieldName)

@@ -199,6 +199,8 @@ namespace NorlaVio.BusinessLogicLayer
 
             // Get the object associated with the field passed in
             NorlaVio.BusinessEntities.DamageResponse record = NorlaVio.BusinessLogicLayer.DamageResponses.FindByID(1);
+            if (record == null)
+                return returnValue;
 
             // Return the appropriate field
             switch(fieldName)
@@ -207,8 +209,7 @@ namespace NorlaVio.BusinessLogicLayer
                 // Values are boxed to object; callers cast back to the property type.
                 case NorlaVio.BusinessEntities.Constants.DamageResponseFields.ID:
       
-                    // record is the row with ID 1 and is not null-checked; a missing row makes
-                    // this throw.
+                    // record is the row with ID 1; a missing row gives null.
                     returnValue = record.ID;
                     break;
       

@@ -139,8 +139,10 @@ namespace NorlaVio.BusinessLogicLayer
 		{
 			object ret = null;
 			// Always reads the record with ID 1, whatever field is asked for. If FindByID returns
-			// null, reading any listed field throws NullReferenceException.
+			// null, so does this method.
 			IncidentCategory incidentcategory = IncidentCategories.FindByID(1);
+			if (incidentcategory == null)
+				return ret;
 
 			// Value-typed fields come back boxed as object, so callers must cast to the exact
 			// property type.

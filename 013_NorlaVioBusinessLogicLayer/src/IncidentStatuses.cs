@@ -141,8 +141,10 @@ namespace NorlaVio.BusinessLogicLayer
 		{
 			object ret = null;
 			// Always fetches the record with ID 1, whatever field is requested; if it is missing
-			// the switch cases below throw NullReferenceException.
+			// the result is null.
 			IncidentStatus incidentstatus = IncidentStatuses.FindByID(1);
+			if (incidentstatus == null)
+				return ret;
 
 			// Covers ID, TypeCode, Description and IsActive; any other field value falls through
 			// and returns null.

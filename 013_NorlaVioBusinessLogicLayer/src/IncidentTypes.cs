@@ -138,9 +138,10 @@ namespace NorlaVio.BusinessLogicLayer
 		public static object GetField(IncidentTypeFields fieldName)
 		{
 			object ret = null;
-			// Always reads the record with ID 1. If it does not exist, any listed field throws
-			// NullReferenceException.
+			// Always reads the record with ID 1. If it does not exist, the result is null.
 			IncidentType incidenttype = IncidentTypes.FindByID(1);
+			if (incidenttype == null)
+				return ret;
 
 			// Only ID, Description and IsActive are handled; any other value leaves ret null,
 			// which callers cannot tell apart from a stored null.

@@ -140,9 +140,11 @@ namespace NorlaVio.BusinessLogicLayer
 		public static object GetField(IncidentFields fieldName)
 		{
 			object ret = null;
-			// Always reads the incident with ID 1, one lookup per call. A null result makes every
-			// listed case throw NullReferenceException.
+			// Always reads the incident with ID 1, one lookup per call. If it is missing, the result
+			// is null.
 			Incident incident = Incidents.FindByID(1);
+			if (incident == null)
+				return ret;
 
 			// Each case copies one property into ret. A field added to IncidentFields but not
 			// listed here returns null rather than failing.

@@ -97,13 +97,14 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Always reads the record with ID 1. If FindByID returns null, reading its fields throws
-        /// NullReferenceException.
+        /// Always reads the record with ID 1. If FindByID returns null, so does this method.
         /// </summary>
         public static object GetField(PayTypeFields fieldName)
         {
             object returnValue = null;
             var item = FindByID(1);
+            if (item == null)
+                return returnValue;
             // Any field not listed here leaves the result as null.
             switch (fieldName)
             {

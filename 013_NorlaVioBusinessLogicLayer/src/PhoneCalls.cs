@@ -102,13 +102,15 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Always reads the call with ID 1, not a chosen call. If that row is missing, reading its
-        /// fields throws NullReferenceException.
+        /// Always reads the call with ID 1, not a chosen call. If that row is missing, the result
+        /// is null.
         /// </summary>
         public static object GetField(PhoneCallsFields fieldName)
         {
             object returnValue = null;
             var item = FindByID(1);
+            if (item == null)
+                return returnValue;
             // A field not listed in this switch returns null, so a new PhoneCallsFields member
             // needs its own case here.
             switch (fieldName)

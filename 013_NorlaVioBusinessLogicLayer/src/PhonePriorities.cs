@@ -100,12 +100,14 @@ namespace NorlaVio.BusinessLogicLayer
 
         /// <summary>
         /// Reads a field from the row with ID 1 only, not from any chosen priority; a missing row
-        /// throws NullReferenceException, and an unlisted field gives null.
+        /// or an unlisted field gives null.
         /// </summary>
         public static object GetField(Constants.PhonePriorityFields fieldName)
         {
             object retval = null;
             NorlaVio.BusinessEntities.PhonePriority notifPri = PhonePriorities.FindByID(1);
+            if (notifPri == null)
+                return retval;
             switch (fieldName)
             {
                 case Constants.PhonePriorityFields.ID:

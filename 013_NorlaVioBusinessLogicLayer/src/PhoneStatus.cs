@@ -99,13 +99,15 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Always reads row ID 1, whatever status the caller has in mind; a missing row throws
-        /// NullReferenceException, and an unlisted field returns null.
+        /// Always reads row ID 1, whatever status the caller has in mind; a missing row or an
+        /// unlisted field returns null.
         /// </summary>
         public static object GetField(Constants.PhoneStatusFields fieldName)
         {
             object retval = null;
             NorlaVio.BusinessEntities.PhoneStatus notifPri = PhoneStatus.FindByID(1);
+            if (notifPri == null)
+                return retval;
             switch (fieldName)
             {
                 case Constants.PhoneStatusFields.ID:

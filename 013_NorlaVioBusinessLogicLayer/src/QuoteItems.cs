@@ -120,9 +120,11 @@ namespace NorlaVio.BusinessLogicLayer
       object retField = null;
       //Get the up-to-date info about this record from the database, then get the value from the record
       QuoteItem quoteitem = QuoteItems.FindByID(1);
+      if (quoteitem == null)
+        return retField;
 
       // The record read is always the one with ID 1, not a chosen line, so this gives a field of
-      // that row only; if no row 1 comes back, reading its fields throws.
+      // that row only; if no row 1 comes back, the result is null.
       switch (fieldName)
       {
         case QuoteItemFields.ID:

@@ -117,8 +117,10 @@ namespace NorlaVio.BusinessLogicLayer
         object retField = null;
         //Get the up-to-date info about this record from the database, then get the value from the record
         BusinessEntities.QuoteStatus quotestatus = QuoteStatus.FindByID(1);
+        if (quotestatus == null)
+            return retField;
 
-        // Reads only the status with ID 1; with no such row the field reads throw.
+        // Reads only the status with ID 1; with no such row the result is null.
         switch (fieldName)
         {
             case QuoteStatusFields.ID:

@@ -116,9 +116,11 @@ namespace NorlaVio.BusinessLogicLayer
         object retField = null;
         //Get the up-to-date info about this record from the database, then get the value from the record
         Quote quote = Quotes.FindByID(1);
+        if (quote == null)
+            return retField;
 
         // Always reads the quote with ID 1, whatever quote the caller is working on; a missing row
-        // 1 makes the field reads throw.
+        // 1 gives null.
         switch (fieldName)
         {
             case QuoteFields.ID:

@@ -193,8 +193,10 @@ namespace NorlaVio.BusinessLogicLayer
             // Stays null for any enum member not handled in the switch below.
             object value = null;
             // Always reads the record with ID 1, whatever the caller wants. If FindByID(1) returns
-            // null, every handled case below throws a NullReferenceException.
+            // null, so does this method.
             NorlaVio.BusinessEntities.SWMS swms = SWMS.FindByID(1);
+            if (swms == null)
+                return value;
             // Value-type fields such as ID are boxed into the object result, so callers must cast
             // back to the right type.
             switch (fieldName)

@@ -197,9 +197,11 @@ namespace NorlaVio.BusinessLogicLayer
             // returned.
             object oValue = null;
 
-            // Always reads the row whose ID is 1, whatever field is asked for. That row must
-            // exist: the member accesses below are made on the result directly.
+            // Always reads the row whose ID is 1, whatever field is asked for. When that row is
+            // missing, the result is null.
             NorlaVio.BusinessEntities.SafetyControlHierarchy sch = FindByID(1);
+            if (sch == null)
+                return oValue;
 
             // Only ID, ControlCode and Description are handled here. A field added to the enum
             // returns null until a case is added for it.
