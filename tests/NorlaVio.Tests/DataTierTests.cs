@@ -88,6 +88,21 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void AuthoriseCountsTheRightsOfTheEmployeesRole()
+        {
+            var role = new Role { Description = Unique("Role "), Permissions = Permissions.JobWrite };
+            Assert.True(Roles.Save(ref role));
+            try
+            {
+                Assert.True(Employees.Authorise(new Employee { RoleID = role.ID }, Permissions.JobWrite));
+            }
+            finally
+            {
+                Roles.Delete(role);
+            }
+        }
+
+        [Fact]
         public void AuthenticateRefusesAnInactiveEmployee()
         {
             var employee = new Employee { EmpCode = Unique("E"), Surname = "Jones", FirstNames = "Ann", Password = "pw", Active = false };
@@ -157,6 +172,45 @@ namespace NorlaVio.Tests
                 PurchaseOrders.Delete(order);
                 StockItems.Delete(stock);
                 Equipments.Delete(equipment);
+            }
+        }
+
+        [Fact]
+        public void AssetDueForServiceRaisesOneJobHoweverOftenItIsSaved()
+        {
+            var type = new JobType { TypeCode = "PST", Description = Unique("Service ") };
+            JobTypes.Save(ref type);
+            var response = new JobResponse { ResponseName = "Normal" };
+            JobResponses.Save(ref response);
+            var status = new NorlaVio.BusinessEntities.JobStatuses { ID = new Random().Next(100000, 1000000), StatusCode = "!!!", JobStatus = Unique("Raised ") };
+            NorlaVio.BusinessLogicLayer.JobStatuses.Save(ref status);
+            var equipment = new Equipment { PlantID = Unique("P"), CurrentHours = 1300, LastServicedHours = 1000, MaintIntervalHours = 250 };
+            Equipments.Save(ref equipment);
+            var service = new EquipmentService { EquipID = equipment.ID, ServiceName = "250 h service" };
+            EquipmentServices.Save(ref service);
+            var prefs = NorlaVio.BusinessLogicLayer.Operations_Prefs.FindByID(1);
+            bool check = prefs.EQPCheckServiceRequirements;
+            prefs.EQPCheckServiceRequirements = true;
+            NorlaVio.BusinessLogicLayer.Operations_Prefs.Save(ref prefs);
+            try
+            {
+                Equipments.Save(ref equipment);
+                Equipments.Save(ref equipment);
+
+                Assert.Single(Jobs.FindBy(JobFields.SerialNum, equipment.ID));
+            }
+            finally
+            {
+                prefs = NorlaVio.BusinessLogicLayer.Operations_Prefs.FindByID(1);
+                prefs.EQPCheckServiceRequirements = check;
+                NorlaVio.BusinessLogicLayer.Operations_Prefs.Save(ref prefs);
+                foreach (Job job in Jobs.FindBy(JobFields.SerialNum, equipment.ID))
+                    Jobs.Delete(job);
+                EquipmentServices.Delete(service);
+                Equipments.Delete(equipment);
+                NorlaVio.BusinessLogicLayer.JobStatuses.Delete(status);
+                JobResponses.Delete(response);
+                JobTypes.Delete(type);
             }
         }
 
