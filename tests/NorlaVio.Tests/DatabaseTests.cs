@@ -81,5 +81,21 @@ namespace NorlaVio.Tests
             Assert.Equal(equipment.ID, found.ID);
             Equipments.Delete(found);
         }
+
+        [Fact]
+        public void EquipmentIsReadWithSomeOrAllColumns()
+        {
+            var equipment = new Equipment { PlantID = Unique("P"), Descrip = "Water cart", Photo = new Bitmap(4, 3), AcquireDate = new DateTime(2020, 1, 2), Active = true };
+            Assert.True(Equipments.Save(ref equipment));
+
+            Equipment some = Assert.Single(Equipments.FindDynamic("ID, Descrip", EquipmentFields.PlantID, "=", equipment.PlantID, EquipmentFields.Active, "=", true));
+            Assert.Equal("Water cart", some.Descrip);
+            Equipment all = Assert.Single(Equipments.FindSomeFields("*"), e => e.ID == equipment.ID);
+            Assert.Equal(equipment.PlantID, all.PlantID);
+            Assert.Equal(4, all.Photo.Width);
+            Assert.Equal(new DateTime(2020, 1, 2), all.AcquireDate);
+
+            Equipments.Delete(equipment);
+        }
     }
 }
