@@ -155,7 +155,7 @@ namespace NorlaVio.DataAccessLayer
 				// operatorType is inserted into the SQL text as given, between the column name and
 				// the parameter, so it must be a valid SQL comparison operator such as "=", "<" or
 				// "LIKE".
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand cmd = DataConnection.Command(cnn, sql);
 				AddParameter(cmd, "@value", value);
 				cnn.Open();
@@ -188,7 +188,7 @@ namespace NorlaVio.DataAccessLayer
 				// All conditions are joined with AND, so a row must satisfy both to be returned.
 				// For example, (EmployeeID, "=", 5, FromDate, ">=", someDate) returns that
 				// employee's bookings starting on or after that date.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand cmd = DataConnection.Command(cnn, sql);
 				AddParameter(cmd, "@value1", value1);
 				AddParameter(cmd, "@value2", value2);
@@ -223,7 +223,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection cnn = DataConnection.Connection())
 			{
 				// Same pattern as the two-field overload, with a third condition ANDed on.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2 AND " + fieldName3 + " " + operatorType3 + " @value3";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2 AND " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand cmd = DataConnection.Command(cnn, sql);
 				AddParameter(cmd, "@value1", value1);
 				AddParameter(cmd, "@value2", value2);
@@ -262,7 +262,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection cnn = DataConnection.Connection())
 			{
 				// Same pattern as the two-field overload, with four conditions ANDed together.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2 AND " + fieldName3 + " " + operatorType3 + " @value3 AND " + fieldName4 + " " + operatorType4 + " @value4";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2 AND " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3 AND " + fieldName4 + " " + CheckOperator(operatorType4) + " @value4";
 				IDbCommand cmd = DataConnection.Command(cnn, sql);
 				AddParameter(cmd, "@value1", value1);
 				AddParameter(cmd, "@value2", value2);
@@ -323,7 +323,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection cnn = DataConnection.Connection())
 			{
 				// Filters with a caller-supplied operator, then sorts ascending by sortField.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 				IDbCommand cmd = DataConnection.Command(cnn, sql);
 				AddParameter(cmd, "@value", value);
 				cnn.Open();
@@ -567,5 +567,14 @@ namespace NorlaVio.DataAccessLayer
 			return results;
 		}
 		#endregion
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (System.Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
 	}
 }
