@@ -118,7 +118,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection connection = DataConnection.Connection())
 			{
 				// Define the Sql statement to execute
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand command = DataConnection.Command(connection, sql);
 
 				AddParameter(command, "@value", value);
@@ -169,7 +169,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection connection = DataConnection.Connection())
 			{
 				// Define the Sql statement to execute
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand command = DataConnection.Command(connection, sql);
 
 				AddParameter(command, "@value", value);
@@ -310,6 +310,15 @@ namespace NorlaVio.DataAccessLayer
 			}
 
 			return accommodationbedsToLoad;
+		}
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
 		}
 	}
 }
