@@ -139,7 +139,7 @@ namespace NorlaVio.DataAccessLayer
                 
                 // operatorType is inserted into the SQL text as written, so the caller must pass a
                 // valid SQL comparison operator such as "=", "<>" or "LIKE".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
         				
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -171,7 +171,7 @@ namespace NorlaVio.DataAccessLayer
                 
                 // Both conditions are always joined with AND. The overload that follows lets the
                 // caller pass the joining word instead.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -199,7 +199,7 @@ namespace NorlaVio.DataAccessLayer
                 
                 // joinOperand is inserted verbatim between the two conditions, for example "AND"
                 // or "OR". No parentheses are added, so SQL's own precedence rules apply.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
         				
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -227,7 +227,7 @@ namespace NorlaVio.DataAccessLayer
                 
                 // With three conditions and no grouping, "a OR b AND c" is evaluated as "a OR (b
                 // AND c)" because AND binds tighter than OR.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -280,7 +280,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.Account_Prefs> objAccount_PrefsColl = new List<BusinessEntities.Account_Prefs>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -514,6 +514,15 @@ namespace NorlaVio.DataAccessLayer
         #endregion
 
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
 
     }
 }
