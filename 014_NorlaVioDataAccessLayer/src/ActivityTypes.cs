@@ -98,7 +98,7 @@ namespace NorlaVio.DataAccessLayer
             List<ActivityType> activitytypes = new List<ActivityType>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -144,7 +144,7 @@ namespace NorlaVio.DataAccessLayer
             List<ActivityType> activitytypes = new List<ActivityType>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -260,6 +260,15 @@ namespace NorlaVio.DataAccessLayer
                 _ActivityTypes.Add(LoadObject(item));
             }
             return _ActivityTypes;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
