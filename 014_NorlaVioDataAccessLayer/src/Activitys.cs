@@ -110,7 +110,7 @@ namespace NorlaVio.DataAccessLayer
             List<Activity> activitys = new List<Activity>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -156,7 +156,7 @@ namespace NorlaVio.DataAccessLayer
             List<Activity> activitys = new List<Activity>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -309,6 +309,15 @@ namespace NorlaVio.DataAccessLayer
                 _Activitys.Add(LoadObject(item));
             }
             return _Activitys;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
