@@ -133,7 +133,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string commandText = "SELECT * FROM " + _tableName +
-                                        " WHERE " + fieldName.ToString() + " " + operatorType + " " + "@value";
+                                        " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " " + "@value";
 
                 IDbCommand cmd = DataConnection.Command(connection, commandText);
                 AddParameter(cmd, "@value", value);
@@ -207,7 +207,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string commandText = "SELECT * FROM " + _tableName +
-                                        " WHERE " + fieldName.ToString() + " " + operatorType + " " + "@value" + " ORDER BY " + sortField.ToString();
+                                        " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " " + "@value" + " ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(connection, commandText);
                 AddParameter(cmd, "@value", value);
@@ -631,6 +631,15 @@ namespace NorlaVio.DataAccessLayer
 
         #endregion
 
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
 
     }
 }
