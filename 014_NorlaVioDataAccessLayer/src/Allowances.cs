@@ -99,7 +99,7 @@ namespace NorlaVio.DataAccessLayer
             List<Allowance> allowances = new List<Allowance>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -145,7 +145,7 @@ namespace NorlaVio.DataAccessLayer
             List<Allowance> allowances = new List<Allowance>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -258,6 +258,15 @@ namespace NorlaVio.DataAccessLayer
                 _Allowances.Add(LoadObject(item));
             }
             return _Allowances;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
