@@ -128,7 +128,7 @@ namespace NorlaVio.DataAccessLayer {
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, sql);
                 AddParameter(cmd, "@value", value);
 
@@ -153,8 +153,8 @@ namespace NorlaVio.DataAccessLayer {
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName
-                              + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND "
-                              + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                              + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND "
+                              + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(connection, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -183,8 +183,8 @@ namespace NorlaVio.DataAccessLayer {
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName
-                              + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " "
-                              + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                              + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " "
+                              + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(connection, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -214,9 +214,9 @@ namespace NorlaVio.DataAccessLayer {
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName
-                              + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " "
-                              + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " "
-                              + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                              + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " "
+                              + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " "
+                              + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(connection, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -265,7 +265,7 @@ namespace NorlaVio.DataAccessLayer {
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(connection, sql);
                 AddParameter(cmd, "@value", value);
 
@@ -433,6 +433,15 @@ namespace NorlaVio.DataAccessLayer {
         }
 
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
 
     }
 
