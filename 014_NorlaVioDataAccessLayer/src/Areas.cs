@@ -123,7 +123,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, sql);
                 AddParameter(cmd, "@value", value);
 
@@ -170,7 +170,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(connection, sql);
                 AddParameter(cmd, "@value", value);
 
@@ -316,6 +316,15 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
 
     }
 }
