@@ -114,7 +114,7 @@ namespace NorlaVio.DataAccessLayer
                 // The operator text is placed directly into the SQL between the column and the
                 // parameter, so it must be a valid SQL comparison such as "=", "<>", ">" or
                 // "LIKE".
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
 
                 AddParameter(command, "@value", value);
@@ -168,7 +168,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 // Combines the caller's operator with database-side ordering on the sort column.
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
 
                 AddParameter(command, "@value", value);
@@ -324,5 +324,14 @@ namespace NorlaVio.DataAccessLayer
             return _blastexplosives;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
