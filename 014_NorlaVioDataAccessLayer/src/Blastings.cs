@@ -116,7 +116,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The operator string goes into the SQL verbatim, so only SQL comparison operators
                 // should be passed.
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
 
                 AddParameter(command, "@value", value);
@@ -170,7 +170,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The operator and the sort column are both written straight into the SQL text;
                 // the value is still bound as a parameter.
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
 
                 AddParameter(command, "@value", value);
@@ -351,5 +351,14 @@ namespace NorlaVio.DataAccessLayer
             return _blastings;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
