@@ -137,7 +137,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// operatorType is inserted into the SQL text as it stands and must be a valid SQL
 				// comparison; only value is passed as a parameter.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				IDbCommand com = DataConnection.Command(con, sql);
 				AddParameter(com, "@value", value);
@@ -182,7 +182,7 @@ namespace NorlaVio.DataAccessLayer
 			List<Bookmark> bookmarks = new List<Bookmark>();
 			using (IDbConnection con = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
 				IDbCommand com = DataConnection.Command(con, sql);
 				AddParameter(com, "@value", value);
@@ -356,5 +356,14 @@ namespace NorlaVio.DataAccessLayer
 			return collection;
 		}
 		#endregion
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
 	}
 }
