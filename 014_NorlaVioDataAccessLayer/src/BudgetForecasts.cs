@@ -157,7 +157,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed as-is between the column and @value. It must be an
                 // operator that takes a single right-hand value, such as "<" or "<>".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -254,7 +254,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Same as the operator overload above, with rows ordered by sortField. The sort
                 // direction is the database default, which is ascending.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -692,6 +692,15 @@ namespace NorlaVio.DataAccessLayer
             return detailedbudgetforecasts;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
 
     }
 }
