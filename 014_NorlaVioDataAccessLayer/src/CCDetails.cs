@@ -131,7 +131,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// The operator string is inserted into the SQL as written. Only the value travels
 				// as a parameter.
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand command = DataConnection.Command(conn, query);
 				AddParameter(command, "@value", value);
 				conn.Open();
@@ -161,7 +161,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// The two conditions are always joined with AND. Each value binds to its own
 				// placeholder, @value1 and @value2.
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1"   + " AND " 	+ fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1"   + " AND " 	+ fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataConnection.Command(conn, query);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -193,7 +193,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// joinOperand is placed between the two conditions as given, for example "AND" or
 				// "OR".
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataConnection.Command(conn, query);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -229,8 +229,8 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// Three conditions are combined left to right with SQL's own precedence, so AND
 				// binds tighter than OR. For example, "A OR B AND C" means A OR (B AND C).
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2"
-					+ " "+joinOperand2+" " +  fieldName3.ToString() + " " + operatorType3 + " @value3";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2"
+					+ " "+joinOperand2+" " +  fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand command = DataConnection.Command(conn, query);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -286,7 +286,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.CCDetails> ccdetailss = new List<BusinessEntities.CCDetails>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand command = DataConnection.Command(conn, query);
 				AddParameter(command, "@value", value);
 				conn.Open();
@@ -498,6 +498,15 @@ namespace NorlaVio.DataAccessLayer
         }
         
         #endregion
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
 
 	}
 }
