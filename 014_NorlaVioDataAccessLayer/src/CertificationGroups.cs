@@ -108,7 +108,7 @@ namespace NorlaVio.DataAccessLayer
 		{
 			List<CertificationGroup> list = new List<CertificationGroup>();
 			using (IDbConnection  connection = DataConnection.Connection()){
-				string sqlText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sqlText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				
 				IDbCommand command = DataConnection.Command(connection,sqlText);
 				AddParameter(command,"@value",value);
@@ -133,8 +133,8 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection  connection = DataConnection.Connection()){
 				string sqlText = "SELECT * FROM " + _tableName + 
-				" WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " +
-				 fieldName2.ToString() + " " + operatorType2 + " @value2" ;
+				" WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " +
+				 fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2" ;
 				
 				IDbCommand command = DataConnection.Command(connection,sqlText);
 				AddParameter(command,"@value1",value1);
@@ -158,9 +158,9 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection  connection = DataConnection.Connection()){
 				string sqlText = "SELECT * FROM " + _tableName + 
-				" WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " 
+				" WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " 
 				+ joinOperand + " "
-				+ fieldName2.ToString() + " " + operatorType2 + " @value2" ;
+				+ fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2" ;
 				
 				IDbCommand command = DataConnection.Command(connection,sqlText);
 				AddParameter(command,"@value1",value1);
@@ -184,11 +184,11 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection  connection = DataConnection.Connection()){
 				string sqlText = "SELECT * FROM " + _tableName + 
-				" WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " 
+				" WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " 
 				+ joinOperand1 + " "
-				+ fieldName2.ToString() + " " + operatorType2 + " @value2   " 
+				+ fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " 
 				+ joinOperand2 + " "
-				+ fieldName3.ToString() + " " + operatorType3 + " @value3" ;
+				+ fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3" ;
 				
 				IDbCommand command = DataConnection.Command(connection,sqlText);
 				AddParameter(command,"@value1",value1);
@@ -229,7 +229,7 @@ namespace NorlaVio.DataAccessLayer
 		{
 			List<CertificationGroup> list = new List<CertificationGroup>();
 			using (IDbConnection  connection = DataConnection.Connection()){
-				string sqlText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sqlText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				
 				IDbCommand command = DataConnection.Command(connection,sqlText);
 				AddParameter(command,"@value",value);
@@ -355,6 +355,15 @@ namespace NorlaVio.DataAccessLayer
 				list.Add(LoadObject(certificationgroup));
 			}
 			return list;
+		}
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
 		}
 	}
 }
