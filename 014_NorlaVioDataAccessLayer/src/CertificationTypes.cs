@@ -88,7 +88,7 @@ namespace NorlaVio.DataAccessLayer
 				// operatorType is pasted into the SQL text as given, so it must be a valid SQL
 				// comparison such as "=", "<>" or "LIKE". For example, a field of Description with
 				// "LIKE" gives "WHERE Description LIKE @value".
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value", value);
 				conn.Open();
@@ -107,7 +107,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// Both conditions are always joined with AND; the overload below lets the caller
 				// choose the join word.
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value1", value1);
 				AddParameter(Cmd, "@value2", value2);
@@ -126,7 +126,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// joinOperand is pasted in verbatim between the two conditions, so it must be a
 				// SQL logical operator such as AND or OR.
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value1", value1);
 				AddParameter(Cmd, "@value2", value2);
@@ -146,7 +146,7 @@ namespace NorlaVio.DataAccessLayer
 				// The three conditions are combined left to right with no added parentheses, so
 				// SQL precedence applies: AND binds tighter than OR. For example, "a OR b AND c"
 				// is read as "a OR (b AND c)".
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value1", value1);
 				AddParameter(Cmd, "@value2", value2);
@@ -181,7 +181,7 @@ namespace NorlaVio.DataAccessLayer
 			List<CertificationType> certificationtypes = new List<CertificationType>();
 			using (IDbConnection conn = DataAccessLayer.DataConnection.Connection())
 			{
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value", value);
 				conn.Open();
@@ -293,6 +293,15 @@ namespace NorlaVio.DataAccessLayer
 				objects.Add(LoadObject(certificationtype));
 			}
 			return objects;
+		}
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
 		}
 	} 
 } 
