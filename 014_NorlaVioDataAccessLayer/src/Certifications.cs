@@ -144,7 +144,7 @@ namespace NorlaVio.DataAccessLayer
 				// parameter. For example, ">=" with ExpiryDate gives "WHERE ExpiryDate >= @value".
 				// Only the value is passed as a parameter.
 				string sql = "SELECT * FROM " + _tableName + 
-				             " WHERE " + fieldName + " " + operatorType + " @value";
+				             " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
@@ -173,7 +173,7 @@ namespace NorlaVio.DataAccessLayer
 				// The two conditions are always joined with AND. Use the overload that takes
 				// joinOperand when another join is needed.
 				string sql = "SELECT * FROM " + _tableName + 
-				             " WHERE " + fieldName1 + " " + operatorType1 + " @value1  AND " + fieldName2 + " " + operatorType2 + " @value2";
+				             " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
@@ -204,7 +204,7 @@ namespace NorlaVio.DataAccessLayer
 				// gives "a = @value1 OR b = @value2". No brackets are added, so SQL operator
 				// precedence applies when this is combined with other conditions.
 				string sql = "SELECT * FROM " + _tableName + 
-				             " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+				             " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
@@ -235,7 +235,7 @@ namespace NorlaVio.DataAccessLayer
 				// Three conditions are evaluated left to right under SQL precedence. With "OR"
 				// then "AND", the result is a OR (b AND c).
 				string sql = "SELECT * FROM " + _tableName +
-				             " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+				             " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
@@ -288,7 +288,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection connection = DataConnection.Connection())
 			{
 				string sql = "SELECT * FROM " + _tableName +
-					" WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+					" WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
@@ -575,5 +575,14 @@ namespace NorlaVio.DataAccessLayer
 		}
 
 		#endregion
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
 	}
 }
