@@ -81,7 +81,7 @@ namespace NorlaVio.DataAccessLayer
 				// operatorType goes into the SQL text as given, so it must be a valid comparison
 				// such as "=", ">" or "LIKE". For example, GroupRate with ">" gives "WHERE
 				// GroupRate > @value".
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value", value);
 				conn.Open();
@@ -99,7 +99,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection conn = DataAccessLayer.DataConnection.Connection())
 			{
 				// The two conditions are always joined with AND.
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value1", value1);
 				AddParameter(Cmd, "@value2", value2);
@@ -117,7 +117,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection conn = DataAccessLayer.DataConnection.Connection())
 			{
 				// joinOperand goes into the SQL text as given, so it should be AND or OR.
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value1", value1);
 				AddParameter(Cmd, "@value2", value2);
@@ -136,7 +136,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// There are no parentheses, so AND is evaluated before OR. For example, "a OR b
 				// AND c" means "a OR (b AND c)".
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value1", value1);
 				AddParameter(Cmd, "@value2", value2);
@@ -171,7 +171,7 @@ namespace NorlaVio.DataAccessLayer
 			List<ChargeGroup> chargegroups = new List<ChargeGroup>();
 			using (IDbConnection conn = DataAccessLayer.DataConnection.Connection())
 			{
-				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+				string sCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 				IDbCommand Cmd = DataAccessLayer.DataConnection.Command(conn, sCommand);
 				AddParameter(Cmd, "@value", value);
 				conn.Open();
@@ -270,6 +270,15 @@ namespace NorlaVio.DataAccessLayer
 				objects.Add(LoadObject(chargegroup));
 			}
 			return objects;
+		}
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
 		}
 	} 
 } 
