@@ -146,7 +146,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// operatorType is placed between the column and @value exactly as given, so it
 				// must be a complete SQL comparison such as "=", "<>", ">=" or "LIKE".
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand cmd = DataConnection.Command(conn, query);
 				AddParameter(cmd, "@value", value);
 				conn.Open();
@@ -202,7 +202,7 @@ namespace NorlaVio.DataAccessLayer
 				// This combines the operator and sort forms. For example, Surname, "LIKE", "Sm%",
 				// FirstNames produces "WHERE Surname LIKE @value ORDER BY FirstNames".
 				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + 
-					" " + operatorType + " @value ORDER BY " + sortField;
+					" " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 				IDbCommand cmd = DataConnection.Command(conn, query);
 				AddParameter(cmd, "@value", value);
 				conn.Open();
@@ -584,5 +584,14 @@ namespace NorlaVio.DataAccessLayer
 			return (returnValue);
 		}
 		#endregion
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
 	}
 }
