@@ -113,7 +113,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -138,7 +138,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The parameter names @value1 and @value2 in the text must match the names passed
                 // to AddParameter below.
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -163,7 +163,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value1", value1);
@@ -189,7 +189,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value1", value1);
@@ -235,7 +235,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -377,6 +377,15 @@ namespace NorlaVio.DataAccessLayer
                 cs.Add(LoadObject(a));
             }
             return cs;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (System.Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
