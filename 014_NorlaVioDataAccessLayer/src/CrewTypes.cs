@@ -96,7 +96,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -139,7 +139,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -248,6 +248,15 @@ namespace NorlaVio.DataAccessLayer
                 cs.Add(LoadObject(a));
             }
             return cs;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (System.Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
