@@ -115,7 +115,7 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand command = DataConnection.Command(connection, query);
 				AddParameter(command, "@value", value);
 
@@ -168,7 +168,7 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand command = DataConnection.Command(connection, query);
 				AddParameter(command, "@value", value);
 
@@ -313,6 +313,15 @@ namespace NorlaVio.DataAccessLayer
 			}
 
 			return loadedCrews;
+		}
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
 		}
 	}
 }
