@@ -106,7 +106,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cn = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cm = DataConnection.Command(cn, cmdText);
                 AddParameter(cm, "@value", value);
                 cn.Open();
@@ -123,7 +123,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cn = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cm = DataConnection.Command(cn, cmdText);
                 AddParameter(cm, "@value1", value1);
                 AddParameter(cm, "@value2", value2);
@@ -145,7 +145,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cn = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cm = DataConnection.Command(cn, cmdText);
                 AddParameter(cm, "@value1", value1);
                 AddParameter(cm, "@value2", value2);
@@ -167,7 +167,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cn = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cm = DataConnection.Command(cn, cmdText);
                 AddParameter(cm, "@value1", value1);
                 AddParameter(cm, "@value2", value2);
@@ -207,7 +207,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cn = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cm = DataConnection.Command(cn, cmdText);
                 AddParameter(cm, "@value", value);
                 cn.Open();
@@ -342,6 +342,15 @@ namespace NorlaVio.DataAccessLayer
 			foreach (CustomerCategory customercategor in customercategors)
 				customercategorObjects.Add(LoadObject(customercategor));
 			return customercategorObjects;
+		}
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
 		}
 	}
 }
