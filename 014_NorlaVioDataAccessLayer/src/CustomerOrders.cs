@@ -97,7 +97,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cn = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cm = DataConnection.Command(cn, cmdText);
                 AddParameter(cm, "@value", value);
                 cn.Open();
@@ -135,7 +135,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cn = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cm = DataConnection.Command(cn, cmdText);
                 AddParameter(cm, "@value", value);
                 cn.Open();
@@ -259,6 +259,15 @@ namespace NorlaVio.DataAccessLayer
 			foreach (CustomerOrder customerorder in customerorders)
 				customerorderObjects.Add(LoadObject(customerorder));
 			return customerorderObjects;
+		}
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
 		}
 	}
 }
