@@ -180,7 +180,7 @@ namespace NorlaVio.DataAccessLayer
                                 "* " +
                              "FROM " + _tableName +
                              " WHERE " + fieldName.ToString() + " " +
-                             operatorType + " @value";
+                             CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, commandText);
 
                 // add any parameters
@@ -230,8 +230,8 @@ namespace NorlaVio.DataAccessLayer
                                 "* " +
                              "FROM " + _tableName +
                              " WHERE " + fieldName1.ToString() + " " +
-                              operatorType1 + " @value1 AND " + fieldName2.ToString() + " " +
-                              operatorType2 + " @value2";
+                              CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " +
+                              CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, commandText);
 
                 // add any parameters
@@ -285,8 +285,8 @@ namespace NorlaVio.DataAccessLayer
                                 "* " +
                              "FROM " + _tableName +
                              " WHERE " + fieldName1.ToString() + " " +
-                              operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " +
-                              operatorType2 + " @value2";
+                              CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " +
+                              CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, commandText);
 
                 // add any parameters
@@ -346,9 +346,9 @@ namespace NorlaVio.DataAccessLayer
                                 "* " +
                              "FROM " + _tableName +
                              " WHERE " + fieldName1.ToString() + " " +
-                              operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " +
-                              operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " +
-                              operatorType3 + " @value3";
+                              CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " +
+                              CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " +
+                              CheckOperator(operatorType3) + " @value3";
                 IDbCommand command = DataConnection.Command(connection, commandText);
 
                 // add any parameters
@@ -445,7 +445,7 @@ namespace NorlaVio.DataAccessLayer
                                 "* " +
                              "FROM " + _tableName +
                              " WHERE " + fieldName.ToString() + " " +
-                             operatorType + " @value ORDER BY " + sortField.ToString();
+                             CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, commandText);
 
                 // add any parameters
@@ -725,6 +725,15 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return _customer_prefss;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
