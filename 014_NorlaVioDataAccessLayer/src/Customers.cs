@@ -190,7 +190,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is placed verbatim between the column and the parameter. For
                 // example, "LIKE" with value "Sm%" gives "WHERE Surname LIKE @value" and matches
                 // surnames starting with Sm.
-                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, sqlCmd);
 
                 AddParameter(cmd, "@value", value);
@@ -226,7 +226,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The two conditions are always combined with AND. Both placeholders must get a
                 // parameter below, or the query fails.
-                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(connection, sqlCmd);
 
                 AddParameter(cmd, "@value1", value1);
@@ -264,8 +264,8 @@ namespace NorlaVio.DataAccessLayer
             {
                 // joinOperand is inserted as written, for example "OR", giving "A = @value1 OR B =
                 // @value2". The double space before it does not matter to SQL.
-                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1
-                                + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1)
+                                + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(connection, sqlCmd);
 
                 AddParameter(cmd, "@value1", value1);
@@ -308,8 +308,8 @@ namespace NorlaVio.DataAccessLayer
                 // No parentheses are added, so SQL precedence applies. With joinOperand1 "OR" and
                 // joinOperand2 "AND", the filter runs as cond1 OR (cond2 AND cond3), not (cond1 OR
                 // cond2) AND cond3.
-                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1
-                                + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1)
+                                + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(connection, sqlCmd);
 
                 AddParameter(cmd, "@value1", value1);
@@ -378,7 +378,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // This is the same as the operator overload, with an ascending ORDER BY on
                 // sortField added after the filter.
-                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString(); 
+                string sqlCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString(); 
                 IDbCommand cmd = DataConnection.Command(connection, sqlCmd); 
 
                 AddParameter(cmd, "@value", value);
@@ -745,5 +745,14 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
