@@ -124,7 +124,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
 
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
@@ -155,7 +155,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
 
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
@@ -186,7 +186,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
 
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
@@ -218,7 +218,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
 
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
@@ -276,7 +276,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
 
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
@@ -466,6 +466,15 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return returnObjects;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (System.Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
 
     }
