@@ -111,7 +111,7 @@ namespace NorlaVio.DataAccessLayer
 
                 // operatorType is placed verbatim between the column and the parameter. For
                 // example, fieldName ID with ">" gives "WHERE ID > @value".
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand selectCommand = DataConnection.Command(connection, commandText);
 
                 AddParameter(selectCommand, "@value", value);
@@ -162,7 +162,7 @@ namespace NorlaVio.DataAccessLayer
 
                 // This combines the operator form and the sorted form. For example, Name, "LIKE",
                 // "A%" and sortField Name gives "WHERE Name LIKE @value ORDER BY Name".
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand selectCommand = DataConnection.Command(connection, commandText);
 
                 AddParameter(selectCommand, "@value", value);
@@ -300,5 +300,14 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
