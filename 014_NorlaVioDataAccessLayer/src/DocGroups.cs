@@ -130,7 +130,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed into the SQL text as it is, for example "=", "<>", ">" or
                 // "LIKE", so it has to be a valid SQL comparison. Only the value is parameterised.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -183,7 +183,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Combines the operator form with ordering. The same rules apply: operatorType
                 // goes in as raw SQL and sortField must name a real column.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -317,5 +317,14 @@ namespace NorlaVio.DataAccessLayer
             return objects;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
