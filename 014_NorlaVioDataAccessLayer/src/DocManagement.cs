@@ -211,7 +211,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.DocManagement> docmanagements = new List<BusinessEntities.DocManagement>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -233,7 +233,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string query = "SELECT * FROM " + _tableName +
-                               " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                               " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -257,7 +257,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string query = "SELECT * FROM " + _tableName +
-                               " WHERE " + fieldName1 + " " + operatorType1 + " @value1 " + joinCondition + " " + fieldName2 + " " + operatorType2 + " @value2";
+                               " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 " + joinCondition + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -280,7 +280,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.DocManagement> docmanagements = new List<BusinessEntities.DocManagement>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT ID, DateIn, ReviewDate, FileType, DocType, DocGroup, DocTitle, DocCategory, DocPath, Revision, Supervisor, DocUsed, CustomerID, EquipID, EquipTypeID, JobID, JobTypeID, ProjectID, EmployeeID, TimeSheetID, PreStartID, TrainingID, PurchaseOrderID, StockItemID, SupplierID, MSDSID, SOPID, CertificationID, QuoteID, ChangeDate, ChangedBy, DocTags FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 " + joinCondition + " " + fieldName2 + " " + operatorType2 + " @value2";
+                string query = "SELECT ID, DateIn, ReviewDate, FileType, DocType, DocGroup, DocTitle, DocCategory, DocPath, Revision, Supervisor, DocUsed, CustomerID, EquipID, EquipTypeID, JobID, JobTypeID, ProjectID, EmployeeID, TimeSheetID, PreStartID, TrainingID, PurchaseOrderID, StockItemID, SupplierID, MSDSID, SOPID, CertificationID, QuoteID, ChangeDate, ChangedBy, DocTags FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 " + joinCondition + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -305,7 +305,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string query = "SELECT * FROM " + _tableName +
-                               " WHERE (" + fieldName1 + " " + operatorType1 + " @value1 " + joinCondition1 + " " + fieldName2 + " " + operatorType2 + " @value2) " + joinCondition2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+                               " WHERE (" + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 " + joinCondition1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2) " + joinCondition2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -347,7 +347,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.DocManagement> docmanagements = new List<BusinessEntities.DocManagement>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -813,5 +813,14 @@ namespace NorlaVio.DataAccessLayer
             return aDocManagement;
         }
         
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
+
     }
 }
