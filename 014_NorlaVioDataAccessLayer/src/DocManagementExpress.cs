@@ -134,7 +134,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // For example, DateIn with ">=" gives "WHERE DateIn >= @value".
                 string commandText = "SELECT * FROM " + _tableName + " WHERE "
-                    + fieldName.ToString() + " " + operatorType + " @value";
+                    + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, commandText);
                 AddParameter(command, "@value", value);
 
@@ -185,7 +185,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection(  ))
             {
                 string commandText = "SELECT * FROM " + _tableName + " WHERE "
-                    + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                    + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, commandText);
                 AddParameter(command, "@value", value);
 
@@ -436,6 +436,15 @@ namespace NorlaVio.DataAccessLayer
                 docmanagementItemList.Add(LoadObject(docmanagement));
             }
             return docmanagementItemList;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
