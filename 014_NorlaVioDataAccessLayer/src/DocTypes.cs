@@ -94,7 +94,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType goes straight into the SQL text and must be a valid comparison
                 // operator.
-                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataAccessLayer.DataConnection.Command(connection, commandstring);
 
                 AddParameter(command, "@value", value);
@@ -135,7 +135,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Operator and sort field are both placed in the SQL text; only the value is
                 // bound.
-                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataAccessLayer.DataConnection.Command(connection, commandstring);
 
                 AddParameter(command, "@value", value);
@@ -256,6 +256,15 @@ namespace NorlaVio.DataAccessLayer
             return objdoctypes;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
 
     }
 }
