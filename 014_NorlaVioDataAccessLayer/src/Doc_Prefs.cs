@@ -168,7 +168,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed into the SQL text as it is, so it must be a valid SQL
                 // comparison such as "=", "<", or "LIKE".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -196,7 +196,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Both conditions must hold, because AND is fixed here. Each value has its own
                 // parameter, @value1 and @value2.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -225,7 +225,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // joinOperand is placed between the two conditions as raw text, for example AND or
                 // OR. The extra spaces around it have no effect on the SQL.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -260,7 +260,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // No brackets are added, so SQL precedence decides the grouping. AND binds tighter
                 // than OR. For example, "A OR B AND C" is evaluated as A OR (B AND C).
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -314,7 +314,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Operator filter with sorting. operatorType goes in as raw SQL, and sortField
                 // must name a real column.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -546,5 +546,14 @@ namespace NorlaVio.DataAccessLayer
             return objects;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
