@@ -222,7 +222,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Example: fieldName Active, operatorType "=", value true gives "SELECT * FROM
                 // Employees WHERE Active = @value".
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, query);
 
@@ -255,8 +255,8 @@ namespace NorlaVio.DataAccessLayer
                 // The two values use separate parameters, @value and @value2, so both conditions
                 // may test the same column with different bounds, e.g. StartDate >= x AND
                 // StartDate < y.
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value AND "
-                               + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value AND "
+                               + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value", value);
@@ -314,7 +314,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, query);
 
@@ -816,5 +816,14 @@ namespace NorlaVio.DataAccessLayer
 
             return employeesObjs;
         }
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
 	}
 }
