@@ -101,7 +101,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType enters the SQL text unchanged; with "<" and a date it could select
                 // certifications expiring before that date.
-                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataAccessLayer.DataConnection.Command(connection, commandstring);
 
                 AddParameter(command, "@value", value);
@@ -143,7 +143,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Operator and sort field are both joined into the text; only the value is a
                 // parameter.
-                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string commandstring = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataAccessLayer.DataConnection.Command(connection, commandstring);
 
                 AddParameter(command, "@value", value);
@@ -289,6 +289,15 @@ namespace NorlaVio.DataAccessLayer
             return objequipcertifications;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
 
     }
 }
