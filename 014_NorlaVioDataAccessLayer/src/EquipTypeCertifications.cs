@@ -117,7 +117,7 @@ namespace NorlaVio.DataAccessLayer
             List<EquipTypeCertification> equiptypecerts = new List<EquipTypeCertification>();
             using (IDbConnection idbConnection = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(idbConnection, cmdText);
                 AddParameter(cmd, "@value", value);
 
@@ -165,7 +165,7 @@ namespace NorlaVio.DataAccessLayer
             List<EquipTypeCertification> equiptypecerts = new List<EquipTypeCertification>();
             using (IDbConnection idbConnection = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(idbConnection, cmdText);
                 AddParameter(cmd, "@value", value);
 
@@ -300,6 +300,15 @@ namespace NorlaVio.DataAccessLayer
                 equiptypecertsLoaded.Add(LoadObject(equiptypecert));
             }
             return equiptypecertsLoaded;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
