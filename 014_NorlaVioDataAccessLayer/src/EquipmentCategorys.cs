@@ -112,7 +112,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is inserted into the SQL as written, between the column and @value,
                 // so it must be a valid SQL comparison such as "=", "<" or "LIKE".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -154,7 +154,7 @@ namespace NorlaVio.DataAccessLayer
             List<EquipmentCategory> list = new List<EquipmentCategory>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -283,6 +283,15 @@ namespace NorlaVio.DataAccessLayer
                 loaded.Add(LoadObject(equipmentcategory));
             }
                 return loaded;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
