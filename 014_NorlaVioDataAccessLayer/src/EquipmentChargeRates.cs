@@ -86,7 +86,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed between the column and the parameter exactly as given.
                 // For example, ">" with ChargingRate gives "WHERE ChargingRate > @value".
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -124,7 +124,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // This combines the custom operator with the sort. For example, ChargeName, "LIKE"
                 // and sort ChargingRate give "WHERE ChargeName LIKE @value ORDER BY ChargingRate".
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -232,6 +232,15 @@ namespace NorlaVio.DataAccessLayer
                 EquipmentChargeRates.Add(LoadObject(EquipmentChargeRate));
             }
             return EquipmentChargeRates;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
 
     }
