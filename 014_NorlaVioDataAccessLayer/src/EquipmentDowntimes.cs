@@ -107,7 +107,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType goes into the SQL text verbatim and must be a valid comparison
                 // operator between the column and @value.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -149,7 +149,7 @@ namespace NorlaVio.DataAccessLayer
             List<EquipmentDowntime> list = new List<EquipmentDowntime>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -289,6 +289,15 @@ namespace NorlaVio.DataAccessLayer
                 loaded.Add(LoadObject(equipmentdowntime));
             }
                 return loaded;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
