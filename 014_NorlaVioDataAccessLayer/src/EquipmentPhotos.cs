@@ -82,7 +82,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is inserted as given. For example, "<>" gives "WHERE EquipmentID <>
                 // @value".
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -119,7 +119,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // This combines the custom operator and the sort. For example, EquipmentID, ">"
                 // and sort ID give "WHERE EquipmentID > @value ORDER BY ID".
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -222,6 +222,15 @@ namespace NorlaVio.DataAccessLayer
                 EquipmentPhotos.Add(LoadObject(EquipmentPhoto));
             }
             return EquipmentPhotos;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
