@@ -113,7 +113,7 @@ namespace NorlaVio.DataAccessLayer
 			List<EquipmentServiceStockItem> equipmentservicestockitems = new List<EquipmentServiceStockItem>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				
 				IDbCommand command = DataConnection.Command(connection, commandText);			
 				AddParameter(command, "@value", value);
@@ -158,7 +158,7 @@ namespace NorlaVio.DataAccessLayer
 			List<EquipmentServiceStockItem> equipmentservicestockitems = new List<EquipmentServiceStockItem>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				
 				IDbCommand command = DataConnection.Command(connection, commandText);			
 				AddParameter(command, "@value", value);
@@ -316,5 +316,14 @@ namespace NorlaVio.DataAccessLayer
 		}
 		
 		
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
+
 	}
 }
