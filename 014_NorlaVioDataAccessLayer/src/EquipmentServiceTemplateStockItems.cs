@@ -125,7 +125,7 @@ namespace NorlaVio.DataAccessLayer
             {
                string queryText = "SELECT * FROM " + 
                      _tableName + " WHERE " + 
-                     fieldName.ToString() + " " + operatorType + " @value";
+                     fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                IDbCommand cmd = DataConnection.Command(conn, queryText);
                AddParameter(cmd, "@value", value);
                conn.Open();
@@ -155,8 +155,8 @@ namespace NorlaVio.DataAccessLayer
             {
                string queryText = "SELECT * FROM " + 
                      _tableName + " WHERE " + 
-                     fieldName1.ToString() + " " + operatorType1 + " @value1 AND " +
-                     fieldName2.ToString() + " " + operatorType2 + " @value2";
+                     fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " +
+                     fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                IDbCommand cmd = DataConnection.Command(conn, queryText);
                // The parameter names must match the @value1 and @value2 placeholders in the query
                // text.
@@ -190,8 +190,8 @@ namespace NorlaVio.DataAccessLayer
             {
                string queryText = "SELECT * FROM " + 
                      _tableName + " WHERE " + 
-                     fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " +
-                     fieldName2.ToString() + " " + operatorType2 + " @value2";
+                     fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " +
+                     fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                IDbCommand cmd = DataConnection.Command(conn, queryText);
                AddParameter(cmd, "@value1", value1);
                AddParameter(cmd, "@value2", value2);
@@ -227,9 +227,9 @@ namespace NorlaVio.DataAccessLayer
             {
                string queryText = "SELECT * FROM " + 
                      _tableName + " WHERE " + 
-                     fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " +
-                     fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " +
-                     fieldName3.ToString() + " " + operatorType3 + " @value3";
+                     fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " +
+                     fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " +
+                     fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                IDbCommand cmd = DataConnection.Command(conn, queryText);
                AddParameter(cmd, "@value1", value1);
                AddParameter(cmd, "@value2", value2);
@@ -289,7 +289,7 @@ namespace NorlaVio.DataAccessLayer
             {
                string queryText = "SELECT * FROM " + 
                      _tableName + " WHERE " + 
-                     fieldName.ToString() + " " + operatorType + " @value ORDER BY " + 
+                     fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + 
                      sortField.ToString();
                IDbCommand cmd = DataConnection.Command(conn, queryText);
                AddParameter(cmd, "@value", value);
@@ -452,6 +452,15 @@ namespace NorlaVio.DataAccessLayer
             }
             return copy;
         }
+
+      /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+      private static string CheckOperator(string operatorType)
+      {
+          string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+          if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+              throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+          return op;
+      }
 
   }
 }
