@@ -125,7 +125,7 @@ namespace NorlaVio.DataAccessLayer
                 // The field name comes from the EquipmentServiceTemplateFields enum name, so each
                 // enum member must match a column name exactly; operatorType is placed into the
                 // SQL text as given, while only the compared value is sent as a parameter.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command,"@value", value);
                 connection.Open();
@@ -169,7 +169,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Combines the operator form with ordering by sortField; operatorType goes into
                 // the SQL text as given, for example ">" builds "WHERE IntervalHours > @value".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY "+sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY "+sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command,"@value", value);
                 connection.Open();
@@ -348,5 +348,14 @@ _IntervalKilometres + "=@IntervalKilometres, " + _ServiceDetails + "=@ServiceDet
         }
          
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
