@@ -128,7 +128,7 @@ namespace NorlaVio.DataAccessLayer
 			List<EquipmentService> equipmentservices = new List<EquipmentService>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				
 				IDbCommand command = DataConnection.Command(connection, commandText);			
 				AddParameter(command, "@value", value);
@@ -153,8 +153,8 @@ namespace NorlaVio.DataAccessLayer
 			List<EquipmentService> equipmentservices = new List<EquipmentService>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " +
-					fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " +
+					fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				
 				IDbCommand command = DataConnection.Command(connection, commandText);			
 				AddParameter(command, "@value1", value1);
@@ -201,7 +201,7 @@ namespace NorlaVio.DataAccessLayer
 			List<EquipmentService> equipmentservices = new List<EquipmentService>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				
 				IDbCommand command = DataConnection.Command(connection, commandText);			
 				AddParameter(command, "@value", value);
@@ -404,5 +404,14 @@ namespace NorlaVio.DataAccessLayer
 		}
 		
 		
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
+
 	}
 }
