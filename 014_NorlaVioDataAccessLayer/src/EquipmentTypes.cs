@@ -108,7 +108,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is put into the SQL text as given, for example ">=" or "LIKE". The
                 // compared value is always bound as @value.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
                 AddParameter(cmd, "@value", value);
@@ -132,7 +132,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Both conditions must hold. For example, Capacity ">" 10 with ServiceCycleDays
                 // "=" 30 gives rows where both are true.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
                 AddParameter(cmd, "@value1", value1);
@@ -157,7 +157,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // joinOperand goes into the SQL as written, usually "AND" or "OR". Only the three
                 // values are bound as parameters.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
                 AddParameter(cmd, "@value1", value1);
@@ -183,7 +183,7 @@ namespace NorlaVio.DataAccessLayer
                 // No parentheses are added, so SQL precedence applies: AND binds tighter than OR.
                 // With joinOperand1 "OR" and joinOperand2 "AND", the filter runs as A OR (B AND
                 // C), not (A OR B) AND C.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
                 AddParameter(cmd, "@value1", value1);
@@ -230,7 +230,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
                 AddParameter(cmd, "@value", value);
@@ -431,6 +431,15 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return lstEquipmentTypes;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
