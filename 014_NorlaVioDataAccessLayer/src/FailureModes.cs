@@ -109,7 +109,7 @@ namespace NorlaVio.DataAccessLayer
             List<FailureMode> failuremodes = new List<FailureMode>();
             using (IDbConnection idbConnection = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(idbConnection, cmdText);
                 AddParameter(cmd, "@value", value);
 
@@ -135,7 +135,7 @@ namespace NorlaVio.DataAccessLayer
             List<FailureMode> failuremodes = new List<FailureMode>();
             using (IDbConnection idbConnection = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(idbConnection, cmdText);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -163,7 +163,7 @@ namespace NorlaVio.DataAccessLayer
             List<FailureMode> failuremodes = new List<FailureMode>();
             using (IDbConnection idbConnection = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(idbConnection, cmdText);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -193,7 +193,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The extra spaces around the join operands only pad the SQL text and do not
                 // affect the query.
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(idbConnection, cmdText);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -243,7 +243,7 @@ namespace NorlaVio.DataAccessLayer
             List<FailureMode> failuremodes = new List<FailureMode>();
             using (IDbConnection idbConnection = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(idbConnection, cmdText);
                 AddParameter(cmd, "@value", value);
 
@@ -394,6 +394,15 @@ namespace NorlaVio.DataAccessLayer
                 failuremodesLoaded.Add(LoadObject(failuremode));
             }
             return failuremodesLoaded;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
