@@ -139,7 +139,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed into the SQL text as it stands and must be a valid SQL
                 // comparison such as "=", "<" or "LIKE". The value still goes through @value.
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, cmdText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -194,7 +194,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // This combines the caller's operator with ordering; the same rules apply to
                 // operatorType and to both enum names as in the overloads above.
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(connection, cmdText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -389,5 +389,14 @@ namespace NorlaVio.DataAccessLayer
             return objFireEquipments;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
