@@ -124,7 +124,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is joined into the SQL text without any change, so it must be a
                 // valid SQL comparison operator.
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, cmdText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -178,7 +178,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Here the caller's operator and the sort column are both written into the text;
                 // only @value is parameterised.
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(connection, cmdText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -334,5 +334,14 @@ namespace NorlaVio.DataAccessLayer
             return objGLAccounts;
         }
         #endregion
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }
