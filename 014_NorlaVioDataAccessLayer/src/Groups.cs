@@ -138,7 +138,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Create the SQL statement to execute.
                 string sqlStatement =
-                    "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                    "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 // operatorType is placed into the SQL text as given, between the column and the
                 // parameter. It must be a comparison the database accepts, for example "<", ">="
                 // or "LIKE".
@@ -200,7 +200,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Create the SQL statement to execute.
                 string sqlStatement =
-                    "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                    "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command =
                     DataConnection.Command(connection, sqlStatement);
                 AddParameter(command, "@value", value);
@@ -364,6 +364,15 @@ namespace NorlaVio.DataAccessLayer
                 objs.Add(LoadObject(group));
             }
             return objs;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
