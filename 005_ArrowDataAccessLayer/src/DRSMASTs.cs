@@ -117,7 +117,7 @@ namespace Arrow.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 DRSMASTs.AddParameter(command, "@value", value);
                 connection.Open();
@@ -159,7 +159,7 @@ namespace Arrow.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sql);
                 DRSMASTs.AddParameter(command, "@value", value);
                 connection.Open();
@@ -334,6 +334,15 @@ namespace Arrow.DataAccessLayer
             }
 
             return loadedDrsmasts;
+        }
+
+        /// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
         }
     }
 }
