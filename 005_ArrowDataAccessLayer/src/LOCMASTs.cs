@@ -133,7 +133,7 @@ namespace Arrow.DataAccessLayer
                 // leaves "FIELD @value", which the database rejects.
                 string query = "SELECT * FROM " + _tableName +
                                " WHERE " + fieldName.ToString() +
-                               " " + operatorType + " @value";
+                               " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, query);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -198,7 +198,7 @@ namespace Arrow.DataAccessLayer
 				// other SelectBy overloads.
 				string query = "SELECT * FROM " + _tableName + 
 							   " WHERE " + fieldName.ToString() + 
-	                           " " + operatorType + 
+	                           " " + CheckOperator(operatorType) + 
 	                           " @value" + 
 								" ORDER BY " + sortField.ToString();
 				IDbCommand cmd = DataConnection.Command(connection, query);
@@ -474,5 +474,14 @@ namespace Arrow.DataAccessLayer
 			return rLOCMASTs;
 		}
 		#endregion
+
+		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+			return op;
+		}
 	}
 }
