@@ -178,7 +178,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd, "JobID", jobphoto.JobID);
                 // Binary type is given explicitly so the image is sent as bytes; how Photo is
                 // turned into bytes depends on AddParameter.
-                AddParameter(cmd, "Photo", jobphoto.Photo, DbType.Binary);
+                AddParameter(cmd, "Photo", DataAccessObject.imageToByteArray(jobphoto.Photo), DbType.Binary);
                 AddParameter(cmd, "ID", null, DbType.Int32, ParameterDirection.Output);
                 IDataParameter parameter = (IDataParameter)cmd.Parameters["ID"];
                 con.Open();
@@ -206,7 +206,7 @@ namespace NorlaVio.DataAccessLayer
                 IDbCommand cmd = DataConnection.Command(con, sql);
                 AddParameter(cmd, "ID", jobphoto.ID);
                 AddParameter(cmd, "JobID", jobphoto.JobID);
-                AddParameter(cmd, "Photo", jobphoto.Photo, DbType.Binary);
+                AddParameter(cmd, "Photo", DataAccessObject.imageToByteArray(jobphoto.Photo), DbType.Binary);
                 con.Open();
 
                 records = cmd.ExecuteNonQuery();

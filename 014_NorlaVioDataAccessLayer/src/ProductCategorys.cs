@@ -236,7 +236,7 @@ namespace NorlaVio.DataAccessLayer
 				AddParameter(comm, "Name", productcategory.Name);
 				AddParameter(comm, "Display", productcategory.Display);
 				AddParameter(comm, "DisplayWeb", productcategory.DisplayWeb);
-				AddParameter(comm, "CategoryPic", productcategory.CategoryPic, DbType.Binary);
+				AddParameter(comm, "CategoryPic", imageToByteArray(productcategory.CategoryPic), DbType.Binary);
 				AddParameter(comm, "ID", null, DbType.Int32, ParameterDirection.Output);
 				IDataParameter idOutput = (IDataParameter)comm.Parameters["ID"];
 				conn.Open();
@@ -266,7 +266,7 @@ namespace NorlaVio.DataAccessLayer
 				AddParameter(comm, "Name", productcategory.Name);
 				AddParameter(comm, "Display", productcategory.Display);
 				AddParameter(comm, "DisplayWeb", productcategory.DisplayWeb);
-				AddParameter(comm, "CategoryPic", productcategory.CategoryPic, DbType.Binary);
+				AddParameter(comm, "CategoryPic", imageToByteArray(productcategory.CategoryPic), DbType.Binary);
 				conn.Open();
 				result = comm.ExecuteNonQuery();
 			}

@@ -380,7 +380,7 @@ namespace NorlaVio.DataAccessLayer
                 DataAccessObject.AddParameter(command, "Comments", product.Comments);
                 // The picture is bound explicitly as DbType.Binary so the image column receives
                 // raw bytes. A null value here is passed as given to AddParameter.
-                DataAccessObject.AddParameter(command, "ProductImage", product.ProductImage, DbType.Binary);
+                DataAccessObject.AddParameter(command, "ProductImage", DataAccessObject.imageToByteArray(product.ProductImage), DbType.Binary);
                 DataAccessObject.AddParameter(command, "SellUnit", product.SellUnit);
                 DataAccessObject.AddParameter(command, "BuyUnit", product.BuyUnit);
                 DataAccessObject.AddParameter(command, "SellBuyUnits", product.SellBuyUnits);
@@ -489,7 +489,7 @@ namespace NorlaVio.DataAccessLayer
                 DataAccessObject.AddParameter(command, "Comments", product.Comments);
                 // The image is rewritten on every update. A Product whose picture is null will
                 // store that null value.
-                DataAccessObject.AddParameter(command, "ProductImage", product.ProductImage, DbType.Binary);
+                DataAccessObject.AddParameter(command, "ProductImage", DataAccessObject.imageToByteArray(product.ProductImage), DbType.Binary);
                 DataAccessObject.AddParameter(command, "SellUnit", product.SellUnit);
                 DataAccessObject.AddParameter(command, "BuyUnit", product.BuyUnit);
                 DataAccessObject.AddParameter(command, "SellBuyUnits", product.SellBuyUnits);

@@ -400,7 +400,7 @@ namespace NorlaVio.DataAccessLayer
         AddParameter(command, "Comments", stockitem.Comments);
         // The picture is sent with an explicit binary type rather than leaving the parameter type
         // to be inferred.
-        AddParameter(command, "ProductImage", stockitem.ProductImage, DbType.Binary);
+        AddParameter(command, "ProductImage", imageToByteArray(stockitem.ProductImage), DbType.Binary);
         AddParameter(command, "SellUnit", stockitem.SellUnit);
         AddParameter(command, "BuyUnit", stockitem.BuyUnit);
         AddParameter(command, "SellBuyUnits", stockitem.SellBuyUnits);
@@ -507,7 +507,7 @@ namespace NorlaVio.DataAccessLayer
         AddParameter(command, "LastSold", stockitem.LastSold);
         AddParameter(command, "TotalSold", stockitem.TotalSold);
         AddParameter(command, "Comments", stockitem.Comments);
-        AddParameter(command, "ProductImage", stockitem.ProductImage, DbType.Binary);
+        AddParameter(command, "ProductImage", imageToByteArray(stockitem.ProductImage), DbType.Binary);
         AddParameter(command, "SellUnit", stockitem.SellUnit);
         AddParameter(command, "BuyUnit", stockitem.BuyUnit);
         AddParameter(command, "SellBuyUnits", stockitem.SellBuyUnits);
