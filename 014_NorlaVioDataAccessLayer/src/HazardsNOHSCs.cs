@@ -142,7 +142,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Create the SQL statement to execute.
                 string sqlStatement =
-                    "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                    "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 // operatorType is inserted into the SQL text as given. It must be an operator the
                 // database accepts, for example "=", "<>" or "LIKE".
                 IDbCommand command =
@@ -202,7 +202,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Create the SQL statement to execute.
                 string sqlStatement =
-                    "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                    "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command =
                     DataConnection.Command(connection, sqlStatement);
                 AddParameter(command, "@value", value);
@@ -393,6 +393,14 @@ namespace NorlaVio.DataAccessLayer
                 objs.Add(LoadObject(hazardsnohsc));
             }
             return objs;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -114,7 +114,7 @@ namespace NorlaVio.DataAccessLayer
 				// operatorType is placed into the statement as text between the column and the
 				// parameter, so it must be a SQL comparison such as "=", "<>", "<", or "LIKE".
 				// Only the value is passed as a parameter.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand command = DataAccessLayer.DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
 
@@ -138,8 +138,8 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// Both conditions must hold; this overload always joins them with AND.
 				string sql = "SELECT * FROM " + _tableName + " WHERE "
-								+ fieldName1 + " " + operatorType1 + " @value1 AND "
-								+ fieldName2 + " " + operatorType2 + " @value2";
+								+ fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND "
+								+ fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataAccessLayer.DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -165,9 +165,9 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// joinOperand, such as AND or OR, is placed in as text.
 				string sql = "SELECT * FROM " + _tableName + " WHERE "
-								+ fieldName1 + " " + operatorType1 + " @value1  "
+								+ fieldName1 + " " + CheckOperator(operatorType1) + " @value1  "
 								+ joinOperand + " "
-								+ fieldName2 + " " + operatorType2 + " @value2";
+								+ fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataAccessLayer.DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -196,11 +196,11 @@ namespace NorlaVio.DataAccessLayer
 				// No parentheses are added, so SQL precedence applies and AND binds before OR. For
 				// example, "A OR B AND C" is evaluated as "A OR (B AND C)".
 				string sql = "SELECT * FROM " + _tableName + " WHERE "
-								+ fieldName1 + " " + operatorType1 + " @value1  " 
+								+ fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " 
 									+ joinOperand1 + " "
-								+ fieldName2 + " " + operatorType2 + " @value2   " 
+								+ fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " 
 									+ joinOperand2 + " "
-								+ fieldName3 + " " + operatorType3 + " @value3";
+								+ fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand command = DataAccessLayer.DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -248,7 +248,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection connection = DataAccessLayer.DataConnection.Connection())
 			{
 				string sql = "SELECT * FROM " + _tableName + " WHERE "
-								+ fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+								+ fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 				IDbCommand command = DataAccessLayer.DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
 
@@ -412,5 +412,13 @@ namespace NorlaVio.DataAccessLayer
 		#region constructor
 		
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

@@ -128,7 +128,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
                 // set parameters
@@ -151,7 +151,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
                 // set parameters
@@ -179,7 +179,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
                 // set parameters
@@ -207,7 +207,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
                 // set parameters
@@ -258,7 +258,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(connection, sqlQuery);
 
                 // set parameters
@@ -461,5 +461,12 @@ namespace NorlaVio.DataAccessLayer
         // Proc to Read records, and Load Objects : End
 
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

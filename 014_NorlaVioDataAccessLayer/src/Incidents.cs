@@ -151,7 +151,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // For example, IncidentDateTime with ">=" gives "WHERE IncidentDateTime >=
                 // @value".
-                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, commandStatement);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -169,7 +169,7 @@ namespace NorlaVio.DataAccessLayer
             List<Incident> incidents = new List<Incident>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, commandStatement);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -192,7 +192,7 @@ namespace NorlaVio.DataAccessLayer
             List<Incident> incidents = new List<Incident>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, commandStatement);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -217,7 +217,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The extra spaces around the join operands have no effect on the SQL. Only the
                 // names @value1, @value2 and @value3 must match the parameters added below.
-                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand command = DataConnection.Command(connection, commandStatement);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -262,7 +262,7 @@ namespace NorlaVio.DataAccessLayer
             List<Incident> incidents = new List<Incident>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string commandStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, commandStatement);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -674,5 +674,12 @@ namespace NorlaVio.DataAccessLayer
 
         #endregion
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -111,7 +111,7 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection con = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @" + "value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @" + "value";
 				IDbCommand cmd = DataConnection.Command(con, sql);
 
 				AddParameter(cmd, "@value", value);
@@ -133,7 +133,7 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection con = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 +  " @" + "value1 AND " + fieldName2.ToString() + " " + operatorType2 +  " @" + "value2";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) +  " @" + "value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) +  " @" + "value2";
 				IDbCommand cmd = DataConnection.Command(con, sql);
 
 				AddParameter(cmd, "@value1", value1);
@@ -160,7 +160,7 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection con = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 +  " @" + "value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 +  " @" + "value2";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) +  " @" + "value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) +  " @" + "value2";
 				IDbCommand cmd = DataConnection.Command(con, sql);
 
 				AddParameter(cmd, "@value1", value1);
@@ -187,7 +187,7 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection con = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 +  " @" + "value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 +  " @" + "value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 +  " @" + "value3";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) +  " @" + "value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) +  " @" + "value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) +  " @" + "value3";
 				IDbCommand cmd = DataConnection.Command(con, sql);
 
 				AddParameter(cmd, "@value1", value1);
@@ -237,7 +237,7 @@ namespace NorlaVio.DataAccessLayer
 
 			using (IDbConnection con = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @" + "value" +  " ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @" + "value" +  " ORDER BY " + sortField.ToString();
 				IDbCommand cmd = DataConnection.Command(con, sql);
 
 				AddParameter(cmd, "@value", value);
@@ -397,6 +397,14 @@ namespace NorlaVio.DataAccessLayer
             }
             
             return objs;
+		}
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
 		}
 	}
 }

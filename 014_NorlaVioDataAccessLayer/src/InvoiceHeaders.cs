@@ -128,7 +128,7 @@ namespace NorlaVio.DataAccessLayer
       {
         // operatorType is placed word for word between the column and @value, for example ">" or
         // "LIKE". The caller supplies it, so the comparison is whatever text is passed.
-        string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+        string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
         IDbCommand command = DataConnection.Command(connection, sqlCommand);
         AddParameter(command, "@value", value);
 
@@ -170,7 +170,7 @@ namespace NorlaVio.DataAccessLayer
 
       using (IDbConnection connection = DataConnection.Connection())
       {
-        string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+        string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
         IDbCommand command = DataConnection.Command(connection, sqlCommand);
         AddParameter(command, "@value", value);
 
@@ -419,5 +419,13 @@ namespace NorlaVio.DataAccessLayer
     }
     #endregion
     #endregion
+
+    private static string CheckOperator(string operatorType)
+    {
+        string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+        if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+            return op;
+        throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+    }
   }
 }

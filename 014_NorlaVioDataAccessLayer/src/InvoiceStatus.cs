@@ -96,7 +96,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType goes straight into the SQL text and must be a valid SQL comparison;
                 // example: StatusCode, "LIKE" and "P%" give "WHERE StatusCode LIKE @value".
-                string storedProcedure = "SELECT * FROM " + DataAccessLayer.InvoiceStatus._tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string storedProcedure = "SELECT * FROM " + DataAccessLayer.InvoiceStatus._tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, storedProcedure);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -135,7 +135,7 @@ namespace NorlaVio.DataAccessLayer
             List<NorlaVio.BusinessEntities.InvoiceStatu> invoicestatuses = new List<NorlaVio.BusinessEntities.InvoiceStatu>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string storedProcedure = "SELECT * FROM " + DataAccessLayer.InvoiceStatus._tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string storedProcedure = "SELECT * FROM " + DataAccessLayer.InvoiceStatus._tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, storedProcedure);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -255,6 +255,14 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return returnInvoiceStatuses;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

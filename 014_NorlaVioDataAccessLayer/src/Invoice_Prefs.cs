@@ -119,7 +119,7 @@ namespace NorlaVio.DataAccessLayer
 			var results = new List<BusinessEntities.Invoice_Pref>();
 			using (var connection = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				var command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
@@ -170,7 +170,7 @@ namespace NorlaVio.DataAccessLayer
 			using (var connection = DataConnection.Connection())
 			{
 				// This combines the free-text operator rule with the enum-named sort column.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
 				var command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
@@ -380,5 +380,13 @@ namespace NorlaVio.DataAccessLayer
 			return returnInvoice_prefs;
 		}
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (System.Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

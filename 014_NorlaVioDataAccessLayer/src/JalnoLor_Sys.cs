@@ -136,7 +136,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// operatorType is written into the statement as given, with a space on each side,
 				// so a value like ">=" yields "WHERE Field >= @value".
-				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
 				connection.Open();
@@ -166,8 +166,8 @@ namespace NorlaVio.DataAccessLayer
 			List<JalnoLor_Sy> jalnolor_sys = new List<JalnoLor_Sy>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " +
-				fieldName2.ToString() + " " + operatorType2 + " @value2";
+				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " +
+				fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -191,8 +191,8 @@ namespace NorlaVio.DataAccessLayer
 				// joinOperand and the operators are placed into the SQL text word for word, so
 				// each must be a valid SQL keyword or comparison such as AND, OR, =, <>, >=. The
 				// values themselves travel as parameters.
-				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  "
-					+ joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  "
+					+ joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -216,9 +216,9 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// No parentheses are added, so SQL precedence applies: with joinOperand1 = OR and
 				// joinOperand2 = AND, the filter reads f1 OR (f2 AND f3), not (f1 OR f2) AND f3.
-				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  "
-					+ joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " +
-					fieldName3.ToString() + " " + operatorType3 + " @value3";
+				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  "
+					+ joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " +
+					fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -274,7 +274,7 @@ namespace NorlaVio.DataAccessLayer
 			List<JalnoLor_Sy> jalnolor_sys = new List<JalnoLor_Sy>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				String sql = @"SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
 				connection.Open();
@@ -474,5 +474,13 @@ namespace NorlaVio.DataAccessLayer
 		}
 		#endregion
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

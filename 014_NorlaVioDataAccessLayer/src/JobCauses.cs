@@ -104,7 +104,7 @@ namespace NorlaVio.DataAccessLayer
 			var results = new List<BusinessEntities.JobCauses>();
 			using (var connection = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				var command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
@@ -153,7 +153,7 @@ namespace NorlaVio.DataAccessLayer
 			var results = new List<BusinessEntities.JobCauses>();
 			using (var connection = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
 				var command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
@@ -295,5 +295,13 @@ namespace NorlaVio.DataAccessLayer
 			return returnJobCauses;
 		}
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (System.Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

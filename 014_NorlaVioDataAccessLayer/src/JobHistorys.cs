@@ -124,7 +124,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection con = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(con, sql);
                 AddParameter(cmd, "@value", value);
                 con.Open();
@@ -172,7 +172,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection con = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(con, sql);
                 AddParameter(cmd, "@value", value);
                 con.Open();
@@ -343,5 +343,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -93,7 +93,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed between the column and the parameter as written. For
                 // example ">=" gives "WHERE ResponseDuration >= @value".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -132,7 +132,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 // Combines the free operator with an ORDER BY on the chosen field.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -263,5 +263,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
 		#endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

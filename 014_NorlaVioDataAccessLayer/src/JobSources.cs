@@ -105,7 +105,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 // Create the command object and set its properties
-                string sqlText = "SELECT * FROM " +_tableName+ " WHERE " + fieldName + " " + operatorType + " @value";
+                string sqlText = "SELECT * FROM " +_tableName+ " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, sqlText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -152,7 +152,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 // Create the command object and set its properties
-                string sqlText = "SELECT * FROM " +_tableName+ " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string sqlText = "SELECT * FROM " +_tableName+ " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(connection, sqlText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -269,5 +269,12 @@ namespace NorlaVio.DataAccessLayer
             return localJobSources; 
         }
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

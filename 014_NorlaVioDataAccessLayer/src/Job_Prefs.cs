@@ -177,7 +177,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is inserted into the SQL text as given, between the column and the
                 // parameter. For example, ">=" gives "WHERE OrderLimit >= @value". It must be a
                 // complete SQL comparison operator that takes exactly one right-hand operand.
-                string query = "SELECT * FROM " + Job_Prefs._tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + Job_Prefs._tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, query);
 
                 AddParameter(cmd, "@value", value);
@@ -233,7 +233,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // This combines the caller-supplied operator with the ORDER BY column. Both are
                 // written into the SQL text, and only the value is a parameter.
-                string query = "SELECT * FROM " + Job_Prefs._tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string query = "SELECT * FROM " + Job_Prefs._tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(conn, query);
 
                 AddParameter(cmd, "@value", value);
@@ -675,5 +675,13 @@ namespace NorlaVio.DataAccessLayer
             return _job_prefs;
         }
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

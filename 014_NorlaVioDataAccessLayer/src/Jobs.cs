@@ -218,7 +218,7 @@ namespace NorlaVio.DataAccessLayer
 
             //define the sql
             string sql = "SELECT * FROM " + _tableName + " WHERE " +
-                          fieldName.ToString() + " " + operatorType + " @value";
+                          fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
             //a using block ensures resources are closed and disposed even if there's an error
             using (IDbConnection conn = DataConnection.Connection())
@@ -283,7 +283,7 @@ namespace NorlaVio.DataAccessLayer
 
             //define the sql
             string sql = "SELECT * FROM " + _tableName +
-                          " WHERE " + fieldName.ToString() + " " + operatorType + " @value" +
+                          " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" +
                           " ORDER BY " + sortField.ToString();
 
             //a using block ensures resources are closed and disposed even if there's an error
@@ -867,5 +867,13 @@ namespace NorlaVio.DataAccessLayer
             return objJobs;
         }
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -121,7 +121,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // For example, a fieldName of IssueDate with ">=" gives "WHERE IssueDate >=
                 // @value". With "=" this matches the two-argument overload.
-                string qryKeyRegisters ="SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string qryKeyRegisters ="SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmdKeyRegisters = DataConnection.Command(cnnKeyRegisters, qryKeyRegisters);
                 AddParameter(cmdKeyRegisters, "@value", value);
 
@@ -171,7 +171,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cnnKeyRegisters = DataConnection.Connection())
             {
-		string qryKeyRegisters = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+		string qryKeyRegisters = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmdKeyRegisters = DataConnection.Command(cnnKeyRegisters, qryKeyRegisters);
                 AddParameter(cmdKeyRegisters, "@value", value);
@@ -355,6 +355,14 @@ AddParameter(cmdKeyRegister, "ReturnDate", keyregister.ReturnDate);
             }
 
             return objectObjects;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

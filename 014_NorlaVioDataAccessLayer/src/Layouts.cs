@@ -119,7 +119,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is placed into the SQL text as given, so it must be a SQL
                 // comparison operator such as "=", "<>", ">=" or "LIKE". Only the value travels as
                 // a parameter.
-                string SqlQuery = "SELECT * FROM " + _tableName + @" WHERE " + fieldName.ToString() + @" " + operatorType + @" @value";
+                string SqlQuery = "SELECT * FROM " + _tableName + @" WHERE " + fieldName.ToString() + @" " + CheckOperator(operatorType) + @" @value";
                 IDbCommand command = DataConnection.Command(connection, SqlQuery);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -145,8 +145,8 @@ namespace NorlaVio.DataAccessLayer
                 // Both conditions must hold (AND). Each operator is placed in the SQL text as
                 // given, and each value is passed as a separate parameter.
                 string SqlQuery = "SELECT * FROM " + _tableName + @" WHERE " +
-                                    fieldName1 + @" " + operatorType1 + @" @value1 AND " +
-                                    fieldName2 + @" " + operatorType2 + @" @value2";
+                                    fieldName1 + @" " + CheckOperator(operatorType1) + @" @value1 AND " +
+                                    fieldName2 + @" " + CheckOperator(operatorType2) + @" @value2";
                 IDbCommand command = DataConnection.Command(connection, SqlQuery);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -195,7 +195,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string SqlQuery = "SELECT * FROM " + _tableName + @" WHERE " + fieldName.ToString() + @" " + operatorType + @" @value ORDER BY " + sortField.ToString();
+                string SqlQuery = "SELECT * FROM " + _tableName + @" WHERE " + fieldName.ToString() + @" " + CheckOperator(operatorType) + @" @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, SqlQuery);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -378,6 +378,14 @@ namespace NorlaVio.DataAccessLayer
                 returnedLayouts.Add(LoadObject(layout));
             }
             return returnedLayouts;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -151,7 +151,7 @@ namespace NorlaVio.DataAccessLayer
                 // "LIKE". It must be a valid SQL comparison operator, or the command fails when
                 // executed.
                 string query = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName.ToString() + " " + operatorType + " @value";
+                    fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, query);
 
@@ -221,7 +221,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string query = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                    fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, query);
 
@@ -397,5 +397,13 @@ namespace NorlaVio.DataAccessLayer
             return results;
         }
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -108,7 +108,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // With fieldName IssueDate, operatorType ">=" and a date value, this builds
                 // "SELECT * FROM MSDSRegister WHERE IssueDate >= @value".
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, query);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -148,7 +148,7 @@ namespace NorlaVio.DataAccessLayer
             var msdsregisters = new List<MSDSRegister>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(connection, query);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -301,6 +301,14 @@ namespace NorlaVio.DataAccessLayer
                 items.Add(LoadObject(item));
             }
             return items;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -118,7 +118,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType goes into the SQL text as given. For example, "<=" with
                 // MapZoomLevel gives "WHERE MapZoomLevel <= @value".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " "+ operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " "+ CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -140,7 +140,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection conn = DataConnection.Connection())
             {
                 // Both conditions must hold; there is no join operand in this overload.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -163,7 +163,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection conn = DataConnection.Connection())
             {
                 // joinOperand, such as "AND" or "OR", goes between the two conditions as given.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -188,8 +188,8 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The conditions are joined without brackets, so SQL precedence applies. AND binds
                 // before OR: "a OR b AND c" means "a OR (b AND c)".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  "
-                    + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  "
+                    + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -233,7 +233,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -457,5 +457,13 @@ namespace NorlaVio.DataAccessLayer
             return map_prefssObj;
         }       
         #endregion Methods 
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

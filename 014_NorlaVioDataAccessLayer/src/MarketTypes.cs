@@ -144,7 +144,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType goes into the SQL text exactly as given. It must be a valid
                 // comparison operator, such as "=" or "LIKE".
                 string query = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName.ToString() + " " + operatorType + " @value";
+                    fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, query);
 
@@ -213,7 +213,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string query = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                    fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, query);
 
@@ -374,5 +374,13 @@ namespace NorlaVio.DataAccessLayer
             return results;
         }
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

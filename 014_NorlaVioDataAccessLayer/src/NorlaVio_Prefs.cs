@@ -116,7 +116,7 @@ namespace NorlaVio.DataAccessLayer
       List<NorlaVio_Pref> norlavio_prefs = new List<NorlaVio_Pref>();
       using (IDbConnection connection = DataConnection.Connection())
       {
-        string commandText = "SELECT * FROM " + NorlaVio_Prefs._tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+        string commandText = "SELECT * FROM " + NorlaVio_Prefs._tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
         IDbCommand command = DataConnection.Command(connection, commandText);
         DataAccessObject.AddParameter(command, "@value", value);
         connection.Open();
@@ -159,7 +159,7 @@ namespace NorlaVio.DataAccessLayer
       List<NorlaVio_Pref> norlavio_prefs = new List<NorlaVio_Pref>();
       using (IDbConnection connection = DataConnection.Connection())
       {
-        string commandText = "SELECT * FROM " + NorlaVio_Prefs._tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+        string commandText = "SELECT * FROM " + NorlaVio_Prefs._tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
         IDbCommand command = DataConnection.Command(connection, commandText);
         DataAccessObject.AddParameter(command, "@value", value);
         connection.Open();
@@ -386,6 +386,14 @@ namespace NorlaVio.DataAccessLayer
         norlavio_prefsLoad.Add(NorlaVio_Prefs.LoadObject(norlavio_pref));
       }
       return norlavio_prefsLoad;
+    }
+
+    private static string CheckOperator(string operatorType)
+    {
+        string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+        if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+            return op;
+        throw new ArgumentException("Unsupported comparison operator.", "operatorType");
     }
   }
 }

@@ -97,7 +97,7 @@ namespace NorlaVio.DataAccessLayer
             var notifications = new List<Notification>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, query);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -137,7 +137,7 @@ namespace NorlaVio.DataAccessLayer
             var notifications = new List<Notification>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(connection, query);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -282,6 +282,14 @@ namespace NorlaVio.DataAccessLayer
                 items.Add(LoadObject(item));
             }
             return items;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -236,7 +236,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is placed into the SQL text as it is, between the column and
                 // @value. It must be a valid SQL comparison operator such as the LIKE constant.
                 // For LIKE, any wildcards have to be inside value itself.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
@@ -299,7 +299,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
                 AddParameter(cmd, "@value", value);
@@ -685,5 +685,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
     }
 }

@@ -213,7 +213,7 @@ namespace NorlaVio.DataAccessLayer
 				// Operations_PrefsFields member must be spelled exactly like a column of this
 				// table. operatorType is placed between the column and @value as raw SQL text, for
 				// example "<>", ">=" or "LIKE". Only the value travels as a parameter.
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd,"@value", value);
 
@@ -248,7 +248,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// Both conditions are always joined with AND. Use the overload with joinOperand
 				// for OR.
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand cmd = DataConnection.Command(conn, query);
 				AddParameter(cmd,"@value1", value1);
 				AddParameter(cmd,"@value2", value2);
@@ -281,7 +281,7 @@ namespace NorlaVio.DataAccessLayer
 				// joinOperand is inserted as raw SQL text between the two conditions, normally
 				// "AND" or "OR". With Organisation, "=", 3, "OR", ShiftHours, ">", 8 the query
 				// reads "WHERE Organisation = @value1 OR ShiftHours > @value2".
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand cmd = DataConnection.Command(conn, query);
 				AddParameter(cmd,"@value1", value1);
 				AddParameter(cmd,"@value2", value2);
@@ -318,7 +318,7 @@ namespace NorlaVio.DataAccessLayer
 				// No parentheses are added around the conditions, so SQL precedence decides the
 				// grouping and AND binds tighter than OR. "a OR b AND c" is evaluated as "a OR (b
 				// AND c)". Callers who need "(a OR b) AND c" cannot express it with this overload.
-				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+				string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand cmd = DataConnection.Command(conn, query);
 				AddParameter(cmd,"@value1", value1);
 				AddParameter(cmd,"@value2", value2);
@@ -386,7 +386,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Same as the equality form with a sort, except the comparison operator is
                 // supplied as raw SQL text.
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd,"@value", value);
 
@@ -916,5 +916,13 @@ namespace NorlaVio.DataAccessLayer
 		}
 
 		#endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -162,7 +162,7 @@ namespace NorlaVio.DataAccessLayer
                 // The operator text is placed into the SQL as given, while only the value goes
                 // through a parameter. It must be a valid SQL comparison such as "=", "<", ">=" or
                 // "LIKE".
-                string sqlStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sqlStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sqlStatement);
 
                 AddParameter(command, "@value", value);
@@ -224,7 +224,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sqlStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sqlStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sqlStatement);
 
                 AddParameter(command, "@value", value);
@@ -531,5 +531,13 @@ namespace NorlaVio.DataAccessLayer
             return objects;
         }
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -139,7 +139,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// The operator text is placed into the SQL verbatim and must be a valid SQL
 				// comparison such as "<", ">=" or "LIKE", with @value on its right-hand side.
-				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 
 				IDbCommand command = DataConnection.Command(connection, commandText);
 				AddParameter(command, "@value", value);
@@ -185,7 +185,7 @@ namespace NorlaVio.DataAccessLayer
 
 			using (var connection = DataConnection.Connection())
 			{
-				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+				string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 
 				IDbCommand command = DataConnection.Command(connection, commandText);
 				AddParameter(command, "@value", value);
@@ -421,5 +421,13 @@ namespace NorlaVio.DataAccessLayer
 		}
 
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

@@ -148,7 +148,7 @@ namespace NorlaVio.DataAccessLayer
                 // either side. Callers must pass one of the documented operators, such as "=", ">"
                 // or "<". Only the value travels as a parameter.
                 string query = "SELECT * FROM " + PhoneCalls._tableName + " WHERE "
-                    + fieldName.ToString() + " " + operatorType + " @value";
+                    + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -183,8 +183,8 @@ namespace NorlaVio.DataAccessLayer
                 // Both conditions are always joined with AND. Use the overload taking a join
                 // operand for OR.
                 string query = "SELECT * FROM " + PhoneCalls._tableName + " WHERE "
-                     + fieldName1.ToString() + " " + operatorType1 + " @value1 AND "
-                    + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                     + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND "
+                    + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value1", value1);
@@ -222,8 +222,8 @@ namespace NorlaVio.DataAccessLayer
                 // joinOperand is inserted as raw text, so it must be AND or OR. The extra spaces
                 // around it are harmless in SQL.
                 string query = "SELECT * FROM " + PhoneCalls._tableName + " WHERE "
-                     + fieldName1.ToString() + " " + operatorType1 + " @value1  "
-                    + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                     + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  "
+                    + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand command = DataConnection.Command(connection, query);
                 AddParameter(command, "@value1", value1);
@@ -267,9 +267,9 @@ namespace NorlaVio.DataAccessLayer
                 // For example, "A OR B AND C" is evaluated as A OR (B AND C). Callers who need (A
                 // OR B) AND C cannot express it with this overload.
                 string query = "SELECT * FROM " + PhoneCalls._tableName + " WHERE "
-                     + fieldName1.ToString() + " " + operatorType1 + " @value1  "
-                    + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   "
-                    + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                     + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  "
+                    + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   "
+                    + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 
                 IDbCommand command = DataConnection.Command(connection, query);
                 // The parameter names must match the @value1..@value3 placeholders in the query
@@ -337,7 +337,7 @@ namespace NorlaVio.DataAccessLayer
                 // Here sortField is spliced as a column name, while the comparison operator is raw
                 // text as in the other overloads.
                 string query = "SELECT * FROM " + PhoneCalls._tableName + " WHERE "
-                    + fieldName.ToString() + " " + operatorType + " @value ORDER BY "
+                    + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY "
                     + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, query);
@@ -639,5 +639,13 @@ namespace NorlaVio.DataAccessLayer
             return phonecallld;
         }
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

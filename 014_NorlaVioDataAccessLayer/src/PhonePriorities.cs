@@ -169,7 +169,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is pasted into the SQL text exactly as passed, so it has to be a
                 // complete comparison operator such as "=", "<>" or "LIKE"; only the value is sent
                 // as a parameter.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -203,7 +203,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The two conditions are always combined with AND; the overload that takes a
                 // joinOperand should be used when OR is needed.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -240,7 +240,7 @@ namespace NorlaVio.DataAccessLayer
                 // joinOperand is pasted in as written, so it has to be AND or OR. No brackets are
                 // added, and the usual SQL rule where AND binds tighter than OR decides how the
                 // conditions group.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -280,7 +280,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Three conditions with no brackets: with "A OR B AND C" the database evaluates B
                 // AND C first, which can differ from a reading from left to right.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -345,7 +345,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Same as the operator overload above, with an ascending ORDER BY on sortField
                 // appended.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -532,5 +532,13 @@ namespace NorlaVio.DataAccessLayer
         #endregion
 
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

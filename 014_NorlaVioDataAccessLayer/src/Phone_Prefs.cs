@@ -95,7 +95,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// operatorType is pasted into the SQL text as given, so it must be a valid
 				// comparison such as "=", "<>" or "LIKE", with the value on its right.
-				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand command = DataConnection.Command(connection, spName);
 				AddParameter(command, "@value", value);
 				connection.Open();
@@ -113,7 +113,7 @@ namespace NorlaVio.DataAccessLayer
 			List<NorlaVio.BusinessEntities.Phone_Pref> phone_prefs = new List<NorlaVio.BusinessEntities.Phone_Pref>();
 			using(IDbConnection connection = DataConnection.Connection())
 			{
-				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataConnection.Command(connection, spName);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -135,7 +135,7 @@ namespace NorlaVio.DataAccessLayer
 				// joinOperand is pasted between the two conditions, so it must be "AND" or "OR".
 				// There are no parentheses, so the usual SQL precedence applies when this is
 				// combined with other filters.
-				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 " + " " + joinOperand +" " +fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 " + " " + joinOperand +" " +fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataConnection.Command(connection, spName);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -156,7 +156,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// With two join operands and no parentheses, AND binds tighter than OR: "a OR b
 				// AND c" is read as "a OR (b AND c)".
-				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 " + " " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2 " + "  " + joinOperand2 + " "+ fieldName3.ToString() + " " + operatorType3 + " @value3";
+				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 " + " " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2 " + "  " + joinOperand2 + " "+ fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand command = DataConnection.Command(connection, spName);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -196,7 +196,7 @@ namespace NorlaVio.DataAccessLayer
 			List<NorlaVio.BusinessEntities.Phone_Pref> phone_prefs = new List<NorlaVio.BusinessEntities.Phone_Pref>();
 			using(IDbConnection connection = DataConnection.Connection())
 			{
-				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string spName = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand command = DataConnection.Command(connection, spName);
 				AddParameter(command, "@value", value);
 				connection.Open();
@@ -362,5 +362,13 @@ namespace NorlaVio.DataAccessLayer
 		}
 
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

@@ -114,7 +114,7 @@ namespace NorlaVio.DataAccessLayer
                 // The field name comes from an enum name and the operator string is spliced into
                 // the SQL text as given; only the value travels as a parameter. The operator must
                 // be a valid SQL comparison such as "=", "<>", "<" or "LIKE".
-                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, queryStatement);
                 PreStartIssues.AddParameter(command, "@value", value);
 
@@ -138,7 +138,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 // Both conditions must hold, because this overload always joins them with AND.
-                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, queryStatement);
                 PreStartIssues.AddParameter(command, "@value1", value1);
                 PreStartIssues.AddParameter(command, "@value2", value2);
@@ -164,7 +164,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // joinOperand is put between the two conditions as written, normally AND or OR.
                 // With no grouping, SQL precedence applies when more conditions are added.
-                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, queryStatement);
                  PreStartIssues.AddParameter(command, "@value1", value1);
                  PreStartIssues.AddParameter(command, "@value2", value2);
@@ -189,7 +189,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // With two join operands, AND binds tighter than OR. For example, "a OR b AND c"
                 // is read as "a OR (b AND c)".
-                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3"; 
+                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3"; 
                 IDbCommand command = DataConnection.Command(connection, queryStatement);
                 PreStartIssues.AddParameter(command, "@value1", value1);
                 PreStartIssues.AddParameter(command, "@value2", value2);
@@ -239,7 +239,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string queryStatement = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, queryStatement);
                 PreStartIssues.AddParameter(command, "@value", value);
 
@@ -401,6 +401,14 @@ namespace NorlaVio.DataAccessLayer
                 results.Add(LoadObject(prestartissue));
             }
             return results;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

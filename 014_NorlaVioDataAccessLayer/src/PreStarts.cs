@@ -110,7 +110,7 @@ namespace NorlaVio.DataAccessLayer
 			List<PreStart> prestarts = new List<PreStart>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value", value);
 				conn.Open();
@@ -147,7 +147,7 @@ namespace NorlaVio.DataAccessLayer
 			List<PreStart> prestarts = new List<PreStart>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value1", value1);
 				AddParameter(comm, "@value2", value2);
@@ -166,7 +166,7 @@ namespace NorlaVio.DataAccessLayer
 			List<PreStart> prestarts = new List<PreStart>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value1", value1);
 				AddParameter(comm, "@value2", value2);
@@ -185,7 +185,7 @@ namespace NorlaVio.DataAccessLayer
 			List<PreStart> prestarts = new List<PreStart>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value1", value1);
 				AddParameter(comm, "@value2", value2);
@@ -223,7 +223,7 @@ namespace NorlaVio.DataAccessLayer
 			List<PreStart> prestarts = new List<PreStart>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value", value);
 				conn.Open();
@@ -443,5 +443,13 @@ namespace NorlaVio.DataAccessLayer
         }
         
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

@@ -106,7 +106,7 @@ namespace NorlaVio.DataAccessLayer
 			List<ProductCategory> productcategorys = new List<ProductCategory>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value", value);
 				conn.Open();
@@ -124,7 +124,7 @@ namespace NorlaVio.DataAccessLayer
 			List<ProductCategory> productcategorys = new List<ProductCategory>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value1", value1);
 				AddParameter(comm, "@value2", value2);
@@ -143,7 +143,7 @@ namespace NorlaVio.DataAccessLayer
 			List<ProductCategory> productcategorys = new List<ProductCategory>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value1", value1);
 				AddParameter(comm, "@value2", value2);
@@ -162,7 +162,7 @@ namespace NorlaVio.DataAccessLayer
 			List<ProductCategory> productcategorys = new List<ProductCategory>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value1", value1);
 				AddParameter(comm, "@value2", value2);
@@ -200,7 +200,7 @@ namespace NorlaVio.DataAccessLayer
 			List<ProductCategory> productcategorys = new List<ProductCategory>();
 			using (IDbConnection conn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand comm = DataConnection.Command(conn, sql);
 				AddParameter(comm, "@value", value);
 				conn.Open();
@@ -392,5 +392,13 @@ namespace NorlaVio.DataAccessLayer
         }
         
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

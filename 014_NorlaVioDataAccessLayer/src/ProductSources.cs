@@ -116,7 +116,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection= DataConnection.Connection())
             {
-                string strSelect= "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string strSelect= "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command= DataConnection.Command(connection, strSelect);
                 AddParameter(command, "@value", value);
 
@@ -166,7 +166,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection= DataConnection.Connection())
             {
-                string strSelect= "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string strSelect= "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand command= DataConnection.Command(connection, strSelect);
                 AddParameter(command, "@value", value);
@@ -291,6 +291,14 @@ namespace NorlaVio.DataAccessLayer
                 objProductSources.Add(LoadObject(loopProductSource));
             }
             return objProductSources;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

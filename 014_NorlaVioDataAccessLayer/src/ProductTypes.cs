@@ -109,7 +109,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection= DataConnection.Connection())
             {
-                string strSelect= "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string strSelect= "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command= DataConnection.Command(connection, strSelect);
                 AddParameter(command, "@value", value);
 
@@ -159,7 +159,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection= DataConnection.Connection())
             {
-                string strSelect= "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string strSelect= "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand command= DataConnection.Command(connection, strSelect);
                 AddParameter(command, "@value", value);
@@ -303,6 +303,14 @@ namespace NorlaVio.DataAccessLayer
                 objProductTypes.Add(LoadObject(loopProductType));
             }
             return objProductTypes;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -143,7 +143,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// operatorType is inserted as raw SQL text between the column and the parameter,
 				// so callers must pass a valid SQL comparison such as "=", "<>" or "LIKE".
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value", value);
 				cn.Open();
@@ -168,8 +168,8 @@ namespace NorlaVio.DataAccessLayer
 				// Both conditions are always joined with AND; the overload below lets the caller
 				// choose the join word.
 				string sql = "SELECT * FROM " + _tableName + 
-					" WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " +
-					fieldName2.ToString() + " " + operatorType2 + " @value2";
+					" WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " +
+					fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value1", value1);
 				AddParameter(cmd, "@value2", value2);
@@ -195,8 +195,8 @@ namespace NorlaVio.DataAccessLayer
 				// joinOperand is raw SQL, for example "AND" or "OR". No parentheses are added, so
 				// with three conditions SQL precedence applies (AND binds tighter than OR).
 				string sql = "SELECT * FROM " + _tableName + 
-					" WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " +
-					fieldName2.ToString() + " " + operatorType2 + " @value2";
+					" WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " +
+					fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value1", value1);
 				AddParameter(cmd, "@value2", value2);
@@ -222,9 +222,9 @@ namespace NorlaVio.DataAccessLayer
 				// For example, A = 1 OR B = 2 AND C = 3 is evaluated as A = 1 OR (B = 2 AND C =
 				// 3).
 				string sql = "SELECT * FROM " + _tableName + 
-					" WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " +
-					fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " +
-					fieldName3.ToString() + " " + operatorType3 + " @value3";
+					" WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " +
+					fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " +
+					fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value1", value1);
 				AddParameter(cmd, "@value2", value2);
@@ -272,7 +272,7 @@ namespace NorlaVio.DataAccessLayer
 			List<NorlaVio.BusinessEntities.ProjectChargeRate> ProjectChargeRates = new List<NorlaVio.BusinessEntities.ProjectChargeRate>();
 			using (IDbConnection cn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString() + "" ;
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString() + "" ;
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value", value);
 				cn.Open();
@@ -462,6 +462,14 @@ namespace NorlaVio.DataAccessLayer
 			}
 			// RETURN
 			return ProjectChargeRates;
+		}
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
 		}
 	}
 }

@@ -102,7 +102,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection cn = DataConnection.Connection())
 			{
 				// operatorType is raw SQL text and must be a valid comparison operator.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value", value);
 				cn.Open();
@@ -126,7 +126,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// The two conditions are always combined with AND; there is no overload with a
 				// caller-chosen join.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value", value);
 				AddParameter(cmd, "@value2", value2);
@@ -172,7 +172,7 @@ namespace NorlaVio.DataAccessLayer
 			List<NorlaVio.BusinessEntities.ProjectEmployee> ProjectEmployees = new List<NorlaVio.BusinessEntities.ProjectEmployee>();
 			using (IDbConnection cn = DataConnection.Connection())
 			{
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString() + "" ;
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString() + "" ;
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value", value);
 				cn.Open();
@@ -306,5 +306,13 @@ namespace NorlaVio.DataAccessLayer
 			// RETURN
 			return ProjectEmployees;
 		}
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
 	}
 }

@@ -112,7 +112,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType goes into the SQL text as written, so it must be a valid SQL
                 // comparison such as "=", "<" or "LIKE"; the value is still bound as @value.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType +
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) +
                              " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -145,8 +145,8 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Both conditions must hold; each has its own operator and its own parameter,
                 // @value and @value2.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType +
-                             " @value AND " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) +
+                             " @value AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 AddParameter(command, "@value2", value2);
@@ -205,7 +205,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Same as the filtered query with an operator, with ORDER BY added after the WHERE
                 // clause.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value" +
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value" +
                              " ORDER BY " + sortField;
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -341,6 +341,14 @@ namespace NorlaVio.DataAccessLayer
                 projectequipmentsList.Add(LoadObject(projectequipment));
             }
             return projectequipmentsList;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -105,7 +105,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.ProjectFormulae> projectformulaes = new List<BusinessEntities.ProjectFormulae>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -163,7 +163,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Operator filter and ORDER BY together; the operator string must be valid SQL at
                 // this position.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value" +
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value" +
                              " ORDER BY " + sortField;
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -197,8 +197,8 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Two conditions joined by AND, each with its own operator and parameter, then
                 // sorted by one column.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType +
-                             " @value AND " + fieldName2 + " " + operatorType2 + " @value2" +
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) +
+                             " @value AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2" +
                              " ORDER BY " + sortField;
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -355,6 +355,14 @@ namespace NorlaVio.DataAccessLayer
                 projectformulaesList.Add(LoadObject(projectformulae));
             }
             return projectformulaesList;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -119,7 +119,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed into the SQL text as given, so it must be a valid
                 // comparison such as =, <>, < or LIKE.
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, commandText);
                 AddParameter(cmd, "@value", value);
                 conn.Open();
@@ -140,8 +140,8 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection conn = DataConnection.Connection())
             {
                 // Both conditions must hold, since they are always joined with AND.
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 +
-                                     " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) +
+                                     " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(conn, commandText);
                 AddParameter(cmd, "@value1", value1);
@@ -166,8 +166,8 @@ namespace NorlaVio.DataAccessLayer
             {
                 // joinOperand is expected to be AND or OR and is inserted as text between the two
                 // conditions.
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 +
-                                     " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) +
+                                     " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(conn, commandText);
                 AddParameter(cmd, "@value1", value1);
@@ -193,9 +193,9 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The two join operands are applied left to right, so a mix of AND and OR follows
                 // the database's usual precedence, with AND binding first.
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 +
-                                     " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " +
-                                     joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) +
+                                     " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " +
+                                     joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 
                 IDbCommand cmd = DataConnection.Command(conn, commandText);
                 AddParameter(cmd, "@value1", value1);
@@ -240,7 +240,7 @@ namespace NorlaVio.DataAccessLayer
             List<ProjectPref> projectprefs = new List<ProjectPref>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " +
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " +
                                      sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(conn, commandText);
                 AddParameter(cmd, "@value", value);
@@ -460,6 +460,14 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return list;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -128,7 +128,7 @@ namespace NorlaVio.DataAccessLayer
 			using (System.Data.IDbConnection conn = DataConnection.Connection())
 			{
 				string sql = "SELECT * FROM " + _tableName +
-					" WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+					" WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				System.Data.IDbCommand cmd = DataConnection.Command(conn, sql);
 				AddParameter(cmd, "@value", value);
@@ -191,7 +191,7 @@ namespace NorlaVio.DataAccessLayer
 			using (System.Data.IDbConnection conn = DataConnection.Connection())
 			{
 				string sql = "SELECT * FROM " + _tableName +
-				" WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				" WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
 				System.Data.IDbCommand cmd = DataConnection.Command(conn, sql);
 				AddParameter(cmd, "@value", value);
@@ -379,6 +379,14 @@ namespace NorlaVio.DataAccessLayer
 		} // LoadObjects
 
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (System.Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 
 	} // ProjectTypes
 } // NorlaVio.DataAccessLayer

@@ -137,7 +137,7 @@ namespace NorlaVio.DataAccessLayer
 				// right-hand value, such as "<" or "LIKE".
 				string sql =
 					"SELECT * FROM " + _tableName + " WHERE " +
-					fieldName.ToString() + " " + operatorType + " @value";
+					fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				IDbCommand cmd = DataConnection.Command(cn, sql);
 				AddParameter(cmd, "@value", value);
@@ -187,7 +187,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				string sql =
 					"SELECT * FROM " + _tableName + " WHERE " +
-					fieldName.ToString() + " " + operatorType + " @value" +
+					fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" +
 					" ORDER BY " + sortField.ToString();
 
 				IDbCommand cmd = DataConnection.Command(cn, sql);
@@ -472,6 +472,14 @@ namespace NorlaVio.DataAccessLayer
 				objs.Add(LoadObject(obj));
 			}
 			return objs;
+		}
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
 		}
 	}
 }

@@ -127,7 +127,7 @@ namespace NorlaVio.DataAccessLayer
                 // The operator text is placed into the SQL as it is given, so it must be a valid
                 // SQL comparison such as "=", "<", ">=" or "LIKE".
                 string sqlStatement = "SELECT * FROM " + _tableName + " WHERE " +
-                                       fieldName.ToString() + " " + operatorType + " @value";
+                                       fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(connection, sqlStatement);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
@@ -152,8 +152,8 @@ namespace NorlaVio.DataAccessLayer
                 // Builds a two-condition filter such as "OrderQty > @value1 AND DeliveredQty <
                 // @value2"; joinOperand is inserted as given, so it should be AND or OR.
                 string sqlStatement = "SELECT * FROM " + _tableName +
-                    " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " +
-                    joinOperand + " " + fieldName2.ToString() + " " + operatorType2 +
+                    " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " +
+                    joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) +
                     " @value2";
                 IDbCommand cmd = DataConnection.Command(connection, sqlStatement);
                 AddParameter(cmd, "@value1", value1);
@@ -204,7 +204,7 @@ namespace NorlaVio.DataAccessLayer
                 // Combines a caller-supplied operator with ordering, for example "DeliveredQty <
                 // @value ORDER BY ProductID".
                 string sqlStatement = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName.ToString() + " " + operatorType + " @value" +
+                    fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" +
                     " ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(connection, sqlStatement);
                 AddParameter(cmd, "@value", value);
@@ -435,5 +435,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

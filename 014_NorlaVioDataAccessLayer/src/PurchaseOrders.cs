@@ -139,7 +139,7 @@ namespace NorlaVio.DataAccessLayer
                 // The operator string is placed into the SQL text exactly as given, for example
                 // "<" or "LIKE", and must be a valid SQL operator for the query to run.
                 string text = "SELECT * FROM " + _tableName + " WHERE " + 
-                    fieldName + " " + operatorType + " @value";
+                    fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(conn, text);
 
                 AddParameter(cmd, "@value", value);
@@ -164,8 +164,8 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Both conditions are joined with AND; a record matches only if it meets both.
                 string text = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName + " " + operatorType + " @value AND " +
-                    fieldName2 + " " + operatorType2 + " @value2";
+                    fieldName + " " + CheckOperator(operatorType) + " @value AND " +
+                    fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(conn, text);
 
                 AddParameter(cmd, "@value", value);
@@ -193,9 +193,9 @@ namespace NorlaVio.DataAccessLayer
                 // Parameter names here start at @value1, unlike the one- and two-field overloads,
                 // which start at @value.
                 string text = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName1 + " " + operatorType1 + " @value1 AND " +
-                    fieldName2 + " " + operatorType2 + " @value2 AND " + 
-                    fieldName3 + " " + operatorType3 + " @value3";
+                    fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " +
+                    fieldName2 + " " + CheckOperator(operatorType2) + " @value2 AND " + 
+                    fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(conn, text);
 
                 AddParameter(cmd, "@value1", value1);
@@ -223,10 +223,10 @@ namespace NorlaVio.DataAccessLayer
                 // Four conditions joined with AND; each placeholder @value1 to @value4 gets its
                 // own AddParameter call below.
                 string text = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName1 + " " + operatorType1 + " @value1 AND " +
-                    fieldName2 + " " + operatorType2 + " @value2 AND " +
-                    fieldName3 + " " + operatorType3 + " @value3 AND " +
-                    fieldName4 + " " + operatorType4 + " @value4";
+                    fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " +
+                    fieldName2 + " " + CheckOperator(operatorType2) + " @value2 AND " +
+                    fieldName3 + " " + CheckOperator(operatorType3) + " @value3 AND " +
+                    fieldName4 + " " + CheckOperator(operatorType4) + " @value4";
                 IDbCommand cmd = DataConnection.Command(conn, text);
 
                 AddParameter(cmd, "@value1", value1);
@@ -281,7 +281,7 @@ namespace NorlaVio.DataAccessLayer
                 // Same as the overload above, but the comparison operator is supplied by the
                 // caller instead of being fixed as equals.
                 string text = "SELECT * FROM " + _tableName + " WHERE " +
-                    fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                    fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(conn, text);
 
                 AddParameter(cmd, "@value", value);
@@ -548,5 +548,12 @@ namespace NorlaVio.DataAccessLayer
 
         #endregion
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
 	}
 }

@@ -124,7 +124,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed into the SQL as given, for example "=", ">" or "LIKE";
                 // only the value travels as a parameter.
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand dbCommand = DataConnection.Command(dbConnection, cmdText);
                 AddParameter(dbCommand, "@value", value);
                 dbConnection.Open();
@@ -146,7 +146,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The two conditions are always combined with AND; use the overload that takes a
                 // join operand for OR.
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand dbCommand = DataConnection.Command(dbConnection, cmdText);
                 AddParameter(dbCommand, "@value1", value1);
                 AddParameter(dbCommand, "@value2", value2);
@@ -169,7 +169,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // joinOperand is inserted as given, for example "AND" or "OR". The extra spaces
                 // around it have no effect on the SQL.
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand dbCommand = DataConnection.Command(dbConnection, cmdText);
                 AddParameter(dbCommand, "@value1", value1);
                 AddParameter(dbCommand, "@value2", value2);
@@ -192,7 +192,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // With three conditions and no parentheses, SQL precedence applies: AND binds
                 // tighter than OR. So "a OR b AND c" means a OR (b AND c).
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand dbCommand = DataConnection.Command(dbConnection, cmdText);
                 AddParameter(dbCommand, "@value1", value1);
                 AddParameter(dbCommand, "@value2", value2);
@@ -236,7 +236,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection dbConnection = DataConnection.Connection())
             {
-                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string cmdText = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand dbCommand = DataConnection.Command(dbConnection, cmdText);
                 AddParameter(dbCommand, "@value", value);
                 dbConnection.Open();
@@ -447,6 +447,14 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return returnItems;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

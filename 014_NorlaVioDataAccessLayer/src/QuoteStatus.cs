@@ -123,7 +123,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 			    // The operator text goes into the SQL exactly as given, for example "=", "<>",
 			    // ">=" or "LIKE". It must be a valid SQL comparison operator.
-			    string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+			    string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand command = DataConnection.Command(connection, sqlSelect);
 				AddParameter(command, "@value", value);
 				
@@ -148,7 +148,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 			    // Both conditions are always joined with AND here. Use the overload that takes a
 			    // join operand to get OR.
-			    string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+			    string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataConnection.Command(connection, sqlSelect);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -174,7 +174,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 			    // The join text is placed between the two conditions as it stands, and is expected
 			    // to be "AND" or "OR".
-			    string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+			    string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 				IDbCommand command = DataConnection.Command(connection, sqlSelect);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -200,7 +200,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 			    // No parentheses are added, so SQL precedence applies: AND binds tighter than OR.
 			    // For example, A OR B AND C is read as A OR (B AND C).
-			    string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+			    string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 				IDbCommand command = DataConnection.Command(connection, sqlSelect);
 				AddParameter(command, "@value1", value1);
 				AddParameter(command, "@value2", value2);
@@ -250,7 +250,7 @@ namespace NorlaVio.DataAccessLayer
 			
 			using(IDbConnection connection = DataConnection.Connection())
 			{
-				string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand command = DataConnection.Command(connection, sqlSelect);
 				AddParameter(command, "@value", value);
 				
@@ -468,5 +468,13 @@ namespace NorlaVio.DataAccessLayer
 			return tObjects;
 		}
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

@@ -137,7 +137,7 @@ namespace NorlaVio.DataAccessLayer {
             {
                 string SQLStatement = "SELECT * FROM " + _tableName +
                                        " WHERE " + fieldName.ToString() +
-                                       " " + operatorType +
+                                       " " + CheckOperator(operatorType) +
                                        " @value";
 
                 IDbCommand comm = DataConnection.Command(conn, SQLStatement);                
@@ -169,10 +169,10 @@ namespace NorlaVio.DataAccessLayer {
             {
                 string SQLStatement = "SELECT * FROM " + _tableName +
                                        " WHERE " + fieldName1.ToString() +
-                                       " " + operatorType1 +
+                                       " " + CheckOperator(operatorType1) +
                                        " @value1 AND " +
                                        fieldName2.ToString() +
-                                       " " + operatorType2 +
+                                       " " + CheckOperator(operatorType2) +
                                        " @value2";
 
                 IDbCommand comm = DataConnection.Command(conn, SQLStatement);
@@ -205,10 +205,10 @@ namespace NorlaVio.DataAccessLayer {
             {
                 string SQLStatement = "SELECT * FROM " + _tableName +
                                        " WHERE " + fieldName1.ToString() +
-                                       " " + operatorType1 +
+                                       " " + CheckOperator(operatorType1) +
                                        " @value1  " + joinOperand + " " +
                                        fieldName2.ToString() +
-                                       " " + operatorType2 +
+                                       " " + CheckOperator(operatorType2) +
                                        " @value2";
 
                 IDbCommand comm = DataConnection.Command(conn, SQLStatement);
@@ -241,13 +241,13 @@ namespace NorlaVio.DataAccessLayer {
 
                 string SQLStatement = "SELECT * FROM " + _tableName +
                                         " WHERE " + fieldName1.ToString() +
-                                        " " + operatorType1 +
+                                        " " + CheckOperator(operatorType1) +
                                         " @value1  " + joinOperand1 + " " +
                                         fieldName2.ToString() +
-                                        " " + operatorType2 +
+                                        " " + CheckOperator(operatorType2) +
                                         " @value2   " + joinOperand2 + " " +
                                         fieldName3.ToString() +
-                                        " " + operatorType3 +
+                                        " " + CheckOperator(operatorType3) +
                                         " @value3";
 
                 IDbCommand comm = DataConnection.Command(conn, SQLStatement);
@@ -303,7 +303,7 @@ namespace NorlaVio.DataAccessLayer {
             {
                 string SQLStatement = "SELECT * FROM " + _tableName +
                                        " WHERE " + fieldName.ToString() +
-                                       " " + operatorType +
+                                       " " + CheckOperator(operatorType) +
                                        " @value" +
                                        " ORDER BY " + sortField.ToString();
 
@@ -537,6 +537,14 @@ namespace NorlaVio.DataAccessLayer {
                 Quots.Add(Quotes.LoadObject(q));
             }
             return Quots;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

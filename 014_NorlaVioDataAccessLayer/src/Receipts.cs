@@ -116,7 +116,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection cnn = DataConnection.Connection())
             {
-                string stmt = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string stmt = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(cnn, stmt);
                 AddParameter(cmd, "@value", value);
@@ -166,7 +166,7 @@ namespace NorlaVio.DataAccessLayer
             List<Receipt> items = new List<Receipt>();
             using (IDbConnection cnn = DataConnection.Connection())
             {
-                string stmt = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string stmt = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(cnn, stmt);
                 AddParameter(cmd, "@value", value);
@@ -324,5 +324,12 @@ namespace NorlaVio.DataAccessLayer
 
         #endregion
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

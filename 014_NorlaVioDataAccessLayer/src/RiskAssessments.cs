@@ -158,7 +158,7 @@ namespace NorlaVio.DataAccessLayer
                                  + " WHERE "
                                  + fieldName
 		                         + " "
-		                         + operatorType
+		                         + CheckOperator(operatorType)
 		                         + " @value";
                 IDbCommand command = DataConnection.Command(connection, queryString);
                 AddParameter(command, "@value", value);
@@ -195,11 +195,11 @@ namespace NorlaVio.DataAccessLayer
 	                             + " WHERE "
 	                             + fieldName1
 		                         + " "
-		                         + operatorType1
+		                         + CheckOperator(operatorType1)
 		                         + " @value1 AND "
                                  + fieldName2
 		                         + " "
-		                         + operatorType2
+		                         + CheckOperator(operatorType2)
 		                         + " @value2";
                 IDbCommand command = DataConnection.Command(connection, queryString);
                 AddParameter(command, "@value1", value1);
@@ -239,13 +239,13 @@ namespace NorlaVio.DataAccessLayer
 	                             + " WHERE "
 	                             + fieldName1
 		                         + " "
-		                         + operatorType1
+		                         + CheckOperator(operatorType1)
 		                         + " @value1  "
                                  + joinOperand
                                  + " "
                                  + fieldName2
 		                         + " "
-		                         + operatorType2
+		                         + CheckOperator(operatorType2)
 		                         + " @value2";
                 IDbCommand command = DataConnection.Command(connection, queryString);
                 AddParameter(command, "@value1", value1);
@@ -289,19 +289,19 @@ namespace NorlaVio.DataAccessLayer
 	                             + " WHERE "
 	                             + fieldName1
 		                         + " "
-		                         + operatorType1
+		                         + CheckOperator(operatorType1)
 		                         + " @value1  "
                                  + joinOperand1
                                  + " "
                                  + fieldName2
 		                         + " "
-		                         + operatorType2
+		                         + CheckOperator(operatorType2)
 		                         + " @value2   "
                                  + joinOperand2
                                  + " "
                                  + fieldName3
 		                         + " "
-		                         + operatorType3
+		                         + CheckOperator(operatorType3)
 		                         + " @value3";
                 IDbCommand command = DataConnection.Command(connection, queryString);
                 AddParameter(command, "@value1", value1);
@@ -361,7 +361,7 @@ namespace NorlaVio.DataAccessLayer
                                  + " WHERE "
                                  + fieldName
 		                         + " "
-		                         + operatorType
+		                         + CheckOperator(operatorType)
 		                         + " @value"
                                  + " ORDER BY " + sortField;
                 IDbCommand command = DataConnection.Command(connection, queryString);
@@ -600,5 +600,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion       
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (System.Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -93,7 +93,7 @@ namespace NorlaVio.DataAccessLayer
 				// The field name comes from the enum, but operatorType is pasted into the SQL as
 				// given, so it must be a plain comparison such as "<", ">=" or "LIKE" for the
 				// statement to parse.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 				IDbCommand cmd = DataConnection.Command(cnn,sql);
 				AddParameter(cmd,"@value",value);
 				cnn.Open();
@@ -133,7 +133,7 @@ namespace NorlaVio.DataAccessLayer
 			{
 				// Only the value is passed as a parameter; the column names and the operator are
 				// built into the SQL text.
-				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 				IDbCommand cmd = DataConnection.Command(cnn,sql);
 				AddParameter(cmd,"@value",value);
 				cnn.Open();
@@ -275,5 +275,12 @@ namespace NorlaVio.DataAccessLayer
 
 	#endregion
 		
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

@@ -138,7 +138,7 @@ namespace NorlaVio.DataAccessLayer
                     "SELECT * " +
                     "FROM " + _tableName +
                     " WHERE " + fieldName.ToString() +
-                    " " + operatorType + " @value";
+                    " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand selectCommand =
                     DataConnection.Command(connection, selectStatement);
@@ -202,7 +202,7 @@ namespace NorlaVio.DataAccessLayer
                     "SELECT * " +
                     "FROM " + _tableName +
                     " WHERE " + fieldName.ToString() +
-                    " " + operatorType +
+                    " " + CheckOperator(operatorType) +
                     " @value" +
                     " ORDER BY " + sortField.ToString();
 
@@ -390,6 +390,14 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return newSops;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -105,7 +105,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.SWMS> listSWMSs = new List<BusinessEntities.SWMS>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, query);
                 DataAccessObject.AddParameter(command, "@value", value);
                 connection.Open();
@@ -127,7 +127,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.SWMS> listSWMSs = new List<BusinessEntities.SWMS>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand command = DataConnection.Command(connection, query);
                 DataAccessObject.AddParameter(command, "@value1", value1);
@@ -151,7 +151,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.SWMS> listSWMSs = new List<BusinessEntities.SWMS>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand +" "+ fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand +" "+ fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, query);
                 DataAccessObject.AddParameter(command, "@value1", value1);
                 DataAccessObject.AddParameter(command, "@value2", value2);
@@ -176,7 +176,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The extra spaces around the join operands do not affect the SQL. Each value is
                 // still sent as its own parameter, @value1 to @value3.
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 +" "+ fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 +" "+ fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 +" "+ fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 +" "+ fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand command = DataConnection.Command(connection, query);
                 DataAccessObject.AddParameter(command, "@value1", value1);
                 DataAccessObject.AddParameter(command, "@value2", value2);
@@ -220,7 +220,7 @@ namespace NorlaVio.DataAccessLayer
             List<BusinessEntities.SWMS> listSWMSs = new List<BusinessEntities.SWMS>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, query);
                 DataAccessObject.AddParameter(command, "@value", value);
                 connection.Open();
@@ -378,6 +378,14 @@ namespace NorlaVio.DataAccessLayer
                 objs.Add(LoadObject(swms));
             }
             return objs;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

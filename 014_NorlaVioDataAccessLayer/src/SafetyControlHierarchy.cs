@@ -111,7 +111,7 @@ namespace NorlaVio.DataAccessLayer
             var data = new List<BusinessEntities.SafetyControlHierarchy>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -137,7 +137,7 @@ namespace NorlaVio.DataAccessLayer
             var data = new List<BusinessEntities.SafetyControlHierarchy>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -164,7 +164,7 @@ namespace NorlaVio.DataAccessLayer
             var data = new List<BusinessEntities.SafetyControlHierarchy>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -191,7 +191,7 @@ namespace NorlaVio.DataAccessLayer
             var data = new List<BusinessEntities.SafetyControlHierarchy>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -241,7 +241,7 @@ namespace NorlaVio.DataAccessLayer
             var data = new List<BusinessEntities.SafetyControlHierarchy>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -394,5 +394,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -104,7 +104,7 @@ namespace NorlaVio.DataAccessLayer
             var data = new List<BusinessEntities.Satisfaction>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -151,7 +151,7 @@ namespace NorlaVio.DataAccessLayer
             var data = new List<BusinessEntities.Satisfaction>();
             using (IDbConnection conn = DataConnection.Connection())
             {
-                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                var sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(conn, sql);
 
@@ -279,6 +279,14 @@ namespace NorlaVio.DataAccessLayer
                 result = cmd.ExecuteNonQuery();
             }
             return result > 0;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

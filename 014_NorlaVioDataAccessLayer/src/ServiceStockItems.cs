@@ -117,7 +117,7 @@ namespace NorlaVio.DataAccessLayer
 				// Only the value is passed as a parameter; the column name is spliced into the SQL
 				// text.
 				string sql = "SELECT * FROM " + _tableName +
-					" WHERE " + fieldName.ToString() + " " + operatorType + " @value";	
+					" WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";	
 				
 				IDbCommand command = DataConnection.Command(connection, sql);
 				// A null value with "=" matches no rows in SQL, because NULL = NULL is not true.
@@ -146,7 +146,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName +
-                    " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                    " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -174,7 +174,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName +
-                    " WHERE " + fieldName.ToString() + " " + operatorType + " @value" + " ORDER BY " + sortField.ToString();
+                    " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" + " ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -202,7 +202,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName +
-                    " WHERE " + fieldName.ToString() + " " + operatorType + " @value" + " ORDER BY " + sortField.ToString();
+                    " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" + " ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -384,5 +384,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

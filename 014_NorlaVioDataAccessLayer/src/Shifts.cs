@@ -118,7 +118,7 @@ namespace NorlaVio.DataAccessLayer
 			using (IDbConnection connection = DataConnection.Connection())
 			{
 				string sql = "SELECT * FROM " + _tableName +
-					" WHERE " + fieldName.ToString() + " " + operatorType + " @value";	
+					" WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";	
 				
 				IDbCommand command = DataConnection.Command(connection, sql);
 				AddParameter(command, "@value", value);
@@ -146,7 +146,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName +
-                    " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                    " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -175,8 +175,8 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName + " WHERE " 
-                    + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " 
-                    + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                    + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " 
+                    + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value1", value1);
@@ -209,8 +209,8 @@ namespace NorlaVio.DataAccessLayer
                 // With OR and no parentheses, SQL precedence applies exactly as written; there are
                 // only two terms here, so grouping does not change the result.
                 string sql = "SELECT * FROM " + _tableName + " WHERE " 
-                    + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " 
-                    + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                    + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " 
+                    + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value1", value1);
@@ -243,9 +243,9 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName + " WHERE " 
-                    + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " 
-                    + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " "
-					+ fieldName3.ToString() + " " + operatorType3 + " @value3";
+                    + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " 
+                    + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " "
+					+ fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                     
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value1", value1);
@@ -275,7 +275,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName +
-                    " WHERE " + fieldName.ToString() + " " + operatorType + " @value" + " ORDER BY " + sortField.ToString();
+                    " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" + " ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -302,7 +302,7 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection connection = DataConnection.Connection())
             {
                 string sql = "SELECT * FROM " + _tableName +
-                    " WHERE " + fieldName.ToString() + " " + operatorType + " @value" + " ORDER BY " + sortField.ToString();
+                    " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" + " ORDER BY " + sortField.ToString();
 
                 IDbCommand command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
@@ -568,5 +568,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

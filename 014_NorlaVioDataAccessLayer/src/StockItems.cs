@@ -183,7 +183,7 @@ namespace NorlaVio.DataAccessLayer
       {
         // A space is needed on each side of operatorType, or a word operator such as LIKE would
         // run into the column name or the parameter.
-        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
         IDbCommand command = DataConnection.Command(connection, sqlQuery);
 
         AddParameter(command, "@value", value);
@@ -208,7 +208,7 @@ namespace NorlaVio.DataAccessLayer
       {
         // The two parameters are named @value1 and @value2, so the second condition can never pick
         // up the first value.
-        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
         IDbCommand command = DataConnection.Command(connection, sqlQuery);
 
         AddParameter(command, "@value1", value1);
@@ -233,7 +233,7 @@ namespace NorlaVio.DataAccessLayer
       List<StockItem> stockitems = new List<StockItem>();
       using (IDbConnection connection = DataConnection.Connection())
       {
-        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
         IDbCommand command = DataConnection.Command(connection, sqlQuery);
 
         AddParameter(command, "@value1", value1);
@@ -261,7 +261,7 @@ namespace NorlaVio.DataAccessLayer
       {
         // Extra spaces around the join operands are harmless. Only the spaces separating tokens
         // are required.
-        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
         IDbCommand command = DataConnection.Command(connection, sqlQuery);
 
         AddParameter(command, "@value1", value1);
@@ -313,7 +313,7 @@ namespace NorlaVio.DataAccessLayer
       List<StockItem> stockitems = new List<StockItem>();
       using (IDbConnection connection = DataConnection.Connection())
       {
-        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+        string sqlQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
         IDbCommand command = DataConnection.Command(connection, sqlQuery);
 
         AddParameter(command, "@value", value);
@@ -765,6 +765,14 @@ namespace NorlaVio.DataAccessLayer
         o.Add(LoadObject(stockitem));
       }
       return o;
+    }
+
+    private static string CheckOperator(string operatorType)
+    {
+        string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+        if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+            return op;
+        throw new ArgumentException("Unsupported comparison operator.", "operatorType");
     }
   }
 }

@@ -85,7 +85,7 @@ namespace NorlaVio.DataAccessLayer {
         public static List<StockLocation> SelectBy(NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName, string operatorType, object value) {
             List<StockLocation> stocklocations = new List<StockLocation>();
             using (IDbConnection cn = DataConnection.Connection()) {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value", value);
@@ -104,7 +104,7 @@ namespace NorlaVio.DataAccessLayer {
         public static List<StockLocation> SelectBy(NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName1, string operatorType1, object value1, NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName2, string operatorType2, object value2) {
             List<StockLocation> stocklocations = new List<StockLocation>();
             using (IDbConnection cn = DataConnection.Connection()) {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value1", value1);
@@ -124,7 +124,7 @@ namespace NorlaVio.DataAccessLayer {
         public static List<StockLocation> SelectBy(NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName1, string operatorType1, object value1, string joinOperand, NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName2, string operatorType2, object value2) {
             List<StockLocation> stocklocations = new List<StockLocation>();
             using (IDbConnection cn = DataConnection.Connection()) {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2 + " " + operatorType2 + " @value2";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value1", value1);
@@ -144,7 +144,7 @@ namespace NorlaVio.DataAccessLayer {
         public static List<StockLocation> SelectBy(NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName1, string operatorType1, object value1, string joinOperand1, NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName2, string operatorType2, object value2, string joinOperand2, NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName3, string operatorType3, object value3) {
             List<StockLocation> stocklocations = new List<StockLocation>();
             using (IDbConnection cn = DataConnection.Connection()) {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2 + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3 + " " + operatorType3 + " @value3";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3 + " " + CheckOperator(operatorType3) + " @value3";
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value1", value1);
@@ -181,7 +181,7 @@ namespace NorlaVio.DataAccessLayer {
         public static List<StockLocation> SelectBy(NorlaVio.BusinessEntities.Constants.StockLocationFields fieldName, string operatorType, object value, NorlaVio.BusinessEntities.Constants.StockLocationFields sortField) {
             List<StockLocation> stocklocations = new List<StockLocation>();
             using (IDbConnection cn = DataConnection.Connection()) {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType +
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) +
                 " @value ORDER BY " + sortField;
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
@@ -318,6 +318,14 @@ namespace NorlaVio.DataAccessLayer {
                 objects.Add(LoadObject(stocklocation));
             }
             return objects;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

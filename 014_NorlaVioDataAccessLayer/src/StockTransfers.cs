@@ -81,7 +81,7 @@ namespace NorlaVio.DataAccessLayer {
         public static List<StockTransfer> SelectBy(NorlaVio.BusinessEntities.Constants.StockTransferFields fieldName, string operatorType, object value) {
             List<StockTransfer> StockChanges = new List<StockTransfer>();
             using (IDbConnection cn = DataConnection.Connection()) {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value", value);
@@ -135,7 +135,7 @@ namespace NorlaVio.DataAccessLayer {
         public static List<StockTransfer> SelectBy(NorlaVio.BusinessEntities.Constants.StockTransferFields fieldName, string operatorType, object value, NorlaVio.BusinessEntities.Constants.StockTransferFields sortField) {
             List<StockTransfer> StockChanges = new List<StockTransfer>();
             using (IDbConnection cn = DataConnection.Connection()) {
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType +
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) +
                 " @value ORDER BY " + sortField;
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
@@ -277,6 +277,14 @@ namespace NorlaVio.DataAccessLayer {
                 objects.Add(LoadObject(StockChange));
             }
             return objects;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -126,7 +126,7 @@ namespace NorlaVio.DataAccessLayer
 			List<SupplierInvoiceItem> supplierinvoiceitems = new List<SupplierInvoiceItem>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				String query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				String query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				IDbCommand cmd = DataConnection.Command(connection, query);
 				AddParameter(cmd, "@value", value);
@@ -178,7 +178,7 @@ namespace NorlaVio.DataAccessLayer
 			List<SupplierInvoiceItem> supplierinvoiceitems = new List<SupplierInvoiceItem>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				String query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				String query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
 				IDbCommand cmd = DataConnection.Command(connection, query);
 				AddParameter(cmd, "@value", value);
@@ -373,5 +373,13 @@ namespace NorlaVio.DataAccessLayer
 			return objects;
 		}
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

@@ -118,7 +118,7 @@ namespace NorlaVio.DataAccessLayer
 			List<SupplierInvoice> supplierinvoices = new List<SupplierInvoice>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				String query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+				String query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
 				IDbCommand cmd = DataConnection.Command(connection, query);
 				AddParameter(cmd, "@value", value);
@@ -168,7 +168,7 @@ namespace NorlaVio.DataAccessLayer
 			List<SupplierInvoice> supplierinvoices = new List<SupplierInvoice>();
 			using (IDbConnection connection = DataConnection.Connection())
 			{
-				String query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+				String query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
 				IDbCommand cmd = DataConnection.Command(connection, query);
 				AddParameter(cmd, "@value", value);
@@ -352,5 +352,13 @@ namespace NorlaVio.DataAccessLayer
 			return objects;
 		}
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

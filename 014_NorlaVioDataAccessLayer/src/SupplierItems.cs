@@ -105,7 +105,7 @@ namespace NorlaVio.DataAccessLayer
                 // The operator text is placed directly into the SQL, so operatorType must be a
                 // valid SQL comparison such as "=", "<" or "LIKE"; only the value is passed as a
                 // parameter.
-                string procedureName = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string procedureName = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand command = DataConnection.Command(connection, procedureName);
                 AddParameter(command, "@value", value);
@@ -153,7 +153,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string procedureName = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string procedureName = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 
                 IDbCommand command = DataConnection.Command(connection, procedureName);
                 AddParameter(command, "@value", value);
@@ -292,5 +292,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion /* Helper Methods */
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

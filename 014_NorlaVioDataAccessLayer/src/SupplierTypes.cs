@@ -102,7 +102,7 @@ namespace NorlaVio.DataAccessLayer
             List<SupplierType> listSupplierTypes = new List<SupplierType>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, query);
                 DataAccessObject.AddParameter(command, "@value", value);
                 connection.Open();
@@ -146,7 +146,7 @@ namespace NorlaVio.DataAccessLayer
             List<SupplierType> listSupplierTypes = new List<SupplierType>();
             using (IDbConnection connection = DataConnection.Connection())
             {
-                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string query = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, query);
                 DataAccessObject.AddParameter(command, "@value", value);
                 connection.Open();
@@ -259,6 +259,14 @@ namespace NorlaVio.DataAccessLayer
                 objs.Add(LoadObject(suppliertype));
             }
             return objs;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -128,7 +128,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is placed into the SQL text exactly as given, for example "=", "<>"
                 // or "LIKE", so it must be a valid SQL comparison. A LIKE pattern must carry its
                 // wildcards inside value.
-                string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(cnn, sqlSelect);
                 AddParameter(cmd, "@value", value);
                 cnn.Open();
@@ -153,8 +153,8 @@ namespace NorlaVio.DataAccessLayer
             using (IDbConnection cnn = DataConnection.Connection())
             {
                 string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " +
-                                    fieldName1.ToString() + " " + operatorType1 + " @value1 AND " +
-                                    fieldName2.ToString() + " " + operatorType2 + " @value2";
+                                    fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " +
+                                    fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(cnn, sqlSelect);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -179,8 +179,8 @@ namespace NorlaVio.DataAccessLayer
                 // joinOperand goes between the two conditions as given, usually AND or OR. With no
                 // parentheses, SQL's own precedence applies, so AND binds tighter than OR.
                 string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " +
-                                    fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " +
-                                    fieldName2.ToString() + " " + operatorType2 + " @value2";
+                                    fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " +
+                                    fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand cmd = DataConnection.Command(cnn, sqlSelect);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -207,9 +207,9 @@ namespace NorlaVio.DataAccessLayer
                 // With three conditions, "a OR b AND c" is evaluated as "a OR (b AND c)", because
                 // no parentheses are added.
                 string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " +
-                                    fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " +
-                                    fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " +
-                                    fieldName3.ToString() + " " + operatorType3 + " @value3";
+                                    fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " +
+                                    fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " +
+                                    fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand cmd = DataConnection.Command(cnn, sqlSelect);
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
@@ -251,7 +251,7 @@ namespace NorlaVio.DataAccessLayer
             List<Supplier> lstObject = new List<Supplier>();
             using (IDbConnection cnn = DataConnection.Connection())
             {
-                string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sqlSelect = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand cmd = DataConnection.Command(cnn, sqlSelect);
                 AddParameter(cmd, "@value", value);
                 cnn.Open();
@@ -529,5 +529,12 @@ namespace NorlaVio.DataAccessLayer
             return lstSupplier;
         }
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -136,7 +136,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is placed as written between the column name and @value, so it must
                 // be a SQL comparison operator such as "=", "<" or ">". For example, (HoursWorked,
                 // ">", 8) produces "WHERE HoursWorked > @value".
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value", value);
 
@@ -192,7 +192,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The WHERE clause is built as in the operator overload, and the rows are then
                 // sorted ascending by sortField.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value", value);
 
@@ -380,5 +380,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -152,7 +152,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is placed into the SQL text exactly as given, between the column
                 // and the parameter. The caller supplies a comparison such as "=", "<", ">=" or
                 // "LIKE".
-                sql = @"SELECT * FROM " + _tableName + @" WHERE " + fieldName.ToString() + @" " + operatorType + @" @value";
+                sql = @"SELECT * FROM " + _tableName + @" WHERE " + fieldName.ToString() + @" " + CheckOperator(operatorType) + @" @value";
                 command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -177,10 +177,10 @@ namespace NorlaVio.DataAccessLayer
                 IDataReader reader;
 
                 // Both conditions must hold for a row to be returned.
-                sql = @"SELECT * FROM " + _tableName + @" WHERE " + fieldName1.ToString() + @" " + operatorType1 + @" @value1";
+                sql = @"SELECT * FROM " + _tableName + @" WHERE " + fieldName1.ToString() + @" " + CheckOperator(operatorType1) + @" @value1";
                 // The two values are bound as @value1 and @value2, so both parameters must be
                 // added before execution.
-                sql += " AND " + fieldName2.ToString() + " " + operatorType2  + " " + "@value2";
+                sql += " AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2)  + " " + "@value2";
 
                 command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value1", value1);
@@ -208,9 +208,9 @@ namespace NorlaVio.DataAccessLayer
 
                 // joinOperand, such as "AND" or "OR", is placed between the two conditions as it
                 // is given. With no explicit grouping, SQL's own precedence applies.
-                sql = @"SELECT * FROM " + _tableName + @" WHERE " + fieldName1.ToString() + @" " + operatorType1 + @" @value1  ";
+                sql = @"SELECT * FROM " + _tableName + @" WHERE " + fieldName1.ToString() + @" " + CheckOperator(operatorType1) + @" @value1  ";
                 sql += joinOperand + " ";
-                sql += fieldName2.ToString() + " " + operatorType2 + " " + "@value2";
+                sql += fieldName2.ToString() + " " + CheckOperator(operatorType2) + " " + "@value2";
 
                 command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value1", value1);
@@ -263,7 +263,7 @@ namespace NorlaVio.DataAccessLayer
 
                 // The same rules apply as in the single-condition filter with an operator, with
                 // the rows also sorted in ascending order on sortField.
-                sql = @"SELECT * FROM " + _tableName + @" WHERE " + fieldName.ToString() + @" " + operatorType + @" @value ORDER BY " + sortField.ToString();
+                sql = @"SELECT * FROM " + _tableName + @" WHERE " + fieldName.ToString() + @" " + CheckOperator(operatorType) + @" @value ORDER BY " + sortField.ToString();
                 command = DataConnection.Command(connection, sql);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -569,5 +569,13 @@ namespace NorlaVio.DataAccessLayer
             return returnList;
         }
 		#endregion
+
+		private static string CheckOperator(string operatorType)
+		{
+			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+			if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+				return op;
+			throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+		}
 	}
 }

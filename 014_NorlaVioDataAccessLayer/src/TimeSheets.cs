@@ -149,7 +149,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed into the SQL text as given, for example "=", ">=" or
                 // "LIKE". It must be a valid SQL comparison for the column type.
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -181,7 +181,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // The two conditions are always joined with AND. Use the overload that takes
                 // joinOperand to join them with OR.
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -215,7 +215,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // joinOperand is placed into the SQL text as given and is expected to be AND or
                 // OR. The extra spaces around it make no difference to the SQL.
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -253,7 +253,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Joins run left to right with SQL precedence, so AND binds tighter than OR. For
                 // example, "a OR b AND c" is evaluated as "a OR (b AND c)".
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
                 AddParameter(command, "@value1", value1);
                 AddParameter(command, "@value2", value2);
@@ -315,7 +315,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // This is the same as the plain operator overload, with ascending ORDER BY on
                 // sortField added.
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand command = DataConnection.Command(connection, sqlCommand);
                 AddParameter(command, "@value", value);
                 connection.Open();
@@ -739,6 +739,14 @@ namespace NorlaVio.DataAccessLayer
             }
 
             return timesheetsObjects;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -89,7 +89,7 @@ namespace NorlaVio.DataAccessLayer
                 {
                     // operatorType is inserted verbatim between the column and the parameter, so
                     // it must be a valid SQL comparison such as "=", "<" or "LIKE".
-                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                     IDbCommand cmd = DataConnection.Command(connection, sql);
                     AddParameter(cmd, "@value", value);
                     connection.Open();
@@ -107,8 +107,8 @@ namespace NorlaVio.DataAccessLayer
                 var items = new List<ToDoList>();
                 using (IDbConnection connection = DataConnection.Connection())
                 {
-                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " 
-					+ fieldName2.ToString() + " " + operatorType2 + " @value2";
+                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " 
+					+ fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                     IDbCommand cmd = DataConnection.Command(connection, sql);
                     AddParameter(cmd, "@value1", value1);
 					AddParameter(cmd, "@value2", value2);
@@ -130,8 +130,8 @@ namespace NorlaVio.DataAccessLayer
                     // joinOperand is inserted verbatim and is expected to be AND or OR. Mixed
                     // operands follow SQL precedence, where AND binds tighter than OR, because no
                     // parentheses are added.
-                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " 
-					+ joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " 
+					+ joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
                     IDbCommand cmd = DataConnection.Command(connection, sql);
                     AddParameter(cmd, "@value1", value1);
 					AddParameter(cmd, "@value2", value2);
@@ -152,8 +152,8 @@ namespace NorlaVio.DataAccessLayer
                 {
                     // With two join operands and no parentheses, "a OR b AND c" is evaluated as "a
                     // OR (b AND c)".
-                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " 
-					+ joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " 
+					+ joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
                     IDbCommand cmd = DataConnection.Command(connection, sql);
                     AddParameter(cmd, "@value1", value1);
 					AddParameter(cmd, "@value2", value2);
@@ -193,7 +193,7 @@ namespace NorlaVio.DataAccessLayer
                 var items = new List<ToDoList>();
                 using (IDbConnection connection = DataConnection.Connection())
                 {
-                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value" 
+                    string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" 
 					+ " ORDER BY " + sortField.ToString();
                     IDbCommand cmd = DataConnection.Command(connection, sql);
                     AddParameter(cmd, "@value", value);
@@ -396,5 +396,12 @@ namespace NorlaVio.DataAccessLayer
                 return items;
             }
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
         }
     }

@@ -147,7 +147,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is inserted verbatim between the column and @value and must be a
                 // valid SQL comparison operator.
-                string qry = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string qry = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(con, qry);
                 AddParameter(cmd, "@value", value);
@@ -203,7 +203,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection con = DataConnection.Connection())
             {
-                string qry = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string qry = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(con, qry);
                 AddParameter(cmd, "@value", value);
@@ -354,6 +354,13 @@ namespace NorlaVio.DataAccessLayer
 
         #endregion
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 
 }

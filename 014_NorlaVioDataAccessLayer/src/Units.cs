@@ -157,7 +157,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is pasted into the SQL text as is, so it must be a valid SQL
                 // comparison such as "<", ">=" or "LIKE"; an empty string leaves "Field @value",
                 // which the server rejects.
-                string qry = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string qry = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(con, qry);
                 AddParameter(cmd, "@value", value);
@@ -216,7 +216,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Combines the free operator text with the enum-named sort column; the same rules
                 // as the two overloads above apply.
-                string qry = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string qry = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(con, qry);
                 AddParameter(cmd, "@value", value);
@@ -390,6 +390,13 @@ namespace NorlaVio.DataAccessLayer
 
         #endregion
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 
 }

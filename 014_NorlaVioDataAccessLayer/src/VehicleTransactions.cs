@@ -143,7 +143,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is placed into the SQL text as given, so it must be a valid SQL
                 // comparison such as "=", ">" or "like". For "like", the wildcards go in value,
                 // for example "%abc%".
-                string queryString = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string queryString = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 
                 IDbCommand cmd = DataConnection.Command(connection, queryString);
                 
@@ -203,7 +203,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Combines the operator form with ORDER BY; the same naming rules apply to both
                 // enum values.
-                string queryString = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string queryString = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 
                 IDbCommand cmd = DataConnection.Command(connection, queryString);
                 
@@ -399,6 +399,14 @@ namespace NorlaVio.DataAccessLayer
             }
             
             return tempVehicleTransactions;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }

@@ -120,7 +120,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is concatenated into the SQL text as given, so it must be a valid
                 // SQL comparison operator such as "<", ">=" or "LIKE"; only the value is sent as a
                 // parameter.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(cnn, sql);
                 AddParameter(cmd, "@value", value);
@@ -164,7 +164,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // Combines a caller-supplied operator with an enum-named sort column; the same
                 // rules as the other overloads apply to both.
-                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value" + " ORDER BY " + sortField.ToString();
+                string sql = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value" + " ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(cnn, sql);
                 AddParameter(cmd, "@value", value);
@@ -434,5 +434,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion TO_OBJECT
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

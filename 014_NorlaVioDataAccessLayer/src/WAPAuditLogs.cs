@@ -137,7 +137,7 @@ namespace NorlaVio.DataAccessLayer
                 string sql =
                     "SELECT * FROM " + _tableName  +
                     " WHERE " + fieldName.ToString() 
-                    + " " + operatorType + " @value";
+                    + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value", value);
@@ -205,7 +205,7 @@ namespace NorlaVio.DataAccessLayer
                 string sql =
                     "SELECT * FROM " + _tableName +
                     " WHERE " + fieldName.ToString()
-                    + " " + operatorType + " @value" +
+                    + " " + CheckOperator(operatorType) + " @value" +
                     " ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
@@ -366,5 +366,12 @@ namespace NorlaVio.DataAccessLayer
 
         #endregion Internal Methods
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

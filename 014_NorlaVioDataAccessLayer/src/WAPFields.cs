@@ -140,7 +140,7 @@ namespace NorlaVio.DataAccessLayer
                 string sql =
                     "SELECT * FROM " + _tableName  +
                     " WHERE " + fieldName.ToString() 
-                    + " " + operatorType + " @value";
+                    + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 AddParameter(cmd, "@value", value);
@@ -177,8 +177,8 @@ namespace NorlaVio.DataAccessLayer
                 string sql =
                     "SELECT * FROM " + _tableName  +
                     " WHERE " + fieldName1
-                    + " " + operatorType1 + " @value1" + " AND " + fieldName2
-                    + " " + operatorType2 + " @value2";
+                    + " " + CheckOperator(operatorType1) + " @value1" + " AND " + fieldName2
+                    + " " + CheckOperator(operatorType2) + " @value2";
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
                 // The parameter names must match the placeholders in the SQL above; renaming one
@@ -245,7 +245,7 @@ namespace NorlaVio.DataAccessLayer
                 string sql =
                     "SELECT * FROM " + _tableName +
                     " WHERE " + fieldName.ToString()
-                    + " " + operatorType + " @value" +
+                    + " " + CheckOperator(operatorType) + " @value" +
                     " ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
@@ -284,8 +284,8 @@ namespace NorlaVio.DataAccessLayer
                 string sql =
                     "SELECT * FROM " + _tableName +
                     " WHERE " + fieldName1
-                    + " " + operatorType1 + " @value1" + " AND " + fieldName2
-                    + " " + operatorType2 + " @value2" +
+                    + " " + CheckOperator(operatorType1) + " @value1" + " AND " + fieldName2
+                    + " " + CheckOperator(operatorType2) + " @value2" +
                     " ORDER BY " + sortField.ToString();
 
                 IDbCommand cmd = DataConnection.Command(cn, sql);
@@ -495,5 +495,12 @@ namespace NorlaVio.DataAccessLayer
 
         #endregion Internal Methods
 
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

@@ -169,7 +169,7 @@ namespace NorlaVio.DataAccessLayer
                     using (IDbConnection connection = DataConnection.Connection())
                     {
                         //SQLQuery
-                        string SQLQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                        string SQLQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
 
                         IDbCommand command = DataConnection.Command(connection, SQLQuery);
                         AddParameter(command, "@value", value);
@@ -204,7 +204,7 @@ namespace NorlaVio.DataAccessLayer
                     using (IDbConnection connection = DataConnection.Connection())
                     {
                         //SQLQuery
-                        string SQLQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2";
+                        string SQLQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2";
 
                         IDbCommand command = DataConnection.Command(connection, SQLQuery);
 
@@ -273,7 +273,7 @@ namespace NorlaVio.DataAccessLayer
                     using (IDbConnection connection = DataConnection.Connection())
                     {
                         //SQLQuery
-                        string SQLQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                        string SQLQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
                         IDbCommand command = DataConnection.Command(connection, SQLQuery);
                         AddParameter(command, "@value", value);
@@ -309,7 +309,7 @@ namespace NorlaVio.DataAccessLayer
                     using (IDbConnection connection = DataConnection.Connection())
                     {
                         //SQLQuery
-                        string SQLQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + operatorType1 + " @value1 AND " + fieldName2 + " " + operatorType2 + " @value2 ORDER BY " + sortField.ToString();
+                        string SQLQuery = "SELECT * FROM " + _tableName + " WHERE " + fieldName1 + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2 + " " + CheckOperator(operatorType2) + " @value2 ORDER BY " + sortField.ToString();
 
                         IDbCommand command = DataConnection.Command(connection, SQLQuery);
 
@@ -646,5 +646,13 @@ namespace NorlaVio.DataAccessLayer
                 }
 
                 #endregion
+
+                private static string CheckOperator(string operatorType)
+                {
+                    string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+                    if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                        return op;
+                    throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+                }
             }
 }

@@ -123,7 +123,7 @@ namespace NorlaVio.DataAccessLayer
       {
         // The operator text is joined into the SQL as given, so it must be a valid comparison such
         // as "=", "<" or "LIKE"; only the value is sent as a parameter.
-        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
         IDbCommand command = DataConnection.Command(connection, textCmd);
         AddParameter(command, "@value", value);
         connection.Open();
@@ -147,7 +147,7 @@ namespace NorlaVio.DataAccessLayer
       using (IDbConnection connection = DataConnection.Connection())
       {
         // Both conditions must hold, since the join here is fixed as AND.
-        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1 AND " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1 AND " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
         IDbCommand command = DataConnection.Command(connection, textCmd);
 
         AddParameter(command, "@value1", value1);
@@ -173,7 +173,7 @@ namespace NorlaVio.DataAccessLayer
         // joinOperand is placed between the two conditions as written, so it must be "AND" or
         // "OR"; no brackets are added, so AND takes precedence over OR when more conditions are
         // joined.
-        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + operatorType2 + " @value2";
+        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2";
         IDbCommand command = DataConnection.Command(connection, textCmd);
 
         AddParameter(command, "@value1", value1);
@@ -198,7 +198,7 @@ namespace NorlaVio.DataAccessLayer
       {
         // With two joins and no brackets, "a OR b AND c" is read as "a OR (b AND c)"; callers
         // wanting another grouping cannot get it from this overload.
-        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + operatorType1 + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + operatorType2 + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + operatorType3 + " @value3";
+        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName1.ToString() + " " + CheckOperator(operatorType1) + " @value1  " + joinOperand1 + " " + fieldName2.ToString() + " " + CheckOperator(operatorType2) + " @value2   " + joinOperand2 + " " + fieldName3.ToString() + " " + CheckOperator(operatorType3) + " @value3";
 
         IDbCommand command = DataConnection.Command(connection, textCmd);
 
@@ -246,7 +246,7 @@ namespace NorlaVio.DataAccessLayer
 
       using (IDbConnection connection = DataConnection.Connection())
       {
-        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+        string textCmd = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
 
         IDbCommand command = DataConnection.Command(connection, textCmd);
 
@@ -475,5 +475,13 @@ namespace NorlaVio.DataAccessLayer
     #endregion
 
     #endregion
+
+    private static string CheckOperator(string operatorType)
+    {
+        string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+        if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+            return op;
+        throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+    }
   }
 }

@@ -118,7 +118,7 @@ namespace NorlaVio.DataAccessLayer
             {
                 // operatorType is placed between the column and the parameter exactly as given,
                 // for example ">=" or "LIKE", so it must be valid SQL for that position.
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value";
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value";
                 IDbCommand contextCommand = DataConnection.Command(contextConnection, commandText);
                 AddParameter(contextCommand, "@value", value);
                 contextConnection.Open();
@@ -155,7 +155,7 @@ namespace NorlaVio.DataAccessLayer
             List<Web_Sy> objects = new List<Web_Sy>();
             using (IDbConnection contextConnection = DataConnection.Connection())
             {
-                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + operatorType + " @value ORDER BY " + sortField.ToString();
+                string commandText = "SELECT * FROM " + _tableName + " WHERE " + fieldName.ToString() + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField.ToString();
                 IDbCommand contextCommand = DataConnection.Command(contextConnection, commandText);
                 AddParameter(contextCommand, "@value", value);
                 contextConnection.Open();
@@ -321,5 +321,13 @@ namespace NorlaVio.DataAccessLayer
         }
 
         #endregion
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+        }
     }
 }

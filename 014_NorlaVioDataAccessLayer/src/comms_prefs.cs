@@ -157,7 +157,7 @@ namespace NorlaVio.DataAccessLayer
                 // operatorType is placed verbatim between the column and the parameter. For
                 // example ">=" with the OrganisationID member gives "WHERE OrganisationID >=
                 // @value".
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value";
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value";
 
                 IDbCommand cmd = DataConnection.Command(conn, sqlCommand);
 
@@ -213,7 +213,7 @@ namespace NorlaVio.DataAccessLayer
 
             using (IDbConnection conn = DataConnection.Connection())
             {
-                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + operatorType + " @value ORDER BY " + sortField;
+                string sqlCommand = "SELECT * FROM " + _tableName + " WHERE " + fieldName + " " + CheckOperator(operatorType) + " @value ORDER BY " + sortField;
 
                 IDbCommand cmd = DataConnection.Command(conn, sqlCommand);
 
@@ -500,6 +500,14 @@ namespace NorlaVio.DataAccessLayer
                 c.Add(LoadObject(comms_pref));
             }
             return c;
+        }
+
+        private static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
+                return op;
+            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
         }
     }
 }
