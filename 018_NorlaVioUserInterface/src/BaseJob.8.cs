@@ -56,6 +56,7 @@ namespace NorlaVio.UserInterface
                                 Word.Document wordDocX = wordAppX.Documents.Open(docManagement.DocPath);
                                 wordDocX.PrintOut();
                                 ((Word._Document)wordDocX).Close();
+                                ((Word._Application)wordAppX).Quit();
                                 wordDocX = null;
                                 wordAppX = null;
                                 break;
@@ -82,6 +83,7 @@ namespace NorlaVio.UserInterface
                                 // sheet only.
                                 worksheetX.PrintOutEx(1, 10, missing, missing, missing, missing, missing, missing, missing);
                                 workbookX.Close(missing, missing, missing);
+                                excelAppX.Quit();
                                 worksheetX = null;
                                 workbookX = null;
                                 excelAppX = null;
@@ -132,6 +134,7 @@ namespace NorlaVio.UserInterface
                                 Word.Document wordDocX = wordAppX.Documents.Open(docSWMS.DocPath);
                                 wordDocX.PrintOut();
                                 ((Word._Document)wordDocX).Close();
+                                ((Word._Application)wordAppX).Quit();
                                 wordDocX = null;
                                 wordAppX = null;
                                 break;
@@ -141,6 +144,7 @@ namespace NorlaVio.UserInterface
                                 Excel.Worksheet worksheet = (Excel.Worksheet)workbook.ActiveSheet;
                                 worksheet.PrintOutEx(1, 10, missing, missing, missing, missing, missing, missing, missing);
                                 workbook.Close(missing, missing, missing);
+                                excelApp.Quit();
                                 worksheet = null;
                                 workbook = null;
                                 excelApp = null;
@@ -151,6 +155,7 @@ namespace NorlaVio.UserInterface
                                 Excel.Worksheet worksheetX = (Excel.Worksheet)workbookX.ActiveSheet;
                                 worksheetX.PrintOutEx(1, 10, missing, missing, missing, missing, missing, missing, missing);
                                 workbookX.Close(missing, missing, missing);
+                                excelAppX.Quit();
                                 worksheetX = null;
                                 workbookX = null;
                                 excelAppX = null;
@@ -178,6 +183,7 @@ namespace NorlaVio.UserInterface
                                 Word.Document wordDoc = wordApp.Documents.Open(doc.DocPath);
                                 wordDoc.PrintOut();
                                 ((Word._Document)wordDoc).Close();
+                                ((Word._Application)wordApp).Quit();
                                 wordDoc = null;
                                 wordApp = null;
                                 break;
@@ -186,6 +192,7 @@ namespace NorlaVio.UserInterface
                                 Word.Document wordDocX = wordAppX.Documents.Open(doc.DocPath);
                                 wordDocX.PrintOut();
                                 ((Word._Document)wordDocX).Close();
+                                ((Word._Application)wordAppX).Quit();
                                 wordDocX = null;
                                 wordAppX = null;
                                 break;
@@ -206,6 +213,7 @@ namespace NorlaVio.UserInterface
                                 Excel.Worksheet worksheetX = (Excel.Worksheet)workbookX.ActiveSheet;
                                 worksheetX.PrintOutEx(1, 10, missing, missing, missing, missing, missing, missing, missing);
                                 workbookX.Close(missing, missing, missing);
+                                excelAppX.Quit();
                                 worksheetX = null;
                                 workbookX = null;
                                 excelAppX = null;
