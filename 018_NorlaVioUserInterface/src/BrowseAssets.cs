@@ -342,9 +342,9 @@ namespace NorlaVio.UserInterface
 
             if(layout != null)
             {
-                // The saved layout XML is turned into bytes as ASCII, so any non-ASCII character
-                // reaches the grid as '?'.
-                byte[] data = System.Text.Encoding.ASCII.GetBytes(layout.XMLFile);
+                // The saved layout XML is turned into bytes as UTF-8, the encoding it was read
+                // with when saved.
+                byte[] data = System.Text.Encoding.UTF8.GetBytes(layout.XMLFile);
                 MemoryStream ms = new MemoryStream(data);
                 xdg.MainView.RestoreLayoutFromStream(ms, OptionsLayoutBase.FullLayout);
 

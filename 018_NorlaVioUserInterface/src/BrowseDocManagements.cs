@@ -349,7 +349,7 @@ namespace NorlaVio.UserInterface
             Layout layout = Layouts.FindByID(layoutID);
             if (layout != null)
             {
-                byte[] bytes = Encoding.ASCII.GetBytes(layout.XMLFile);
+                byte[] bytes = Encoding.UTF8.GetBytes(layout.XMLFile);
                 MemoryStream stream = new MemoryStream(bytes);
                 xdg.MainView.RestoreLayoutFromStream(stream, OptionsLayoutBase.FullLayout);
                 Width = layout.FormWidth;

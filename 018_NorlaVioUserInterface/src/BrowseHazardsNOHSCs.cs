@@ -142,10 +142,9 @@ namespace NorlaVio.UserInterface
             Layout layout = NorlaVio.BusinessLogicLayer.Layouts.FindByID(intID);
             if (layout != null)
             {
-                // The stored layout XML is turned back into bytes as ASCII, the same encoding the
-                // save path reads it with; any non-ASCII character in the XML becomes '?' on
-                // restore.
-                MemoryStream stream = new MemoryStream(Encoding.ASCII.GetBytes(layout.XMLFile));
+                // The stored layout XML is turned back into bytes as UTF-8, the same encoding the
+                // save path reads it with.
+                MemoryStream stream = new MemoryStream(Encoding.UTF8.GetBytes(layout.XMLFile));
                 this.xdg.MainView.RestoreLayoutFromStream(stream, DevExpress.Utils.OptionsLayoutBase.FullLayout);
             }
         }

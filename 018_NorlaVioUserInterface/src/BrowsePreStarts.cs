@@ -247,9 +247,8 @@ namespace NorlaVio.UserInterface
             Layout layout = Layouts.FindByID(id);
             if (layout != null)
             {
-                // ASCII encoding replaces any non-ASCII character in the stored XML with '?'
-                // before the restore.
-                byte[] bytes = Encoding.ASCII.GetBytes(layout.XMLFile);
+                // The stored XML is encoded as UTF-8, the encoding it was read with when saved.
+                byte[] bytes = Encoding.UTF8.GetBytes(layout.XMLFile);
                 MemoryStream stream = new MemoryStream(bytes);
                 // FullLayout restores columns, sorting, grouping and filters. Because the view
                 // stores all options and appearance, styling is restored too.

@@ -224,7 +224,7 @@ namespace NorlaVio.UserInterface
             // Nothing is restored when no layout matches the ID.
             if (lobj != null)
             {
-                byte[] barr = Encoding.ASCII.GetBytes(lobj.XMLFile);
+                byte[] barr = Encoding.UTF8.GetBytes(lobj.XMLFile);
                 MemoryStream stream = new MemoryStream(barr);
                 this.xdg.MainView.RestoreLayoutFromStream(stream, DevExpress.Utils.OptionsLayoutBase.FullLayout);
             }

@@ -281,9 +281,9 @@ namespace NorlaVio.UserInterface
             Layout l = Layouts.FindByID(id);
             if (l != null)
             {
-                // The stored layout is turned into bytes with ASCII, so any character outside
-                // ASCII in the XML cannot come back as it was.
-                byte[] byteArray = Encoding.ASCII.GetBytes(l.XMLFile);
+                // The stored layout is turned into bytes with UTF-8, the encoding it was read with
+                // when saved.
+                byte[] byteArray = Encoding.UTF8.GetBytes(l.XMLFile);
                 System.IO.MemoryStream stream = new System.IO.MemoryStream(byteArray);
                 
                 // Restoring a layout also moves and resizes the form to the size and position

@@ -217,9 +217,9 @@ namespace NorlaVio.UserInterface
             Layout layout = Layouts.FindByID(layoutID);
             if (layout != null)
             {
-                // The layout XML is re-encoded as ASCII, so any non-ASCII characters stored in it
-                // become question marks.
-                byte[] buffer = Encoding.ASCII.GetBytes(layout.XMLFile);
+                // The layout XML is re-encoded as UTF-8, the encoding it was read with when
+                // saved.
+                byte[] buffer = Encoding.UTF8.GetBytes(layout.XMLFile);
                 MemoryStream stream = new MemoryStream(buffer);
                 this.xdg.MainView.RestoreLayoutFromStream(stream, OptionsLayoutBase.FullLayout);
             }

@@ -899,7 +899,7 @@ namespace NorlaVio.UserInterface
                 // Layouts are stored as XML text and turned back into bytes for
                 // RestoreLayoutFromStream. Besides the grid, the layout also restores the form's
                 // size and position.
-                var byteArray = Encoding.ASCII.GetBytes(layout.XMLFile);
+                var byteArray = Encoding.UTF8.GetBytes(layout.XMLFile);
                 var memStream = new MemoryStream(byteArray);
                 xdg.MainView.RestoreLayoutFromStream(memStream, DevExpress.Utils.OptionsLayoutBase.FullLayout);
                 Width = layout.FormWidth;

@@ -240,7 +240,7 @@ namespace NorlaVio.UserInterface
             {
                 // The saved layout is stored as XML text, so it is turned back into a stream for
                 // the grid to read.
-                Byte[] byteArray = System.Text.Encoding.ASCII.GetBytes(layout.XMLFile);
+                Byte[] byteArray = System.Text.Encoding.UTF8.GetBytes(layout.XMLFile);
                 MemoryStream stream = new MemoryStream(byteArray);
 
                 // FullLayout restores all saved view settings, not just columns.

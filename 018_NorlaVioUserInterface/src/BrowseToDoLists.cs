@@ -206,9 +206,9 @@ namespace NorlaVio.UserInterface
             // An ID with no stored layout leaves the grid's current layout untouched.
             if (layout != null)
             {
-                // The stored XML is encoded as ASCII before restoring; any non-ASCII characters in
-                // the layout become '?' in the restored stream.
-                byte[] bytes = System.Text.Encoding.ASCII.GetBytes(layout.XMLFile);
+                // The stored XML is encoded as UTF-8 before restoring, the encoding it was read
+                // with when saved.
+                byte[] bytes = System.Text.Encoding.UTF8.GetBytes(layout.XMLFile);
                 MemoryStream data = new MemoryStream(bytes);
                 this.xdg.MainView.RestoreLayoutFromStream(data, OptionsLayoutBase.FullLayout);
             }

@@ -580,9 +580,9 @@ namespace NorlaVio.UserInterface
             Layout lyt = Layouts.FindByID(result);
             if (lyt != null)
             {
-                // The saved layout XML is turned into bytes as ASCII, so any non-ASCII characters
-                // in it become "?". Only the four grid tabs below can restore a layout.
-                byte[] byteArray = Encoding.ASCII.GetBytes(lyt.XMLFile);
+                // The saved layout XML is turned into bytes as UTF-8, the encoding it was read
+                // with when saved. Only the four grid tabs below can restore a layout.
+                byte[] byteArray = Encoding.UTF8.GetBytes(lyt.XMLFile);
                 System.IO.MemoryStream stream = new System.IO.MemoryStream(byteArray);
 
                 switch (xtabProjects.SelectedTabPage.Name)

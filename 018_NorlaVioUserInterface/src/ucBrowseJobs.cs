@@ -548,9 +548,8 @@ namespace NorlaVio.UserInterface
 
             if (aLayout != null)
             {
-                // The stored XML is encoded as ASCII, so any non-ASCII characters in it reach the
-                // grid as '?'.
-                Byte[] byteArray = System.Text.Encoding.ASCII.GetBytes(aLayout.XMLFile);
+                // The stored XML is encoded as UTF-8, the encoding it was read with when saved.
+                Byte[] byteArray = System.Text.Encoding.UTF8.GetBytes(aLayout.XMLFile);
 
                 MemoryStream stream = new MemoryStream(byteArray);
 
