@@ -110,8 +110,8 @@ namespace NorlaVio.UserInterface
         }
 
         /// <summary>
-        /// ID 0 is passed for a new record. The list is not reloaded afterwards, so a new row
-        /// appears only after Refresh.
+        /// ID 0 is passed for a new record. The list is reloaded afterwards, so a new row
+        /// appears at once.
         /// </summary>
         private void btnAdd_ItemClick(object sender, ItemClickEventArgs e)
         {
@@ -119,6 +119,7 @@ namespace NorlaVio.UserInterface
             {
                 dialog.ShowDialog();
             }
+            RefreshData();
         }
 
         /// <summary>
