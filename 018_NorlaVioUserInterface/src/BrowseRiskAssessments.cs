@@ -427,6 +427,7 @@ namespace NorlaVio.UserInterface
             styleFormatCondition2.Appearance.Options.UseBackColor = true;
             styleFormatCondition2.Appearance.Options.UseForeColor = true;
             styleFormatCondition2.ApplyToRow = true;
+            styleFormatCondition2.Condition = FormatConditionEnum.Expression;
             styleFormatCondition2.Expression = "(([ConsequenceRisk]  *  [LikelyRisk])   >=  4) AND (([ConsequenceRisk]  *  [LikelyRisk])   <= 9)";
             styleFormatCondition3.Appearance.BackColor = Color.FromArgb(255, 224, 192);
             styleFormatCondition3.Appearance.BackColor2 = Color.FromArgb(255, 128, 0);
@@ -435,6 +436,7 @@ namespace NorlaVio.UserInterface
             styleFormatCondition3.Appearance.Options.UseBackColor = true;
             styleFormatCondition3.Appearance.Options.UseForeColor = true;
             styleFormatCondition3.ApplyToRow = true;
+            styleFormatCondition3.Condition = FormatConditionEnum.Expression;
             styleFormatCondition3.Expression = "(([ConsequenceRisk]  *  [LikelyRisk])   >=  10) AND (([ConsequenceRisk]  *  [LikelyRisk])   <= 14)";
             styleFormatCondition4.Appearance.BackColor = Color.FromArgb(255, 192, 255);
             styleFormatCondition4.Appearance.BackColor2 = Color.Fuchsia;
@@ -443,6 +445,7 @@ namespace NorlaVio.UserInterface
             styleFormatCondition4.Appearance.Options.UseBackColor = true;
             styleFormatCondition4.Appearance.Options.UseForeColor = true;
             styleFormatCondition4.ApplyToRow = true;
+            styleFormatCondition4.Condition = FormatConditionEnum.Expression;
             styleFormatCondition4.Expression = "(([ConsequenceRisk]  *  [LikelyRisk])   >=  15) AND (([ConsequenceRisk]  *  [LikelyRisk])   <= 19)";
             styleFormatCondition5.Appearance.BackColor = Color.Red;
             styleFormatCondition5.Appearance.BackColor2 = Color.Red;
