@@ -272,6 +272,7 @@ namespace NorlaVio.UserInterface
             this.Text = "Crew Details";
             this.Load += new System.EventHandler(this.CRUDCrew_Load);
             ((System.ComponentModel.ISupportInitialize)(this.bsCrew)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.barManager)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.txtCrew.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.xcbSupervisors.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.bsSupervisors)).EndInit();

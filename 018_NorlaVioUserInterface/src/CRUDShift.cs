@@ -526,6 +526,7 @@ namespace NorlaVio.UserInterface
             this.Text = "Shift Details";
             this.Load += new System.EventHandler(this.CRUDShift_Load);
             ((System.ComponentModel.ISupportInitialize) (this.bsShift)).EndInit();
+            ((System.ComponentModel.ISupportInitialize) (this.defaultLookAndFeel1)).EndInit();
             ((System.ComponentModel.ISupportInitialize) (this.txtShiftName.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize) (this.chkActive.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize) (this.chkDisplay.Properties)).EndInit();

@@ -136,6 +136,7 @@ namespace NorlaVio.UserInterface
             this.Text = "Tip Details";
             this.Load += new System.EventHandler(this.CRUDTip_Load);
             ((System.ComponentModel.ISupportInitialize)(this.bsTip)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.barManager1)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.chkActive.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.chkShown.Properties)).EndInit();
             ((System.ComponentModel.ISupportInitialize)(this.txtTitle.Properties)).EndInit();
