@@ -175,6 +175,33 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void RosterWizardGoneBackToSavesEveryDayOfTheNewLength()
+        {
+            var shift = new Shift { ShiftName = "Day " + Guid.NewGuid().ToString("N").Substring(0, 6), ShiftStart = DateTime.Today.AddHours(7), ShiftEnd = DateTime.Today.AddHours(15), Active = true };
+            Assert.True(Shifts.Save(ref shift));
+            var employee = new Employee { EmpCode = "E" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Aka " + Guid.NewGuid().ToString("N").Substring(0, 8), Surname = "Smith", FirstNames = "Bo", Active = true };
+            Assert.True(Employees.Save(ref employee));
+
+            using (var form = new CRRoster(0))
+            {
+                form.Show();
+                Application.DoEvents();
+                Func<string, Button> button = text => All(form).OfType<Button>().Single(b => b.Text == text);
+                Screens.Field<SpinEdit>(form, "spinNumDays").EditValue = 1m;
+                Screens.Field<DateEdit>(form, "dteStartDate").EditValue = DateTime.Today;
+                Screens.Field<LookUpEdit>(form, "xcbEmployees").EditValue = employee.ID;
+                button("Next >").PerformClick();
+                button("< Back").PerformClick();
+                Screens.Field<SpinEdit>(form, "spinNumDays").EditValue = 2m;
+                button("Next >").PerformClick();
+                foreach (BaseEdit day in All(form).OfType<BaseEdit>().Where(c => c.Name.EndsWith("Day1") || c.Name.EndsWith("Day2")).ToList())
+                    day.EditValue = shift.ID;
+                button("Next >").PerformClick();
+            }
+            Assert.Equal(new[] { shift.ID, shift.ID }, Rosters.FindBy(RosterFields.EmployeeID, employee.ID).Select(r => r.ShiftID));
+        }
+
+        [Fact]
         public void AssetAndProjectSchedulesShowTheEditorsBookingsAndTakeNoEntry()
         {
             string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
