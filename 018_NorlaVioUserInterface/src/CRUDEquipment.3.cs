@@ -263,15 +263,15 @@ namespace NorlaVio.UserInterface
             Equipment.Notes = memoNotes.Text.Trim();
             Equipment.Comments = memoComments.Text.Trim();
 
-            // WPE Field tab
-            Equipment.ChargeRate1 = Convert.ToDecimal(txtChargeRate1.Text);
-            Equipment.ChargeRate2 = Convert.ToDecimal(txtChargeRate2.Text);
-            Equipment.ChargeRate3 = Convert.ToDecimal(txtChargeRate3.Text);
-            Equipment.ChargeRate4 = Convert.ToDecimal(txtChargeRate4.Text);
-            Equipment.ChargeRate5 = Convert.ToDecimal(txtChargeRate5.Text);
-            Equipment.ChargeRate6 = Convert.ToDecimal(txtChargeRate6.Text);
-            Equipment.ChargeRate7 = Convert.ToDecimal(txtChargeRate7.Text);
-            Equipment.ChargeRate8 = Convert.ToDecimal(txtChargeRate8.Text);
+            // WPE Field tab. A rate box holding empty or non-numeric text keeps the current rate.
+            Equipment.ChargeRate1 = ParseRate(txtChargeRate1.Text, Equipment.ChargeRate1);
+            Equipment.ChargeRate2 = ParseRate(txtChargeRate2.Text, Equipment.ChargeRate2);
+            Equipment.ChargeRate3 = ParseRate(txtChargeRate3.Text, Equipment.ChargeRate3);
+            Equipment.ChargeRate4 = ParseRate(txtChargeRate4.Text, Equipment.ChargeRate4);
+            Equipment.ChargeRate5 = ParseRate(txtChargeRate5.Text, Equipment.ChargeRate5);
+            Equipment.ChargeRate6 = ParseRate(txtChargeRate6.Text, Equipment.ChargeRate6);
+            Equipment.ChargeRate7 = ParseRate(txtChargeRate7.Text, Equipment.ChargeRate7);
+            Equipment.ChargeRate8 = ParseRate(txtChargeRate8.Text, Equipment.ChargeRate8);
 
             // Weight and dimensions tab
             Equipment.WeightGross = spinGross.Value;
@@ -301,6 +301,12 @@ namespace NorlaVio.UserInterface
             Equipment.UpdateUser = GlobalVars.gintUserID.ToString();
             Equipment.VIN = txtVINNum.Text;
             Equipment.EngineNum = txtEngineNum.Text;
+        }
+
+        private static decimal ParseRate(string text, decimal current)
+        {
+            decimal value;
+            return decimal.TryParse(text, out value) ? value : current;
         }
 
         /// <summary>
