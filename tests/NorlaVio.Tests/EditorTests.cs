@@ -198,6 +198,22 @@ namespace NorlaVio.Tests
             }
         }
 
+        [Fact]
+        public void PersonEditorKeepsThePostalAddressApartFromTheStreetAddress()
+        {
+            var person = new Employee { EmpCode = "A" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Post", FirstNames = "Pat", Surname = "Poster", Active = true, Sex = "M", RoleID = Roles.Find()[0].ID, Address = "1 Main St", PostalAddress = "PO Box 5" };
+            Assert.True(Employees.Save(ref person));
+            using (NorlaVio.CRUDEmployee editor = new NorlaVio.CRUDEmployee(person.ID))
+            {
+                editor.Show();
+                Assert.Equal("PO Box 5", Screens.Find<TextEdit>(editor, "txtPostalAddress").Text);
+                Screens.Field<BarItem>(editor, "btnEdit").PerformClick();
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+            }
+
+            Assert.Equal("PO Box 5", Employees.FindByID(person.ID).PostalAddress);
+        }
+
         /// <summary>The focused row of a grid view, found by its ID.</summary>
         private static void FocusID(GridView view, int id)
         {

@@ -84,6 +84,44 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void WorkScheduleEditOfAJobBookingKeepsItsCustomerAndJob()
+        {
+            var employee = new Employee { EmpCode = "E" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Aka " + Guid.NewGuid().ToString("N").Substring(0, 8), Surname = "Jones", FirstNames = "Ann", Active = true };
+            Assert.True(Employees.Save(ref employee));
+            var booking = new Booking { ResourceID = employee.ID, CustomerID = 7, JobID = 9, Subject = "Pump", Description = "Service", StartTime = DateTime.Today.AddDays(2).AddHours(9), EndTime = DateTime.Today.AddDays(2).AddHours(10) };
+            Assert.True(Bookings.Save(ref booking));
+            string subject = "Pump overhaul " + Guid.NewGuid().ToString("N").Substring(0, 6);
+            int row;
+
+            using (var form = new Scheduler())
+            {
+                form.Show();
+                Application.DoEvents();
+                DataGridView slots = Slots(form, employee.AKA, out row);
+
+                var timer = new Timer { Interval = 200 };
+                timer.Tick += (s, e) =>
+                {
+                    Form editor = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Text == "Appointment" && f.Visible);
+                    if (editor == null) return;
+                    timer.Stop();
+                    editor.Controls.Find("Subject", true).Single().Text = subject;
+                    ((Button)editor.AcceptButton).PerformClick();
+                };
+                timer.Start();
+                slots.CurrentCell = slots[3, row];
+                typeof(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance | BindingFlags.NonPublic)
+                    .Invoke(slots, new object[] { new DataGridViewCellEventArgs(3, row) });
+                timer.Dispose();
+            }
+
+            Booking saved = Bookings.FindByID(booking.ScheduleID);
+            Assert.Equal(subject, saved.Subject);
+            Assert.Equal(7, saved.CustomerID);
+            Assert.Equal(9, saved.JobID);
+        }
+
+        [Fact]
         public void RosterScheduleLaysOutItsScheduleTreeAndCaptions()
         {
             using (var form = new ManageRosters())
