@@ -513,7 +513,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(command, "ChargeRate8", employee.ChargeRate8);
                 // Photo is sent explicitly as Binary so that the image value is stored as bytes.
                 // ToObject reads it back with byteArrayToImage.
-                AddParameter(command, "Photo", employee.Photo, DbType.Binary);
+                AddParameter(command, "Photo", imageToByteArray(employee.Photo), DbType.Binary);
 
                 // The output parameter has to be on the command before it executes. It is declared
                 // Int32 so that SCOPE_IDENTITY's result arrives as a boxed int that the cast below
@@ -657,7 +657,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(command, "ChargeRate6", employee.ChargeRate6);
                 AddParameter(command, "ChargeRate7", employee.ChargeRate7);
                 AddParameter(command, "ChargeRate8", employee.ChargeRate8);
-                AddParameter(command, "Photo", employee.Photo, DbType.Binary);
+                AddParameter(command, "Photo", imageToByteArray(employee.Photo), DbType.Binary);
 
                 connection.Open();
 

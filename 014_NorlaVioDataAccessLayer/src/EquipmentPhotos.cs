@@ -143,7 +143,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd, "EquipmentID", Equipmentphoto.EquipmentID);
                 // The photo is sent with DbType.Binary, matching the binary column that ToObject
                 // later reads as a byte array.
-                AddParameter(cmd, "Photo", Equipmentphoto.Photo, DbType.Binary);
+                AddParameter(cmd, "Photo", imageToByteArray(Equipmentphoto.Photo), DbType.Binary);
                 // The ID parameter is output-only and has no value until the command runs.
                 AddParameter(cmd, "ID", null, DbType.Int32, ParameterDirection.Output);
                 IDataParameter outputID = (IDataParameter)cmd.Parameters["ID"];
@@ -169,7 +169,7 @@ namespace NorlaVio.DataAccessLayer
                 IDbCommand cmd = DataConnection.Command(conn, query);
                 AddParameter(cmd, "ID", Equipmentphoto.ID);
                 AddParameter(cmd, "EquipmentID", Equipmentphoto.EquipmentID);
-                AddParameter(cmd, "Photo", Equipmentphoto.Photo, DbType.Binary);
+                AddParameter(cmd, "Photo", imageToByteArray(Equipmentphoto.Photo), DbType.Binary);
                 conn.Open();
                 result = cmd.ExecuteNonQuery();
             }

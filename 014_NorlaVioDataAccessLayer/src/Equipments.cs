@@ -764,7 +764,7 @@ namespace NorlaVio.DataAccessLayer
 			AddParameter(command, "UpdateUser", equipment.UpdateUser);
 			    AddParameter(command, "Updated", equipment.Updated);
 			    // The photo is bound as binary so the image column gets bytes and not a string.
-			    AddParameter(command, "Photo", equipment.Photo, DbType.Binary);
+			    AddParameter(command, "Photo", imageToByteArray(equipment.Photo), DbType.Binary);
 
 			    AddParameter(command, "VIN", equipment.VIN);
 			    AddParameter(command, "EngineNum", equipment.EngineNum);
@@ -990,7 +990,7 @@ namespace NorlaVio.DataAccessLayer
 			    AddParameter(command, "Notes", equipment.Notes);
 			    AddParameter(command, "UpdateUser", equipment.UpdateUser);
 			    AddParameter(command, "Updated", equipment.Updated);
-			    AddParameter(command, "Photo", equipment.Photo, DbType.Binary);
+			    AddParameter(command, "Photo", imageToByteArray(equipment.Photo), DbType.Binary);
 
 			    AddParameter(command, "VIN", equipment.VIN);
 			    AddParameter(command, "EngineNum", equipment.EngineNum);
