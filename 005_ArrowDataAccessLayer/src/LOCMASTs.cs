@@ -455,8 +455,7 @@ namespace Arrow.DataAccessLayer
 		/// <returns></returns>
 		private static LOCMAST LoadObject(LOCMAST locmast)
 		{
-			LOCMAST rLOCMAST = locmast;
-			return rLOCMAST;
+			return locmast;
 		}
 		
 		/// <summary>

@@ -549,8 +549,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static ATMBooking LoadObject(ATMBooking atmbooking)
 		{
-			ATMBooking result = atmbooking;
-			return result;
+			return atmbooking;
 		}
 
 		/// <summary>

@@ -244,8 +244,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static ActivityType LoadObject(ActivityType activitytype)
         {
-            ActivityType o = activitytype;
-            return o;
+            return activitytype;
 
         }
 

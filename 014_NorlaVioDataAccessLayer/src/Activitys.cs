@@ -293,8 +293,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static Activity LoadObject(Activity activity)
         {
-            Activity o = activity;
-            return o;
+            return activity;
 
         }
 

@@ -242,8 +242,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static Allowance LoadObject(Allowance allowance)
         {
-            Allowance o = allowance;
-            return o;
+            return allowance;
 
         }
 

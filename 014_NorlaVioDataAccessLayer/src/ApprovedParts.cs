@@ -418,8 +418,7 @@ namespace NorlaVio.DataAccessLayer {
         /// </summary>
         private static ApprovedPart LoadObject(ApprovedPart approvedpart)
         {
-            ApprovedPart aPar = approvedpart;
-            return aPar;
+            return approvedpart;
         }
 
         private static List<ApprovedPart> LoadObjects(List<ApprovedPart> approvedparts)

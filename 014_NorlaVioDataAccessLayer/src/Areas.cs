@@ -301,8 +301,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Area LoadObject(Area area)
         {
-            Area oA = area;
-            return oA;
+            return area;
         }
 
         private static List<Area> LoadObjects(List<Area> areas)

@@ -306,8 +306,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // The object passes through unchanged; this is the single point at which every loaded
             // object could be adjusted.
-            var _blastexplosive = blastexplosive;
-            return _blastexplosive;
+            return blastexplosive;
         }
 
         /// <summary>

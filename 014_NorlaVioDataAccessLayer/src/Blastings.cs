@@ -333,8 +333,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // The object is returned unchanged; this is where any post-load adjustment of a single
             // Blasting would go.
-            var _blasting = blasting;
-            return _blasting;
+            return blasting;
         }
 
         /// <summary>

@@ -467,8 +467,7 @@ namespace NorlaVio.DataAccessLayer
 		{
 			// Returns the same instance unchanged; it is the single point at which each loaded
 			// Booking passes before it reaches the caller.
-			Booking b = booking;
-			return b;
+			return booking;
 		}
 
 		/// <summary>

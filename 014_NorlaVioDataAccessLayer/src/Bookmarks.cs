@@ -337,8 +337,7 @@ namespace NorlaVio.DataAccessLayer
 		{
 			// Returns the same instance unchanged, as the single point that every loaded Bookmark
 			// passes through.
-			Bookmark b = bookmark;
-			return b;
+			return bookmark;
 		}
 
 		/// <summary>

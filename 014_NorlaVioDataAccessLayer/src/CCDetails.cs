@@ -477,8 +477,7 @@ namespace NorlaVio.DataAccessLayer
         private static BusinessEntities.CCDetails LoadObject(BusinessEntities.CCDetails ccdetails)
         {
 			// This returns the same instance it was given, with no copy made.
-			BusinessEntities.CCDetails entity = ccdetails;
-			return entity;
+			return ccdetails;
         }
         
         /// <summary>

@@ -344,8 +344,7 @@ namespace NorlaVio.DataAccessLayer
         private static Category LoadObject(Category category)
         {
 			// This returns the same instance it was given, with no copy made.
-			Category entity = category;
-			return entity;
+			return category;
         }
         
         /// <summary>

@@ -377,8 +377,7 @@ namespace NorlaVio.DataAccessLayer
 		/// Returns the same instance that was passed in, unchanged.
 		/// </summary>
 		private static CertificationCategory LoadObject(CertificationCategory certificationcategory) {
-			CertificationCategory aCertificationCategory = certificationcategory;
-			return aCertificationCategory;
+			return certificationcategory;
 		}
 
 		/// <summary>

@@ -343,8 +343,7 @@ namespace NorlaVio.DataAccessLayer
 		/// Passes the same instance through unchanged.
 		/// </summary>
 		private static CertificationGroup LoadObject(CertificationGroup certificationgroup) {
-			CertificationGroup aCertificationGroup = certificationgroup;
-			return aCertificationGroup;
+			return certificationgroup;
 		}
 
 		private static List<CertificationGroup> LoadObjects(List<CertificationGroup> certificationgroups)

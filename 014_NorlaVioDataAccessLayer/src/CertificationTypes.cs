@@ -284,8 +284,7 @@ namespace NorlaVio.DataAccessLayer
 		/// through before it goes back to the caller.
 		/// </summary>
 		private static CertificationType LoadObject(CertificationType certificationtype){
-			CertificationType temp = certificationtype;
-			return temp;
+			return certificationtype;
 		}
 		private static List<CertificationType> LoadObjects(List<CertificationType> certificationtypes){
 			List<CertificationType> objects = new List<CertificationType>();

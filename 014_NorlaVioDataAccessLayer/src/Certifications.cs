@@ -554,8 +554,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static Certification LoadObject(Certification certification)
 		{
-			Certification result = certification;
-			return result;
+			return certification;
 		}
 
 		/// <summary>

@@ -261,8 +261,7 @@ namespace NorlaVio.DataAccessLayer
 		/// Returns the same instance unchanged; every read result passes through here.
 		/// </summary>
 		private static ChargeGroup LoadObject(ChargeGroup chargegroup){
-			ChargeGroup temp = chargegroup;
-			return temp;
+			return chargegroup;
 		}
 		private static List<ChargeGroup> LoadObjects(List<ChargeGroup> chargegroups){
 			List<ChargeGroup> objects = new List<ChargeGroup>();

@@ -320,8 +320,7 @@ namespace NorlaVio.DataAccessLayer
         private static CoalPrep LoadObject(CoalPrep coalprep)
         {
             // Returns the same instance it was given. No copy is made.
-            CoalPrep CoalPrepTemp = coalprep;
-            return CoalPrepTemp;
+            return coalprep;
         }
 
         /// <summary>

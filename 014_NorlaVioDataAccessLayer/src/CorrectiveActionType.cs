@@ -365,8 +365,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static BusinessEntities.CorrectiveActionType LoadObject(BusinessEntities.CorrectiveActionType correctiveactiontype)
         {
-            BusinessEntities.CorrectiveActionType c = correctiveactiontype;
-            return c;
+            return correctiveactiontype;
         }
 
         private static List<BusinessEntities.CorrectiveActionType> LoadObjects(List<BusinessEntities.CorrectiveActionType> correctiveactiontypes)

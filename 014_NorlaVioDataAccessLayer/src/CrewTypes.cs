@@ -236,8 +236,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static BusinessEntities.CrewType LoadObject(BusinessEntities.CrewType crewtype)
         {
-            BusinessEntities.CrewType c = crewtype;
-            return c;
+            return crewtype;
         }
 
         private static List<BusinessEntities.CrewType> LoadObjects(List<BusinessEntities.CrewType> crewtypes)

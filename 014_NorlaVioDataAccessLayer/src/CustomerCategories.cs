@@ -332,8 +332,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		static CustomerCategory LoadObject(CustomerCategory customercategor)
 		{
-			CustomerCategory customercategorObject = customercategor;
-			return customercategorObject;
+			return customercategor;
 		}
 
 		static List<CustomerCategory> LoadObjects(List<CustomerCategory> customercategors)

@@ -249,8 +249,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		static CustomerOrder LoadObject(CustomerOrder customerorder)
 		{
-			CustomerOrder customerorderObject = customerorder;
-			return customerorderObject;
+			return customerorder;
 		}
 
 		static List<CustomerOrder> LoadObjects(List<CustomerOrder> customerorders)

@@ -323,8 +323,7 @@ namespace NorlaVio.DataAccessLayer
 		/// <returns>CustomerSiteCondition</returns>
 		private static CustomerSiteCondition LoadObject(CustomerSiteCondition customersitecondition)
         {
-			CustomerSiteCondition returnObject = customersitecondition;
-			return returnObject;
+			return customersitecondition;
         }
 
 		/// <summary>

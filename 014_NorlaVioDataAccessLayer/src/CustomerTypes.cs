@@ -323,8 +323,7 @@ namespace NorlaVio.DataAccessLayer
 		/// <returns>CustomerType</returns>
 		private static CustomerType LoadObject(CustomerType customertype)
         {
-			CustomerType returnObject = customertype;
-			return returnObject;
+			return customertype;
         }
 
 		/// <summary>

@@ -406,8 +406,7 @@ namespace NorlaVio.DataAccessLayer
 		/// <returns>DailyShiftReport</returns>
 		private static DailyShiftReport LoadObject(DailyShiftReport dailyshiftreport)
         {
-			DailyShiftReport returnObject = dailyshiftreport;
-			return returnObject;
+			return dailyshiftreport;
         }
 
 		/// <summary>

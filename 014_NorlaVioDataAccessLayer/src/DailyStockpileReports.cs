@@ -347,8 +347,7 @@ namespace NorlaVio.DataAccessLayer
 		/// <returns>DailyStockpileReport</returns>
 		private static DailyStockpileReport LoadObject(DailyStockpileReport dailystockpilereport)
         {
-			DailyStockpileReport returnObject = dailystockpilereport;
-			return returnObject;
+			return dailystockpilereport;
         }
 
 		/// <summary>

@@ -247,8 +247,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static Component LoadObject(Component component)
         {
-            Component obj = component;
-            return obj;
+            return component;
         }
 
         private static List<Component> LoadObjects(List<Component> components)

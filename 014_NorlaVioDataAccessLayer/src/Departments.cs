@@ -279,8 +279,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Department LoadObject(Department department)
         {
-            Department loadedObject = department;
-            return loadedObject;
+            return department;
         }
 
         /// <summary>

@@ -298,8 +298,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // This is where related data would be attached. At present it returns the same
             // instance unchanged.
-            DocGroup obj = docgroup; 
-            return obj;
+            return docgroup;
         }
         /// <summary>
         /// Takes a list of DocGroup objects and loads its relational data objects.

@@ -795,8 +795,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static BusinessEntities.DocManagement LoadObject(BusinessEntities.DocManagement docmanagement)
         {
-            BusinessEntities.DocManagement aDocManagement = docmanagement;
-            return aDocManagement;
+            return docmanagement;
         }
 
         /// <summary>

@@ -422,8 +422,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static BusinessEntities.DocManagementExpress LoadObject(BusinessEntities.DocManagementExpress docmanagement)
         {
-            BusinessEntities.DocManagementExpress docmanagementItem = docmanagement;
-            return docmanagementItem;
+            return docmanagement;
         }
         /// <summary>
         /// Builds a new list that holds the same entity instances as the input, in the same order.

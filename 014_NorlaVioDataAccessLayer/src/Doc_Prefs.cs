@@ -527,8 +527,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // This is where related data would be attached. At present it returns the same
             // instance unchanged.
-            BusinessEntities.Doc_Prefs obj = doc_prefs; 
-            return obj;
+            return doc_prefs;
         }
         /// <summary>
         /// Takes a list of Doc_Prefs objects and loads its relational data objects.

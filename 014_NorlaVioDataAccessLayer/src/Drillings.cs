@@ -337,8 +337,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Drilling LoadObject(Drilling drilling)
         {
-            var obj = drilling;
-            return obj;
+            return drilling;
         }
         /// <summary>
         /// Returns a new list that holds the same entity references. Changing an item changes it in

@@ -236,8 +236,7 @@ namespace NorlaVio.DataAccessLayer
         }
         private static EmployeeAllowance LoadObject(EmployeeAllowance employeeallowance)
         {
-            var obj = employeeallowance;
-            return obj;
+            return employeeallowance;
         }
         /// <summary>
         /// Builds a new list with the same object references, not copies.

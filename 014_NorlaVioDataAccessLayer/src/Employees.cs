@@ -798,8 +798,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Employee LoadObject(Employee employee)
         {
-            Employee employeeObj = employee;
-            return employeeObj;
+            return employee;
         }
 
         /// <summary>

@@ -332,8 +332,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static EquipStatu LoadObject(EquipStatu equipstatus)
         {
-            EquipStatu retVal = equipstatus;
-            return retVal;
+            return equipstatus;
         }
 
         private static List<EquipStatu> LoadObjects(List<EquipStatu> equipstatuss)

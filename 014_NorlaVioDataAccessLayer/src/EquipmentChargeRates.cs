@@ -220,8 +220,7 @@ namespace NorlaVio.DataAccessLayer
         private static EquipmentChargeRate LoadObject(EquipmentChargeRate equipmentchargerate)
         {
             // This returns the same instance it was given; no copy is made.
-            var EquipmentChargeRate = equipmentchargerate;
-            return EquipmentChargeRate;
+            return equipmentchargerate;
         }
         private static System.Collections.Generic.List<EquipmentChargeRate> LoadObjects(System.Collections.Generic.List<EquipmentChargeRate> equipmentchargerates)
         {

@@ -210,8 +210,7 @@ namespace NorlaVio.DataAccessLayer
         private static EquipmentPhoto LoadObject(EquipmentPhoto Equipmentphoto)
         {
             // This returns the same instance; no copy is made.
-            var EquipmentPhoto = Equipmentphoto;
-            return EquipmentPhoto;
+            return Equipmentphoto;
         }
         private static System.Collections.Generic.List<EquipmentPhoto> LoadObjects(System.Collections.Generic.List<EquipmentPhoto> Equipmentphotos)
         {

@@ -293,8 +293,7 @@ namespace NorlaVio.DataAccessLayer
 		private static EquipmentServiceStockItem LoadObject(EquipmentServiceStockItem equipmentservicestockitem)
 		{
 			// Returns the same instance unchanged.
-			EquipmentServiceStockItem newEquipmentServiceStockItem = equipmentservicestockitem;
-			return newEquipmentServiceStockItem;
+			return equipmentservicestockitem;
 		}
 		
 		/// <summary>

@@ -432,8 +432,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // This returns the same instance that was passed in. The returned object is the
             // caller's object, not a separate copy.
-            EquipmentServiceTemplateStockItem copy = equipmentservicetemplatestockitem;
-            return copy;
+            return equipmentservicetemplatestockitem;
         }
 
         /// <summary>

@@ -329,8 +329,7 @@ _IntervalKilometres + "=@IntervalKilometres, " + _ServiceDetails + "=@ServiceDet
         /// </summary>
         private static EquipmentServiceTemplate LoadObject(EquipmentServiceTemplate equipmentservicetemplate)
         {
-           EquipmentServiceTemplate item = equipmentservicetemplate;
-           return item;
+           return equipmentservicetemplate;
         }
 
         /// <summary>

@@ -380,8 +380,7 @@ namespace NorlaVio.DataAccessLayer
 		{
 			// Currently does nothing to the object: it returns the same instance it was given,
 			// with no copy made.
-			EquipmentService newEquipmentService = equipmentservice;
-			return newEquipmentService;
+			return equipmentservice;
 		}
 		
 		/// <summary>

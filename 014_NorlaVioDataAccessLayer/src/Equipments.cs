@@ -1490,8 +1490,7 @@ namespace NorlaVio.DataAccessLayer
 		/// 
         private static Equipment LoadObject(Equipment equipment)
 		{
-            Equipment obj = equipment;
-            return obj;
+            return equipment;
         }
 
         /// <summary>

@@ -217,8 +217,7 @@ namespace NorlaVio.DataAccessLayer
 
 		private static ExplosiveType LoadObject(ExplosiveType explosivetype)
 		{
-			ExplosiveType retVal = explosivetype;
-			return retVal;
+			return explosivetype;
 		}
 
 		private static List<ExplosiveType> LoadObjects(List<ExplosiveType> explosivetypes)

@@ -367,8 +367,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // The object is returned as it is, with no copy made, so the list and the caller share
             // the same instances.
-            FireEquipment objFireEquipment = fireequipment;
-            return objFireEquipment;
+            return fireequipment;
         }
 
         /// <summary>    

@@ -312,8 +312,7 @@ namespace NorlaVio.DataAccessLayer
         private static GLAccount LoadObject(GLAccount glaccount)
         {
             // The object is returned unchanged, as the same reference.
-            GLAccount objGLAccount = glaccount;
-            return objGLAccount;
+            return glaccount;
         }
 
         /// <summary>    

@@ -454,8 +454,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static IncidentStatus LoadObject(IncidentStatus incidentstatus)
         {
-            IncidentStatus newIncidentStatus = incidentstatus;
-            return newIncidentStatus;
+            return incidentstatus;
         }
 
         /// <summary>

@@ -439,8 +439,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static IncidentType LoadObject(IncidentType incidenttype)
         {
-            IncidentType newIncidentType = incidenttype;
-            return newIncidentType;
+            return incidenttype;
         }
 
         /// <summary>

@@ -654,8 +654,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Incident LoadObject(Incident incident)
         {
-            Incident l = incident;
-            return l;
+            return incident;
         }
 
         /// <summary>

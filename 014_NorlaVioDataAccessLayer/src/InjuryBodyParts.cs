@@ -388,8 +388,7 @@ namespace NorlaVio.DataAccessLayer
         {
 			// The same instance is handed back unchanged; this is the single place to attach child
 			// data to a record.
-			InjuryBodyPart returnObject = injurybodypart;
-			return returnObject;
+			return injurybodypart;
         }
 
 		/// <summary>

@@ -387,8 +387,7 @@ namespace NorlaVio.DataAccessLayer
         {
 			// The same instance is handed back unchanged; this is the single place to attach child
 			// data to a record.
-			InjuryResponse returnObject = injuryresponse;
-			return returnObject;
+			return injuryresponse;
         }
 
 		/// <summary>

@@ -384,8 +384,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static InjuryType LoadObject(InjuryType injurytype)
 		{
-            var obj = injurytype;
-			return obj;
+			return injurytype;
 		}
 
 		private static List<InjuryType> LoadObjects(List<InjuryType> injurytypes)

@@ -401,8 +401,7 @@ namespace NorlaVio.DataAccessLayer
     /// </summary>
     private static InvoiceHeader LoadObject(InvoiceHeader invoiceheader)
     {
-      InvoiceHeader record = invoiceheader;
-      return record;
+      return invoiceheader;
     }
 
     /// <summary>

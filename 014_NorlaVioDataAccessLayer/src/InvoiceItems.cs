@@ -298,8 +298,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static NorlaVio.BusinessEntities.InvoiceItem LoadObject(NorlaVio.BusinessEntities.InvoiceItem invoiceitem)
         {
-            NorlaVio.BusinessEntities.InvoiceItem returnInvoiceItem = invoiceitem;
-            return returnInvoiceItem;
+            return invoiceitem;
         }
 
         private static string CheckOperator(string operatorType)

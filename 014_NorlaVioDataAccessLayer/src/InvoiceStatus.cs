@@ -238,8 +238,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static NorlaVio.BusinessEntities.InvoiceStatu LoadObject(NorlaVio.BusinessEntities.InvoiceStatu invoicestatus)
         {
-            NorlaVio.BusinessEntities.InvoiceStatu returnInvoiceStatus = invoicestatus;
-            return returnInvoiceStatus;
+            return invoicestatus;
         }
 
         /// <summary>

@@ -380,8 +380,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static JobCategory LoadObject(JobCategory jobcategory)
 		{
-            var obj = jobcategory;
-			return obj;
+			return jobcategory;
 		}
 
 		private static List<JobCategory> LoadObjects(List<JobCategory> jobcategorys)

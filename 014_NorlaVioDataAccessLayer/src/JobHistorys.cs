@@ -323,8 +323,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static JobHistory LoadObject(JobHistory jobhistory)
         {
-            JobHistory _jobhistory = jobhistory;
-            return _jobhistory;
+            return jobhistory;
         }
 
         /// <summary>

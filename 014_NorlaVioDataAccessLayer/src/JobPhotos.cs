@@ -251,8 +251,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static JobPhoto LoadObject(JobPhoto jobphoto)
         {
-            JobPhoto _jobphoto = jobphoto;
-            return _jobphoto;
+            return jobphoto;
         }
 
         /// <summary>

@@ -245,8 +245,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static JobResponse LoadObject(JobResponse jobresponse)
         {
-			JobResponse jobresponseResult = jobresponse;
-            return jobresponseResult;
+            return jobresponse;
         }
 
         /// <summary>

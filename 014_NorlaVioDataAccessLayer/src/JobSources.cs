@@ -255,8 +255,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static JobSource LoadObject(JobSource jobsource)
         {
-            JobSource localjobsource=jobsource;
-            return localjobsource;
+            return jobsource;
         }
 
         private static List<JobSource> LoadObjects(List<JobSource> jobsources)

@@ -353,8 +353,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static BusinessEntities.JobStatuses LoadObject(BusinessEntities.JobStatuses jobstatu)
         {
-            BusinessEntities.JobStatuses localJobStatus =  jobstatu;
-            return localJobStatus;
+            return jobstatu;
         }
 
         private static List<BusinessEntities.JobStatuses> LoadObjects(List<BusinessEntities.JobStatuses> jobstatus)

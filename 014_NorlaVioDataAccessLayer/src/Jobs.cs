@@ -851,8 +851,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Job LoadObject(Job job)
         {
-            var objJob = job;
-            return objJob;
+            return job;
         }
 
         private static List<Job> LoadObjects(List<Job> jobs)

@@ -338,8 +338,7 @@ AddParameter(cmdKeyRegister, "ReturnDate", keyregister.ReturnDate);
         /// </summary>
         private static KeyRegister LoadObject(KeyRegister keyregister)
         {
-            KeyRegister objectObject = keyregister;
-            return objectObject;
+            return keyregister;
         }
         
         /// <summary>

@@ -363,8 +363,7 @@ namespace NorlaVio.DataAccessLayer
         //Load related objects in a given Layout object (none at present)
         private static Layout LoadObject(Layout layout)
         {
-            Layout Layout = layout;
-            return Layout;
+            return layout;
         }
 
         //Load related objects in each Layout object

@@ -323,8 +323,7 @@ AddParameter(cmdLicenses, "DocID", license.DocID);
         /// </summary>
         private static NorlaVio.BusinessEntities.Licenses LoadObject(NorlaVio.BusinessEntities.Licenses license)
         {
-            NorlaVio.BusinessEntities.Licenses objectObject = license;
-            return objectObject;
+            return license;
         }
         
         /// <summary>

@@ -289,8 +289,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static MSDSRegister LoadObject(MSDSRegister msdsregister)
         {
-            var item = msdsregister;
-            return item;
+            return msdsregister;
         }
 
         private static List<MSDSRegister> LoadObjects(List<MSDSRegister> msdsregisters)

@@ -437,8 +437,7 @@ namespace NorlaVio.DataAccessLayer
         private static NorlaVio.BusinessEntities.Map_Prefs LoadObject(NorlaVio.BusinessEntities.Map_Prefs map_prefs)
         {
             // This returns the same instance it is given, not a copy.
-            NorlaVio.BusinessEntities.Map_Prefs map_prefsObj = map_prefs;
-            return map_prefsObj;
+            return map_prefs;
         }
 
         /// <summary>

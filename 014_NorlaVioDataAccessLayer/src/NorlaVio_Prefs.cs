@@ -370,8 +370,7 @@ namespace NorlaVio.DataAccessLayer
     /// </summary>
     private static NorlaVio_Pref LoadObject(NorlaVio_Pref norlavio_pref)
     {
-      NorlaVio_Pref norlavio_prefLoad = norlavio_pref;
-      return norlavio_prefLoad;
+      return norlavio_pref;
     }
 
     /// <summary>

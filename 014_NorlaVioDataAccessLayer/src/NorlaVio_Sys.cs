@@ -469,8 +469,7 @@ private static string _tableName = "NorlaVio_Sys";
     /// <returns></returns>
     private static BusinessEntities.NorlaVio_Sy LoadObject(BusinessEntities.NorlaVio_Sy norlavio_sy)
     {
-        BusinessEntities.NorlaVio_Sy item = norlavio_sy;
-        return item;
+        return norlavio_sy;
     }
 
     /// <summary>

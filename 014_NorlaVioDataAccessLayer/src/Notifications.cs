@@ -270,8 +270,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Notification LoadObject(Notification notification)
         {
-            var item = notification;
-            return item;
+            return notification;
         }
 
         private static List<Notification> LoadObjects(List<Notification> notifications)

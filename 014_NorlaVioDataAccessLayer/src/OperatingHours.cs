@@ -664,8 +664,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // This passes the same instance straight through, unchanged. It is the single point
             // where all select results go before being returned.
-            OperatingHour oph = operatinghour;
-            return oph;
+            return operatinghour;
         }
 
         /// <summary>

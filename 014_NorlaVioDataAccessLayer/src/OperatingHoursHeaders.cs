@@ -349,8 +349,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         static OperatingHoursHeader LoadObject(OperatingHoursHeader operatinghoursheader)
         {
-            OperatingHoursHeader item = operatinghoursheader;
-            return item;
+            return operatinghoursheader;
         }
 
         /// <summary>

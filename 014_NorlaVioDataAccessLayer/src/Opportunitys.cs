@@ -322,8 +322,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         static Opportunity LoadObject(Opportunity opportunity)
         {
-            Opportunity item = opportunity;
-            return item;
+            return opportunity;
         }
 
         static List<Opportunity> LoadObjects(List<Opportunity> opportunitys)

@@ -371,8 +371,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static PayType LoadObject(PayType paytype)
         {
-            PayType o = paytype;
-            return o;
+            return paytype;
         }
 
         /// <summary>

@@ -618,8 +618,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // This returns the same instance unchanged. It is the single place where child objects
             // would be attached, and SelectById and LoadObjects both go through it.
-            var phonecallss = phonecalls;
-            return phonecallss;
+            return phonecalls;
         }
 
         /// <summary>

@@ -508,8 +508,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Nothing is loaded, and the same instance comes back, so the caller gets the object
             // that ToObject produced.
-            PhonePriority phonepriorityObject = phonepriority;
-            return phonepriorityObject;
+            return phonepriority;
         }
 
 

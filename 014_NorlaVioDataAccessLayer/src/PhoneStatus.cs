@@ -509,8 +509,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Nothing is loaded, and the same instance comes back, so the caller gets the object
             // that ToObject produced.
-            BusinessEntities.PhoneStatus phonestatuObject = phonestatu;
-            return phonestatuObject;
+            return phonestatu;
         }
 
 

@@ -343,8 +343,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static NorlaVio.BusinessEntities.Phone_Pref LoadObject(NorlaVio.BusinessEntities.Phone_Pref phone_pref)
 		{
-			NorlaVio.BusinessEntities.Phone_Pref phone_prefObj = phone_pref;
-			return phone_prefObj;
+			return phone_pref;
 		}
 
 		/// <summary>

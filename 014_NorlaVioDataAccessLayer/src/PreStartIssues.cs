@@ -385,8 +385,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static PreStartIssue LoadObject(PreStartIssue prestartissue)
         {
-            PreStartIssue result = prestartissue;
-            return result;
+            return prestartissue;
         }
 
         /// <summary>

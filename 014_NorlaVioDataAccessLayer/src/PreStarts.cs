@@ -422,8 +422,7 @@ namespace NorlaVio.DataAccessLayer
 		/// <returns>PreStart</returns>
 		private static PreStart LoadObject(PreStart prestart)
         {
-			PreStart returnObject = prestart;
-			return returnObject;
+			return prestart;
         }
 
 		/// <summary>

@@ -371,8 +371,7 @@ namespace NorlaVio.DataAccessLayer
 		/// <returns>ProductCategory</returns>
 		private static ProductCategory LoadObject(ProductCategory productcategory)
         {
-			ProductCategory returnObject = productcategory;
-			return returnObject;
+			return productcategory;
         }
 
 		/// <summary>

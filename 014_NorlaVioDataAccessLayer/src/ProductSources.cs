@@ -275,8 +275,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static ProductSource LoadObject(ProductSource productsource)
         {
-            ProductSource objProductSource= productsource;
-            return objProductSource;
+            return productsource;
         }
 
         /// <summary>

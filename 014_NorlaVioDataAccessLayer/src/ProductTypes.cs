@@ -287,8 +287,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static ProductType LoadObject(ProductType producttype)
         {
-            ProductType objProductType= producttype;
-            return objProductType;
+            return producttype;
         }
 
         /// <summary>

@@ -330,8 +330,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static ProjectBooking LoadObject(ProjectBooking projectbooking)
 		{
-			ProjectBooking objectProjectBooking = projectbooking;
-			return objectProjectBooking;
+			return projectbooking;
 		}
 
         /// <summary>

@@ -324,8 +324,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // No references are loaded yet; this is where related objects would be attached for
             // every select method.
-            BusinessEntities.ProjectEquipment projectequipmentObject = projectequipment;
-            return projectequipmentObject;
+            return projectequipment;
         }
 
         /// <summary>

@@ -337,8 +337,7 @@ namespace NorlaVio.DataAccessLayer
         private static BusinessEntities.ProjectFormulae LoadObject(BusinessEntities.ProjectFormulae projectformulae)
         {
             // Returns the same instance; no related data is loaded at this point.
-            BusinessEntities.ProjectFormulae projectformulaeObject = projectformulae;
-            return projectformulaeObject;
+            return projectformulae;
         }
 
         /// <summary>

@@ -456,8 +456,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static Project LoadObject(Project project)
 		{
-			Project obj = project;
-			return obj;
+			return project;
 		}
 
 		/// <summary>

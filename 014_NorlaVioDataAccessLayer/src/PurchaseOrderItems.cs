@@ -418,8 +418,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static PurchaseOrderItem LoadObject(PurchaseOrderItem purchaseorderitem)
         {
-            PurchaseOrderItem temppurchaseorderitem = purchaseorderitem;
-            return temppurchaseorderitem;
+            return purchaseorderitem;
         }
 
         /// <summary>

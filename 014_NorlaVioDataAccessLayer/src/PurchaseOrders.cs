@@ -526,8 +526,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static PurchaseOrder LoadObject(PurchaseOrder purchaseorder)
         {
-            PurchaseOrder obj = purchaseorder;
-            return obj;
+            return purchaseorder;
         }
 
         /// <summary>

@@ -430,8 +430,7 @@ namespace NorlaVio.DataAccessLayer
         private static QuoteItem LoadObject(QuoteItem quoteitem)
         {            
             
-            QuoteItem returnItem = quoteitem;
-            return returnItem;
+            return quoteitem;
         }
 
         /// <summary>

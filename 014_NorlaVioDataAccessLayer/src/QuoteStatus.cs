@@ -448,8 +448,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static NorlaVio.BusinessEntities.QuoteStatus LoadObject(NorlaVio.BusinessEntities.QuoteStatus quotestatus)
 		{
-			NorlaVio.BusinessEntities.QuoteStatus tObject = quotestatus;
-			return tObject;
+			return quotestatus;
 		}
 
 		/// <summary>

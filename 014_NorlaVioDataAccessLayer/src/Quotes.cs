@@ -521,8 +521,7 @@ namespace NorlaVio.DataAccessLayer {
         /// </summary>
         private static Quote LoadObject(Quote quot)
         {
-            Quote Quot = quot;
-            return Quot;
+            return quot;
         }
    
         /// <summary>

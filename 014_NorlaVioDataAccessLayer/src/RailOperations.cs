@@ -364,8 +364,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static RailOperation LoadObject(RailOperation railoperation)
         {
-            RailOperation railoperationItem = railoperation;
-            return railoperationItem;
+            return railoperation;
         }
 
         /// <summary>

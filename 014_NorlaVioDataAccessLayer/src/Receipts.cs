@@ -308,8 +308,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static Receipt LoadObject(Receipt receipt)
         {
-            Receipt receiptItem = receipt;
-            return receiptItem;
+            return receipt;
         }
 
         private static List<Receipt> LoadObjects(List<Receipt> receipts)

@@ -318,8 +318,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static ReturnApproval LoadObject(ReturnApproval returnapproval)
 		{
-			ReturnApproval tmpReturnApproval = returnapproval;
-			return tmpReturnApproval;
+			return returnapproval;
 		}
 
 		/// <summary>

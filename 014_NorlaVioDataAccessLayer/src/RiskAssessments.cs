@@ -579,8 +579,7 @@ namespace NorlaVio.DataAccessLayer
         private static RiskAssessment LoadObject(RiskAssessment riskassessment)
         {
             // This returns the same instance it receives, so no copy is made.
-            RiskAssessment riskassessmentDb = riskassessment;
-            return riskassessmentDb;
+            return riskassessment;
         }
 
         /// <summary>

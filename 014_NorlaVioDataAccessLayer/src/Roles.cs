@@ -349,8 +349,7 @@ namespace NorlaVio.DataAccessLayer
         private static Role LoadObject(Role role)
         {
             // The same instance is returned, with no copy made.
-            Role roleDb = role;
-            return roleDb;
+            return role;
         }
 
         /// <summary>

@@ -401,8 +401,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // This currently returns the same instance unchanged. It is the single place to attach
             // related data that is not stored in the RosterDays row.
-            RosterDay dbRosterDay = rosterday;
-            return dbRosterDay;
+            return rosterday;
         }
 
         /// <summary>

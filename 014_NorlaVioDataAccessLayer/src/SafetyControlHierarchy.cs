@@ -371,8 +371,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Returns the same instance unchanged. The public methods route through this hook so
             // that loading of sub-items can be added in one place.
-            var data = safetycontrolhierarchy;
-            return data;
+            return safetycontrolhierarchy;
         }
 
         /// <summary>

@@ -240,8 +240,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Passes the instance through unchanged. This is the single place where loading of
             // related items would go.
-            var data = satisfaction;
-            return data;
+            return satisfaction;
         }
 
         /// <summary>

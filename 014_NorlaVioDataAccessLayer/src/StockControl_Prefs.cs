@@ -284,8 +284,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static StockControl_Pref LoadObject(StockControl_Pref stockcontrol_pref)
         {
-            StockControl_Pref objectToLoad = stockcontrol_pref;
-            return objectToLoad;
+            return stockcontrol_pref;
         }
 
         /// <summary>

@@ -266,8 +266,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Entities.StockItemType LoadObject(Entities.StockItemType stockitemtype)
         {
-            Entities.StockItemType item = stockitemtype;
-            return item;
+            return stockitemtype;
 		}
         /// <summary>
         /// Builds a new list holding the same instances, so changes to the returned list do not

@@ -750,8 +750,7 @@ namespace NorlaVio.DataAccessLayer
     /// </summary>
     private static StockItem LoadObject(StockItem stockitem)
     {
-      StockItem o = stockitem;
-      return o;
+      return stockitem;
     }
 
     /// <summary>

@@ -306,8 +306,7 @@ namespace NorlaVio.DataAccessLayer {
         /// before they reach the caller.
         /// </summary>
         private static StockLocation LoadObject(StockLocation stocklocation) {
-            StockLocation stocklocations = stocklocation;
-            return stocklocations;
+            return stocklocation;
         }
         /// <summary>
         /// Builds a new list holding the same instances, in the same order as they were read.

@@ -390,8 +390,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static StockSerial LoadObject(StockSerial stockserial)
         {
-            StockSerial c = stockserial;
-            return c;
+            return stockserial;
         }
 
         /// <summary>

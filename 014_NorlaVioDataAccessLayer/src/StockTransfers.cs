@@ -268,8 +268,7 @@ namespace NorlaVio.DataAccessLayer {
         /// through here.
         /// </summary>
         private static StockTransfer LoadObject(StockTransfer StockChange) {
-            StockTransfer StockChanges = StockChange;
-            return StockChanges;
+            return StockChange;
         }
         private static List<StockTransfer> LoadObjects(List<StockTransfer> StockChanges) {
             List<StockTransfer> objects = new List<StockTransfer>();

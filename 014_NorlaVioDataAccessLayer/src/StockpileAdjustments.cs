@@ -279,8 +279,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Entities.StockpileAdjustment LoadObject(Entities.StockpileAdjustment stockpileadjustment)
         {
-            Entities.StockpileAdjustment item = stockpileadjustment;
-            return item;
+            return stockpileadjustment;
 		}
         /// <summary>
         /// Builds a new list holding the same instances, so changes to the returned list do not

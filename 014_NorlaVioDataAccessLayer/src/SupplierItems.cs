@@ -273,8 +273,7 @@ namespace NorlaVio.DataAccessLayer
          /// passes on its way back to the caller.
          /// </summary>
          private static SupplierItem LoadObject(SupplierItem supplieritem) {
-            SupplierItem result = supplieritem;
-            return result;
+            return supplieritem;
         }
 
         /// <summary>

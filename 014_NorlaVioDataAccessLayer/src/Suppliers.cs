@@ -511,8 +511,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Supplier LoadObject(Supplier supplier)
         {
-            Supplier supplierMapped = supplier;
-            return supplierMapped;
+            return supplier;
         }
 
         /// <summary>

@@ -435,8 +435,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static Task LoadObject(NorlaVio.BusinessEntities.Task task)
 		{
-			var tmp = task;
-            return tmp;
+            return task;
 		}
 
 

@@ -366,8 +366,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static TimeCard LoadObject(TimeCard timecard)
         {
-            TimeCard timecardToReturn = timecard;
-            return timecardToReturn;
+            return timecard;
         }
         private static List<TimeCard> LoadObjects(List<TimeCard> timecards)
         {

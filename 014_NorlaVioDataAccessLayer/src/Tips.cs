@@ -366,8 +366,7 @@ namespace NorlaVio.DataAccessLayer
 		/// <returns>Tip</returns>
 		private static Tip LoadObject(Tip tip)
         {
-			Tip returnObject = tip;
-			return returnObject;
+			return tip;
         }
 
 		/// <summary>

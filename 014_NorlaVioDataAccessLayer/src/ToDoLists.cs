@@ -379,8 +379,7 @@ namespace NorlaVio.DataAccessLayer
 		private static ToDoList LoadObject(ToDoList todolist)
             {
 
-                var item = todolist; 
-                return item;
+                return todolist;
             }
             /// <summary>
             /// Builds a new list holding the same item references, in reader order. An empty input

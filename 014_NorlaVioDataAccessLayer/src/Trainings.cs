@@ -390,8 +390,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Training LoadObject(Training training)
         {
-            Training fullTraining = training;
-            return fullTraining;
+            return training;
         }
 
         /// <summary>

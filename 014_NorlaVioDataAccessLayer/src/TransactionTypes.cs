@@ -302,8 +302,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static TransactionType LoadObject(TransactionType transactiontype)
         {
-            TransactionType fullTransactionTypes = transactiontype;
-            return fullTransactionTypes;
+            return transactiontype;
         }
 
         /// <summary>

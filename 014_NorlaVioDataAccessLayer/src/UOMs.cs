@@ -333,8 +333,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Returns the same object; this is the single hook for adding helper data to every
             // loaded UOM.
-            UOM finalUOM = uom;
-            return finalUOM;
+            return uom;
 
         }
 

@@ -367,8 +367,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Returns the same instance unchanged; it is the single place where helper fields
             // would be filled in for every select.
-            Unit finalUnit = unit;
-            return finalUnit;
+            return unit;
 
         }
 

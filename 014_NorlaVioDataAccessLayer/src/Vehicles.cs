@@ -417,8 +417,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Vehicle LoadObject(Vehicle vehicle)
         {
-            Vehicle retVal = vehicle;
-            return retVal;
+            return vehicle;
         }
 
         /// <summary>

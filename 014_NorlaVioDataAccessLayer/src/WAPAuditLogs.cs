@@ -343,8 +343,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Returns the same instance unchanged. This is where related child objects would be
             // attached, and every select path goes through it.
-            WAPAuditLog loadedWAPAuditLog = wapauditlog;
-            return loadedWAPAuditLog;
+            return wapauditlog;
         }
 
         /// <summary>

@@ -473,8 +473,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Returns the same instance unchanged. This is where related child objects would be
             // attached on every select path.
-            WAPField loadedWAPField = wapfield;
-            return loadedWAPField;
+            return wapfield;
         }
 
         /// <summary>

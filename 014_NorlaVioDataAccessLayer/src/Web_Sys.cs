@@ -303,8 +303,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Web_Sy LoadObject(Web_Sy web_sy)
         {
-            Web_Sy tmpWeb_Sys = web_sy;
-            return tmpWeb_Sys;
+            return web_sy;
         }
 
         /// <summary>

@@ -485,8 +485,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Comms_Pref LoadObject(Comms_Pref comms_pref)
         {
-            Comms_Pref c = comms_pref;
-            return c;
+            return comms_pref;
         }
 
         /// <summary>

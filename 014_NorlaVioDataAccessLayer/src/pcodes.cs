@@ -268,8 +268,7 @@ namespace NorlaVio.DataAccessLayer
 
         private static pcode LoadObject(pcode pcode)
         {
-            pcode o = pcode;
-            return o;
+            return pcode;
         }
 
         private static List<pcode> LoadObjects(List<pcode> pcodes)
