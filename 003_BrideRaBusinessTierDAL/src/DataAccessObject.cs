@@ -145,8 +145,7 @@ namespace BrideRa.BusinessTier.DAL
 			if (byteArrayIn != null)
 			{
 				MemoryStream ms = new MemoryStream(byteArrayIn);
-				Image returnImage = Image.FromStream(ms);
-				return returnImage;
+				return Image.FromStream(ms);
 			}
 
 			return null;

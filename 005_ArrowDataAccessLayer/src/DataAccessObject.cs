@@ -152,8 +152,7 @@ namespace Arrow.DataAccessLayer
             if (byteArrayIn != null)
             {
                 MemoryStream ms = new MemoryStream(byteArrayIn);
-                System.Drawing.Image returnImage = System.Drawing.Image.FromStream(ms);
-                return returnImage;
+                return System.Drawing.Image.FromStream(ms);
             }
             else
             {

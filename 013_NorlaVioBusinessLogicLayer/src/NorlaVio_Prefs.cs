@@ -85,8 +85,7 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static bool Delete(NorlaVio_Pref norlavio_pref)
         {
-            bool result = NorlaVio.DataAccessLayer.NorlaVio_Prefs.Delete(norlavio_pref);
-            return result;
+            return NorlaVio.DataAccessLayer.NorlaVio_Prefs.Delete(norlavio_pref);
         }
 
         /// <summary>

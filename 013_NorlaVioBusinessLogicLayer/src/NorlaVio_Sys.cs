@@ -86,8 +86,7 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static bool Delete(NorlaVio_Sy norlavio_sy)
         {
-            bool result = NorlaVio.DataAccessLayer.NorlaVio_Sys.Delete(norlavio_sy);
-            return result;
+            return NorlaVio.DataAccessLayer.NorlaVio_Sys.Delete(norlavio_sy);
         }
 
         /// <summary>

@@ -93,8 +93,7 @@ namespace NorlaVio.BusinessLogicLayer
         {
             // Only the data layer's result is returned; nothing here checks that the entry exists
             // first.
-            bool result = NorlaVio.DataAccessLayer.WAPAuditLogs.Delete(wapauditlog);
-            return result;
+            return NorlaVio.DataAccessLayer.WAPAuditLogs.Delete(wapauditlog);
         }
     }
 }

@@ -88,8 +88,7 @@ namespace NorlaVio.BusinessLogicLayer
         public static bool Delete(WAPField wapfield)
         {
             // The data layer's result is returned unchanged.
-            bool result = NorlaVio.DataAccessLayer.WAPFields.Delete(wapfield);
-            return result;
+            return NorlaVio.DataAccessLayer.WAPFields.Delete(wapfield);
         }
     }
 }

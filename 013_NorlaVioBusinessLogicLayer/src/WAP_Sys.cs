@@ -108,8 +108,7 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static bool Delete(NorlaVio.BusinessEntities.WAP_Sys wap_sy)
         {
-            bool result = NorlaVio.DataAccessLayer.WAP_Sys.Delete(wap_sy);
-            return result;
+            return NorlaVio.DataAccessLayer.WAP_Sys.Delete(wap_sy);
         }
 
         /// <summary>

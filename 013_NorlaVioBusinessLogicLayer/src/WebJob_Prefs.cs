@@ -117,8 +117,7 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static bool Delete(NorlaVio.BusinessEntities.WebJob_Prefs webjob_prefs)
         {
-            bool result = NorlaVio.DataAccessLayer.WebJob_Prefs.Delete(webjob_prefs);
-            return result;
+            return NorlaVio.DataAccessLayer.WebJob_Prefs.Delete(webjob_prefs);
         }
 
         /// <summary>
@@ -128,8 +127,7 @@ namespace NorlaVio.BusinessLogicLayer
         {
             // Removes every preferences row. GetField below reads row 1, so calling it after this,
             // before a new row 1 is saved, throws.
-            bool result = NorlaVio.DataAccessLayer.WebJob_Prefs.DeleteAll();
-            return result;
+            return NorlaVio.DataAccessLayer.WebJob_Prefs.DeleteAll();
         }
 
         /// <summary>

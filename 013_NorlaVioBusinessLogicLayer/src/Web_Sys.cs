@@ -88,8 +88,7 @@ namespace NorlaVio.BusinessLogicLayer
         public static bool Delete(Web_Sy web_sy)
         {
             // The data layer's delete result is returned unchanged.
-            bool result = NorlaVio.DataAccessLayer.Web_Sys.Delete(web_sy);
-            return result;
+            return NorlaVio.DataAccessLayer.Web_Sys.Delete(web_sy);
         }
     }
 }

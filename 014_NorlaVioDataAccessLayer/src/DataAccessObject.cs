@@ -188,8 +188,7 @@ namespace NorlaVio.DataAccessLayer
 				// The stream is left open because Image.FromStream needs its stream to stay open
 				// for as long as the image is used.
 				MemoryStream ms = new MemoryStream(byteArrayIn);
-				Image returnImage = Image.FromStream(ms);
-				return returnImage;
+				return Image.FromStream(ms);
 			}
 			return null;
 		}
