@@ -145,12 +145,12 @@ namespace NorlaVio.UserInterface
         private void btnSkype_Click(object sender, EventArgs e)
         {
             Process.Start("skype:" + this.txtSkype.Text + "?call");
-            Activitys.UpdateActivity(4, GlobalVars.gintUserID, "Skype call to " + Customer.Skype, Customer.ID, 0, 0);
+            Activitys.UpdateActivity(ActivityTypes.USER, GlobalVars.gintUserID, "Skype call to " + Customer.Skype, Customer.ID, 0, 0);
         }
         private void btnTwitter_Click(object sender, EventArgs e)
         {
             Process.Start("twitter:" + this.txtTwitter.Text + "?send");
-            Activitys.UpdateActivity(4, GlobalVars.gintUserID, "Tweet sent " + Customer.Twitter, Customer.ID, 0, 0);
+            Activitys.UpdateActivity(ActivityTypes.USER, GlobalVars.gintUserID, "Tweet sent " + Customer.Twitter, Customer.ID, 0, 0);
         }
         /// <summary>
         /// These status checks only ever set the has-flags to true. Clearing a field disables its

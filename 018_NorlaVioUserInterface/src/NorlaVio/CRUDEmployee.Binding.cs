@@ -586,7 +586,7 @@ namespace NorlaVio
             // The skype: link is built from the text box, but the activity log records the saved
             // Employee.Skype, so the two can differ before a save.
             System.Diagnostics.Process.Start(string.Format("skype:{0}?call", txtSkype.Text));
-            Activitys.UpdateActivity((int)ActivityTypes.USER, NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID, "Skype call to " + Employee.Skype, 0, 0, 0);
+            Activitys.UpdateActivity(ActivityTypes.USER, NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID, "Skype call to " + Employee.Skype, 0, 0, 0);
         }
 
         /* Twitter
@@ -597,7 +597,7 @@ namespace NorlaVio
             // The twitter: link also uses the unsaved text box, while the log uses the saved
             // value.
             System.Diagnostics.Process.Start(string.Format("twitter:{0}?send", txtTwitter.Text));
-            Activitys.UpdateActivity((int)ActivityTypes.USER, NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID, "Tweet sent " + Employee.Twitter, 0, 0, 0);
+            Activitys.UpdateActivity(ActivityTypes.USER, NorlaVio.BusinessLogicLayer.GlobalVars.gintUserID, "Tweet sent " + Employee.Twitter, 0, 0, 0);
         }
 
         /* Facebook
