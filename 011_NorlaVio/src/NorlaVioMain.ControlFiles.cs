@@ -19,7 +19,7 @@ namespace NorlaVio
         private void ControlFile(Permissions permission, Func<Form> create)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, permission) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 using (Form oFrm = create())
                 {
@@ -54,7 +54,7 @@ namespace NorlaVio
         private void mnuAuditLog_ItemClick(object sender, ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseAuditLogs oFrm = new BrowseAuditLogs();
                 oFrm.MdiParent = this;

@@ -76,7 +76,7 @@ namespace NorlaVio
                                 // A job opened from startup is gated on the CreateEquipment
                                 // permission, the same rule NewJob uses.
                                 if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateEquipment)
-                                        || GlobalVars.gintSecurityLevel > 3)
+                                        || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
                                 {
                                     BaseJob gj = new BaseJob();
                                     // The IT01 job preference chooses which of the five job forms
@@ -236,7 +236,7 @@ namespace NorlaVio
         private void BrowseProjects()
         {
             // Project browsing is gated on the BrowseCRM permission, not a project-specific one.
-            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseCRM) || GlobalVars.gintSecurityLevel > 3)
+            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseCRM) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseProjects sp = new BrowseProjects();
                 sp.MdiParent = this;
@@ -256,7 +256,7 @@ namespace NorlaVio
         private void CRUDProjects()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateProject)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 CRUDProject np = new CRUDProject(0);
                 np.MdiParent = this;
@@ -285,7 +285,7 @@ namespace NorlaVio
         {
             // The project scheduler shares the CreateProject permission with new-project creation.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateProject)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 ProjectScheduler sp = new ProjectScheduler();
                 sp.MdiParent = this;
@@ -372,7 +372,7 @@ namespace NorlaVio
         private void BrowseCRM()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseCRM)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseCustomers bc = new BrowseCustomers();
                 bc.MdiParent = this;
@@ -390,7 +390,7 @@ namespace NorlaVio
             // Creating a customer requires CreateProject rather than a customer-specific
             // permission.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateProject)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 CRUDCustomer c = new CRUDCustomer(0);
                 // The customer form is parented to this form's own MdiParent, not to this form,
@@ -413,7 +413,7 @@ namespace NorlaVio
         {
             {
                 if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseCRM)
-                                        || GlobalVars.gintSecurityLevel > 3)
+                                        || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
                 {
                     BrowseContacts bc = new BrowseContacts();
                     bc.MdiParent = this;
@@ -463,7 +463,7 @@ namespace NorlaVio
         private void BrowseAssets()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseAssets be = new BrowseAssets();
                 be.MdiParent = this;
@@ -479,7 +479,7 @@ namespace NorlaVio
         private void AssetDetails()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 CRUDEquipment cq = new CRUDEquipment(0);
                 cq.MdiParent = this;
@@ -495,7 +495,7 @@ namespace NorlaVio
         private void mnuEquipServices_ItemClick(object sender, ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseEquipmentServices bes = new BrowseEquipmentServices();
                 bes.MdiParent = this;
@@ -511,7 +511,7 @@ namespace NorlaVio
         private void mnuCertifications_ItemClick(object sender, ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 // The "A" argument and the "EQUIPMENT" argument in btnEquipCertifications select
                 // which certifications BrowseCertifications lists. Both menu entries share the
@@ -530,7 +530,7 @@ namespace NorlaVio
         private void mnuEquipmentChargeRates_ItemClick(object sender, ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseEquipmentChargeRates bec = new BrowseEquipmentChargeRates();
                 bec.MdiParent = this;
@@ -546,7 +546,7 @@ namespace NorlaVio
         private void btnEquipCertifications_ItemClick(object sender, ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseCertifications bcr = new BrowseCertifications("EQUIPMENT");
                 bcr.MdiParent = this;
@@ -569,7 +569,7 @@ namespace NorlaVio
             // Bulk meter entry needs the create permission, not just browse. The dialog is modal
             // and disposed when it closes.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 using (CRUDMeterReadings cm = new CRUDMeterReadings())
                 {
@@ -628,7 +628,7 @@ namespace NorlaVio
         {
             // Job browsing is gated on BrowseEquipment. Job creation uses CreateEquipment.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.BrowseEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseJobs2 bj = new BrowseJobs2();
                 bj.MdiParent = this;
@@ -648,7 +648,7 @@ namespace NorlaVio
         private void NewJob()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateEquipment)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BaseJob gj = new BaseJob();
                 switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
@@ -703,7 +703,7 @@ namespace NorlaVio
         private void NewSchedules()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateProject)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 // The scheduler opens as a free window, not an MDI child, under the CreateProject
                 // permission.
@@ -837,7 +837,7 @@ namespace NorlaVio
         {
             // Adding a document needs CreateDocument or a level above 3.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.CreateDocument)
-                                    || GlobalVars.gintSecurityLevel > 3)
+                                    || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 CRUDDoc cd = new CRUDDoc(0);
                 cd.MdiParent = this;

@@ -46,7 +46,7 @@ namespace NorlaVio
 
 			// This is the fallback gate: security level 4 and above opens the form even without
 			// the named permission.
-			if (GlobalVars.gintSecurityLevel > 3)
+			if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 			{
 				//Yes the user is authorised by security level
 				UserInterface.Preferences frm = new UserInterface.Preferences();
@@ -347,7 +347,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -374,7 +374,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -401,7 +401,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -442,7 +442,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -593,7 +593,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -624,7 +624,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -668,7 +668,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -707,7 +707,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -747,7 +747,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -786,7 +786,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -811,7 +811,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -842,7 +842,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					//Yes the user is authorised
 					//Call upon the user interface method
@@ -878,7 +878,7 @@ namespace NorlaVio
 			}
 			else
 			{
-				if (GlobalVars.gintSecurityLevel > 3)
+				if (GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
 				{
 					using (UserInterface.rptEmployeeHours rpt = new UserInterface.rptEmployeeHours())
 					{

@@ -31,7 +31,7 @@ namespace NorlaVio
             // even when the permission string lacks the flag. A level of 3 or less depends
             // entirely on the permission.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.EQUIPMENT_ENQUIRY) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseDocManagements oFrm = new BrowseDocManagements();
                 oFrm.MdiParent = this;
@@ -53,7 +53,7 @@ namespace NorlaVio
         private void mnuBrowsePreStarts_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.TIMESHEET_RECONCILIATION) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowsePreStarts oFrm = new BrowsePreStarts();
                 oFrm.MdiParent = this;
@@ -68,7 +68,7 @@ namespace NorlaVio
         private void mnuAddPreStart_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.TIMESHEET_CREATION) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 CRUDPreStart oFrm = new CRUDPreStart(0);
                 oFrm.MdiParent = this;
@@ -108,7 +108,7 @@ namespace NorlaVio
         private void mnuBrowseTimesheets_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.TIMESHEET_RECONCILIATION) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseTimesheets oFrm = new BrowseTimesheets();
                 oFrm.MdiParent = this;
@@ -123,7 +123,7 @@ namespace NorlaVio
         private void mnuBrowseTimesheetActivities_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.TIMESHEET_RECONCILIATION) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseTimeSheetActivitys oFrm = new BrowseTimeSheetActivitys();
                 oFrm.MdiParent = this;
@@ -138,7 +138,7 @@ namespace NorlaVio
         private void mnuAddTimesheet_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.TIMESHEET_CREATION) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 // The timesheet layout is chosen from a stored preference. Convert.ToInt32 throws
                 // if the stored text is not a whole number, so a malformed preference stops the
@@ -243,7 +243,7 @@ namespace NorlaVio
         private void BrowsePO()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.PURCHASE_ORDER_REVIEW) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowsePurchaseOrders oFrm = new BrowsePurchaseOrders();
                 oFrm.MdiParent = this;
@@ -262,7 +262,7 @@ namespace NorlaVio
         private void NewPO()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.PURCHASE_ORDER_ENTRY)
-                || GlobalVars.gintSecurityLevel > 3)
+                || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 CRUDPurchaseOrder oFrm = new CRUDPurchaseOrder(0);
                 oFrm.MdiParent = this;
@@ -302,7 +302,7 @@ namespace NorlaVio
         private void mnuSupplierInvoices_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.PURCHASE_ORDER_REVIEW) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseSupplierInvoices oFrm = new BrowseSupplierInvoices();
                 oFrm.MdiParent = this;
@@ -317,7 +317,7 @@ namespace NorlaVio
         private void ViewSuppliers()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.PURCHASE_ORDER_REVIEW) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseSuppliers oFrm = new BrowseSuppliers();
                 oFrm.MdiParent = this;
@@ -337,7 +337,7 @@ namespace NorlaVio
         private void mnuStockTypes_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 // This form is not attached to the MDI parent, so it floats outside the main
                 // window, while supplier types opens inside it.
@@ -357,7 +357,7 @@ namespace NorlaVio
         private void BrowseStock()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.PURCHASE_ORDER_REVIEW) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseStockItems oFrm = new BrowseStockItems();
                 oFrm.MdiParent = this;
@@ -375,7 +375,7 @@ namespace NorlaVio
         private void NewStock()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.PURCHASE_ORDER_ENTRY)
-                || GlobalVars.gintSecurityLevel > 3)
+                || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 CRUDStockItem oFrm = new CRUDStockItem(0);
                 oFrm.MdiParent = this;
@@ -390,7 +390,7 @@ namespace NorlaVio
         private void mnuSupplierTypes_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseSupplierTypes oFrm = new BrowseSupplierTypes();
                 oFrm.MdiParent = this;
@@ -467,7 +467,7 @@ namespace NorlaVio
         private void BrowseEmployees()
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.EMPLOYEE_REVIEW) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseEmployees oFrm = new BrowseEmployees();
                 oFrm.MdiParent = this;
@@ -501,7 +501,7 @@ namespace NorlaVio
         private void btnRoles_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseRole oFrm = new BrowseRole();
                 oFrm.MdiParent = this;
@@ -517,7 +517,7 @@ namespace NorlaVio
         {
             // Licences and training are both gated by EMPLOYEE_TRAINING.
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.EMPLOYEE_TRAINING) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 // The "E" argument limits the certification list to employee licences. The
                 // existing comment notes that "V" is used for vehicle licences.
@@ -534,7 +534,7 @@ namespace NorlaVio
         private void mnuBrowseTraining_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.EMPLOYEE_TRAINING) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseTrainings oFrm = new BrowseTrainings();
                 oFrm.MdiParent = this;
@@ -549,7 +549,7 @@ namespace NorlaVio
         private void mnuEmployeeChargeRates_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseEmployeeChargeRates oFrm = new BrowseEmployeeChargeRates();
                 oFrm.Show();
@@ -577,7 +577,7 @@ namespace NorlaVio
         private void mnuCustomerTypes_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseCustomerTypes oFrm = new BrowseCustomerTypes();
                 oFrm.MdiParent = this;
@@ -592,7 +592,7 @@ namespace NorlaVio
         private void mnuMarketTypes_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseMarketTypes oFrm = new BrowseMarketTypes();
                 oFrm.MdiParent = this;
@@ -607,7 +607,7 @@ namespace NorlaVio
         private void mnuSatisfactions_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseSatisfactions oFrm = new BrowseSatisfactions();
                 oFrm.MdiParent = this;
@@ -631,7 +631,7 @@ namespace NorlaVio
         private void mnuDocCategories_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseDocCategorys oFrm = new BrowseDocCategorys();
                 oFrm.Show();
@@ -645,7 +645,7 @@ namespace NorlaVio
         private void mnuDocTypes_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseDocTypes oFrm = new BrowseDocTypes();
                 oFrm.Show();
@@ -659,7 +659,7 @@ namespace NorlaVio
         private void mnuDocGroups_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseDocGroups oFrm = new BrowseDocGroups();
                 oFrm.Show();
@@ -673,7 +673,7 @@ namespace NorlaVio
         private void mnuEquipCategories_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseEquipmentCategorys oFrm = new BrowseEquipmentCategorys();
                 oFrm.MdiParent = this;
@@ -688,7 +688,7 @@ namespace NorlaVio
         private void mnuEquipTypes_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseEquipmentTypes oFrm = new BrowseEquipmentTypes();
                 oFrm.MdiParent = this;
@@ -703,7 +703,7 @@ namespace NorlaVio
         private void mnuTemplates_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseEquipmentServiceTemplates oFrm = new BrowseEquipmentServiceTemplates();
                 oFrm.Show();
@@ -728,7 +728,7 @@ namespace NorlaVio
         private void mnuJobTypes_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseJobTypes oFrm = new BrowseJobTypes();
                 oFrm.MdiParent = this;
@@ -743,7 +743,7 @@ namespace NorlaVio
         private void mnuJobCategories_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.DATABASE_MAINTENANCE) ||
-                GlobalVars.gintSecurityLevel > 3)
+                GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 BrowseJobCategorys oFrm = new BrowseJobCategorys();
                 oFrm.MdiParent = this;

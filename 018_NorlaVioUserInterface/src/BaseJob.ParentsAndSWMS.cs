@@ -19,7 +19,7 @@ namespace NorlaVio.UserInterface
         {
             // Deletion is allowed if the effective permissions grant AllowDelete, or if the
             // security level is above 3 (4 and up); either one is enough.
-            if (NorlaVio.BusinessLogicLayer.Employees.Authorise(NorlaVio.BusinessLogicLayer.GlobalVars.gcEffectivePermissions, Constants.Permissions.AllowDelete) || GlobalVars.gintSecurityLevel > 3)
+            if (NorlaVio.BusinessLogicLayer.Employees.Authorise(NorlaVio.BusinessLogicLayer.GlobalVars.gcEffectivePermissions, Constants.Permissions.AllowDelete) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 // Button2 makes "No" the default, so pressing Enter does not delete the photo.
                 if (DevExpress.XtraEditors.XtraMessageBox.Show("Are you sure you wish to Delete the selected photo?", "Delete photo", MessageBoxButtons.YesNo, MessageBoxIcon.Question,MessageBoxDefaultButton.Button2) == System.Windows.Forms.DialogResult.Yes) 

@@ -713,7 +713,7 @@ namespace NorlaVio.UserInterface {
 		}
 
 		private void btnEmployee_Click(object sender, EventArgs e) {
-			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEmployees) || GlobalVars.gintSecurityLevel > 3) {
+			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEmployees) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser) {
 				using (CRUDEmployee cb = new CRUDEmployee(System.Convert.ToInt32(xcbEmployees.EditValue))) {
 					cb.ShowDialog();
 				}
@@ -723,7 +723,7 @@ namespace NorlaVio.UserInterface {
 		}
 
 		private void btnEquip_Click(object sender, EventArgs e) {
-			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > 3) {
+			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser) {
 				using (CRUDEquipment cn = new CRUDEquipment(System.Convert.ToInt32(xcbEquipment.EditValue))) {
 					cn.ShowDialog();
 				}
@@ -734,7 +734,7 @@ namespace NorlaVio.UserInterface {
 
 		private void btnJob_Click(object sender, EventArgs e) {
 			// Jobs, projects and materials are gated on the equipment permission.
-			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > 3) {
+			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser) {
 				BaseJob baseJob = new BaseJob();
 				int sID = System.Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.JobForm));
 				switch (sID) {
@@ -761,7 +761,7 @@ namespace NorlaVio.UserInterface {
 		}
 
 		private void btnProject_Click(object sender, EventArgs e) {
-			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > 3) {// AccessProjects is not role-able
+			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser) {// AccessProjects is not role-able
 				using (CRUDProject cn = new CRUDProject(System.Convert.ToInt32(xcbProjects.EditValue))) {
 					cn.ShowDialog();
 				}
@@ -771,7 +771,7 @@ namespace NorlaVio.UserInterface {
 		}
 
 		private void btnMaterials_Click(object sender, EventArgs e) {
-			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > 3) {// AccessStock is not role-able
+			if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Permissions.AccessEquipment) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser) {// AccessStock is not role-able
 				using (CRUDStockItem cn = new CRUDStockItem(System.Convert.ToInt32(xcbMaterial.EditValue))) {
 					cn.ShowDialog();
 				}

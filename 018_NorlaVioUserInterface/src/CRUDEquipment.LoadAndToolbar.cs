@@ -187,7 +187,7 @@ namespace NorlaVio.UserInterface
         {
             // Deleting needs the delete permission or a security level above 3. The checks below
             // refuse the delete if any job, inspection or project still refers to this asset.
-            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.DeleteAssets) || GlobalVars.gintSecurityLevel > 3)
+            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.DeleteAssets) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 if (XtraMessageBox.Show("Are you sure you want to delete this asset?", "Are you sure", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) == DialogResult.Yes)
                 {   
@@ -277,7 +277,7 @@ namespace NorlaVio.UserInterface
 
         private void btnClone_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.EditAssets) || GlobalVars.gintSecurityLevel > 3)
+            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.EditAssets) || GlobalVars.gintSecurityLevel > (byte)Constants.SecurityLevels.StandardUser)
             {
                 if (XtraMessageBox.Show("Are you sure you want to Clone this Asset (including Services)?", "Cloning", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) == DialogResult.Yes)
                 {
