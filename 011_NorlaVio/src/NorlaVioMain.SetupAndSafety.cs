@@ -563,7 +563,7 @@ namespace NorlaVio
         private void muPermissions_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
             // Permission editing uses the same gate as the Preferences form.
-            if (!Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.ManageSetup) && GlobalVars.gintSecurityLevel <= 3)
+            if (!Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.ManageSetup) && GlobalVars.gintSecurityLevel <= (byte)Constants.SecurityLevels.StandardUser)
             {
                 MessageBox.Show("You do not have permission to use this module", "Small problem");
                 return;
@@ -910,7 +910,7 @@ namespace NorlaVio
         /// </summary>
         private void btnCertifications_ItemClick_1(object sender, DevExpress.XtraBars.ItemClickEventArgs e)
         {
-            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.ViewSafety) == false && GlobalVars.gintSecurityLevel <= 3)
+            if (Employees.Authorise(GlobalVars.gcEffectivePermissions, Constants.Permissions.ViewSafety) == false && GlobalVars.gintSecurityLevel <= (byte)Constants.SecurityLevels.StandardUser)
             {
                 MessageBox.Show("You do not have authority to access this information", "Small Problem");
                 return;
