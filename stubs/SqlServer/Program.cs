@@ -57,7 +57,7 @@ namespace SqlServerStandIn
 		{
 			for (var dir = new DirectoryInfo(AppContext.BaseDirectory); dir != null; dir = dir.Parent)
 			{
-				string path = Path.Combine(dir.FullName, "014_NorlaVioDataAccessLayer", "src", "Schema", "NorlaVio.sql");
+				string path = Path.Combine(dir.FullName, "NorlaVio.DataAccessLayer", "src", "Schema", "NorlaVio.sql");
 				if (File.Exists(path)) return path;
 			}
 			throw new FileNotFoundException("schema script NorlaVio.sql not found; give --schema");

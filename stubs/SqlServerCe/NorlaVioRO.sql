@@ -1,5 +1,5 @@
--- Stand-in for the SQL Server Compact tablet database (NorlaVioRO.sdf) of UpdateTablets (010): one table per INSERT in 010 src/Program.cs, with the
--- columns it names. Types follow the server schema (014 src/Schema/NorlaVio.sql) where the column is there too.
+-- Stand-in for the SQL Server Compact tablet database (NorlaVioRO.sdf) of UpdateTablets (010): one table per INSERT in UpdateTablets/src/Program.cs, with the
+-- columns it names. Types follow the server schema (NorlaVio.DataAccessLayer/src/Schema/NorlaVio.sql) where the column is there too.
 
 CREATE TABLE [Crews] (
 	[ID] int NOT NULL PRIMARY KEY,
