@@ -295,13 +295,5 @@ namespace NorlaVio.DataAccessLayer
 			return returnJobCauses;
 		}
 		#endregion
-
-		private static string CheckOperator(string operatorType)
-		{
-			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
-			if (System.Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
-				return op;
-			throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
-		}
 	}
 }

@@ -401,13 +401,5 @@ namespace NorlaVio.DataAccessLayer
             }
             return results;
         }
-
-        private static string CheckOperator(string operatorType)
-        {
-            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
-            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
-                return op;
-            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
-        }
     }
 }

@@ -380,13 +380,5 @@ namespace NorlaVio.DataAccessLayer
 
 		#endregion
 
-		private static string CheckOperator(string operatorType)
-		{
-			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
-			if (System.Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
-				return op;
-			throw new System.ArgumentException("Unsupported comparison operator.", "operatorType");
-		}
-
 	} // ProjectTypes
 } // NorlaVio.DataAccessLayer

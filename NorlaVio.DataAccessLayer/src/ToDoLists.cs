@@ -394,13 +394,5 @@ namespace NorlaVio.DataAccessLayer
                 }
                 return items;
             }
-
-        private static string CheckOperator(string operatorType)
-        {
-            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
-            if (Array.IndexOf(new string[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) >= 0)
-                return op;
-            throw new ArgumentException("Unsupported comparison operator.", "operatorType");
-        }
         }
     }
