@@ -159,5 +159,17 @@ namespace Arrow.DataAccessLayer
                 return null;
             }
         }
+
+        /// <summary>
+        /// Returns the operator if it is a known SQL comparison; throws otherwise. The SelectBy
+        /// methods put the operator into the SQL text, so only these reach it.
+        /// </summary>
+        public static string CheckOperator(string operatorType)
+        {
+            string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
+            if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
+                throw new ArgumentException("Unsupported comparison operator.", "operatorType");
+            return op;
+        }
     }
 }

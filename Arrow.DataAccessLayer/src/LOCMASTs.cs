@@ -473,14 +473,5 @@ namespace Arrow.DataAccessLayer
 			return rLOCMASTs;
 		}
 		#endregion
-
-		/// <summary>Returns the operator if it is a known SQL comparison; throws otherwise.</summary>
-		private static string CheckOperator(string operatorType)
-		{
-			string op = (operatorType ?? string.Empty).Trim().ToUpperInvariant();
-			if (Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=", "!<", "!>", "LIKE", "NOT LIKE" }, op) < 0)
-				throw new ArgumentException("Unsupported comparison operator.", "operatorType");
-			return op;
-		}
 	}
 }
