@@ -175,7 +175,7 @@ namespace NorlaVio.BusinessLogicLayer
         /// <returns></returns>
         public static bool Authorise(NorlaVio.BusinessEntities.Employee user, NorlaVio.BusinessEntities.Constants.Permissions requiredPermission)
         {
-            return Authorise(Roles.FindByID(user.RoleID) == null ? user.Permissions : FindEffectivePermissions(user), requiredPermission);
+            return Authorise(FindEffectivePermissions(user), requiredPermission);
         }
 
         /// <summary>
@@ -201,7 +201,8 @@ namespace NorlaVio.BusinessLogicLayer
         {
             NorlaVio.BusinessEntities.Role role = Roles.FindByID(user.RoleID);
             
-            return (user.Permissions | role.Permissions);
+            // A user with no role (RoleID not found) has only his own permissions.
+            return role == null ? user.Permissions : (user.Permissions | role.Permissions);
         }
 
         public static int GetIDByEmpCode(string empCode)

@@ -92,8 +92,7 @@ namespace NorlaVio.UserInterface
             GlobalVars.gstrUser = employee.AKA;
             GlobalVars.gstrUserCode = employee.EmpCode;
             GlobalVars.gintSecurityLevel = employee.SecurityLevel;
-            // A user with no role (RoleID not found) has only his own permissions.
-            GlobalVars.gcEffectivePermissions = Roles.FindByID(employee.RoleID) == null ? employee.Permissions : Employees.FindEffectivePermissions(employee);
+            GlobalVars.gcEffectivePermissions = Employees.FindEffectivePermissions(employee);
             GlobalVars.gstrTradingAs = Convert.ToString(NorlaVio_Prefs.GetField(BusinessEntities.Constants.NorlaVio_PrefFields.TradingAs));
             this.DialogResult = DialogResult.OK;
         }
