@@ -9,6 +9,8 @@ Module CameraMod
     ''' </summary>
     Private m_Camera As Camera
 
+    Private m_Previewing As Boolean
+
     Private OP As New CameraOptions
 
     Public Sub StartCameraPreview(ByVal index As Integer, ByVal AutoCaptureTime As Integer, ByVal Timeout As Integer)
@@ -32,6 +34,7 @@ Module CameraMod
             ' The preview renders into CameraBox through its window handle, so the box must be
             ' placed and parented first.
             m_Camera.StartPreview(frmxml.CameraBox.Handle)
+            m_Previewing = True
         Catch ex As System.Exception
 
             frmxml.CameraBox.Visible = False
@@ -49,6 +52,7 @@ Module CameraMod
 
             ' When no camera exists this call throws, and the catch only hides the box.
             m_Camera.StopPreview()
+            m_Previewing = False
         Catch ex As System.Exception
 
             frmxml.CameraBox.Visible = False
@@ -66,10 +70,11 @@ Module CameraMod
 
         Try
             ' Capturing without a running preview starts one first.
-            If m_Camera Is Nothing Then
-                m_Camera = New Camera
+            If m_Camera Is Nothing OrElse Not m_Previewing Then
+                If m_Camera Is Nothing Then m_Camera = New Camera
                 System.Windows.Forms.Application.DoEvents()
                 m_Camera.StartPreview(frmxml.CameraBox.Handle)
+                m_Previewing = True
                 System.Windows.Forms.Application.DoEvents()
             End If
 
