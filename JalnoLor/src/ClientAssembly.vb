@@ -1030,6 +1030,7 @@ Public Class ClientAssembly
         Dim myIcon As Icon
         myIcon = New Icon(IconFilename)
         MDIForm.LargeIcons.Images.Add(myIcon)
+        myIcon.Dispose()
 
         ' The icon was just added, so it is the last image.
         tmpButton.ImageIndex = MDIForm.LargeIcons.Images.Count - 1
@@ -1346,8 +1347,9 @@ Public Class ClientAssembly
 ' the main window is still closed below.
 Again:
             For i As Integer = 0 To UBound(MDIForm.MdiChildren)
-                MDIForm.MdiChildren(i).Close()
-                MDIForm.MdiChildren(i).Dispose()
+                Dim child As Form = MDIForm.MdiChildren(i)
+                child.Close()
+                child.Dispose()
                 GoTo Again
             Next
 
