@@ -27,6 +27,7 @@ Partial Module ModGlobals
             If (response.StatusCode = System.Net.HttpStatusCode.OK) Then
                 GotInternet = True
             End If
+            response.Close()
         Catch SendTo_Ex As System.Net.WebException
             GotInternet = False
 
