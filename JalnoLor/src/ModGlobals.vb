@@ -48,6 +48,7 @@ Partial Module ModGlobals
 
     Private Declare Function CreateDC Lib "Gdi32.dll" (ByVal lpszDriver As String, ByVal lpszDeviceName As String, ByVal lpszOutput As String, ByVal DEVMODE As IntPtr) As IntPtr
     Private Declare Function GetDeviceCaps Lib "Gdi32.dll" (ByVal hDC As IntPtr, ByVal nIndex As Integer) As Integer
+    Private Declare Function DeleteDC Lib "Gdi32.dll" (ByVal hDC As IntPtr) As Boolean
     Private Declare Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As IntPtr) As Integer
     Private Declare Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
 
@@ -115,7 +116,7 @@ Partial Module ModGlobals
                 MsgBox(rv.ToString, MsgBoxStyle.Critical, "SendMessage return")
             Else
                 'start the emulator program and make it visible
-                Process.Start("C:\Program Files\Panasonic\BCR2D_Emu\BCR2D_Emu.exe/On")
+                Process.Start("C:\Program Files\Panasonic\BCR2D_Emu\BCR2D_Emu.exe", "/On")
                 'wait 1 second for the window to appear
                 Dim dEnd As Date = DateAdd(DateInterval.Second, 1, Now)
                 While dEnd > Now
@@ -269,9 +270,15 @@ Partial Module ModGlobals
     Function LoadImage(ByVal sFileName As String) As Image
         'load image from a file without locking the file
         Try
+            Dim ms As MemoryStream
             Dim fs As New FileStream(sFileName, FileMode.Open, FileAccess.Read)
-            LoadImage = Image.FromStream(fs)
-            fs.Close()
+            Try
+                Dim br As New BinaryReader(fs)
+                ms = New MemoryStream(br.ReadBytes(CInt(fs.Length)))
+            Finally
+                fs.Close()
+            End Try
+            LoadImage = Image.FromStream(ms)
         Catch ex As Exception
 
         End Try
@@ -290,7 +297,11 @@ Partial Module ModGlobals
     ''' </summary>
     Public Function DPI(ByVal logPixelOrientation As Integer)
         Dim dc As IntPtr = CreateDC("DISPLAY", Nothing, Nothing, IntPtr.Zero)
-        Return GetDeviceCaps(dc, logPixelOrientation)
+        Try
+            Return GetDeviceCaps(dc, logPixelOrientation)
+        Finally
+            DeleteDC(dc)
+        End Try
     End Function
 
 End Module
