@@ -264,6 +264,8 @@ Partial Module ModStructures
                 frmxml.PageID = PageID
                 sXML = ""
                 frmxml.Text = DT.Rows(0).Item(1) & ""
+            Else
+                Exit Function
             End If
             'get a page ID
             If PageID > 0 Then
@@ -313,6 +315,7 @@ Partial Module ModStructures
     End Function
     Public Function OpenBinderPage(ByVal PageID As String, ByVal PageTypeID As String, ByVal FolderID As String, ByVal BinderID As String) As String
         Try
+            OpenBinderPage = PageID
             ABC.MDIForm.Panel5.Visible = False
             ABC.MDIForm.SplitterShapes.Visible = False
             ABC.MDIForm.tbDrawing.Visible = False
@@ -388,6 +391,7 @@ Partial Module ModStructures
             frmxml.PrefillData()
             frmxml.Show()
         Catch ex As Exception
+            Throw
         End Try
         OpenBinderPage = PageID
     End Function
@@ -559,9 +563,10 @@ Partial Module ModStructures
                 End If
                 If iTabIndex = 0 Then
                     iTabIndex = frmxml.aFillText(I).iTabIndex
+                    frmxml.LastMultiline(iIndex) = I
                 End If
-                ' LastMultiline is written only when a field's tab index is higher than the
-                ' highest seen so far. The first field only seeds the comparison.
+                ' LastMultiline is written when the first field seeds the comparison, and again
+                ' whenever a field's tab index is higher than the highest seen so far.
                 If iTabIndex < frmxml.aFillText(I).iTabIndex Then
                     iTabIndex = frmxml.aFillText(I).iTabIndex
                     frmxml.LastMultiline(iIndex) = I
