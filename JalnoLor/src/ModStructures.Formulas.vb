@@ -168,7 +168,7 @@ Partial Module ModStructures
             FolderIDVal = FolderID & FolderIDR1 & FolderIDL1 & FolderIDR2 & FolderIDL2 & FolderIDR3 & FolderIDL3 & FolderIDR4 & FolderIDL4
             Try
                 FolderIDInterval = Data.Rows(0)("FolderTimeInterval") & ""
-                If Len(FolderIDInterval) > 0 Then
+                If Len(FolderIDInterval) > 0 And FolderIDTimePosition > 0 Then
                     sql = "Update FolderAutoNumber Set FolderTimeCounter = " & FolderIDTimeCounter & ", FolderTimeToIncrement = '" & FolderIDTimeToIncrement & "'  where FolderAutoNumberID = " & AutoNumberID
                     DBLink.UpdateData(sql, False)
                 End If
@@ -438,7 +438,7 @@ Partial Module ModStructures
                 Next
                 If iMaxValue > (Len(sValue) * 8) Then
                     sCode = sCodeHolder
-                    sTextLetter = sTextHolder
+                    sText = sTextHolder
                     FindMatch = True
                 End If
             End With
@@ -450,11 +450,12 @@ Partial Module ModStructures
         sSQL = Replace(sSQL, "@PageID", frmxml.PageID)
         sSQL = Replace(sSQL, "@PKID", frmxml.PKID)
         sSQL = Replace(sSQL, "@UserID", cGlobVal.UserID)
-        While InStr(sSQL, "@")
+        Dim iStart As Integer = 1
+        While InStr(iStart, sSQL, "@") > 0
             Dim iBeg As Integer
             Dim iEnd As Integer
             Dim sNum As String
-            iBeg = InStr(sSQL, "@")
+            iBeg = InStr(iStart, sSQL, "@")
             iEnd = InStr(iBeg + 1, sSQL, "@")
             If iBeg > 0 And iEnd > 0 Then
                 sNum = Mid(sSQL, iBeg + 1, (iEnd - iBeg) - 1)
@@ -462,7 +463,7 @@ Partial Module ModStructures
                     Dim sString As String = frmxml.aFillText(sNum).sText
                     sSQL = Replace(sSQL, "@" & sNum & "@", Replace(sString, "'", "''"))
                 Else
-                    Exit While
+                    iStart = iBeg + 1
                 End If
             Else
                 Exit While
