@@ -48,7 +48,9 @@ Friend Class Registration
                         If oController.ServiceName = "MSSQLSERVER" Then
                             Do
                                 ' Stop the service.
-                                oController.[Stop]()
+                                If oController.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then
+                                    oController.[Stop]()
+                                End If
                                 iCnt = iCnt + 1
                                 System.Threading.Thread.Sleep(2000)
                                 ' Refresh the service state.
@@ -57,7 +59,7 @@ Friend Class Registration
                                     If oController.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
                                         Try
                                             Threading.Thread.Sleep(2000)
-                                            System.IO.File.Move("C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Data\JalnoLor.MDF", "C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Data\JalnoLor.MDFbackup" & Now.Second)
+                                            If System.IO.File.Exists("C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Data\JalnoLor.MDF") Then System.IO.File.Move("C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Data\JalnoLor.MDF", "C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Data\JalnoLor.MDFbackup" & Now.Second)
                                             System.IO.File.Move("C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Data\JalnoLor.LDF", "C:\Program Files\Microsoft SQL Server\MSSQL.1\MSSQL\Data\JalnoLor.LDFbackup" & Now.Second)
                                         Catch aEx As Exception
                                             If iCnt < 10 Then
@@ -104,6 +106,8 @@ ContinueDo:
 
                 Catch ex As Exception
                     MsgBox(ex.StackTrace & " - " & ex.Message, MsgBoxStyle.Information, "Database Service Error!")
+                Finally
+                    If oController IsNot Nothing Then oController.Dispose()
                 End Try
             End If
         End If
