@@ -42,7 +42,7 @@ Friend Class RichTextBoxEx
         Dim res As Integer
 
         cr.cpMin = 0
-        cr.cpMax = 10000
+        cr.cpMax = iLen
 
         ' On screen the area is moved by 5 and shrunk, for example w = 200 becomes 179, while
         ' printing uses the values as given.
@@ -83,6 +83,7 @@ Friend Class RichTextBoxEx
         res = SendMessage(Me.Handle, EM_FORMATRANGE, wParam, lParam)
         'destroys the structure in memory
         Runtime.InteropServices.Marshal.FreeCoTaskMem(lParam)
+        SendMessage(Me.Handle, EM_FORMATRANGE, 0, System.IntPtr.Zero)
         ' The handle from GetHdc must be released before g is used again, so this comes after the
         ' message returns.
         g.ReleaseHdc(hdc)
@@ -102,7 +103,7 @@ Friend Class RichTextBoxEx
         Dim res As Integer
 
         cr.cpMin = 0
-        cr.cpMax = 10000
+        cr.cpMax = iLen
 
         If bPrinting = False Then
             y = y + 5
@@ -139,6 +140,7 @@ Friend Class RichTextBoxEx
         res = SendMessage(Me.Handle, EM_FORMATRANGE, wParam, lParam)
         'destroys the structure in memory
         Runtime.InteropServices.Marshal.FreeCoTaskMem(lParam)
+        SendMessage(Me.Handle, EM_FORMATRANGE, 0, System.IntPtr.Zero)
         g.ReleaseHdc(hdc)
 
         Return res
@@ -159,18 +161,19 @@ Friend Class RichTextBoxEx
     Public Function AppendRTF(ByVal RTFString As String) As String
         ' Returns the content of RTFString followed by this control's content, and leaves the
         ' control itself unchanged.
-        Dim tmp As New RichTextBox
-        Dim tmplen As Integer
+        Using tmp As New RichTextBox
+            Dim tmplen As Integer
 
-        tmp.Rtf = RTFString
-        tmplen = Len(tmp.Text)
-        tmp.AppendText("A") 'we add a char to make sure that the line spacing information
-        'doesn't get deleted
-        tmp.Select(tmplen, 1)
-        ' The placeholder sits at index tmplen, so replacing it puts this control's content after
-        ' all of RTFString's text.
-        tmp.SelectedRtf = Rtf 'we erase the extra character
-        Return tmp.Rtf
+            tmp.Rtf = RTFString
+            tmplen = Len(tmp.Text)
+            tmp.AppendText("A") 'we add a char to make sure that the line spacing information
+            'doesn't get deleted
+            tmp.Select(tmplen, 1)
+            ' The placeholder sits at index tmplen, so replacing it puts this control's content after
+            ' all of RTFString's text.
+            tmp.SelectedRtf = Rtf 'we erase the extra character
+            Return tmp.Rtf
+        End Using
 
     End Function
 
@@ -178,15 +181,16 @@ Friend Class RichTextBoxEx
     Public Function PrependRTF(ByVal RTFString As String) As String
         ' Returns this control's content followed by the content of RTFString, and leaves the
         ' control itself unchanged.
-        Dim tmp As New RichTextBox
-        Dim tmplen As Integer
+        Using tmp As New RichTextBox
+            Dim tmplen As Integer
 
-        tmp.Rtf = RTFString
-        tmplen = Len(tmp.Text)
+            tmp.Rtf = RTFString
+            tmplen = Len(tmp.Text)
 
-        tmp.Select(0, 0)
-        tmp.SelectedRtf = Rtf
-        Return tmp.Rtf
+            tmp.Select(0, 0)
+            tmp.SelectedRtf = Rtf
+            Return tmp.Rtf
+        End Using
 
     End Function
 
