@@ -104,7 +104,9 @@ Partial Public Class SDKMainForm
 
         Try
             mnuEnglishUS.Checked = False
-            mnuEnglishUS.Checked = False
+            mnuGerman.Checked = False
+            mnuDutch.Checked = False
+            mnuPortugues.Checked = False
             mnuFrench.Checked = False
             mnuJapanese.Checked = False
             mnuKorean.Checked = False
@@ -171,7 +173,7 @@ Partial Public Class SDKMainForm
             ' This inner Try lets an error while scanning recognizers still reach the fallback
             ' below.
             Try
-                For i = 0 To myrecognizers.Count - 2
+                For i = 0 To myrecognizers.Count - 1
                     Language = myrecognizers(i).Name
                     ' Recognizers are matched by their exact display name, and Option Compare Text
                     ' makes the match case-insensitive. A name not listed here changes no menu
