@@ -513,6 +513,7 @@ Partial Class SDKMainForm
 
                             MsgBox("New Update found! " & FI, MsgBoxStyle.Information, "New update!")
                             ' hold file in variables
+                            FI = ExePath & "\" & FI
                             Dim PXD As New XmlDocument
                             aX = Split(FI, "\")
                             Array.Reverse(aX)
@@ -626,6 +627,7 @@ Partial Class SDKMainForm
             FI = Dir(ExePath & "\" & "*" & ".ActSQL")
             If Len(FI) > 0 Then
                 ' hold file in variables
+                FI = ExePath & "\" & FI
                 aX = Split(FI, "\")
                 Array.Reverse(aX)
                 Dim objReader As New System.IO.StreamReader(FI)
@@ -634,11 +636,13 @@ Partial Class SDKMainForm
                 Try
                     Do
                         LX = objReader.ReadLine
-                        SQL = SQL & LX
-                    Loop Until Len(LX) = 0
+                        SQL = SQL & LX & " "
+                    Loop Until LX Is Nothing
                 Catch ex As Exception
                     LX = ""
                 End Try
+                objReader.ReadToEnd()
+                objReader.Close()
                 aX = Split(SQL, ";")
                 For I = 0 To UBound(aX)
                     aX(I) = Trim(aX(I))
@@ -668,8 +672,6 @@ Partial Class SDKMainForm
                     End If
                 Next I
                 MsgBox("Database Updates completed!", MsgBoxStyle.Information, "Database updated!")
-                objReader.ReadToEnd()
-                objReader.Close()
 
                 Try
                     System.IO.File.Delete(FI)
