@@ -108,25 +108,25 @@ Partial Public Class SDKMainForm
                 Try
                     PopulatePageTree()
                 Catch ex As Exception
-
+                    MsgBox(ex.StackTrace & " - " & ex.Message, MsgBoxStyle.Information, "Error Populating Page Tree")
                 End Try
 
                 Try
                     PopulateCaseTree()
                 Catch ex As Exception
-
+                    MsgBox(ex.StackTrace & " - " & ex.Message, MsgBoxStyle.Information, "Error Populating Case Tree")
                 End Try
 
                 Try
                     PopulateFavoriteTree()
                 Catch ex As Exception
-
+                    MsgBox(ex.StackTrace & " - " & ex.Message, MsgBoxStyle.Information, "Error Populating Favorite Tree")
                 End Try
 
                 Try
                     PopulateFavoriteTreeSearches()
                 Catch ex As Exception
-
+                    MsgBox(ex.StackTrace & " - " & ex.Message, MsgBoxStyle.Information, "Error Populating Favorite Searches")
                 End Try
 
 
@@ -269,7 +269,7 @@ Partial Public Class SDKMainForm
         For i = 0 To y
 
             Dir = New DirectoryInfo(NodeArray(i))
-            If Dir.Attributes = FileAttributes.Directory Then
+            If (Dir.Attributes And (FileAttributes.Hidden Or FileAttributes.System)) = 0 Then
 
                 PathArray = Split(NodeArray(i), "\")
                 sNodeText = PathArray(UBound(PathArray))
