@@ -33,11 +33,11 @@ Partial Public Class SDKMainForm
             If rbNumber.Checked = True Then DataType = "int NULL"
             If rbFK.Checked = True Then DataType = "float(53) NULL"
             If rbString.Checked = True Then
-                ' A non-numeric length falls back to varchar(50).
+                ' A non-numeric or non-positive length falls back to varchar(50).
                 If Not IsNumeric(txtColLength.Text) Then
                     txtColLength.Text = "50"
                 ElseIf CInt(txtColLength.Text) < 1 Then
-                    txtColLength.Text = CStr(CInt(txtColLength.Text))
+                    txtColLength.Text = "50"
                 End If
                 DataType = "varchar (" & txtColLength.Text & ") NULL"
             End If
@@ -126,6 +126,9 @@ Partial Public Class SDKMainForm
             Catch
                 BinderName = ""
             End Try
+        Else
+            MsgBox("Cannot send, binder not found!", MsgBoxStyle.Critical)
+            GoTo cantsend
         End If
 
         SQLLine = "Select CurrentStatus,NextStatus,ValidationLevelRequired, ApprovalMessage from BinderApprovalSteps where BinderTypeID = " & TypeID & " And CurrentStatus = " & BinderStatus & " and Active = 1 "
@@ -220,6 +223,7 @@ cantreturn:
     End Function
 
     Public Sub CopyPictures(ByVal OldDir As String, ByVal NewDir As String)
+        Dim PicCount As Integer
         Try
             Dim myStr As String
             Dim filearr() As String
@@ -227,7 +231,6 @@ cantreturn:
             Dim i As Integer
             Dim Pos As Integer
             Dim ExcludeDirs As Integer
-            Dim PicCount As Integer
             Dim NewFileName As String
             Dim Extension As String
             Dim myStr2 As String
@@ -264,6 +267,7 @@ cantreturn:
                     ' stripped down to the file name.
                     myStr = Replace(myStr, OldDir & "\", "")
                     Pos = InStr(myStr, ".")
+                    If Pos = 0 Then Pos = Len(myStr) + 1
                     Extension = Mid(myStr, Pos)
                     FileToCheck = Mid(myStr, 1, Pos - 1)
                     ' The match is plain text on the whole XML: the name before the first dot must
@@ -277,11 +281,11 @@ cantreturn:
                     End If
                 Next i
             Next ExcludeDirs
-            ' Any error ends the whole move silently; files already moved stay in NewDir and the
-            ' count is not shown.
+            ' Any error ends the whole move; files already moved stay in NewDir and the error and
+            ' count are shown.
             If PicCount > 0 Then MsgBox("Moved " & PicCount & " files from " & OldDir & " to " & NewDir, MsgBoxStyle.Information, "Move & Rename Picture Files")
         Catch ex As Exception
-
+            MsgBox(ex.Message & vbCrLf & "Moved " & PicCount & " files from " & OldDir & " to " & NewDir, MsgBoxStyle.Critical, "Move & Rename Picture Files")
         End Try
     End Sub
 
