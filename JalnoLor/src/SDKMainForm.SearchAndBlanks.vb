@@ -293,6 +293,7 @@ Partial Public Class SDKMainForm
                 Case 0
                     If Len(sWildcard) = 0 Then
                         sWildcard = "%"
+                        tvPages.Nodes.Remove(resultNode)
                         Continue Do
                     End If
                     If Not MYfrmxml Is Nothing Then
