@@ -115,6 +115,7 @@ Partial Public Class SDKMainForm
                                             ' below, so the field keeps its own image after the
                                             ' archive file is released.
                                             MYfrmxml.aImage(iCount).Image = myBitmap.Clone()
+                                            myBitmap.Dispose()
                                         Else
                                             MYfrmxml.aImage(iCount).Image = RotJtoPaint.Clone()
                                         End If
@@ -166,6 +167,7 @@ Partial Public Class SDKMainForm
                 ToolBar1.Buttons(7).Pushed = False
                 ToolBar1.Buttons(8).Pushed = False
                 ToolBar1.Buttons(17).Pushed = False
+                ToolBar1.Buttons(18).Pushed = False
             End If
             ' The mode is stored before the buttons are set, so the getter already returns the new
             ' mode.
@@ -313,6 +315,7 @@ Partial Public Class SDKMainForm
                 NodeVar.PK = FavoritesID
                 n.Text = s
                 n.ForeColor = Color.Blue
+                n.Tag = NodeVar
                 tvFavorites.Nodes.Add(n)
             End If
         End If
