@@ -102,6 +102,8 @@ Partial Public Class SDKMainForm
 
                                     gImg.DrawImage(b, 0, 0, MYfrmxml.Panel1.Width, MYfrmxml.Panel1.Height)
                                 End If
+                                gImg.Dispose()
+                                b.Dispose()
 
                                 MYfrmxml.Panel1.Image = bmpTemp
                                 MYfrmxml.Panel1.SizeMode = PictureBoxSizeMode.StretchImage
@@ -301,6 +303,9 @@ Partial Public Class SDKMainForm
                     sFileName = MYfrmxml.MyFileName
                 End If
                 If mnuInkDialogs.Checked Then
+                    If MyFileDialog Is Nothing Then
+                        MyFileDialog = New frmFileDialog
+                    End If
                     MyFileDialog.Filter = "Document|*.ActInk"
                     MyFileDialog.FilterIndex = 0
                     MyFileDialog.DefaultExt = "ActInk"
@@ -422,7 +427,7 @@ Partial Public Class SDKMainForm
                 ' are skipped and would otherwise keep the previous row's values.
                 For lRow As Integer = 0 To datTbl.Rows.Count - 1
                     For lCol As Integer = 0 To datTbl.Columns.Count - 1
-                        Dim sValue As String = datTbl.Rows(lRow).Item(lCol)
+                        Dim sValue As String = If(IsDBNull(datTbl.Rows(lRow).Item(lCol)), "", datTbl.Rows(lRow).Item(lCol))
                         If Len(sValue) > 0 Then
                             Dim sFieldName As String = datTbl.Columns(lCol).ColumnName
                             MYfrmxml.AddDataByAliasName(sValue, sFieldName)
@@ -538,6 +543,7 @@ Partial Public Class SDKMainForm
         ABC.MenuPreClick(sender.Text, bCancel)
 
         If bCancel Then Exit Sub
+        If MYfrmxml Is Nothing Then Exit Sub
         Dim sFileName As String
         Try
             sFileName = MYfrmxml.MyFileName & ""
