@@ -37,6 +37,7 @@ Partial Public Class SDKMainForm
                 Do While tNode.GetNodeCount(False) > 0
                     tN = tNode.FirstNode
                     DeleteNode(tN)
+                    If tN.Parent Is tNode Then Exit Sub
                 Loop
 
                 sSQL = "Update Floor set Active = 0 where FloorID = " & tNode.Tag
@@ -53,6 +54,7 @@ Partial Public Class SDKMainForm
                 Do While tNode.GetNodeCount(False) > 0
                     tN = tNode.FirstNode
                     DeleteNode(tN)
+                    If tN.Parent Is tNode Then Exit Sub
                 Loop
                 ' A region's Tag holds a tPictureRegion rather than a plain ID, so the key
                 ' comes from oRegionID.
@@ -78,6 +80,7 @@ Partial Public Class SDKMainForm
                         tNode.Nodes.Remove(tN2)
                     Else
                         MsgBox("Error deleting " & tNode.Text, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Record not deleted")
+                        Exit Sub
                     End If
 
                 Loop
@@ -292,9 +295,9 @@ Partial Public Class SDKMainForm
 
 
 
-        ' Looks for the page-template group whose PK is 34. If none matches, the loop variable
-        ' keeps the last group visited, or the empty node created above when there are no
-        ' groups.
+        ' Looks for the page-template group whose PK is 34. If none matches, the first group is
+        ' used, or the empty node created above when there are no groups.
+        Dim bGroupFound As Boolean = False
         For Each ParentNodeToCreatePage In tvPages.Nodes(0).Nodes
             Dim OutputNode As New ModStructures.NodeInfo
 
@@ -304,12 +307,12 @@ Partial Public Class SDKMainForm
             OutputNode = Node
 
             If OutputNode.PK = 34 Then
-
+                bGroupFound = True
                 Exit For
             End If
         Next
 
-        If ParentNodeToCreatePage Is Nothing Then
+        If Not bGroupFound AndAlso tvPages.Nodes(0).Nodes.Count > 0 Then
             ParentNodeToCreatePage = tvPages.Nodes(0).Nodes(0)
         End If
 
