@@ -25,41 +25,44 @@ Partial Public Class SDKMainForm
         sSQL = "Select PicklistName, Code1,Code2,DisplayText from Picklist Order by picklistName,Sortorder asc"
 
 
-        zwriter.Formatting = Formatting.Indented
-        zwriter.WriteStartDocument()
-        zwriter.WriteStartElement("picklists")
-        zwriter.WriteAttributeString("version", "150")
-        datT = DBLink.GetDataTable(sSQL)
-        For ii = 0 To datT.Rows.Count - 1
-            ' Appending "" turns a DBNull column into an empty string before it is compared or
-            ' written.
-            sPick = datT.Rows(ii)(0) & ""
-            ' With Option Compare Text, names that differ only in case compare equal. "Colors" and
-            ' "colors" therefore go into one pick element.
-            If sPick <> oldPick Then
-                ' Before the first group there is no open pick element to close, so an end tag is
-                ' written only once a name has been seen.
-                If Len(oldPick) > 0 Then
-                    zwriter.WriteEndElement()
+        Try
+            zwriter.Formatting = Formatting.Indented
+            zwriter.WriteStartDocument()
+            zwriter.WriteStartElement("picklists")
+            zwriter.WriteAttributeString("version", "150")
+            datT = DBLink.GetDataTable(sSQL)
+            For ii = 0 To datT.Rows.Count - 1
+                ' Appending "" turns a DBNull column into an empty string before it is compared or
+                ' written.
+                sPick = datT.Rows(ii)(0) & ""
+                ' With Option Compare Text, names that differ only in case compare equal. "Colors" and
+                ' "colors" therefore go into one pick element.
+                If sPick <> oldPick Then
+                    ' Before the first group there is no open pick element to close, so an end tag is
+                    ' written only once a name has been seen.
+                    If Len(oldPick) > 0 Then
+                        zwriter.WriteEndElement()
+                    End If
+                    zwriter.WriteStartElement("pick")
+                    zwriter.WriteAttributeString("name", sPick)
+                    oldPick = sPick
                 End If
-                zwriter.WriteStartElement("pick")
-                zwriter.WriteAttributeString("name", sPick)
-                oldPick = sPick
-            End If
-            zwriter.WriteStartElement("r")
-            ' The column indexes 1 to 3 follow the SELECT order Code1, Code2, DisplayText, which
-            ' become the attributes c1, c2 and t.
-            zwriter.WriteAttributeString("c1", datT.Rows(ii)(1) & "")
-            zwriter.WriteAttributeString("c2", datT.Rows(ii)(2) & "")
-            zwriter.WriteAttributeString("t", datT.Rows(ii)(3) & "")
+                zwriter.WriteStartElement("r")
+                ' The column indexes 1 to 3 follow the SELECT order Code1, Code2, DisplayText, which
+                ' become the attributes c1, c2 and t.
+                zwriter.WriteAttributeString("c1", datT.Rows(ii)(1) & "")
+                zwriter.WriteAttributeString("c2", datT.Rows(ii)(2) & "")
+                zwriter.WriteAttributeString("t", datT.Rows(ii)(3) & "")
+                zwriter.WriteEndElement()
+            Next
+            ' After the loop, these two calls close the last pick element, if one was opened, and then picklists.
+            If Len(oldPick) > 0 Then zwriter.WriteEndElement()
             zwriter.WriteEndElement()
-        Next
-        ' After the loop, these two calls close the last pick element and then picklists.
-        zwriter.WriteEndElement()
-        zwriter.WriteEndElement()
-        zwriter.WriteEndDocument()
-        zwriter.Flush()
-        zwriter.Close()
+            zwriter.WriteEndDocument()
+            zwriter.Flush()
+        Finally
+            zwriter.Close()
+        End Try
     End Sub
 
     Private Sub mnuView_Click(sender As Object, e As EventArgs) Handles mnuView.Click
