@@ -8,7 +8,7 @@ Partial Public Class SDKMainForm
             ' Open child windows are closed first. Any failure while closing is ignored, so the
             ' folder change still goes ahead.
             If Me.HasChildren = True Then
-                For i As Integer = 0 To MdiChildren.Length - 1
+                For i As Integer = MdiChildren.Length - 1 To 0 Step -1
                     If MdiChildren(i).Visible = True Then
                         MdiChildren(i).Close()
                     End If
@@ -312,6 +312,7 @@ Partial Public Class SDKMainForm
                     End If
                 End If
                 tvNode.Text = sNewName
+                RetagChildNodes(tvNode, CStr(tvNode.Tag), sNewPath)
                 tvNode.Tag = sNewPath
             End If
 
@@ -344,6 +345,15 @@ Partial Public Class SDKMainForm
             End If
         End If
 
+    End Sub
+    Private Sub RetagChildNodes(ByVal tvParent As TreeNode, ByVal sOldPath As String, ByVal sNewPath As String)
+        For Each tChild As TreeNode In tvParent.Nodes
+            Dim sTag As String = CStr(tChild.Tag)
+            If Len(sTag) > 0 AndAlso sTag.StartsWith(sOldPath & "\", StringComparison.OrdinalIgnoreCase) Then
+                tChild.Tag = sNewPath & sTag.Substring(Len(sOldPath))
+            End If
+            RetagChildNodes(tChild, sOldPath, sNewPath)
+        Next
     End Sub
 #End Region
 #Region "mnuCopy2_Click"
@@ -398,6 +408,7 @@ Partial Public Class SDKMainForm
                 End If
                 'change the actual node Name
                 tvNode.Text = sNewName
+                RetagChildNodes(tvNode, CStr(tvNode.Tag), sNewPath)
                 tvNode.Tag = sNewPath
             End If
 
@@ -490,7 +501,7 @@ Partial Public Class SDKMainForm
                 ' Every occurrence of the extension text is removed, so "x.pdf" is shown as "x".
                 sFilename = Replace(sFilename, vFile.Extension, "")
                 Dim tNode As New TreeNode(sFilename)
-                tNode.Tag = sNode
+                tNode.Tag = CStr(tvNode.Tag) & "\" & vFile.Name
                 ' The extension is upper-cased, so the icon choice ignores case. Unlisted types
                 ' get image 8.
                 Select Case UCase(vFile.Extension)
