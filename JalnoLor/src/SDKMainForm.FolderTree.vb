@@ -320,12 +320,14 @@ Partial Public Class SDKMainForm
                     Dim sPath As String = GetSpecialFolderPath("FOLDERPATH")
 
                     Dim P As String = sPath & "\" & fileNameBuilder.ToString()
-                    ' A clash is tested only once. For example, Memo.msg becomes CopyOfMemo.msg,
-                    ' and FileMode.Create then replaces any existing CopyOfMemo.msg.
-                    If File.Exists(P) Then
-                        P = sPath & "\" & "CopyOf" & fileNameBuilder.ToString()
+                    ' On a clash the prefix is added again until the name is free. For example,
+                    ' Memo.msg becomes CopyOfMemo.msg, then CopyOfCopyOfMemo.msg.
+                    Dim sCopyName As String = fileNameBuilder.ToString()
+                    While File.Exists(P)
+                        sCopyName = "CopyOf" & sCopyName
+                        P = sPath & "\" & sCopyName
 
-                    End If
+                    End While
 
                     Dim fileDataStream As MemoryStream = _
                       CType(e.Data.GetData("FileContents", True), _
@@ -432,7 +434,7 @@ Partial Public Class SDKMainForm
         ' The checks run in order and the last match wins. A FileDrop that also carries
         ' FileGroupDescriptor ends up as Copy, not Move.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-            e.Effect = DragDropEffects.Move
+            If (e.AllowedEffect And DragDropEffects.Move) = DragDropEffects.Move Then e.Effect = DragDropEffects.Move Else e.Effect = DragDropEffects.Copy
             tvFolders.AllowDrop = True
         End If
 
@@ -537,7 +539,7 @@ Partial Public Class SDKMainForm
     End Function
 
     Private Sub mnuHideLibrary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHideLibrary.Click
-        MYfrmxml.ClearInkSelection()
+        If Not MYfrmxml Is Nothing Then MYfrmxml.ClearInkSelection()
         ' Checked means the shape library is shown, opened at 100 pixels wide with its timer
         ' running.
         If mnuHideLibrary.Checked = False Then
