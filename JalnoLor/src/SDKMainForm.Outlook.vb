@@ -293,6 +293,7 @@ Partial Public Class SDKMainForm
                 End If
             End If
         Catch err As Exception
+            MsgBox(err.StackTrace & " - " & err.Message, MsgBoxStyle.Exclamation, "Email Error")
         End Try
     End Sub
 
@@ -416,6 +417,8 @@ Partial Public Class SDKMainForm
 
     Public Function GetMap(ByVal sAddress As String) As String
         Try
+            sAddress = Replace(sAddress, "&", "%26")
+            sAddress = Replace(sAddress, "#", "%23")
             sAddress = Replace(sAddress, ",", "%2C")
             sAddress = Replace(sAddress, " ", "+")
 
