@@ -541,6 +541,8 @@ err_handler:
                     End If
                     xString = ""
                     MYfrmxml.Text = xNode.Text
+                Else
+                    Exit Sub
                 End If
                 If NI.NodeType = nodetype.oBlankPage Then
                     If Not DoNotShow Then
