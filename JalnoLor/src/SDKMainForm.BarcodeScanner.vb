@@ -38,6 +38,7 @@ Partial Public Class SDKMainForm
 
         resultTable = GetDataTable(sQuery)
 
+        DisconnectFromDatabase()
         Return resultTable
 
     End Function
@@ -290,7 +291,7 @@ Partial Public Class SDKMainForm
                             MYfrmxml.E(ES_City) = "Riverton"
                             MYfrmxml.E(ES_State) = "CA"
                             MYfrmxml.E(ES_ZipCode) = "00002"
-                            MYfrmxml.E(ES_LastName) = "Brennan"
+                            MYfrmxml.E(ES_LastName) = "Marlowe"
                             MYfrmxml.E(ES_Age) = "27"
                             MYfrmxml.E(ES_Gender) = "Female"
                             MYfrmxml.E(ES_TIN) = "000000000"
