@@ -108,8 +108,11 @@ Partial Public Class SDKMainForm
         zipper.ArchiveFile = sArchiveName
         zipper.Password = "YOUR_ZIP_PASSWORD"
         zipper.RecurseSubdirectories = True
-        zipper.Compress()
-        zipper.Dispose()
+        Try
+            zipper.Compress()
+        Finally
+            zipper.Dispose()
+        End Try
 
     End Sub
 
@@ -119,9 +122,12 @@ Partial Public Class SDKMainForm
         zipper.ArchiveFile = sFilename
         ' Files under subfolders of sPath go into the archive as well.
         zipper.RecurseSubdirectories = True
-        zipper.IncludeFiles(sPath)
-        zipper.Compress()
-        zipper.Dispose()
+        Try
+            zipper.IncludeFiles(sPath)
+            zipper.Compress()
+        Finally
+            zipper.Dispose()
+        End Try
 
     End Sub
 
@@ -253,7 +259,7 @@ Partial Public Class SDKMainForm
             End Select
 
             Dim i As Integer
-            For i = 1 To UBound(MYfrmxml.aFillText)
+            For i = 0 To UBound(MYfrmxml.aFillText)
                 Dim sName As String = MYfrmxml.aFillText(i).sName & ""
                 Select Case sName
                     Case "StartTime"
@@ -460,6 +466,7 @@ Partial Public Class SDKMainForm
         dMinutes = DateDiff(DateInterval.Minute, TimerStartTime, Now())
         dSeconds1 = DateAdd(DateInterval.Minute, dMinutes, TimerStartTime)
         dSeconds = DateDiff(DateInterval.Second, dSeconds1, Now())
+        If dSeconds < 0 Then dMinutes -= 1 : dSeconds += 60
         dHours = CSng(dMinutes / 60)
         dHours = Fix(dHours)
         dHours1 = CInt(dHours * 60)
