@@ -451,10 +451,10 @@ Inherits System.Windows.Forms.Form
         tbEraser.Text = GetString("Eraser")
         tbEraser.ToolTipText = GetString("Eraser")
         tbText.Text = GetString("Text")
-        Me.ToolTip1.SetToolTip(Me.chkHideTemplates, "Pin the Favorite Forms Window")
-        Me.ToolTip1.SetToolTip(Me.chkRecycleForm, "Open Forms in New Window")
-        Me.ToolTip1.SetToolTip(Me.chkPinFavorites, "Pin the Favorite Forms Window")
-        Me.ToolTip1.SetToolTip(Me.btnAppendPage, "Add New Page")
+        Me.ToolTip1.SetToolTip(Me.chkHideTemplates, GetString("Pin the Favorite Forms Window"))
+        Me.ToolTip1.SetToolTip(Me.chkRecycleForm, GetString("Open Forms in New Window"))
+        Me.ToolTip1.SetToolTip(Me.chkPinFavorites, GetString("Pin the Favorite Forms Window"))
+        Me.ToolTip1.SetToolTip(Me.btnAppendPage, GetString("Add New Page"))
         ' Label2 and lblLockZoom both pass "Lock", so they always read the same.
         Label1.Text = GetString("Page")
         Label2.Text = GetString("Lock")
@@ -463,8 +463,8 @@ Inherits System.Windows.Forms.Form
         mnuEditRoom.Text = GetString("Edit Room")
         mnuEditRoomName.Text = GetString("Edit Room Name")
         'To Edit Floor and Floor name
-        mnuEditFloor.Text = "Edit Floor"
-        mnuEditFloorName.Text = "Edit Floor Name"
+        mnuEditFloor.Text = GetString("Edit Floor")
+        mnuEditFloorName.Text = GetString("Edit Floor Name")
 
         mnuAddFavoriteForm.Text = GetString("Add a Favorite Form")
         'folder tree'
