@@ -69,6 +69,7 @@ Partial Public Class SDKMainForm
 		dlg.ShowDialog()
 		sUsername = EnteredUsername
 		sPassword = EnteredPassword
+		dlg.Dispose()
 	End Sub
 
 	Private Sub SDKMainForm_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles Me.GiveFeedback
@@ -157,7 +158,12 @@ Partial Public Class SDKMainForm
 
 			If File.Exists(sIOPath) Then
 				ioGlobalDoc = New XmlDocument
-				ioGlobalDoc.Load(sIOPath)
+				Try
+					ioGlobalDoc.Load(sIOPath)
+				Catch loadEx As Exception
+					ioGlobalDoc = New XmlDocument
+					ioGlobalDoc.AppendChild(ioGlobalDoc.CreateElement("data"))
+				End Try
 				' A missing file starts a new document whose root is "data". Errors are swallowed,
 				' so ioGlobalDoc can stay Nothing.
 				ioDataElem = ioGlobalDoc.FirstChild
@@ -221,6 +227,7 @@ Partial Public Class SDKMainForm
 			ioGlobalDoc.Save(sIOPath)
 
 		Catch ex As Exception
+			MsgBox("Global values could not be saved: " & ex.Message, MsgBoxStyle.Exclamation, "Save Failed")
 		End Try
 	End Sub
 	Public Function GetOutLookAppointments(ByVal sAppointmentSubject As String, ByVal dStart As Date, ByVal dEnd As Date) As String()
