@@ -261,10 +261,11 @@ Partial Public Class SDKMainForm
 
         Catch ex As Exception
             ' Any failure stops the remaining levels. Rows inserted before it stay in the
-            ' database, and nothing reaches the caller.
+            ' database, and the error is passed on to the caller.
             Dim strError As String
             strError = ex.StackTrace & " - " & ex.Message
             strError = strError & iCounter & strParentColumn & strChildTable & iCounter2 & strTemp & strParentValue
+            Throw New Exception(strError, ex)
         End Try
     End Sub
 #End Region
@@ -298,21 +299,28 @@ Partial Public Class SDKMainForm
         strListPath = strPath & "\List_" & _
                 Date.Now.Month.ToString & "_" & Date.Now.Day.ToString & "_" & Date.Now.Year.ToString & "_" & _
                 Date.Now.Hour.ToString & "_" & Date.Now.Minute.ToString & "_" & Date.Now.Second.ToString & ".txt"
-        filFolders = New StreamWriter(strListPath)
-        ' The list file is written into the patient folder itself. It is a file, so it never shows
-        ' up among the folders listed here.
-        astrDirectories = System.IO.Directory.GetDirectories(strPath)
-        ' For a folder with no subfolders, UBound is -1 and the list file is left empty.
-        For iDirectories = 0 To UBound(astrDirectories)
-            strFolderPath = astrDirectories(iDirectories)
-            If Len(Trim(strFolderPath)) > 0 Then
-                ' Removing the parent path and backslash leaves only the folder's own name on each
-                ' line.
-                strFolderPath = Replace(strFolderPath, strPath & "\", "")
-                filFolders.WriteLine(strFolderPath)
-            End If
-        Next
-        filFolders.Close()
+        Try
+            filFolders = New StreamWriter(strListPath)
+            ' The list file is written into the patient folder itself. It is a file, so it never shows
+            ' up among the folders listed here.
+            astrDirectories = System.IO.Directory.GetDirectories(strPath)
+            ' For a folder with no subfolders, UBound is -1 and the list file is left empty.
+            For iDirectories = 0 To UBound(astrDirectories)
+                strFolderPath = astrDirectories(iDirectories)
+                If Len(Trim(strFolderPath)) > 0 Then
+                    ' Removing the parent path and backslash leaves only the folder's own name on each
+                    ' line.
+                    strFolderPath = Replace(strFolderPath, strPath & "\", "")
+                    filFolders.WriteLine(strFolderPath)
+                End If
+            Next
+            filFolders.Close()
+        Catch ex As Exception
+            MsgBox(ex.StackTrace & " - " & ex.Message, MsgBoxStyle.Exclamation, "List Error")
+            Exit Sub
+        Finally
+            If filFolders IsNot Nothing Then filFolders.Close()
+        End Try
         ' Opens the list in whatever program the shell associates with .txt files.
         System.Diagnostics.Process.Start(strListPath)
     End Sub
