@@ -223,6 +223,7 @@ Finished:
                 If Mid(sCmd, i, 1) = """" Then
                     sFilename = Mid(sCmd, i)
                     sFilename = Replace(sFilename, """", "")
+                    If Len(sFilename) > 0 Then Exit For
                 End If
             Next
         End If
@@ -250,19 +251,20 @@ Finished:
                     ' errors are ignored.
                     If IO.File.Exists(sFilename) Then
                         Try
-                            Dim strmr As New IO.StreamReader(sFilename)
-                            sID = strmr.ReadLine
-                            If IsNumeric(sID) Then
-                                Timer1.Interval = 10
-                                Timer1.Enabled = True
-                                sCmd = ""
-                                sFilename = ""
+                            Using strmr As New IO.StreamReader(sFilename)
+                                sID = strmr.ReadLine
+                                If IsNumeric(sID) Then
+                                    Timer1.Interval = 10
+                                    Timer1.Enabled = True
+                                    sCmd = ""
+                                    sFilename = ""
 
-                                strmr.Close()
-                                Exit Sub
-                            Else
-                                sID = ""
-                            End If
+                                    strmr.Close()
+                                    Exit Sub
+                                Else
+                                    sID = ""
+                                End If
+                            End Using
                         Catch ex As Exception
 
                         End Try
