@@ -127,7 +127,7 @@ Module barcodeModule1
     ' This function returns the dll version number.
     Public Function GetScannerDllVersion() As String
         Dim OutPut As StringBuilder = New StringBuilder(255)
-        Dim OutPutLen As Long = OutPut.Length
+        Dim OutPutLen As Long = OutPut.Capacity
         Dim OutPutLenRet As Long = 0
         _ReturnCode = GetDllVersion(OutPut, OutPutLen, OutPutLenRet)
         If _ReturnCode = 0 Then
