@@ -83,7 +83,7 @@ Friend Class cTable
                 Else
                     'No records found; treat as insert
 
-                    UpdSQL = InsertSQL(DBLink, iRow)
+                    UpdSQL = InsertSQL(DBLink, iRow, bForce)
                     Exit Function
                 End If
 
@@ -205,7 +205,7 @@ Friend Class cTable
                 If Len(Linkfield2) > 0 Then UpdSQL = UpdSQL & Linkfield2 & " = " & frmxml.aTable(LinkTableIndex2)(iRow) & ", "
                 If Right(UpdSQL, 2) = ", " Then UpdSQL = Left(UpdSQL, Len(UpdSQL) - 2)
                 UpdSQL = UpdSQL & " Where " & PKName & " = " & m_PKID(iRow).ToString & " and Active  = 1"
-                DBLink.UpdateData(UpdSQL, False)
+                If DBLink.UpdateData(UpdSQL, False) = 0 Then Exit Function
             Else
                 'InActive Record - perform insert
                 StrSQL = "Insert Into " & m_Name & " ("
@@ -234,8 +234,10 @@ Friend Class cTable
                                 bIsNumeric = False
                                 If Not IsNumeric(tmpData) Then
                                 End If
-                                'Treat as a Decimal
-                                If CInt(tmpData) > Integer.MaxValue Or CInt(tmpData) < -2147483647 Then
+                                'Invalid or out of range; treat as text
+                                If Not IsNumeric(tmpData) OrElse CDbl(tmpData) > Integer.MaxValue Or CDbl(tmpData) < -2147483647 Then
+                                    AddFieldSQL = "ALTER TABLE " & m_Name & " Alter Column " & m_Fields(i).ColName & " Varchar(" & IIf(Len(tmpData) < 50, 50, Len(tmpData) * 2) & ") NULL"
+                                    DBLink.InsertData(AddFieldSQL)
                                 End If
 
                             Case "System.Int64"
@@ -250,8 +252,10 @@ Friend Class cTable
                                 bIsNumeric = False
                                 If Not IsNumeric(tmpData) Then
                                 End If
-                                'Treat as a Decimal
-                                If CInt(tmpData) > 32767 Or CInt(tmpData) < -32767 Then
+                                'Invalid or out of range; treat as text
+                                If Not IsNumeric(tmpData) OrElse CDbl(tmpData) > 32767 Or CDbl(tmpData) < -32767 Then
+                                    AddFieldSQL = "ALTER TABLE " & m_Name & " Alter Column " & m_Fields(i).ColName & " Varchar(" & IIf(Len(tmpData) < 50, 50, Len(tmpData) * 2) & ") NULL"
+                                    DBLink.InsertData(AddFieldSQL)
                                 End If
 
                             Case "System.Decimal"
@@ -358,10 +362,13 @@ Friend Class cTable
                     UpdSQL = "Update " & m_Name & " Set Active = Active - 1 where " & PKName.ToString & " =  " & m_PKID(iRow).ToString
                     DBLink.UpdateData(UpdSQL, False)
 
+                Else
+                    Exit Function
                 End If
             End If
 
         Catch
+            Exit Function
         End Try
         Try
             m_Dirty(iRow) = False
@@ -455,7 +462,8 @@ Friend Class cTable
                 End If
             End If
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Database")
         End Try
     End Function
 
@@ -646,9 +654,10 @@ Friend Class cTable
             If Right(StrValues, 2) = ", " Then StrValues = Left(StrValues, Len(StrValues) - 2) & ")"
             InsSQL = StrSQL & InsSQL & StrValues
 
-            DBLink.InsertData(InsSQL)
+            If DBLink.InsertData(InsSQL) = 0 Then Exit Function
 
         Catch
+            Exit Function
         End Try
         Try
             m_Dirty(iRow) = False
@@ -682,7 +691,7 @@ Friend Class cTable
                 End If
             Else
                 If m_PKID Is Nothing = True Then
-                    MaxRows = 0
+                    ReDim m_PKID(m_MaxRows)
                 End If
 
                 m_PKID(iRow) = Value
@@ -714,8 +723,8 @@ Friend Class cTable
                     m_Dirty(iRow) = value
                 End If
             Else
-                If m_Dirty Is Nothing = True Then
-                    MaxRows = 0
+                If m_Dirty Is Nothing = True OrElse UBound(m_Dirty) < m_MaxRows Then
+                    ReDim Preserve m_Dirty(m_MaxRows)
                 End If
 
                 m_Dirty(iRow) = value
@@ -782,6 +791,7 @@ Friend Class cTable
         If m_Fields Is Nothing = True Then
 
             f = New JalnoLor.cField
+            Me.Dirty(iRow) = True
             f.ColName = ColumnName
             f.Data(iRow) = Data
             Me.AddField(f)
