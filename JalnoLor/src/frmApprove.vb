@@ -3,6 +3,7 @@ Option Compare Text
 Friend Class frmApprove
     Public DBConnectionString As String
     Public SupervisorSelect As String
+    Private sCheckedInitials As String
 
     Public Sub New()
         MyBase.New()
@@ -58,6 +59,7 @@ Friend Class frmApprove
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         frmxml.ConnectToDatabase(frmxml.Approval.ConnectionString)
+        Try
         Dim sSelect As String, dt As DataTable
         Dim i, j As Integer, sItem As String
 
@@ -66,10 +68,10 @@ Friend Class frmApprove
 
         dt = frmxml.GetDataTable(sSelect)
         If dt.Rows.Count = 0 Then
-            frmxml.DisconnectFromDatabase()
             MsgBox("Your Initials or Password was entered incorrectly!  Please try again.", vbInformation, "Invalid Login")
             Exit Sub
         End If
+        sCheckedInitials = txtInitials.Text
         sSelect = Replace(frmxml.Approval.SelectString, "@StartDate", DateTimePicker1.Value)
         sSelect = Replace(sSelect, "@EndDate", DateTimePicker2.Value)
 
@@ -93,7 +95,9 @@ Friend Class frmApprove
             Next
             AddRow(sItem)
         Next
-        frmxml.DisconnectFromDatabase()
+        Finally
+            frmxml.DisconnectFromDatabase()
+        End Try
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -111,12 +115,16 @@ Friend Class frmApprove
         frmxml.ConnectToDatabase(frmxml.Approval.ConnectionString)
         sUpdate = frmxml.Approval.UpdateString
 
-        sUpdate = Replace(sUpdate, "@Initials", Replace(txtInitials.Text, "'", "''"))
+        sUpdate = Replace(sUpdate, "@Initials", Replace(sCheckedInitials & "", "'", "''"))
         sUpdate = Replace(sUpdate, "@Now", Now)
         sUpdate = Replace(sUpdate, "@IDs", sIDs)
 
 
-        iApproved = frmxml.UpdateData(sUpdate)
+        Try
+            iApproved = frmxml.UpdateData(sUpdate)
+        Finally
+            frmxml.DisconnectFromDatabase()
+        End Try
         If iApproved = iCheckCount Then
             MsgBox(iApproved & " Records Approved", vbInformation, "Success")
             Try
