@@ -24,8 +24,8 @@ Public Class frmBatchProcess
     End Sub
     Private Sub frmBatchProcess_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        Dim nexttime2 As String
-        nexttime2 = nexttime
+        Dim nexttime2 As String = ""
+        If nexttime <> Date.MinValue Then nexttime2 = nexttime
         SaveSetting("JalnoLor", "BatchProcess", "NextScheduleTime", nexttime2)
 
         SaveSetting("JalnoLor", "BatchProcess", "Interval", cboInterval.Text)
@@ -281,6 +281,7 @@ Public Class frmBatchProcess
         ' The timer is switched off so no tick can start a second run while this one is in
         ' progress, since modal message boxes still pump messages. SetNextTime is what switches it
         ' back on.
+        Dim timerWasOn As Boolean = Me.Timer1.Enabled
         Me.Timer1.Enabled = False
         Me.Button3.Enabled = False
         Dim q As String
@@ -302,10 +303,12 @@ Public Class frmBatchProcess
         If rbArchiveFiles.Checked = True Then
             If Len(tbArchiveDirectory.Text) = 0 Then
                 MsgBox("You must choose an archive directory in order to archive the files!", MsgBoxStyle.Information, "No Archive Directory Selected")
+                If timerWasOn Then SetNextTime()
                 Exit Sub
             End If
             If Directory.Exists(tbArchiveDirectory.Text) = False Then
                 MsgBox("The archive directory does not exist or is unavailable!", MsgBoxStyle.Information, "Invalid Archive Directory Selected")
+                If timerWasOn Then SetNextTime()
                 Exit Sub
             End If
         End If
@@ -326,6 +329,7 @@ Public Class frmBatchProcess
                 RichTextBox1.SelectionColor = Color.DarkOrange
                 RichTextBox1.AppendText("The directory does not have any files to process @ " & Now() & vbCrLf)
                 CheckStartEnabledState()
+                If timerWasOn Then SetNextTime()
                 Exit Sub
             End If
 
@@ -486,7 +490,8 @@ Public Class frmBatchProcess
                                 File.Move(filestomove, tbArchiveDirectory.Text & "\" & shortname & ".ActInk")
                             End If
                         Catch ex As Exception
-
+                            RichTextBox1.SelectionColor = Color.Red
+                            RichTextBox1.AppendText(FFF(x) & ": archive move failed - " & ex.Message & vbCrLf)
                         End Try
 
                     End If
@@ -497,6 +502,7 @@ Public Class frmBatchProcess
         Else
             MsgBox("The directory " & TextBox1.Text & " does not exist or cannot be found", MsgBoxStyle.Critical + vbOKOnly, "Directory Error")
             CheckStartEnabledState()
+            If timerWasOn Then SetNextTime()
             Exit Sub
         End If
 
