@@ -59,7 +59,7 @@ Friend Class frmClipPicture
 
         For iPointCount = 1 To 12
             ' (0,0) means unset, the value ClearPoints writes.
-            If Pts(iPointCount).X > 0 And Pts(iPointCount).Y > 0 Then
+            If Pts(iPointCount).X > 0 Or Pts(iPointCount).Y > 0 Then
                 ' The circle is 20 by 20 and centred on the click, so a click at (50,30) gives the
                 ' box (40,20) to (60,40).
                 TR.X = Pts(iPointCount).X - 10
@@ -75,6 +75,13 @@ Friend Class frmClipPicture
                 graph.DrawString(CStr(iPointCount), TF, ptBrush, TR, SF)
             End If
         Next
+
+        TF.Dispose()
+        SF.Dispose()
+        ptBrush.Dispose()
+        bkBrush.Dispose()
+        pen.Dispose()
+        graph.Dispose()
 
     End Sub
 
