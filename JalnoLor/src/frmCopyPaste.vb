@@ -10,7 +10,7 @@ Public Class frmCopyPaste
 
             Dim data As New DataObject()
             Dim strData() As String = {TextBox1.SelectedText}
-            data.SetData(DataFormats.FileDrop, False, strData)
+            data.SetData(DataFormats.UnicodeText, False, strData(0))
             data.SetData(DataFormats.Text, False, TextBox1.SelectedText)
             Clipboard.SetDataObject(data)
         End If
