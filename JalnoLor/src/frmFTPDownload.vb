@@ -18,8 +18,9 @@ Partial Friend Class frmFTPDownload
         Dim i As Integer
         Dim sTemp As String
         Dim itemX As ListViewItem
-        Dim lTemp As Integer
+        Dim lTemp As Long
 
+        Try
         Try
             ftp.Passive = False
             ftp.Connect("203.0.113.7", 21)
@@ -28,6 +29,7 @@ Partial Friend Class frmFTPDownload
         Catch x As Exception
             MsgBox("Could not make connection!  " & x.StackTrace & " - " & x.Message, _
             MsgBoxStyle.Critical, "FTP Connection error")
+            Exit Sub
         End Try
 
         Try
@@ -35,6 +37,7 @@ Partial Friend Class frmFTPDownload
         Catch x As Exception
             MsgBox("Could not Change to remote directory!  " & x.StackTrace & " - " & x.Message, _
             MsgBoxStyle.Critical, "Error changing directory")
+            Exit Sub
         End Try
 
         ftpList = ftp.GetList
@@ -42,7 +45,7 @@ Partial Friend Class frmFTPDownload
             sTemp = ftpList(i).Name
             itemX = New ListViewItem(sTemp)
             itemX.ImageIndex = 7
-            lTemp = CInt(ftpList(i).Size)
+            lTemp = CLng(ftpList(i).Size)
             ' CInt rounds to the nearest whole KB, halves to even, so 512 bytes shows as 0 KB and
             ' 1536 bytes as 2 KB.
             lTemp = CInt(lTemp / CDbl(1024))
@@ -71,9 +74,12 @@ Partial Friend Class frmFTPDownload
             Me.ListView1.Items.Add(itemX)
         Next
 
+        Finally
         Try
             ftp.Disconnect()
         Catch x As Exception
+        End Try
+        ftp.Dispose()
         End Try
     End Sub
 End Class

@@ -45,7 +45,7 @@ namespace Rebex.Net
     }
 
     /// <summary>FTP session: Connect and Login remember the server, each command is one request.</summary>
-    public class Ftp
+    public class Ftp : IDisposable
     {
         private string host;
         private int port = 21;
@@ -138,6 +138,11 @@ namespace Rebex.Net
         public void Disconnect()
         {
             host = null;
+        }
+
+        public void Dispose()
+        {
+            Disconnect();
         }
 
         private FtpWebRequest Create(string remotePath, string method)
