@@ -91,13 +91,14 @@ Friend Class frmFileDialog
                 Dim sParts() As String = Split(Value, "\", , CompareMethod.Text)
                 m_FileName = sParts(UBound(sParts))
                 Dim sTemp As String
-                sTemp = Replace(Value, "\" & m_FileName, "", 1, -1, CompareMethod.Text)
+                If UBound(sParts) > 0 Then sTemp = Strings.Left(Value, Len(Value) - Len(m_FileName) - 1) Else sTemp = Value
                 Me.SelectedPath = sTemp
                 btnOpen.Enabled = True
-                ' Only the first ".ActInk" or ".ActFrm" is removed, in any letter case; the getter
-                ' adds the extension back.
-                m_FileName = Replace(m_FileName, ".ActInk", "", 1, 1, CompareMethod.Text)
-                m_FileName = Replace(m_FileName, ".ActFrm", "", 1, 1, CompareMethod.Text)
+                ' A trailing "." & DefaultExt is removed, in any letter case; the getter adds the
+                ' extension back.
+                If Len(m_DefaultExt) > 0 AndAlso m_FileName.EndsWith("." & m_DefaultExt, StringComparison.OrdinalIgnoreCase) Then
+                    m_FileName = Strings.Left(m_FileName, Len(m_FileName) - Len(m_DefaultExt) - 1)
+                End If
             End If
             InkEdit1.Text = m_FileName
             InkText = m_FileName
@@ -126,8 +127,7 @@ Friend Class frmFileDialog
             cboFilter.Items.Clear()
             Try
                 ' Value holds "description|pattern" pairs joined by "|". A value with no "|" is
-                ' taken as a bare pattern, but temp(1) in the loop then throws, so the combo box
-                ' stays empty.
+                ' taken as a bare pattern and added to the combo box on its own.
                 temp = Split(Value, "|")
                 If UBound(temp) = 0 Then
                     TFilter = temp(0)
@@ -144,7 +144,11 @@ Friend Class frmFileDialog
 
                 For i = 0 To UBound(temp) Step 2
 
-                    cboFilter.Items.Add(temp(i) & "|" & temp(i + 1))
+                    If i + 1 <= UBound(temp) Then
+                        cboFilter.Items.Add(temp(i) & "|" & temp(i + 1))
+                    Else
+                        cboFilter.Items.Add(temp(i))
+                    End If
 
                 Next
                 Try
@@ -345,7 +349,8 @@ Friend Class frmFileDialog
 
     Private Sub LoadLV1Images()
         Try
-            ' Icons are set once on the calling thread, then again on a separate STA thread.
+            ' Icons are set once on the calling thread, then again from a separate STA thread,
+            ' which hands that pass back to the list view's thread.
             ' Event1 is reset before that thread starts and is set again when its pass ends.
             DoLoadLv()
             Dim t As New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf DoLoadLv))
@@ -360,6 +365,10 @@ Friend Class frmFileDialog
     Private Sub DoLoadLv()
 
         Try
+            If lv1.InvokeRequired Then
+                lv1.Invoke(New MethodInvoker(AddressOf DoLoadLv))
+                Exit Sub
+            End If
             Dim tmpLI As ListViewItem
             For Each tmpLI In lv1.Items
                 tmpLI.ImageIndex = SystemImageListManager.GetIconIndex(tmpLI.Tag, False, False)
@@ -982,7 +991,7 @@ Friend Class frmFileDialog
 
                 End Try
             Else
-                ExpTree1.ExpandANode(SelectedPath & "\" & m_FileName)
+                ExpTree1.ExpandANode(CType(lv1.SelectedItems(0).Tag, ExpTreeLib.CShItem).Path)
             End If
         Catch ex As Exception
             mm = ex.StackTrace & " - " & ex.Message
