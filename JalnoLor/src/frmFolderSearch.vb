@@ -241,8 +241,9 @@ Public Class frmFolderSearch
             If Me.myMDIForm.HasChildren Then
 
                 ' Every visible MDI child is closed before another folder is opened.
-                For i = 0 To myMDIForm.MdiChildren.Length - 1
-                    If Me.myMDIForm.MdiChildren(i).Visible Then myMDIForm.MdiChildren(i).Close()
+                Dim children() As Form = myMDIForm.MdiChildren
+                For i = 0 To children.Length - 1
+                    If children(i).Visible Then children(i).Close()
                 Next
             End If
         Catch ex As Exception
@@ -251,6 +252,7 @@ Public Class frmFolderSearch
 
 
         strReturn = GetSetting("JalnoLor", "Options", "PatientPath", "")
+        If Len(strReturn) = 0 Then strReturn = GetMyDocumentsJalnoLorPath() & "\My Master Folder"
 
         Try
 
@@ -448,7 +450,11 @@ Public Class frmFolderSearch
 
 
     Private Sub txtUser_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUser.TextChanged, txtUser2.TextChanged
-        SearchList(Me.txtUser.Text, Me.txtUser2.Text)
+        Try
+            SearchList(Me.txtUser.Text, Me.txtUser2.Text)
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     Private Sub ListBox1_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedValueChanged
