@@ -40,10 +40,10 @@ Class frmHelp
             ' Marked visited before the start, so the link shows as visited even if opening fails.
             LinkLabel1.Links(0).Visited = True
             ' Process.Start passes the string to the shell, which opens it with the associated
-            ' program. Any failure is caught and dropped without telling the user.
+            ' program. Any failure is caught and reported to the user.
             System.Diagnostics.Process.Start(LinkLabel1.Links(0).LinkData)
         Catch ex As Exception
-
+            MsgBox("Problem viewing tutorial")
         End Try
     End Sub
 
@@ -52,6 +52,7 @@ Class frmHelp
             LinkLabel2.Links(0).Visited = True
             System.Diagnostics.Process.Start(LinkLabel2.Links(0).LinkData)
         Catch ex As Exception
+            MsgBox("Problem viewing tutorial")
         End Try
     End Sub
 
@@ -60,6 +61,7 @@ Class frmHelp
             LinkLabel3.Links(0).Visited = True
             System.Diagnostics.Process.Start(LinkLabel3.Links(0).LinkData)
         Catch ex As Exception
+            MsgBox("Problem connecting to Internet")
         End Try
     End Sub
 
@@ -68,6 +70,7 @@ Class frmHelp
             LinkLabel4.Links(0).Visited = True
             System.Diagnostics.Process.Start(LinkLabel4.Links(0).LinkData)
         Catch ex As Exception
+            MsgBox("Problem connecting to Internet")
         End Try
     End Sub
 
@@ -76,6 +79,7 @@ Class frmHelp
             LinkLabel5.Links(0).Visited = True
             System.Diagnostics.Process.Start(LinkLabel5.Links(0).LinkData)
         Catch ex As Exception
+            MsgBox("Problem connecting to Internet")
         End Try
     End Sub
 
@@ -84,6 +88,7 @@ Class frmHelp
             LinkLabel6.Links(0).Visited = True
             System.Diagnostics.Process.Start(LinkLabel6.Links(0).LinkData)
         Catch ex As Exception
+            MsgBox("Problem connecting to Internet")
         End Try
     End Sub
 
