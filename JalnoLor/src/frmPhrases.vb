@@ -6,6 +6,12 @@ Friend Class frmPhrases
     ''' </summary>
     Dim Active As Boolean = True
 
+    ''' <summary>
+    ''' True when the phrases file exists but could not be read. Saving is then held back so the
+    ''' file is not overwritten.
+    ''' </summary>
+    Dim PhrasesLoadFailed As Boolean = False
+
     Public LastInkMode As ClientAssembly.Ink_Mode
 
     Private Sub frmPhrases_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -13,6 +19,7 @@ Friend Class frmPhrases
     End Sub
 
     Public Sub LoadPhrases()
+        PhrasesLoadFailed = False
         Try
 
             Dim strFolder As String = Application.ExecutablePath
@@ -30,7 +37,7 @@ Friend Class frmPhrases
                 Dim Note As Xml.XmlElement
 
                 ' If the root is not "phrases", Note is Nothing and the outer catch ends loading
-                ' silently.
+                ' and holds back saving.
                 Note = xmlDoc.SelectSingleNode("phrases")
 
                 Dim xmlIntros As Xml.XmlNodeList
@@ -48,6 +55,7 @@ Friend Class frmPhrases
                         CurrentTemplate = "xsdxdsxdsdxsdxsdxsd"
                     Else
                         CurrentTemplate = CType(frmxml, Form).Text
+                        If Len(CurrentTemplate) = 0 Then CurrentTemplate = "xsdxdsxdsdxsdxsdxsd"
                     End If
 
                 Catch ex As Exception
@@ -85,7 +93,7 @@ Friend Class frmPhrases
 
             End If
         Catch ex As Exception
-
+            PhrasesLoadFailed = True
         End Try
 
     End Sub
@@ -157,7 +165,7 @@ Friend Class frmPhrases
             SavePhrases()
             ' The first close is cancelled and the form is only hidden, so it can be shown again.
             ' VisibleChanged sets Active back to True, so a close while Active is False really
-            ' closes. The phrases are saved on every close.
+            ' closes. The phrases are saved on every close unless loading failed.
             If Active = True Then
                 e.Cancel = True
                 Me.Hide()
@@ -170,6 +178,7 @@ Friend Class frmPhrases
     End Sub
 
     Public Sub SavePhrases()
+        If PhrasesLoadFailed Then Exit Sub
         Try
             Dim strFolder As String = Application.ExecutablePath
             strFolder = System.IO.Path.GetDirectoryName(strFolder)
