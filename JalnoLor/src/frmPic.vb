@@ -51,7 +51,11 @@ Friend Class frmPic
             End If
 
             If File.Exists(PicFilename) Then
-                InkPicture1.Image = Image.FromFile(PicFilename)
+                Dim oldImg As Image = InkPicture1.Image
+                Using img As Image = Image.FromFile(PicFilename)
+                    InkPicture1.Image = New Bitmap(img)
+                End Using
+                If oldImg IsNot Nothing Then oldImg.Dispose()
 
                 If InkPicture1.Image.Width < InkPicture1.Image.Height Then
                     ' Portrait photos keep the window height and narrow the width; the 65 pixels
@@ -83,18 +87,22 @@ Friend Class frmPic
                     End If
 
                     Dim ss As String = fn
-                    ' Dir returns only the file name, so the move target is built from the name
-                    ' and the first part after its first dot.
+                    ' Dir returns only the file name, so the move target is built from that
+                    ' whole name.
                     fn = Dir(ss)
                     Dim pt() As String = Strings.Split(fn, ".")
                     Dim ext As String = pt(1)
                     fn = pt(0)
-                    fx2 = fx & "\" & fn & "." & pt(1)
+                    fx2 = fx & "\" & Dir(ss)
                     ' The photo is moved, not copied, so later calls find it in the Pictures
                     ' folder.
                     File.Move(ss, fx2)
 
-                    InkPicture1.Image = Image.FromFile(fx2)
+                    Dim oldImg As Image = InkPicture1.Image
+                    Using img As Image = Image.FromFile(fx2)
+                        InkPicture1.Image = New Bitmap(img)
+                    End Using
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                     If InkPicture1.Image.Width < InkPicture1.Image.Height Then
                         Me.Width = CInt((Me.Height - 65) * (CDbl(InkPicture1.Image.Width) / CDbl(InkPicture1.Image.Height)))
                     Else
@@ -129,7 +137,7 @@ Friend Class frmPic
 
     Public Sub SaveInk()
         Try
-            ' With no strokes nothing is written.
+            ' With no strokes nothing is written and any old ink file is removed.
             If InkPicture1.Ink.Strokes.Count > 0 Then
                 InkPicture1.Ink.Save(PersistenceFormat.Base64InkSerializedFormat)
 
@@ -139,6 +147,8 @@ Friend Class frmPic
                 Dim sw As StreamWriter = New StreamWriter(InkFilename)
                 sw.WriteLine(str)
                 sw.Close()
+            ElseIf File.Exists(InkFilename) AndAlso InkFilename.EndsWith(".picink") Then
+                File.Delete(InkFilename)
             End If
         Catch ex As Exception
         End Try
