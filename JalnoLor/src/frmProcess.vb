@@ -136,9 +136,12 @@ Public Class frmProcess
         Dim strFilePath As String
         Try
 
-            ' With no selection the index is -1, and the exception it causes is ignored by the
-            ' empty Catch.
+            ' With no selection the index is -1 and there is nothing to open.
+            If Me.ListBox1.SelectedIndex < 0 Then Exit Sub
             strFilePath = Me.ListBox1.Items(Me.ListBox1.SelectedIndex)
+            If Not System.IO.File.Exists(strFilePath) AndAlso strFilePath.StartsWith(Me.ListBox1.SelectedIndex.ToString & ": ") Then
+                strFilePath = strFilePath.Substring((Me.ListBox1.SelectedIndex.ToString & ": ").Length)
+            End If
 
 
             If System.IO.File.Exists(strFilePath) Then
@@ -169,7 +172,7 @@ Public Class frmProcess
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Open File")
         End Try
 
 
