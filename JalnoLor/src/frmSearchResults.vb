@@ -79,7 +79,9 @@ Friend Class frmSearchResults
 
             frmxml.Panel1.Refresh()
         Catch ex As Exception
-
+            frmxml.JustSearchedForData = True
+            frmxml.Panel1.Refresh()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
