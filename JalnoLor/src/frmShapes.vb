@@ -22,6 +22,7 @@ Friend Class frmShapes
 
         Me.InkPicture1.Renderer.PixelToInkSpace(g, pPoint)
         Me.InkPicture1.Renderer.PixelToInkSpace(g, pPoint2)
+        g.Dispose()
 
         Dim sImage As String
         Dim sShapeName As String
