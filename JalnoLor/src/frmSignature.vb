@@ -24,6 +24,14 @@ Friend Class frmSignature
         myInkCollector.Enabled = True
     End Sub
 
+    Private Sub frmSignature_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If myInkCollector IsNot Nothing Then
+            myInkCollector.Enabled = False
+            myInkCollector.Dispose()
+            myInkCollector = Nothing
+        End If
+    End Sub
+
     Private Sub btnRecognize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
@@ -38,6 +46,7 @@ Friend Class frmSignature
 
         ' No strokes give a zero-height box; the form then stays open.
         If iRect.Height = 0 Then
+            g.Dispose()
             Exit Sub
         End If
         Dim point3 As New Point(Me.gbInkArea.Left, Me.gbInkArea.Top)
@@ -57,6 +66,7 @@ Friend Class frmSignature
         SigRect.X = point.X
         SigRect.Y = point.Y
         Me.myInkCollector.Renderer.PixelToInkSpace(g, point2)
+        g.Dispose()
         SigRect.Height = point2.Y - point.Y
         SigRect.Width = point2.X - point.X
         ' Limits width to the share of the box the signature spans: ink spanning half the box gets
@@ -121,7 +131,6 @@ Friend Class frmSignature
             End Try
         End If
         frmxml.Panel1.Refresh()
-        frmxml.RunElementChangedScript(ThisControl)
     End Sub
 
     Private Sub gbInkArea_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles gbInkArea.Resize

@@ -391,7 +391,7 @@ namespace Microsoft.Ink
     }
 
     /// <summary>Collects ink on a window given by its handle or control.</summary>
-    public class InkCollector
+    public class InkCollector : IDisposable
     {
         private readonly InkSurface surface;
         private bool enabled;
@@ -407,6 +407,8 @@ namespace Microsoft.Ink
         public event InkCollectorStrokeEventHandler Stroke;
 
         public bool Enabled { get { return enabled; } set { enabled = value; } }
+
+        public void Dispose() { enabled = false; }
         public Ink Ink { get { return surface.Ink; } set { surface.Ink = value ?? new Ink(); } }
         public Renderer Renderer { get { return surface.Renderer; } set { surface.Renderer = value; } }
     }
