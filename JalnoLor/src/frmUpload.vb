@@ -58,7 +58,7 @@ Friend Class frmUpload
 
         Try
             ftp.Passive = True
-            ftp.Connect(Site, 22)
+            ftp.Connect(Site, 21)
             ftp.Login(User, Password)
             ftp.SetTransferType(FtpTransferType.Binary)
         Catch exp As Exception
@@ -74,6 +74,10 @@ Friend Class frmUpload
         Catch exp As Exception
             MsgBox("Could not Change to remote directory!  " & exp.StackTrace & " - " & exp.Message, MsgBoxStyle.Critical, "Error changing directory")
             btnUpload.Enabled = True
+            Try
+                ftp.Disconnect()
+            Catch
+            End Try
             Exit Sub
         End Try
 
@@ -98,6 +102,7 @@ Friend Class frmUpload
 
 
                 Dim FI As New System.IO.FileInfo(fil(itmNo))
+                sName = FI.Name
                 Dim lLength As Long
                 lLength = FI.Length
                 If lLength > 0 Then
