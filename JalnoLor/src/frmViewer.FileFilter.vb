@@ -87,10 +87,11 @@ Partial Friend Class frmViewer
                             Dim inputString As String = txtFilter.Text
                             If InStr(inputString, """", CompareMethod.Text) > 0 Then
                                 inputString = Replace(inputString, """""", """ """, , , CompareMethod.Text)
+                                inputString = Replace(inputString, " """, """ """, , , CompareMethod.Text)
                                 ' Pieces are split at a quote followed by a space, and only a
                                 ' piece that begins with a quote is a phrase. For "red car" blue
                                 ' the pieces are "red car", a phrase, and blue.
-                                Dim str2() As String = Split(txtFilter.Text, """ ")
+                                Dim str2() As String = Split(inputString, """ ")
                                 Dim jj As Integer
                                 For jj = 0 To UBound(str2)
                                     If Mid(str2(jj), 1, 1) = """" Then
