@@ -95,14 +95,16 @@ Partial Friend Class frmViewer
                                 ' covered before the circle and text are drawn.
                                 g.FillEllipse(whiteBrush, aFillText(i).rect)
                                 If aFillText(i).ViewText Then
-                                    Dim newPen As System.Drawing.Pen = New Pen(Color.Black, 2 * iDenominator) 'MM-602
+                                    Dim newPen As System.Drawing.Pen = New Pen(pen2.Color, 2 * iDenominator) 'MM-602
                                     Dim newBrush As New SolidBrush(Color.Blue)
                                     g.DrawEllipse(newPen, aFillText(i).rect)
                                     g.DrawString(aFillText(i).DefaultText, mFont(aFillText(i).iFontIndex).fFont, newBrush, aFillText(i).rect, circleFormat)
+                                    newPen.Dispose() : newBrush.Dispose()
                                 Else
                                     g.DrawEllipse(pen2, aFillText(i).rect)
                                     g.DrawString(aFillText(i).DefaultText, mFont(aFillText(i).iFontIndex).fFont, brush, aFillText(i).rect, circleFormat)
                                 End If
+                                circleFormat.Dispose()
                             Case eControlType.oBarCode
                                 ' The barcode value is read from the entry at BuddyIndex. An error
                                 ' while reading or drawing it leaves the barcode out and does not
@@ -134,6 +136,7 @@ Partial Friend Class frmViewer
                                 circleFormat2.Alignment = StringAlignment.Center
                                 circleFormat2.LineAlignment = StringAlignment.Center
                                 g.DrawString(aFillText(i).sCode, mFont(aFillText(i).iFontIndex).fFont, brush, aFillText(i).rect, circleFormat2)
+                                circleFormat2.Dispose()
                             Case eControlType.oHollowCircle
                                 ' A hollow circle is solid when the text is "1" and grey
                                 ' otherwise. It always gets the blue outline.
@@ -241,15 +244,15 @@ Partial Friend Class frmViewer
                                 RF.Y = y
                                 RF.Height = aFillText(i).rect.Height - 2
                                 For k As Integer = start To finish Step direct
-                                    ' p moves by one character per free cell no matter what
-                                    ' maxChar is.
+                                    ' p moves past the characters each free cell takes, and by at
+                                    ' least one per free cell.
                                     sPortion = Mid(sText, p, aFillText(i).oCombElement(k).maxChar)
                                     ' Only cells without preprinted text receive input characters.
                                     ' On a preprinted cell, a space, slash, dash or dot at the
                                     ' current position is used up, so it does not land in the next
                                     ' free cell. Any other character waits for the next free cell.
                                     If Len(aFillText(i).oCombElement(k).text) = 0 Then 'JIRA-83
-                                        p = p + 1
+                                        p = p + Math.Max(Len(sPortion), 1)
                                         Dim width As Integer = aFillText(i).oCombElement(k).w
                                         x = aFillText(i).oCombElement(k).x
                                         w = x + aFillText(i).oCombElement(k).w
@@ -332,6 +335,7 @@ Partial Friend Class frmViewer
                                             Else
                                                 g.DrawString(aFillText(i).sText, newFont, brush, modifiedrect, strFormat)
                                             End If
+                                            newFont.Dispose()
                                         Else
                                             If ABC.MDIForm.mnuViewConfidence.Checked And aFillText(i).Confidence = 2 Then
                                                 g.DrawString(aFillText(i).sText, mFont(aFillText(i).iFontIndex).fFont, redBrush, modifiedrect, strFormat)
@@ -357,6 +361,7 @@ Partial Friend Class frmViewer
                 End Try
             End If
         Next
+        pen.Dispose() : pen2.Dispose() : pen3.Dispose() : brush.Dispose() : redBrush.Dispose() : grayBrush.Dispose() : whiteBrush.Dispose() : strFormat.Dispose() : strFormat2.Dispose()
     End Sub
     ''' <summary>
     ''' Overload that shifts each shape by xOffset and yOffset. Rectangles and ellipses are also
@@ -387,9 +392,11 @@ Partial Friend Class frmViewer
                 If aRect(iIndex).Filled Then
                     Dim brush As New System.Drawing.SolidBrush(BGColor)
                     g.FillEllipse(brush, aRectF.X, aRectF.Y, aRectF.Width, aRectF.Height)
+                    brush.Dispose()
                 Else
                     Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth)
                     g.DrawEllipse(pen, aRectF.X, aRectF.Y, aRectF.Width, aRectF.Height)
+                    pen.Dispose()
                 End If
             Case eShape.Polyline, eShape.Polygon
                 If Len(aRect(iIndex).sPolyPoints) > 0 Then
@@ -424,13 +431,16 @@ Partial Friend Class frmViewer
                         If aRect(iIndex).Filled Then
                             Dim brush As New System.Drawing.SolidBrush(BGColor)
                             g.FillPolygon(brush, newpoints)
+                            brush.Dispose()
                         Else
                             Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth)
                             g.DrawPolygon(pen, newpoints)
+                            pen.Dispose()
                         End If
                     Else
                         Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth)
                         g.DrawLines(pen, newpoints)
+                        pen.Dispose()
                     End If
                 End If
 
@@ -448,11 +458,13 @@ Partial Friend Class frmViewer
                     ' Create solid brush.
                     Dim brush As New System.Drawing.SolidBrush(Color.Yellow)
                     g.FillPolygon(brush, newpoints)
+                    brush.Dispose()
                 Else
                     ' Create pen.
                     Dim pen As New System.Drawing.Pen(Color.Yellow, aRect(iIndex).BDWidth)
                     ' Draw polygon to screen.  
                     g.DrawPolygon(pen, newpoints)
+                    pen.Dispose()
                 End If
             Case eShape.Roundrect
                 If aRect(iIndex).pts Is Nothing Then MakeRoundRect(iIndex)
@@ -466,19 +478,23 @@ Partial Friend Class frmViewer
                     ' Create solid brush.
                     Dim brush As New System.Drawing.SolidBrush(Color.Yellow)
                     g.FillPolygon(brush, newpoints)
+                    brush.Dispose()
                 Else
                     ' Create pen.
                     Dim pen As New System.Drawing.Pen(Color.Yellow, aRect(iIndex).BDWidth)
                     ' Draw polygon to screen.  
                     g.DrawPolygon(pen, newpoints)
+                    pen.Dispose()
                 End If
             Case Else
                 If aRect(iIndex).Filled Then
                     Dim brush As New System.Drawing.SolidBrush(BGColor)
                     g.FillRectangle(brush, aRectF.X, aRectF.Y, aRectF.Width, aRectF.Height)
+                    brush.Dispose()
                 Else
                     Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth) ' MM-676
                     g.DrawRectangle(pen, aRectF.X, aRectF.Y, aRectF.Width, aRectF.Height)
+                    pen.Dispose()
                 End If
         End Select
 
@@ -522,9 +538,11 @@ Partial Friend Class frmViewer
                 If aRect(iIndex).Filled Then
                     Dim brush As New System.Drawing.SolidBrush(BGColor)
                     g.FillEllipse(brush, aRectF.X, aRectF.Y, aRectF.Width, aRectF.Height)
+                    brush.Dispose()
                 Else
                     Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth)
                     g.DrawEllipse(pen, aRectF.X, aRectF.Y, aRectF.Width, aRectF.Height)
+                    pen.Dispose()
                 End If
             Case eShape.Polyline, eShape.Polygon
                 If Len(aRect(iIndex).sPolyPoints) > 0 Then
@@ -560,18 +578,22 @@ Partial Friend Class frmViewer
                             Case 1
                                 Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth)
                                 g.DrawLine(pen, newpoints(0).X, newpoints(0).Y, newpoints(1).X, newpoints(1).Y)
+                                pen.Dispose()
                             Case Else
                                 If aRect(iIndex).Filled Then
                                     Dim brush As New System.Drawing.SolidBrush(BGColor)
                                     g.FillPolygon(brush, newpoints)
+                                    brush.Dispose()
                                 Else
                                     Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth)
                                     g.DrawPolygon(pen, newpoints)
+                                    pen.Dispose()
                                 End If
                         End Select
                     Else
                         Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth)
                         g.DrawLines(pen, newpoints)
+                        pen.Dispose()
                     End If
                 End If
 
@@ -589,9 +611,11 @@ Partial Friend Class frmViewer
                 If aRect(iIndex).Filled Then
                     Dim brush As New System.Drawing.SolidBrush(BGColor)
                     g.FillRectangle(brush, aRectF.X, aRectF.Y, aRectF.Width, aRectF.Height)
+                    brush.Dispose()
                 Else
                     Dim pen As New System.Drawing.Pen(BDColor, aRect(iIndex).BDWidth)
                     g.DrawRectangle(pen, aRectF.X, aRectF.Y, aRectF.Width, aRectF.Height)
+                    pen.Dispose()
                 End If
 
         End Select
