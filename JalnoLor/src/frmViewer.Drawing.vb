@@ -63,6 +63,7 @@ Partial Friend Class frmViewer
 			Dim brFill As New SolidBrush(clrFill)
 			' pts must already be built by MakeStar.
 			g.FillPolygon(brFill, aRect(Index).pts)
+			brFill.Dispose()
 		Else
 			Dim clrBorder As New Color
 			' An ARGB value of 0 would be fully transparent, so 0 is taken as black.
@@ -73,6 +74,7 @@ Partial Friend Class frmViewer
 			End If
 			Dim penBorder As New Pen(clrBorder, aRect(Index).BDWidth)
 			g.DrawPolygon(penBorder, aRect(Index).pts)
+			penBorder.Dispose()
 		End If
 	End Sub
 
@@ -126,6 +128,7 @@ Partial Friend Class frmViewer
 			clrFill = Color.FromArgb(aRect(Index).bgcolor)
 			Dim brFill As New SolidBrush(clrFill)
 			g.FillPolygon(brFill, aRect(Index).pts)
+			brFill.Dispose()
 		Else
 			Dim clrBorder As New Color
 			If aRect(Index).bdcolor = 0 Then
@@ -135,6 +138,7 @@ Partial Friend Class frmViewer
 			End If
 			Dim penBorder As New Pen(clrBorder, aRect(Index).BDWidth)
 			g.DrawPolygon(penBorder, aRect(Index).pts)
+			penBorder.Dispose()
 		End If
 	End Sub
 
@@ -170,6 +174,7 @@ Partial Friend Class frmViewer
 					g.DrawEllipse(penRed, rectNote)
 					Dim fntNote As New Font("Arial", 8 * iDenominator, FontStyle.Bold)
 					g.DrawString(aFootNote(i).sText, fntNote, brText, rectNote, sfCenter)
+					fntNote.Dispose()
 				Else
 					iFtIndex = aFootNote(i).iIndex
 					rectNote.X = aFootNote(i).x
@@ -179,10 +184,15 @@ Partial Friend Class frmViewer
 					g.FillEllipse(brWhite, rectNote)
 					g.DrawEllipse(penRed, rectNote)
 					Dim fntSmall As New Font(mFont(aFillText(iFtIndex).iFontIndex).FontName, mFont(aFillText(iFtIndex).iFontIndex).Size / 3, mFont(aFillText(iFtIndex).iFontIndex).Style)
-					g.DrawString(aFillText(iFtIndex).DefaultText, mFont(aFillText(iFtIndex).iFontIndex).fFont, brText, rectNote, sfCenter)
+					g.DrawString(aFillText(iFtIndex).DefaultText, fntSmall, brText, rectNote, sfCenter)
+					fntSmall.Dispose()
 				End If
 			End If
 		Next
+		penRed.Dispose()
+		brWhite.Dispose()
+		brText.Dispose()
+		sfCenter.Dispose()
 	End Sub
 #End Region
 #Region "Loading and Saving Data"
@@ -209,7 +219,7 @@ Partial Friend Class frmViewer
 				' Data nodes are looked for at the document root.
 				If InStr(sXML, "<axml>", CompareMethod.Text) > 0 Then
 					xn = domData.SelectSingleNode("axml")
-					If xn Is Nothing Then xn = domDoc.SelectSingleNode("ofml")
+					If xn Is Nothing Then xn = domData.SelectSingleNode("ofml")
 					xnl = xn.SelectNodes("Data")
 				Else
 					xnl = domData.SelectNodes("Data")
@@ -584,6 +594,8 @@ Partial Friend Class frmViewer
 				End If
 			Next
 		End If
+		penNarrow.Dispose()
+		penWide.Dispose()
 	End Sub
 #End Region
 	Public Sub GetInkEditText()
