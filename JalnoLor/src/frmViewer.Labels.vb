@@ -87,6 +87,7 @@ Partial Friend Class frmViewer
                             strLine = Trim(aText(i).sText) & ""
 
                             oStringSize = g.MeasureString(strLine, mFont(aText(i).iFontIndex).fFont, oSpot, strFormat)
+                            strFormat.Dispose()
                             ' This stretches or squeezes the text to fill the label's width. With
                             ' measured width 120, fHoriz 0.833333 and rect width 200, the drawn
                             ' width is 100, so iScale is 2.
@@ -145,12 +146,11 @@ Partial Friend Class frmViewer
                                     Next
 
                                 Case Else
-                                    ' Only decimal strings parse here. Color.FromArgb(Int32) takes
-                                    ' alpha from the top byte, so a value below 16777216 draws
-                                    ' fully transparent. A parse failure here has no inner Try, so
+                                    ' The colour is read as hex, like the stock values, and drawn
+                                    ' fully opaque. A parse failure here has no inner Try, so
                                     ' the outer Try drops the rest of the label after any
                                     ' characters already drawn.
-                                    Dim brushLabel As New SolidBrush(Color.FromArgb(CInt(aText(i).sFontColor)))
+                                    Dim brushLabel As New SolidBrush(Color.FromArgb(255, Color.FromArgb(Convert.ToInt32(aText(i).sFontColor, 16))))
                                     vtSpot = aText(i).rect.Y
                                     rect = aText(i).rect
                                     For j = 0 To Len(aText(i).sText) - 1
@@ -158,7 +158,9 @@ Partial Friend Class frmViewer
                                         oStringSize = g.MeasureString(aText(i).sText(j), mFont(aText(i).iFontIndex).fFont)
                                         rect.Y = rect.Y + (oStringSize.Height * 0.9)
                                     Next
+                                    brushLabel.Dispose()
                             End Select
+                            strFormat.Dispose()
                             ' The characters are already drawn, so the shared drawing code below
                             ' is skipped for this orientation.
                             Continue For
@@ -222,8 +224,9 @@ Partial Friend Class frmViewer
                             ' black. If that fails too, it is left undrawn.
                             Case Else
                                 Try
-                                    Dim brushLabel As New SolidBrush(Color.FromArgb(CInt(aText(i).sFontColor)))
+                                    Dim brushLabel As New SolidBrush(Color.FromArgb(255, Color.FromArgb(Convert.ToInt32(aText(i).sFontColor, 16))))
                                     g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, brushLabel, aText(i).rect.X, aText(i).rect.Y, rtfurr)
+                                    brushLabel.Dispose()
 
                                 Catch ex As Exception
                                     Try
@@ -242,6 +245,11 @@ Partial Friend Class frmViewer
 
         g.ResetTransform()
 
+        rtfurr.Dispose()
+        oMatrix.Dispose()
+        penBlack.Dispose()
+        brushWhite.Dispose()
+        brushGray.Dispose()
         rtfurr = Nothing
         i = Nothing
         oMatrix = Nothing
@@ -280,6 +288,7 @@ Partial Friend Class frmViewer
         ' Before a page is loaded, only the panel and ink are scaled and the page data is left
         ' alone.
         If bLoaded = False Then
+            iDenominator = inewDenominator
             Exit Sub
         End If
 
@@ -288,7 +297,9 @@ Partial Friend Class frmViewer
                 vtNewFontSize = mFont(i).Size * iDenominator
                 mFont(i).Size = vtNewFontSize
                 ' A font that fails to rebuild keeps its old Font object.
+                Dim fOld As Font = mFont(i).fFont
                 mFont(i).fFont = New Font(mFont(i).FontName, vtNewFontSize, mFont(i).Style, GraphicsUnit.Point)
+                If fOld IsNot Nothing Then fOld.Dispose()
             Catch ex As Exception
             End Try
         Next
