@@ -87,6 +87,7 @@ Partial Friend Class frmViewer
                         ssf.Alignment = Drawing.StringAlignment.Center
                         ssf.LineAlignment = Drawing.StringAlignment.Center
                         g.DrawString(aFillText(k).sCode, mFont(aFillText(k).iFontIndex).fFont, BrushText, aFillText(k).rect, ssf)
+                        ssf.Dispose()
                     Case ClientAssembly.eControlType.oCircleRadioButton
                         If Not aFillText(k).LockedField Then g.FillEllipse(brushGray, aFillText(k).rect)
                         g.DrawEllipse(pBlue, aFillText(k).rect.X, aFillText(k).rect.Y, aFillText(k).rect.Width, aFillText(k).rect.Height)
@@ -315,6 +316,21 @@ Partial Friend Class frmViewer
 
             End If
         Next
+        pp.Dispose()
+        pkSilver.Dispose()
+        pBlue.Dispose()
+        pWhite.Dispose()
+        pGray.Dispose()
+        pVbGray.Dispose()
+        BrushBox.Dispose()
+        BrushText.Dispose()
+        BrushLightGray.Dispose()
+        brushGray.Dispose()
+        BrushYellow.Dispose()
+        BrushDarkGray.Dispose()
+        BrushWhite.Dispose()
+        sFormat.Dispose()
+        sf.Dispose()
     End Sub
     ''' <summary>
     ''' Clearing the selection also raises this event. SelectedItems(0) then throws, and the catch
@@ -399,12 +415,12 @@ Partial Friend Class frmViewer
     End Sub
 
     ''' <summary>
-    ''' At the first item the index becomes -1 and Items(i) throws after the selection was already
-    ''' cleared, so nothing stays selected.
+    ''' At the first item nothing changes, so the first item stays selected.
     ''' </summary>
     Private Sub btnPrevious_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrevious.Click
         Try
             Dim i As Integer = ListView1.SelectedItems(0).Index
+            If i = 0 Then Exit Sub
             ListView1.SelectedItems.Clear()
             i = i - 1
             ListView1.Items(i).Selected = True
@@ -445,6 +461,8 @@ Partial Friend Class frmViewer
             If CorrectionInk.Strokes.Count > 0 Then Panel1.Renderer.Draw(g, CorrectionInk.Strokes)
             If FastInk.Strokes.Count > 0 Then Panel1.Renderer.Draw(g, FastInk.Strokes)
         Catch
+        Finally
+            g.Dispose()
         End Try
     End Sub
     Private Sub BtnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExport.Click
@@ -498,12 +516,17 @@ Partial Friend Class frmViewer
             ' With no resolver, loading does not fetch external DTDs or entities that a form
             ' refers to.
             xd1.XmlResolver = Nothing
-            xd1.Load(fn)
+            Try
+                xd1.Load(fn)
+            Catch ex As Exception
+                Continue For
+            End Try
             ' Forms may use either an axml or an ofml root element.
             root = xd1.SelectSingleNode("axml")
             If root Is Nothing Then
                 root = xd1.SelectSingleNode("ofml")
             End If
+            If root Is Nothing Then Continue For
             pp = root.SelectNodes("page")
 
             Dim xe1 As XmlElement, xeTable As XmlElement, sTable As String
