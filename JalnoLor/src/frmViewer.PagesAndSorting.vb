@@ -261,6 +261,7 @@ Partial Friend Class frmViewer
                             sFileName = Replace(sFileName, ".ActFrm", ".jpg", , , CompareMethod.Text)
                             gr = frmxml.Panel1.CreateGraphics()
                             frmxml.LoadFromStructure(gr, sFileName)
+                            gr.Dispose()
                             objMessage.Attachments.Add(sFileName)
                             frmxml.Close()
                         End If
@@ -269,6 +270,7 @@ Partial Friend Class frmViewer
                             sFileName = Replace(sFileName, ".ActInk", ".jpg", , , CompareMethod.Text)
                             gs = frmxml.Panel1.CreateGraphics()
                             frmxml.LoadFromStructure(gs, sFileName)
+                            gs.Dispose()
                             objMessage.Attachments.Add(sFileName)
                             frmxml.Close()
                         End If
