@@ -7,8 +7,8 @@ Friend Class frnGPS
     Dim iLon As Single
     Dim iLat As Single
     ''' <summary>
-    ''' iTimesCaptured and iElevation are never reset in this class, so a second
-    ''' GetLatitudeLongitude call on the same form continues from the earlier count.
+    ''' iTimesCaptured and iElevation are reset at the start of each
+    ''' GetLatitudeLongitude call on the same form.
     ''' </summary>
     Dim iTimesCaptured As Integer
     Dim AcceptEarly As Boolean = False
@@ -36,6 +36,12 @@ Friend Class frnGPS
         Dim iPort As Integer
         Dim gotdata As Boolean = False
         Dim iTry As Integer = 1
+        AcceptEarly = False
+        iSeconds = 0
+        iTimesCaptured = 0
+        iLat = 0
+        iLon = 0
+        iElevation = 0
 
 ' iTry starts at 1 and becomes 2 on the first pass, so the ports are scanned at most four times,
 ' and only while no port has returned data.
@@ -64,6 +70,7 @@ TrySerialportsAgain:
 
             Dim X As Integer
             For X = 0 To UBound(Ports)
+                If SerialPort1.IsOpen Then SerialPort1.Close()
                 SerialPort1.PortName = Ports(X)
                 Try
                     SerialPort1.Open()
@@ -96,9 +103,9 @@ TrySerialportsAgain:
                     ' Button1 sets iSeconds back to 1, which gives about another minute.
                     Do Until ((iTimesCaptured >= MinReadings) Or (iSeconds >= 60))
                         If AcceptEarly = True Then
-                            ' This return carries only latitude and longitude, without the
-                            ' elevation part returned elsewhere.
-                            Return txtLat.Text & "_" & txtLon.Text
+                            ' This return carries latitude, longitude and the elevation part,
+                            ' as returned elsewhere.
+                            Return txtLat.Text & "_" & txtLon.Text & "_" & txtElevation.Text
                         End If
 
                         Dim SecsToGo As Integer = 60 - iSeconds
@@ -192,7 +199,7 @@ GotIt:
 
         Me.Lat = iLat
         Dim arrLat() As String
-        arrLat = Split(Me.Lat, ".")
+        arrLat = Split(Me.Lat & ".", ".")
 
         Select Case Len(arrLat(0))
             Case 3
@@ -212,19 +219,15 @@ GotIt:
         End Select
 
         Try
-            ' When the average is 0 or a whole number it has no fractional part. In that case
-            ' arrLat(1) throws, Lat stays unconverted, and Lon and Elevation keep their earlier
-            ' values.
-            Dim iMinutesLat As String = (iMinutes.ToString & arrLat(1))
-            iMinutes = CSng(iMinutesLat)
-            iMinutes = iMinutes / 60
-            iMinutesLat = iMinutes.ToString
-            iMinutesLat = Replace(iMinutesLat, ".", "")
+            ' When the average is 0 or a whole number it has no fractional part. A period is
+            ' appended before each split, so arrLat(1) is then empty and the minutes are whole.
+            Dim iMinutesLat As String = (iMinutes.ToString & "." & arrLat(1))
+            iMinutesLat = (iDregrees + CDbl(iMinutesLat) / 60).ToString
 
-            Me.Lat = iDregrees.ToString & "." & iMinutesLat
+            Me.Lat = iMinutesLat
 
             Me.Lon = iLon
-            arrLat = Split(Me.Lon, ".")
+            arrLat = Split(Me.Lon & ".", ".")
             Select Case Len(arrLat(0))
                 Case 3
                     iDregrees = CInt(Mid(arrLat(0), 1, 1))
@@ -242,12 +245,8 @@ GotIt:
 
             End Select
 
-            iMinutesLat = (iMinutes.ToString & arrLat(1))
-            iMinutes = CSng(iMinutesLat)
-            iMinutes = iMinutes / 60
-            iMinutesLat = iMinutes.ToString
-            iMinutesLat = Replace(iMinutesLat, ".", "")
-            Me.Lon = "-" & iDregrees.ToString & "." & iMinutesLat
+            iMinutesLat = (iMinutes.ToString & "." & arrLat(1))
+            Me.Lon = (0 - (iDregrees + CDbl(iMinutesLat) / 60)).ToString
 
             Me.Elevation = iElevation.ToString
 
@@ -363,8 +362,8 @@ GotIt:
 
                 Dim arrLat() As String = Split(Me.Lat, ".")
                 ' Degrees are the digits before the last two of the integer part. For 4916.45,
-                ' degrees are 49 and minutes are "16" & "45" = 1645. Then 1645 / 60 = 27.41667,
-                ' and with the dot removed the result is 49.2741667. The split and Replace assume
+                ' degrees are 49 and minutes are "16" & "." & "45" = 16.45. Then 16.45 / 60 = 0.2741667,
+                ' and added to the degrees the result is 49.2741667. The split and CDbl assume
                 ' the current culture writes decimals with a period.
                 Select Case Len(arrLat(0))
                     Case 3
@@ -383,13 +382,10 @@ GotIt:
 
                 End Select
 
-                Dim iMinutesLat As String = (iMinutes.ToString & arrLat(1))
-                iMinutes = CSng(iMinutesLat)
-                iMinutes = iMinutes / 60
-                iMinutesLat = iMinutes.ToString
-                iMinutesLat = Replace(iMinutesLat, ".", "")
+                Dim iMinutesLat As String = (iMinutes.ToString & "." & arrLat(1))
+                iMinutesLat = (iDregrees + CDbl(iMinutesLat) / 60).ToString
 
-                Me.Lat = iDregrees.ToString & "." & iMinutesLat
+                Me.Lat = iMinutesLat
 
                 arrLat = Split(Me.Lon, ".")
 
@@ -410,14 +406,11 @@ GotIt:
 
                 End Select
 
-                iMinutesLat = (iMinutes.ToString & arrLat(1))
-                iMinutes = CSng(iMinutesLat)
-                iMinutes = iMinutes / 60
-                iMinutesLat = iMinutes.ToString
-                iMinutesLat = Replace(iMinutesLat, ".", "")
+                iMinutesLat = (iMinutes.ToString & "." & arrLat(1))
+                iMinutesLat = (iDregrees + CDbl(iMinutesLat) / 60).ToString
                 ' Longitude is always made negative and latitude always positive, whatever
                 ' hemisphere the receiver reports.
-                Me.Lon = "-" & iDregrees.ToString & "." & iMinutesLat
+                Me.Lon = "-" & iMinutesLat
                 txtLon.Text = Me.Lon
                 txtLat.Text = Me.Lat
                 txtElevation.Text = sElevation
