@@ -352,6 +352,8 @@ Partial Module ModStructures
                 frmxml.PageID = PageID
                 sXML = ""
                 frmxml.Text = DT.Rows(0).Item(1) & ""
+            Else
+                Exit Function
             End If
             ' For binder pages PKID is the binder, not the folder.
             frmxml.PKID = BinderID
