@@ -194,6 +194,9 @@ cantsend:
                 Catch
                     BinderName = ""
                 End Try
+            Else
+                MsgBox("Cannot return, binder not found!", MsgBoxStyle.Critical)
+                GoTo cantreturn
             End If
 
             SQLLine = "Select ReturnStatus,DisapprovalMessage from BinderApprovalSteps where BinderTypeID = " & TypeID & " And CurrentStatus = " & BinderStatus & " and Active = 1 "
