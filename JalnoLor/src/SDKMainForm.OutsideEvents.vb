@@ -628,6 +628,7 @@ skip:
                 newNodeInfo.PK = sPK
                 myNewNode.Text = sInputBoxValue
                 myNewNode.ForeColor = Color.Blue
+                myNewNode.Tag = newNodeInfo
 
                 tvFavorites.Nodes.Add(myNewNode)
             End If
