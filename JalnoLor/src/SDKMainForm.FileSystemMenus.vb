@@ -18,6 +18,7 @@ Partial Public Class SDKMainForm
         End Try
 
         Dim sPath As String = GetSetting("JalnoLor", "Options", "PatientPath", "")
+        If Len(sPath) = 0 Then sPath = GetMyDocumentsJalnoLorPath() & "\My Master Folder"
         Try
             If InStr(sDirectory, " ~ ", CompareMethod.Text) > 0 Then
                 Dim vSplit() As String = Split(sDirectory, " ~ ", -1, CompareMethod.Text)
