@@ -121,6 +121,22 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub BatchWindowReopenedWithNoRunScheduledStaysIdle()
+        Dim sBefore As String = GetSetting("JalnoLor", "BatchProcess", "NextScheduleTime", "")
+        SaveSetting("JalnoLor", "BatchProcess", "NextScheduleTime", "")
+        Try
+            sdk.RunBatch()
+            Application.OpenForms.OfType(Of frmBatchProcess).Single().Close()
+            sdk.RunBatch()
+            Dim batch As frmBatchProcess = Application.OpenForms.OfType(Of frmBatchProcess).Single()
+            Assert.False(batch.Timer1.Enabled)
+            batch.Close()
+        Finally
+            SaveSetting("JalnoLor", "BatchProcess", "NextScheduleTime", sBefore)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SendButtonMailsTheDocumentToOutlook()
         Dim outbox As Outlook.MAPIFolder = New Outlook.Application().Session.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderOutbox)
         Dim iBefore As Integer = outbox.Items.Count
