@@ -137,6 +137,21 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub FolderSearchOpensAFolderInTheMasterFolderOnAFirstRun()
+        Dim sBefore As String = GetSetting("JalnoLor", "Options", "PatientPath", "")
+        SaveSetting("JalnoLor", "Options", "PatientPath", "")
+        Try
+            ClickButton(frm.ToolBar1, frm.FolderSearch)
+            Dim search As frmFolderSearch = Application.OpenForms.OfType(Of frmFolderSearch).Single()
+            search.ListBox1.SelectedIndex = search.ListBox1.Items.Add("Ann Smith")
+            search.btnViewChart.PerformClick()
+            Assert.Equal(GetMyDocumentsJalnoLorPath() & "\My Master Folder\Ann Smith", frm.MyPatientFolder)
+        Finally
+            SaveSetting("JalnoLor", "Options", "PatientPath", sBefore)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SendButtonMailsTheDocumentToOutlook()
         Dim outbox As Outlook.MAPIFolder = New Outlook.Application().Session.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderOutbox)
         Dim iBefore As Integer = outbox.Items.Count
