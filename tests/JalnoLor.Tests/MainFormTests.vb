@@ -113,6 +113,21 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub CommonPhrasesBoxKeepsAPhrasesFileItCannotRead()
+        Dim sFile As String = Path.GetDirectoryName(Application.ExecutablePath) & "\Phrases.XML"
+        Dim sText As String = "<phrases version='150'><phrasegroup name='Greetings'><p name='Good morning'/>"
+        File.WriteAllText(sFile, sText)
+        Try
+            frm.mnuCommonPhrases.PerformClick()
+            frm.frmPhrase.Close()
+            Assert.Equal(sText, File.ReadAllText(sFile))
+        Finally
+            frm.frmPhrase.Dispose()
+            File.Delete(sFile)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub HelpOnlineHelpOpensTheHelpWindow()
         frm.MenuItem20.PerformClick()
         Dim help As Form = Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "frmHelp")
