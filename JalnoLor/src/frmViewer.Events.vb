@@ -169,11 +169,11 @@ Partial Friend Class frmViewer
                                 ' it still holds the last slice taken, and the length check below
                                 ' depends on that.
                                 xs = Mid(strText, iNextLine, aFillText(k).oCombElement(j).maxChar)
-                                ' Elements with no fixed text are input boxes and use up one
-                                ' character position each. Elements carrying fixed text only draw
-                                ' a divider.
+                                ' Elements with no fixed text are input boxes and use up the
+                                ' characters of their slice, at least one position each. Elements
+                                ' carrying fixed text only draw a divider.
                                 If (Len(aFillText(k).oCombElement(j).text) = 0) Then
-                                    iNextLine = iNextLine + 1
+                                    iNextLine = iNextLine + Math.Max(Len(xs), 1)
                                     TextWidth = aFillText(k).oCombElement(j).w
                                     x1 = aFillText(k).oCombElement(j).x
                                     x2 = x1 + aFillText(k).oCombElement(j).w
@@ -218,7 +218,7 @@ Partial Friend Class frmViewer
                                     If xs = " " Or xs = "/" Or xs = "-" Or xs = "." Then iNextLine = iNextLine + 1
                                 End If
                             Next
-                            ' Painting trims the stored text to the number of boxes used, so extra
+                            ' Painting trims the stored text to the characters the boxes took, so extra
                             ' characters are lost from aFillText itself, not just from the view.
                             ' Dates are left whole. Example: five one-character boxes and a
                             ' seven-character sText leave the first five characters.
