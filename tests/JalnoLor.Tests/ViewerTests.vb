@@ -51,6 +51,39 @@ Public Class ViewerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub FilterFindsADocumentByAWordAndAQuotedPhrase()
+        Directory.CreateDirectory(dir)
+        Dim sTemplate As String = Path.Combine(dir, "order.ActFrm")
+        File.WriteAllText(sTemplate, "<axml version='110'>" &
+            "<page name='P1'><filltext Alias='Name' x='140' y='100' w='200' h='20' oControlType='oText_Plain'/></page></axml>")
+        sdk.MDIFormVisible = True
+        sdk.LoadForm(sTemplate, "doc")
+        sdk.SetElementValue("Name", "Ann Lee Smith")
+        sdk.SaveAs(Path.Combine(dir, "order 1.ActInk"))
+        SaveSetting("JalnoLor", "RecentDirs", "Dir1", dir)
+
+        sdk.MainForm.mnuFileViewer.PerformClick()
+        Dim viewer As frmViewer = frmjpg
+        viewer.txtFilter.Text = "Name ""Lee Smith"""
+        viewer.btnFilter.PerformClick()
+
+        Assert.Equal({"order 1.ActInk"}, viewer.ListView1.Items.Cast(Of ListViewItem).Select(Function(it) it.Text))
+    End Sub
+
+    <Fact>
+    Public Sub ZoomingInTwiceBeforeADocumentIsShownZoomsToOneAndAHalf()
+        Directory.CreateDirectory(dir)
+        sdk.MDIFormVisible = True
+        sdk.MainForm.mnuFileViewer.PerformClick()
+        Dim viewer As frmViewer = frmjpg
+
+        viewer.btnZoomIn.PerformClick()
+        viewer.btnZoomIn.PerformClick()
+
+        Assert.Equal(1.5F, viewer.iDenominator)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If frmjpg IsNot Nothing Then frmjpg.Close()
         SaveSetting("JalnoLor", "RecentDirs", "Dir1", sRecentDir)
