@@ -221,9 +221,12 @@ Partial Public Class SDKMainForm
                                 zipper.ArchiveFile = Path.ChangeExtension(MYfrmxml.MyFileName, ".zip")
                                 zipper.EncryptionAlgorithm = nsoftware.IPWorksZip.ZipEncryptionAlgorithms.eaAES128
                                 zipper.Password = sPassword
-                                zipper.IncludeFiles(MYfrmxml.MyFileName)
-                                zipper.Compress()
-                                zipper.Dispose()
+                                Try
+                                    zipper.IncludeFiles(MYfrmxml.MyFileName)
+                                    zipper.Compress()
+                                Finally
+                                    zipper.Dispose()
+                                End Try
                             End Sub)
     End Sub
 
