@@ -154,6 +154,8 @@ Friend Class frmBrowser
         ' The sign is fixed: longitude is always written as west (negative), latitude as north
         ' (unsigned).
         Lon = "-" & sLon1.ToString & "." & sLon3
+        sTo = Replace(sTo, "&", "%26")
+        sTo = Replace(sTo, "#", "%23")
         sTo = Replace(sTo, " ", "+", , , CompareMethod.Text)
         ' With no fix, iLat is 0, Lat becomes "0.0", and the fixed start address is used.
         If Lat = 0 Then
