@@ -63,7 +63,7 @@ Partial Public Class SDKMainForm
 
                 Dim aNode As New TreeNode
                 aNode.Text = myfilename
-                aNode.Tag = sfilename
+                aNode.Tag = oNode.Tag & "\" & myinfo.Name
                 ' The image indexes follow the file extension. 1 is .ActFrm, 2 is .ActInk, 8 is
                 ' any unlisted type, and 0 is reserved for folders.
                 Select Case UCase(myinfo.Extension)
