@@ -45,6 +45,21 @@ Public Class MainWindowTests
         Assert.True(Directory.Exists(sdk.MainForm.tvTemplates.Nodes(0).Tag))
     End Sub
 
+    <Fact>
+    Public Sub GlobalValuesAreSavedOverACorruptSettingsFile()
+        Directory.CreateDirectory(dir)
+        Dim sFile As String = Path.Combine(dir, "ActIO.ActIO")
+        File.WriteAllText(sFile, "<data SITE=")
+        sdk.SetFolderDirectory(dir)
+        sdk.ResetGlobalValues()
+        sdk.GlobalValue("Site") = "North"
+        sdk.SaveGlobalValues()
+
+        Dim doc As New Xml.XmlDocument
+        doc.Load(sFile)
+        Assert.Equal("North", doc.DocumentElement.GetAttribute("SITE"))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         sdk.CloseSDK()
         Directory.Delete(dir, True)
