@@ -60,6 +60,22 @@ Public Class MainWindowTests
         Assert.Equal("North", doc.DocumentElement.GetAttribute("SITE"))
     End Sub
 
+    <Fact>
+    Public Sub ChangingTheFolderClosesEveryOpenDocument()
+        Directory.CreateDirectory(dir)
+        SaveSetting("JalnoLor", "Options", "PatientPath", dir)
+        sdk.MDIFormVisible = True
+        For Each sName As String In {"note", "order"}
+            Dim sTemplate As String = Path.Combine(dir, sName & ".ActFrm")
+            File.WriteAllText(sTemplate, "<axml version='110'><page name='P1'><filltext Alias='Name' x='140' y='100' w='200' h='20'/></page></axml>")
+            sdk.LoadForm(sTemplate, sName)
+        Next
+
+        sdk.MainForm.ChangeSubDirectory("Job 8")
+
+        Assert.DoesNotContain(sdk.MainForm.MdiChildren, Function(f) f.Visible)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         sdk.CloseSDK()
         Directory.Delete(dir, True)
