@@ -316,9 +316,7 @@ namespace Arrow.DataAccessLayer
         /// </summary>
         private static DRSMAST LoadObject(DRSMAST drsmast)
         {
-            DRSMAST loadedDrsmast = drsmast;
-
-            return loadedDrsmast;
+            return drsmast;
         }
 
         /// <summary>

@@ -538,9 +538,7 @@ namespace Arrow.DataAccessLayer
         {
             // This is the single hook that every select passes its results through. It currently
             // returns the same instance unchanged.
-            STKMAST result = stkmast;
-
-            return result;
+            return stkmast;
         }
 
 

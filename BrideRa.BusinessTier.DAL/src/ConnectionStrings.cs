@@ -418,10 +418,7 @@ namespace BrideRa.BusinessTier.DAL
 		/// </summary>
 		private static ConnectionString LoadObject(ConnectionString connectionString)
 		{
-			ConnectionString objectToLoad = connectionString;
-
-
-			return objectToLoad;
+			return connectionString;
 		}
 
 

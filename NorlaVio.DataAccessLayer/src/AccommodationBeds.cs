@@ -291,9 +291,7 @@ namespace NorlaVio.DataAccessLayer
 
   private static AccommodationBed LoadObject(AccommodationBed accommodationbed)
 		{
-			AccommodationBed accommodationbedToLoad = accommodationbed;
-
-			return accommodationbedToLoad;
+			return accommodationbed;
 		}
 
   /// <summary>

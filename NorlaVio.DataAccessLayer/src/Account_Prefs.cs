@@ -490,9 +490,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static BusinessEntities.Account_Prefs LoadObject(BusinessEntities.Account_Prefs account_prefs)
         {
-            BusinessEntities.Account_Prefs objAccount_Prefs = account_prefs;
-
-            return objAccount_Prefs;
+            return account_prefs;
         }
 
         /// <summary>

@@ -385,9 +385,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static AuditLog LoadObject(AuditLog auditlog)
         {
-            AuditLog obj = auditlog;
-
-            return obj;
+            return auditlog;
         }
 
         /// <summary>

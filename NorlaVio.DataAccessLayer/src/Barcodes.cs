@@ -361,9 +361,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Barcode LoadObject(Barcode barcode)
         {
-            Barcode obj = barcode;
-
-            return obj;
+            return barcode;
         }
 
 

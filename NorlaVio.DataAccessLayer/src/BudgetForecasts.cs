@@ -669,9 +669,7 @@ namespace NorlaVio.DataAccessLayer
         {
 
             // Returns the same instance it was given; nothing is copied.
-            BudgetForecast detailedBudgetForecast = budgetforecast;
-
-            return detailedBudgetForecast;
+            return budgetforecast;
         }
 
         /// <summary>

@@ -375,10 +375,9 @@ namespace NorlaVio.DataAccessLayer
         private static ChargeType LoadObject(ChargeType chargetype)
         {
             // Do any additional stuff before returning data.
-            ChargeType _chargetype = chargetype;
             // The same instance is returned. This method is the hook where extra processing of
             // each record would go.
-            return _chargetype;
+            return chargetype;
         }
 
         /// <summary>

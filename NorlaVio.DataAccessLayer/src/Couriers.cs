@@ -330,9 +330,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static Courier LoadObject(Courier courier)
 		{
-			Courier loadedCourier = courier;
- 
-			return loadedCourier;
+			return courier;
 		}
 
 		/// <summary>

@@ -295,9 +295,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static Crew LoadObject(Crew crew)
 		{
-			Crew loadedCrew = crew;
- 
-			return loadedCrew;
+			return crew;
 		}
 
 		/// <summary>

@@ -700,10 +700,9 @@ namespace NorlaVio.DataAccessLayer
         {
             // get the any foreign objects here and 
             // assign to the customer_prefs entity
-            BusinessEntities.Customer_Prefs _customer_prefs = customer_prefs;
             // No foreign objects are loaded here, so the result is always the very object passed
             // in.
-            return _customer_prefs;
+            return customer_prefs;
         }
         /// <summary>
         /// Loads a collection of Customer_Prefs entities with any foreign key objects.

@@ -724,9 +724,7 @@ namespace NorlaVio.DataAccessLayer
         /// <returns>Loaded Customer object</returns>
         private static Customer LoadObject(Customer customer)
         {
-            Customer mCustomer = customer;
-
-            return mCustomer;
+            return customer;
         }
 
         /// <summary>

@@ -481,9 +481,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static DailyReport LoadObject(DailyReport dailyreport)
         {
-            DailyReport dailyreportObj = dailyreport;
-
-            return dailyreportObj;
+            return dailyreport;
         }
 
         private static List<DailyReport> LoadObjects(List<DailyReport> dailyreports)

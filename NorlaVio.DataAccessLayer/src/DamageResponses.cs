@@ -438,10 +438,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static DamageResponse LoadObject(DamageResponse damageresponse)
         {
-            DamageResponse returnObject = damageresponse;
-
-
-            return returnObject;
+            return damageresponse;
         }
 
         /// <summary>

@@ -447,10 +447,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static DamageType LoadObject(DamageType damagetype)
         {
-            DamageType returnObject = damagetype;
-
-
-            return returnObject;
+            return damagetype;
         }
 
         /// <summary>

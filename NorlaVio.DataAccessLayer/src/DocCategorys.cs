@@ -256,9 +256,7 @@ namespace NorlaVio.DataAccessLayer
         private static DocCategory LoadObject(DocCategory doccategory)
         {
             // Returns the same instance unchanged; there are no related objects to attach.
-            DocCategory objdoccategory = doccategory;
-
-            return objdoccategory;
+            return doccategory;
         }
 
         // Calls 'Load' on each object

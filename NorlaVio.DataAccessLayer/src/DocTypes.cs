@@ -238,9 +238,7 @@ namespace NorlaVio.DataAccessLayer
         private static DocType LoadObject(DocType doctype)
         {
             // Returns the same instance; nothing further is loaded.
-            DocType objdoctype = doctype;
-
-            return objdoctype;
+            return doctype;
         }
 
         // Calls 'Load' on each object

@@ -392,10 +392,9 @@ namespace NorlaVio.DataAccessLayer
         private static EmployeeChargeRate LoadObject(EmployeeChargeRate chargerate)
         {
             // Do any additional stuff before returning data.
-            EmployeeChargeRate _chargerate = chargerate;
             // This returns the same instance it was given. It is the single place where extra
             // processing of each record would go.
-            return _chargerate;
+            return chargerate;
         }
 
         /// <summary>

@@ -271,9 +271,7 @@ namespace NorlaVio.DataAccessLayer
         private static EquipCertification LoadObject(EquipCertification equipcertification)
         {
             // Returns the same instance unchanged; no related objects are loaded.
-            EquipCertification objequipcertification = equipcertification;
-
-            return objequipcertification;
+            return equipcertification;
         }
 
         // Calls 'Load' on each object

@@ -413,9 +413,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static EquipmentType LoadObject(EquipmentType equipmenttype)
         {
-            EquipmentType objEquipmentType = equipmenttype;
-
-            return objEquipmentType;
+            return equipmenttype;
         }
 
         /// <summary>

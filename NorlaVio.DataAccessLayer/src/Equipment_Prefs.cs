@@ -451,9 +451,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // The same instance is returned unchanged, so LoadObjects passes the objects read from
             // the database straight through.
-            var _equipment_pref = equipment_pref; 
-
-            return _equipment_pref;
+            return equipment_pref;
         }
 
         /// <summary>

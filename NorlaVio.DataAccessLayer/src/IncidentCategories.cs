@@ -388,9 +388,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static BusinessEntities.IncidentCategory LoadObject(BusinessEntities.IncidentCategory incidentcategory)
 		{
-			BusinessEntities.IncidentCategory myObject = incidentcategory;
-
-			return myObject;
+			return incidentcategory;
 		}
 		/// <summary>
 		/// Builds a new list, but the elements are the same instances as in the input.

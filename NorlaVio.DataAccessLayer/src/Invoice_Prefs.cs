@@ -361,9 +361,7 @@ namespace NorlaVio.DataAccessLayer
 		/// <param name="invoice_pref">The Invoice_Pref to load.</param>
 		private static BusinessEntities.Invoice_Pref LoadObject(BusinessEntities.Invoice_Pref invoice_pref)
 		{
-			BusinessEntities.Invoice_Pref returnInvoice_pref = invoice_pref;
-
-			return returnInvoice_pref;
+			return invoice_pref;
 		}
 
 		/// <summary>

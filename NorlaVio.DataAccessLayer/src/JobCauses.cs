@@ -274,9 +274,7 @@ namespace NorlaVio.DataAccessLayer
 		private static BusinessEntities.JobCauses LoadObject(BusinessEntities.JobCauses jobcause)
 		{
 			// Returns the same instance unchanged.
-			BusinessEntities.JobCauses returnJobCauses = jobcause;
-
-			return returnJobCauses;
+			return jobcause;
 		}
 
 		/// <summary>

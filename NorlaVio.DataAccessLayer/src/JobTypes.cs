@@ -384,9 +384,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static JobType LoadObject(JobType jobtype)
         {
-            JobType p = jobtype;
-
-            return p;
+            return jobtype;
         }
 
         /// <summary>

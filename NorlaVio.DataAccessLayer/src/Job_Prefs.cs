@@ -650,9 +650,7 @@ namespace NorlaVio.DataAccessLayer
             // This is a passthrough hook that currently returns the same instance unchanged. Any
             // child loading added here would run for SelectById and, through LoadObjects, for
             // every list query.
-            Job_Pref _job_pref = job_pref;
-            
-            return _job_pref;
+            return job_pref;
         }
 
         /// <summary>

@@ -378,9 +378,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Location LoadObject(Location location)
         {
-            Location result = location;
-
-            return result;
+            return location;
         }
 
 

@@ -355,9 +355,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static MarketType LoadObject(MarketType markettype)
         {
-            MarketType result = markettype;
-
-            return result;
+            return markettype;
         }
 
 

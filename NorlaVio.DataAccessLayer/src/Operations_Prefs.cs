@@ -890,9 +890,7 @@ namespace NorlaVio.DataAccessLayer
         {
 			// No dependent objects are loaded yet, so this returns the same instance it was given,
 			// not a copy.
-			NorlaVio.BusinessEntities.Operations_Prefs result = operations_prefs;
-
-			return result;
+			return operations_prefs;
 		}
 
         /// <summary>

@@ -399,9 +399,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static Part LoadObject(Part part)
 		{
-			Part obj = part;
-
-			return obj;
+			return part;
 		}
 
 		/// <summary>

@@ -655,9 +655,7 @@ namespace NorlaVio.DataAccessLayer
         private static Product LoadObject(Product product)
         {
             // The same instance is returned unchanged, so loading adds no data and makes no copy.
-            Product Product = product;
-
-            return Product;
+            return product;
         }
 
         /// <summary>

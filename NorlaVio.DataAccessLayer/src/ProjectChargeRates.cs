@@ -443,9 +443,8 @@ namespace NorlaVio.DataAccessLayer
 		{
 			// Identity step: returns the same instance unchanged. Every select routes its results
 			// through here.
-			NorlaVio.BusinessEntities.ProjectChargeRate ProjectChargeRates = projectchargerate;
 			// RETURN
-			return ProjectChargeRates;
+			return projectchargerate;
 		}
 
 		/// <summary>

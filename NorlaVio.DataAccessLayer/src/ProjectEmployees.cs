@@ -286,9 +286,8 @@ namespace NorlaVio.DataAccessLayer
 		{
 			// Identity step that returns the same instance; kept as a single hook that every
 			// select passes through.
-			NorlaVio.BusinessEntities.ProjectEmployee ProjectEmployees = projectemployee;
 			// RETURN
-			return ProjectEmployees;
+			return projectemployee;
 		}
 
 		/// <summary>

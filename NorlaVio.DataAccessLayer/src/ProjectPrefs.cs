@@ -442,9 +442,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static ProjectPref LoadObject(ProjectPref projectpref)
         {
-            ProjectPref projectprefObject = projectpref;
-
-            return projectprefObject;
+            return projectpref;
         }
 
         /// <summary>

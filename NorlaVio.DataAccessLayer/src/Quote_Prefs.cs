@@ -440,9 +440,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Quote_Pref LoadObject(Quote_Pref quote_pref)
         {
-            Quote_Pref entity = quote_pref;
-
-            return entity;
+            return quote_pref;
         }
 
         /// <summary>

@@ -251,9 +251,7 @@ namespace NorlaVio.DataAccessLayer
 		
 		private static RosterTemplate LoadObject(RosterTemplate rostertemplate)
 		{
-			RosterTemplate o = rostertemplate; 
-			
-			return o;
+			return rostertemplate;
 		}
 		
 		/// <summary>

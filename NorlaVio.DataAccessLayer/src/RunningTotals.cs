@@ -440,9 +440,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static RunningTotal LoadObject(RunningTotal runningtotal)
         {
-            var t = runningtotal;
-
-            return t;
+            return runningtotal;
         }
 
         /// <summary>

@@ -372,9 +372,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static SOP LoadObject(SOP sop)
         {
-            SOP newSop = sop;
-
-            return newSop;
+            return sop;
         }
 
         /// <summary>

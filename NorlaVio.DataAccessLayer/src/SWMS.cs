@@ -362,9 +362,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static BusinessEntities.SWMS LoadObject(BusinessEntities.SWMS swms)
         {
-            BusinessEntities.SWMS obj = swms;
-            
-            return obj;
+            return swms;
         }
 
         /// <summary>

@@ -366,9 +366,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static ServiceStockItem LoadObject(ServiceStockItem servicestockitem)
         {
-            ServiceStockItem servicestockitemItem = servicestockitem;
-            
-            return servicestockitemItem;
+            return servicestockitem;
         }
 
         private static List<ServiceStockItem> LoadObjects(List<ServiceStockItem> servicestockitems)

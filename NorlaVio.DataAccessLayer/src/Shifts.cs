@@ -550,9 +550,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Shift LoadObject(Shift shift)
         {
-            Shift shiftItem = shift;
-            
-            return shiftItem;
+            return shift;
         }
 
         private static List<Shift> LoadObjects(List<Shift> shifts)

@@ -369,9 +369,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static Site LoadObject(Site site)
         {
-            Site newSite = site;
-
-            return newSite;
+            return site;
         }
 
         /// <summary>

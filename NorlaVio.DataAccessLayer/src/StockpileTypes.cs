@@ -342,9 +342,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Returns the same instance unchanged, as the shared point each loaded type passes
             // through.
-            StockpileType _stockpileType = stockpileType;
-
-            return _stockpileType;
+            return stockpileType;
         }
 
         /// <summary>

@@ -449,9 +449,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Returns the same instance unchanged. It is kept as the single place where each
             // loaded object passes before it is returned.
-            Stockpile _stockpile = stockpile;
-
-            return _stockpile;
+            return stockpile;
         }
 
         /// <summary>

@@ -353,9 +353,7 @@ namespace NorlaVio.DataAccessLayer
 
 		private static SupplierInvoiceItem LoadObject(SupplierInvoiceItem supplierinvoiceitem)
 		{
-			SupplierInvoiceItem obj = supplierinvoiceitem;
-
-			return obj;
+			return supplierinvoiceitem;
 		}
 
 		/// <summary>

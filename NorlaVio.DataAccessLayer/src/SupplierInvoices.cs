@@ -331,9 +331,7 @@ namespace NorlaVio.DataAccessLayer
 
 		private static SupplierInvoice LoadObject(SupplierInvoice supplierinvoice)
 		{
-			SupplierInvoice obj = supplierinvoice;
-
-			return obj;
+			return supplierinvoice;
 		}
 
 		/// <summary>

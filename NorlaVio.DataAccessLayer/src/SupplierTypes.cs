@@ -242,9 +242,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static SupplierType LoadObject(SupplierType suppliertype)
         {
-            SupplierType obj = suppliertype;
-            
-            return obj;
+            return suppliertype;
         }
 
         /// <summary>

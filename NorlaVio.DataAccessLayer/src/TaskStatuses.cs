@@ -364,9 +364,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static NorlaVio.BusinessEntities.TaskStatuses LoadObject(NorlaVio.BusinessEntities.TaskStatuses taskstatu)
 		{
-			NorlaVio.BusinessEntities.TaskStatuses rValue = taskstatu;
-
-			return rValue;
+			return taskstatu;
 		}
 
 		private static List<NorlaVio.BusinessEntities.TaskStatuses> LoadObjects(List<NorlaVio.BusinessEntities.TaskStatuses> taskstatus)

@@ -361,9 +361,7 @@ namespace NorlaVio.DataAccessLayer
 		/// </summary>
 		private static NorlaVio.BusinessEntities.TaskType LoadObject(NorlaVio.BusinessEntities.TaskType tasktype)
 		{
-			NorlaVio.BusinessEntities.TaskType rValue = tasktype;
-
-			return rValue;
+			return tasktype;
 		}
 
 		private static List<NorlaVio.BusinessEntities.TaskType> LoadObjects(List<NorlaVio.BusinessEntities.TaskType> tasktypes)

@@ -550,9 +550,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static TimeSheetActivity LoadObject(TimeSheetActivity timesheetactivity)
         {
-            TimeSheetActivity returnObject = (TimeSheetActivity)timesheetactivity;
-
-            return returnObject;
+            return timesheetactivity;
         }
 
         /// <summary>

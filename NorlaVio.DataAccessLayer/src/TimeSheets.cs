@@ -720,9 +720,7 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static TimeSheet LoadObject(TimeSheet timesheets)
         {
-            var timesheetsObject = timesheets;
-
-            return timesheetsObject;
+            return timesheets;
         }
 
         /// <summary>

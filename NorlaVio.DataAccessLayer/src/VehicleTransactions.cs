@@ -378,9 +378,7 @@ namespace NorlaVio.DataAccessLayer
         {
             // Returns the same instance unchanged; no references are loaded here, so anything
             // extra would be added at this point.
-            VehicleTransaction tempVehicleTransaction = vehicletransaction;
-            
-            return tempVehicleTransaction;
+            return vehicletransaction;
         }
         
         /// <summary>

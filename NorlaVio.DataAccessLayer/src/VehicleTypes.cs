@@ -321,9 +321,7 @@ namespace NorlaVio.DataAccessLayer
         private static VehicleType LoadObject(VehicleType vehicletype)
         {
             // Returns the same instance unchanged; no references are loaded here.
-            VehicleType tempVehicleType = vehicletype;
-            
-            return tempVehicleType;
+            return vehicletype;
         }
         
         /// <summary>

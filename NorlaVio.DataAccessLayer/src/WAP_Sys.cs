@@ -619,9 +619,7 @@ namespace NorlaVio.DataAccessLayer
                 {
                     // This returns the same instance it was given; nothing is copied or loaded
                     // into it here.
-                    BusinessEntities.WAP_Sys item = wap_sys;
-
-                    return item;
+                    return wap_sys;
                 }
 
                 /// <summary>

@@ -454,10 +454,7 @@ namespace NorlaVio.DataAccessLayer
     /// </summary>
     private static NorlaVio.BusinessEntities.WebJob_Prefs LoadObject(NorlaVio.BusinessEntities.WebJob_Prefs webjob_prefs)
     {
-      NorlaVio.BusinessEntities.WebJob_Prefs instance = webjob_prefs;
-            
-
-      return instance;
+      return webjob_prefs;
     }
 
     /// <summary>
