@@ -101,7 +101,7 @@ namespace BrideRa.BusinessTier.DAL
 			IDataParameter parameter = command.CreateParameter();
             parameter.ParameterName = parameterName;
 			parameter.Value = value;
-			parameter.DbType = (DbType)databaseType;
+			parameter.DbType = databaseType;
 			parameter.Direction = parameterDirection;
 			
 			command.Parameters.Add(parameter);

@@ -643,7 +643,7 @@ namespace NorlaVio.BusinessLogicLayer
                         {
                             if (asset.LastServiced > DateTime.Today.AddMonths(-24))
                             {
-                                decHrsCycle = (decimal)decTotalHrs / nTotalDays;
+                                decHrsCycle = decTotalHrs / nTotalDays;
                                 nDays = (asset.LastServiced - DateTime.Today).Days;
                                 // The interval divided by the daily rate gives the days from the
                                 // last service to the next.
@@ -654,7 +654,7 @@ namespace NorlaVio.BusinessLogicLayer
                         {
                             if (asset.LastServiced > DateTime.Today.AddMonths(-24))
                             {
-                                decKlmsCycle = (decimal)decTotalKlms / nTotalDays;
+                                decKlmsCycle = decTotalKlms / nTotalDays;
                                 nDays = (asset.LastServiced - DateTime.Today).Days;
                                 // When both meters rose, the kilometre result replaces the hours
                                 // result.

@@ -54,7 +54,7 @@ namespace NorlaVio.DataAccessLayer
 
                 IDbCommand cmd = DataConnection.Command(connection, commandText);
                 connection.Open();
-                IDataReader reader = (IDataReader)cmd.ExecuteReader();
+                IDataReader reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {
@@ -80,7 +80,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd, "ID", id);
 
                 connection.Open();
-                IDataReader reader = (IDataReader)cmd.ExecuteReader();
+                IDataReader reader = cmd.ExecuteReader();
 
                 // ID is unique, so at most one row is expected. If there were several, the last
                 // one read would win.
@@ -112,7 +112,7 @@ namespace NorlaVio.DataAccessLayer
                 IDbCommand cmd = DataConnection.Command(connection, commandText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
-                IDataReader reader = (IDataReader)cmd.ExecuteReader();
+                IDataReader reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {
@@ -138,7 +138,7 @@ namespace NorlaVio.DataAccessLayer
                 IDbCommand cmd = DataConnection.Command(connection, commandText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
-                IDataReader reader = (IDataReader)cmd.ExecuteReader();
+                IDataReader reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {
@@ -165,7 +165,7 @@ namespace NorlaVio.DataAccessLayer
                 AddParameter(cmd, "@value1", value1);
                 AddParameter(cmd, "@value2", value2);
                 connection.Open();
-                IDataReader reader = (IDataReader)cmd.ExecuteReader();
+                IDataReader reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {
@@ -190,7 +190,7 @@ namespace NorlaVio.DataAccessLayer
                 IDbCommand cmd = DataConnection.Command(connection, commandText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
-                IDataReader reader = (IDataReader)cmd.ExecuteReader();
+                IDataReader reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {
@@ -212,7 +212,7 @@ namespace NorlaVio.DataAccessLayer
                 IDbCommand cmd = DataConnection.Command(connection, commandText);
                 AddParameter(cmd, "@value", value);
                 connection.Open();
-                IDataReader reader = (IDataReader)cmd.ExecuteReader();
+                IDataReader reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {

@@ -46,7 +46,7 @@ namespace NorlaVio.DataAccessLayer
 				conn.Open();
 				// Opening and executing both happen inside the using block, so a failed query
 				// still releases the connection.
-				reader = (IDataReader)cmd.ExecuteReader();
+				reader = cmd.ExecuteReader();
 				
 				while (reader.Read())
 				{
@@ -71,7 +71,7 @@ namespace NorlaVio.DataAccessLayer
 
                 IDataReader reader = null;
 			    conn.Open();
-			    reader = (IDataReader)cmd.ExecuteReader();
+			    reader = cmd.ExecuteReader();
 
                 // The key is unique, so at most one row is expected; if several came back, the
                 // last one read would win.
@@ -108,7 +108,7 @@ namespace NorlaVio.DataAccessLayer
 
                 IDataReader reader = null;
                 conn.Open();
-                reader = (IDataReader)cmd.ExecuteReader();
+                reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {
@@ -131,7 +131,7 @@ namespace NorlaVio.DataAccessLayer
 
                 IDataReader reader = null;
                 conn.Open();
-                reader = (IDataReader)cmd.ExecuteReader();
+                reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {
@@ -154,7 +154,7 @@ namespace NorlaVio.DataAccessLayer
 
                 IDataReader reader = null;
                 conn.Open();
-                reader = (IDataReader)cmd.ExecuteReader();
+                reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {
@@ -178,7 +178,7 @@ namespace NorlaVio.DataAccessLayer
 
                 IDataReader reader = null;
                 conn.Open();
-                reader = (IDataReader)cmd.ExecuteReader();
+                reader = cmd.ExecuteReader();
 
                 while (reader.Read())
                 {

@@ -922,7 +922,7 @@ namespace NorlaVio.Import
                 for (int i = 0; i <= gridView.RowCount - 1; i++)
                 {
                     // Get the Row into a DataRow object structure, so that I can access the cell values details. 
-                    System.Data.DataRow rowFields = ((System.Data.DataRow)gridView.GetDataRow(i));
+                    System.Data.DataRow rowFields = gridView.GetDataRow(i);
 
                     // Check the ColumnName value against the csv Field name (not ID, mind you)
                     foreach (KeyValuePair<int, string> entry in fieldDictionary)

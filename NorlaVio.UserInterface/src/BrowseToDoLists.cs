@@ -78,7 +78,7 @@ namespace NorlaVio.UserInterface
             {
                 // The text typed or shown in the lookup becomes the layout name, so saving under
                 // "DEFAULT" makes it the layout applied on opening.
-                string editValue = ((LookUpEdit) (sender as LookUpEdit)).Text;
+                string editValue = (sender as LookUpEdit).Text;
                 // The layout XML is serialised into memory and stored in the database row rather
                 // than a file, so FileName stays empty.
                 MemoryStream stream = new MemoryStream();

@@ -616,7 +616,7 @@ namespace NorlaVio.UserInterface
                        }
 
 
-                   ((Form)form).ShowDialog();
+                   form.ShowDialog();
 
                    // The job's ID is stored and saved straight away, without going through
                    // btnSave.
@@ -655,7 +655,7 @@ namespace NorlaVio.UserInterface
                        break;
                }
 
-               ((Form)form).ShowDialog();
+               form.ShowDialog();
            }
        }
         
