@@ -208,7 +208,7 @@ Partial Module ModGlobals
 
     Private Sub WriteRegistry(ByVal Root As RegistryKey, ByVal AppName As String, ByVal Section As String, ByVal Key As String, ByVal Setting As String)
         Using rk As RegistryKey = Root.CreateSubKey(RegistryKeyName(AppName, Section))
-            rk.SetValue(Key, CStr(Setting))
+            rk.SetValue(Key, Setting)
         End Using
     End Sub
 #End Region

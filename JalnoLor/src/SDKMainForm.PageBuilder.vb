@@ -70,7 +70,7 @@ Partial Public Class SDKMainForm
             ' A non-numeric BlobID throws here and is caught below, so the result stays "0".
             ' Single holds whole numbers exactly only up to 16,777,216.
             BID = BlobID
-            OpenAttachmentForEditing = CStr(BlobID)
+            OpenAttachmentForEditing = BlobID
 
             Dim sFile As String = DBLink.GetBlob(BID)
             ' Only the file name after the last backslash is kept. The file that opens is the file

@@ -116,7 +116,7 @@ Friend Class frmBrowser
         If UBound(sSplit) > 0 Then
             sLat4 = sSplit(1)
         End If
-        sLat3 = CStr(sLat2.ToString & sLat4.ToString)
+        sLat3 = sLat2.ToString & sLat4.ToString
         sLat2 = sLat3
         sLat2 = sLat2 / 60
         sLat3 = sLat2.ToString
@@ -146,7 +146,7 @@ Friend Class frmBrowser
         If UBound(sSplit) > 0 Then
             sLon4 = sSplit(1)
         End If
-        sLon3 = CStr(sLon2.ToString & sLon4.ToString)
+        sLon3 = sLon2.ToString & sLon4.ToString
         sLon2 = sLon3
         sLon2 = sLon2 / 60
         sLon3 = sLon2.ToString

@@ -284,10 +284,10 @@ Friend Class frmNumberPad
                 ' Hours above 12 drop by 12 and select pm, e.g. 15 gives 03 pm. Hour 12 stays 12
                 ' pm, and 0 to 11 keep their value with am.
                 If b12Hour Then
-                    If CStr(strHourSetting) > 12 Then
+                    If strHourSetting > 12 Then
                         rbPM.Checked = True
                         strHourSetting = CStr(strHourSetting - 12)
-                    ElseIf CStr(strHourSetting) = 12 Then
+                    ElseIf strHourSetting = 12 Then
                         rbPM.Checked = True
                     Else
                         rbAM.Checked = True
@@ -529,10 +529,10 @@ Friend Class frmNumberPad
         Dim strHourSetting As String = Now.Hour
         Dim strMinuteSetting As String = Now.Minute
         If TwelveHourClock Then
-            If CStr(strHourSetting) > 12 Then
+            If strHourSetting > 12 Then
                 rbPM.Checked = True
                 strHourSetting = CStr(strHourSetting - 12)
-            ElseIf CStr(strHourSetting) = 12 Then
+            ElseIf strHourSetting = 12 Then
                 rbPM.Checked = True
             Else
                 rbAM.Checked = True
