@@ -576,19 +576,19 @@ namespace NorlaVio.UserInterface
                                 X = new BaseJob();
                                 switch  (Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.JobForm)))
                                 {
-                                    case 1 :
+                                    case (Int32)JobForms.Job1 :
                                         X = new CRUD1Job (0);
                                         break;
-                                    case 2 :
+                                    case (Int32)JobForms.Job2 :
                                         X = new CRUD2Job (0);
                                         break;
-                                    case 3 :
+                                    case (Int32)JobForms.Job3 :
                                         X = new CRUD3Job (0);
                                         break;
-                                    case 4 :
+                                    case (Int32)JobForms.Job4 :
                                         X = new CRUD4Job (0);
                                         break;
-                                    case 5 :
+                                    case (Int32)JobForms.Job5 :
                                         X = new CRUD5Job (0);
                                         break;
                                 }

@@ -310,11 +310,11 @@ namespace NorlaVio.UserInterface
                 // than 1 to 5 leave the plain BaseJob created above.
                 switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
-                    case 1: job = new CRUD1Job(Convert.ToInt32(xcbParents.EditValue)); break;
-                    case 2: job = new CRUD2Job(Convert.ToInt32(xcbParents.EditValue)); break;
-                    case 3: job = new CRUD3Job(Convert.ToInt32(xcbParents.EditValue)); break;
-                    case 4: job = new CRUD4Job(Convert.ToInt32(xcbParents.EditValue)); break;
-                    case 5: job = new CRUD5Job(Convert.ToInt32(xcbParents.EditValue)); break;
+                    case (Int32)Constants.JobForms.Job1: job = new CRUD1Job(Convert.ToInt32(xcbParents.EditValue)); break;
+                    case (Int32)Constants.JobForms.Job2: job = new CRUD2Job(Convert.ToInt32(xcbParents.EditValue)); break;
+                    case (Int32)Constants.JobForms.Job3: job = new CRUD3Job(Convert.ToInt32(xcbParents.EditValue)); break;
+                    case (Int32)Constants.JobForms.Job4: job = new CRUD4Job(Convert.ToInt32(xcbParents.EditValue)); break;
+                    case (Int32)Constants.JobForms.Job5: job = new CRUD5Job(Convert.ToInt32(xcbParents.EditValue)); break;
                 }
                 job.ShowDialog();
                 job = null;

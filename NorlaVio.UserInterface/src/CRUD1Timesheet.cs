@@ -738,19 +738,19 @@ namespace NorlaVio.UserInterface {
 				BaseJob baseJob = new BaseJob();
 				int sID = System.Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.JobForm));
 				switch (sID) {
-					case 1:
+					case (Int32)JobForms.Job1:
 						baseJob = new CRUD1Job(System.Convert.ToInt32(xcbJobs.EditValue));
 						break;
-					case 2:
+					case (Int32)JobForms.Job2:
 						baseJob = new CRUD2Job(System.Convert.ToInt32(xcbJobs.EditValue));
 						break;
-					case 3:
+					case (Int32)JobForms.Job3:
 						baseJob = new CRUD3Job(System.Convert.ToInt32(xcbJobs.EditValue));
 						break;
-					case 4:
+					case (Int32)JobForms.Job4:
 						baseJob = new CRUD4Job(System.Convert.ToInt32(xcbJobs.EditValue));
 						break;
-					case 5:
+					case (Int32)JobForms.Job5:
 						baseJob = new CRUD5Job(System.Convert.ToInt32(xcbJobs.EditValue));
 						break;
 				}

@@ -288,11 +288,11 @@ namespace NorlaVio.UserInterface
                 BaseJob job = new BaseJob();
                 switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
-                    case 1: job = new CRUD1Job(intJobRow); break;
-                    case 2: job = new CRUD2Job(intJobRow); break;
-                    case 3: job = new CRUD3Job(intJobRow); break;
-                    case 4: job = new CRUD4Job(intJobRow); break;
-                    case 5: job = new CRUD5Job(intJobRow); break;
+                    case (Int32)Constants.JobForms.Job1: job = new CRUD1Job(intJobRow); break;
+                    case (Int32)Constants.JobForms.Job2: job = new CRUD2Job(intJobRow); break;
+                    case (Int32)Constants.JobForms.Job3: job = new CRUD3Job(intJobRow); break;
+                    case (Int32)Constants.JobForms.Job4: job = new CRUD4Job(intJobRow); break;
+                    case (Int32)Constants.JobForms.Job5: job = new CRUD5Job(intJobRow); break;
                 }
                 job.Show();
             }

@@ -418,19 +418,19 @@ namespace NorlaVio.UserInterface
                 // value shows the plain BaseJob created above.
                 switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
-                    case 1:
+                    case (Int32)Constants.JobForms.Job1:
                         baseJobCustomer = new CRUD1Job(this, this.Customer.ID);
                         break;
-                    case 2:
+                    case (Int32)Constants.JobForms.Job2:
                         baseJobCustomer = new CRUD2Job(this, this.Customer.ID);
                         break;
-                    case 3:
+                    case (Int32)Constants.JobForms.Job3:
                         baseJobCustomer = new CRUD3Job(this, this.Customer.ID);
                         break;
-                    case 4:
+                    case (Int32)Constants.JobForms.Job4:
                         baseJobCustomer = new CRUD4Job(this, this.Customer.ID);
                         break;
-                    case 5:
+                    case (Int32)Constants.JobForms.Job5:
                         baseJobCustomer = new CRUD5Job(this, this.Customer.ID);
                         break;
                 }

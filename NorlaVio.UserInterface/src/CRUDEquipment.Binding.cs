@@ -385,22 +385,22 @@ namespace NorlaVio.UserInterface
                 // BaseJob created above.
                 switch (Convert.ToInt32(Job_Prefs.GetField(Job_PrefFields.JobForm)))
                 {
-                    case 1:
+                    case (Int32)JobForms.Job1:
                         jobWindowContainer = new CRUD1Job(iSelectedID);
                         break;
 
-                    case 2:
+                    case (Int32)JobForms.Job2:
                         jobWindowContainer = new CRUD2Job(iSelectedID);
                         break;
 
-                    case 3:
+                    case (Int32)JobForms.Job3:
                         jobWindowContainer = new CRUD3Job(iSelectedID);
                         break;
-                    case 4:
+                    case (Int32)JobForms.Job4:
                         jobWindowContainer = new CRUD4Job(iSelectedID);
                         break;
 
-                    case 5:
+                    case (Int32)JobForms.Job5:
                         jobWindowContainer = new CRUD5Job(iSelectedID);
                         break;
 

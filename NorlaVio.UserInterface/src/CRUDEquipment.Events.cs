@@ -260,19 +260,19 @@ namespace NorlaVio.UserInterface
             var intFormType = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm));
             switch (intFormType)
             {
-                case 1:
+                case (Int32)Constants.JobForms.Job1:
                     formAddJob = new CRUD1Job(this, Equipment.ID, Equipment.CustomerID);
                     break;
-                case 2:
+                case (Int32)Constants.JobForms.Job2:
                     formAddJob = new CRUD2Job(this, Equipment.ID, Equipment.CustomerID);
                     break;
-                case 3:
+                case (Int32)Constants.JobForms.Job3:
                     formAddJob = new CRUD3Job(this, Equipment.ID, Equipment.CustomerID);
                     break;
-                case 4:
+                case (Int32)Constants.JobForms.Job4:
                     formAddJob = new CRUD4Job(this, Equipment.ID, Equipment.CustomerID);
                     break;
-                case 5:
+                case (Int32)Constants.JobForms.Job5:
                     formAddJob = new CRUD5Job(this, Equipment.ID, Equipment.CustomerID);
                     break;
             }

@@ -598,19 +598,19 @@ namespace NorlaVio.UserInterface
                    int                jobType  = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm));
                    switch             (jobType)
                        {
-                           case 1:
+                           case (Int32)Constants.JobForms.Job1:
                                form = new CRUD1Job(EquipmentService);
                                break;
-                           case 2:
+                           case (Int32)Constants.JobForms.Job2:
                                form = new CRUD2Job(EquipmentService);
                                break;
-                           case 3:
+                           case (Int32)Constants.JobForms.Job3:
                                form = new CRUD3Job(EquipmentService);
                                break;
-                           case 4:
+                           case (Int32)Constants.JobForms.Job4:
                                form = new CRUD4Job(EquipmentService);
                                break;
-                           case 5:
+                           case (Int32)Constants.JobForms.Job5:
                                form = new CRUD5Job(EquipmentService);
                                break;
                        }
@@ -638,19 +638,19 @@ namespace NorlaVio.UserInterface
                int                jobType = Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm));
                switch             (jobType)
                {
-                   case 1:
+                   case (Int32)Constants.JobForms.Job1:
                        form = new CRUD1Job(EquipmentService.JobID);
                        break;
-                   case 2:
+                   case (Int32)Constants.JobForms.Job2:
                        form = new CRUD2Job(EquipmentService.JobID);
                        break;
-                   case 3:
+                   case (Int32)Constants.JobForms.Job3:
                        form = new CRUD3Job(EquipmentService.JobID);
                        break;
-                   case 4:
+                   case (Int32)Constants.JobForms.Job4:
                        form = new CRUD4Job(EquipmentService.JobID);
                        break;
-                   case 5:
+                   case (Int32)Constants.JobForms.Job5:
                        form = new CRUD5Job(EquipmentService.JobID);
                        break;
                }
@@ -687,19 +687,19 @@ namespace NorlaVio.UserInterface
            int  jobType = Convert.ToInt32     (Job_Prefs.GetField(Constants.Job_PrefFields.JobForm));
            switch                   (jobType)
            {
-               case 1:
+               case (Int32)Constants.JobForms.Job1:
                    form = new CRUD1Job(EquipmentService);
                    break;
-               case 2:
+               case (Int32)Constants.JobForms.Job2:
                    form = new CRUD2Job(EquipmentService);
                    break;
-               case 3:
+               case (Int32)Constants.JobForms.Job3:
                    form = new CRUD3Job(EquipmentService);
                    break;
-               case 4:
+               case (Int32)Constants.JobForms.Job4:
                    form = new CRUD4Job(EquipmentService);
                    break;
-               case 5:
+               case (Int32)Constants.JobForms.Job5:
                    form = new CRUD5Job(EquipmentService);
                    break;
            }

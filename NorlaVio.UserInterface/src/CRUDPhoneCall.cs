@@ -277,19 +277,19 @@ namespace NorlaVio.UserInterface
                 // value shows a plain BaseJob.
                 switch (Convert.ToInt32(Job_Prefs.GetField(BusinessEntities.Constants.Job_PrefFields.JobForm)))
                 {
-                    case 1:
+                    case (Int32)BusinessEntities.Constants.JobForms.Job1:
                         frmBaseJob = new CRUD1Job(this, 0);
                         break;
-                    case 2:
+                    case (Int32)BusinessEntities.Constants.JobForms.Job2:
                         frmBaseJob = new CRUD2Job(this, 0);
                         break;
-                    case 3:
+                    case (Int32)BusinessEntities.Constants.JobForms.Job3:
                         frmBaseJob = new CRUD3Job(this, 0);
                         break;
-                    case 4:
+                    case (Int32)BusinessEntities.Constants.JobForms.Job4:
                         frmBaseJob = new CRUD4Job(this, 0);
                         break;
-                    case 5:
+                    case (Int32)BusinessEntities.Constants.JobForms.Job5:
                         frmBaseJob = new CRUD5Job(this, 0);
                         break;
                     default:

@@ -217,15 +217,15 @@ namespace NorlaVio.UserInterface
                         // other than 1 to 5 shows the plain BaseJob instance.
                         switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                         {
-                            case 1: crudJob = new CRUD1Job(jobID);
+                            case (Int32)Constants.JobForms.Job1: crudJob = new CRUD1Job(jobID);
                                 break;
-                            case 2: crudJob = new CRUD2Job(jobID);
+                            case (Int32)Constants.JobForms.Job2: crudJob = new CRUD2Job(jobID);
                                 break;
-                            case 3: crudJob = new CRUD3Job(jobID);
+                            case (Int32)Constants.JobForms.Job3: crudJob = new CRUD3Job(jobID);
                                 break;
-                            case 4: crudJob = new CRUD4Job(jobID);
+                            case (Int32)Constants.JobForms.Job4: crudJob = new CRUD4Job(jobID);
                                 break;
-                            case 5: crudJob = new CRUD5Job(jobID);
+                            case (Int32)Constants.JobForms.Job5: crudJob = new CRUD5Job(jobID);
                                 break;
                         }
                         crudJob.ShowDialog();

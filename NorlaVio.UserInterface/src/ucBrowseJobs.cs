@@ -469,19 +469,19 @@ namespace NorlaVio.UserInterface
             switch (Convert.ToInt32(
                 Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
             {
-                case 1: 
+                case (Int32)Constants.JobForms.Job1: 
                     frmCRUD = new CRUD1Job(intID);
                     break;
-                case 2: 
+                case (Int32)Constants.JobForms.Job2: 
                     frmCRUD = new CRUD2Job(intID);
                     break;
-                case 3: 
+                case (Int32)Constants.JobForms.Job3: 
                     frmCRUD = new CRUD3Job(intID);
                     break;
-                case 4: 
+                case (Int32)Constants.JobForms.Job4: 
                     frmCRUD = new CRUD4Job(intID);
                     break;
-                case 5: 
+                case (Int32)Constants.JobForms.Job5: 
                     frmCRUD = new CRUD5Job(intID);
                     break;
             }

@@ -84,15 +84,15 @@ namespace NorlaVio
                                     // instance, which is then shown as it is.
                                     switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                                     {
-                                        case 1: gj = new CRUD1Job(GlobalVars.gintParamValue);
+                                        case (Int32)Constants.JobForms.Job1: gj = new CRUD1Job(GlobalVars.gintParamValue);
                                             break;
-                                        case 2: gj = new CRUD2Job(GlobalVars.gintParamValue);
+                                        case (Int32)Constants.JobForms.Job2: gj = new CRUD2Job(GlobalVars.gintParamValue);
                                             break;
-                                        case 3: gj = new CRUD3Job(GlobalVars.gintParamValue);
+                                        case (Int32)Constants.JobForms.Job3: gj = new CRUD3Job(GlobalVars.gintParamValue);
                                             break;
-                                        case 4: gj = new CRUD4Job(GlobalVars.gintParamValue);
+                                        case (Int32)Constants.JobForms.Job4: gj = new CRUD4Job(GlobalVars.gintParamValue);
                                             break;
-                                        case 5: gj = new CRUD5Job(GlobalVars.gintParamValue);
+                                        case (Int32)Constants.JobForms.Job5: gj = new CRUD5Job(GlobalVars.gintParamValue);
                                             break;
                                     }
                                     // The job opens as an MDI child, unlike the other startup
@@ -653,15 +653,15 @@ namespace NorlaVio
                 BaseJob gj = new BaseJob();
                 switch (Convert.ToInt32(Job_Prefs.GetField(Constants.Job_PrefFields.JobForm)))
                 {
-                    case 1: gj = new CRUD1Job(0);
+                    case (Int32)Constants.JobForms.Job1: gj = new CRUD1Job(0);
                         break;
-                    case 2: gj = new CRUD2Job(0);
+                    case (Int32)Constants.JobForms.Job2: gj = new CRUD2Job(0);
                         break;
-                    case 3: gj = new CRUD3Job(0);
+                    case (Int32)Constants.JobForms.Job3: gj = new CRUD3Job(0);
                         break;
-                    case 4: gj = new CRUD4Job(0);
+                    case (Int32)Constants.JobForms.Job4: gj = new CRUD4Job(0);
                         break;
-                    case 5: gj = new CRUD5Job(0);
+                    case (Int32)Constants.JobForms.Job5: gj = new CRUD5Job(0);
                         break;
                 }
                 gj.MdiParent = this;
