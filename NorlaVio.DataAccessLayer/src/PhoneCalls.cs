@@ -630,12 +630,12 @@ namespace NorlaVio.DataAccessLayer
         {
             // The new list holds the same PhoneCall instances as the input, not copies. An empty
             // input gives an empty list.
-            var phonecallld = new List<PhoneCall>();
-            foreach (PhoneCall phonecalls in phonecallss)
+            var loaded = new List<PhoneCall>();
+            foreach (PhoneCall phonecall in phonecallss)
             {
-                phonecallld.Add(LoadObject(phonecalls));
+                loaded.Add(LoadObject(phonecall));
             }
-            return phonecallld;
+            return loaded;
         }
         #endregion
     }

@@ -448,14 +448,14 @@ namespace NorlaVio.DataAccessLayer
         /// </summary>
         private static List<RunningTotal> LoadObjects(List<RunningTotal> runningtotals)
         {
-            var listt = new List<RunningTotal>();
+            var list = new List<RunningTotal>();
 
             foreach (RunningTotal t in runningtotals)
             {
-                listt.Add(LoadObject(t));
+                list.Add(LoadObject(t));
             }
 
-            return listt;
+            return list;
         }
 
         /// <summary>
