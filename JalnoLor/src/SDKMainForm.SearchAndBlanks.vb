@@ -108,8 +108,8 @@ Partial Public Class SDKMainForm
                             sValue = MYfrmxml.aFillText(fieldIndex).sText
                             sValue = Trim(sValue & "")
                             sSearchInfo = sSearchInfo & fieldIndex & ":" & sValue & ";"
-                            Select Case CInt(MYfrmxml.aFillText(fieldIndex).oControlType)
-                                Case 16
+                            Select Case MYfrmxml.aFillText(fieldIndex).oControlType
+                                Case ClientAssembly.eControlType.oFirstName
                                     ' NickNames rows hold comma-separated name lists. The three
                                     ' patterns find the value in the middle, at the start or at
                                     ' the end of a list.
@@ -131,7 +131,7 @@ Partial Public Class SDKMainForm
                                     End If
                                 ' Surname sound matching applies only to MNI and MBI. For any
                                 ' other main table this field adds no condition.
-                                Case 15
+                                Case ClientAssembly.eControlType.oLastName
                                     If MYfrmxml.aTable(0).Name = "MNI" Then
                                         ' The Sorter is NULL on an exact surname match. SQL Server
                                         ' sorts NULLs first in ascending order, so exact matches
@@ -147,37 +147,46 @@ Partial Public Class SDKMainForm
                                         If Len(aWhere(whereIndex)) > 0 Then aWhere(whereIndex) &= " and "
                                         aWhere(whereIndex) &= " Soundex(Fullname) = Soundex('" & EscapeSqlText(sValue) & "')"
                                     End If
-                                Case 8
+                                Case ClientAssembly.eControlType.oDate
                                     If Len(aWhere(whereIndex)) > 0 Then aWhere(whereIndex) &= " and "
                                     aWhere(whereIndex) &= sFieldName & " = '" & EscapeSqlText(sValue) & "'"
-                                Case 7
+                                Case ClientAssembly.eControlType.oCombo
                                     If Len(aWhere(whereIndex)) > 0 Then aWhere(whereIndex) &= " and "
                                     aWhere(whereIndex) &= sFieldName & " = '" & EscapeSqlText(sValue) & "'"
-                                Case 5
+                                Case ClientAssembly.eControlType.oCheck
                                     ' Numeric values go in unquoted. A non-numeric entry is
                                     ' dropped, with no condition and no message.
                                     If IsNumeric(sValue) Then
                                         If Len(aWhere(whereIndex)) > 0 Then aWhere(whereIndex) &= " and "
                                         aWhere(whereIndex) &= sFieldName & " = " & sValue
                                     End If
-                                Case 6
+                                Case ClientAssembly.eControlType.oRadio
                                     ' Coded fields compare the selected code, not the displayed
                                     ' text.
                                     sValue = MYfrmxml.aFillText(fieldIndex).sCode
                                     If Len(aWhere(whereIndex)) > 0 Then aWhere(whereIndex) &= " and "
                                     aWhere(whereIndex) &= sFieldName & " = '" & EscapeSqlText(sValue) & "'"
-                                Case 3, 4
+                                Case ClientAssembly.eControlType.oInteger, ClientAssembly.eControlType.oSingle
                                     If IsNumeric(sValue) Then
                                         If Len(aWhere(whereIndex)) > 0 Then aWhere(whereIndex) &= " and "
                                         aWhere(whereIndex) &= sFieldName & " = " & sValue
                                     End If
-                                Case 18, 19, 20, 21, 22, 26, 30, 37
+                                Case ClientAssembly.eControlType.oCaseMNI _
+                                , ClientAssembly.eControlType.oCaseMPI _
+                                , ClientAssembly.eControlType.oCaseMLI _
+                                , ClientAssembly.eControlType.oCaseMVI _
+                                , ClientAssembly.eControlType.oCaseMBI _
+                                , ClientAssembly.eControlType.oPersonnel _
+                                , ClientAssembly.eControlType.oOffense _
+                                , ClientAssembly.eControlType.oICDCode
                                     sValue = MYfrmxml.aFillText(fieldIndex).sCode
                                     If IsNumeric(sValue) Then
                                         If Len(aWhere(whereIndex)) > 0 Then aWhere(whereIndex) &= " and "
                                         aWhere(whereIndex) &= sFieldName & " = " & sValue
                                     End If
-                                Case 0, 1, 2
+                                Case ClientAssembly.eControlType.oText_Plain _
+                                , ClientAssembly.eControlType.oText_Title _
+                                , ClientAssembly.eControlType.oText_Caps
                                     sFactoid = MYfrmxml.aFillText(fieldIndex).Factoid
                                     If sFactoid = "(!IS_PERSONALNAME_GIVENNAME)" Then
                                         sValue = Trim(sValue)
@@ -223,8 +232,15 @@ Partial Public Class SDKMainForm
             For fieldIndex = 0 To UBound(MYfrmxml.aFillText, 1)
                 If MYfrmxml.aFillText(fieldIndex).MasterTableIndex > -1 Then
                     If MYfrmxml.aFillText(fieldIndex).TableIndex > -1 Then
-                        Select Case CInt(MYfrmxml.aFillText(fieldIndex).oControlType)
-                            Case 18, 19, 20, 21, 22, 26, 30, 37
+                        Select Case MYfrmxml.aFillText(fieldIndex).oControlType
+                            Case ClientAssembly.eControlType.oCaseMNI _
+                            , ClientAssembly.eControlType.oCaseMPI _
+                            , ClientAssembly.eControlType.oCaseMLI _
+                            , ClientAssembly.eControlType.oCaseMVI _
+                            , ClientAssembly.eControlType.oCaseMBI _
+                            , ClientAssembly.eControlType.oPersonnel _
+                            , ClientAssembly.eControlType.oOffense _
+                            , ClientAssembly.eControlType.oICDCode
                                 ' The And here evaluates both sides. Both are plain string checks,
                                 ' so that causes no harm.
                                 If IsNumeric(MYfrmxml.aFillText(fieldIndex).sCode) And Not MYfrmxml.aFillText(fieldIndex).sCode = "0" Then
