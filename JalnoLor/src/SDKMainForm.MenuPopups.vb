@@ -246,9 +246,7 @@ Partial Public Class SDKMainForm
                     ' imTempBackGround. A background held only in imTempBackGround shows Hide
                     ' Background as checked.
                     If MYfrmxml.aImage(0).Image Is Nothing Then
-                        ' The cast throws if Panel1 is not a PictureBox. The Catch then leaves the
-                        ' background items as they were set above.
-                        If CType(MYfrmxml.Panel1, PictureBox).Image Is Nothing Then
+                        If MYfrmxml.Panel1.Image Is Nothing Then
                             If MYfrmxml.imTempBackGround Is Nothing Then
                                 mnuHideBackground.Checked = False
                                 mnuHideBackground.Enabled = False

@@ -48,7 +48,7 @@ Partial Friend Class frmFTPDownload
             lTemp = CLng(ftpList(i).Size)
             ' CInt rounds to the nearest whole KB, halves to even, so 512 bytes shows as 0 KB and
             ' 1536 bytes as 2 KB.
-            lTemp = CInt(lTemp / CDbl(1024))
+            lTemp = CInt(lTemp / 1024)
             sTemp = CStr(lTemp)
             ' Thousands are grouped by digit count, e.g. 2,500,000 bytes gives 2441, four digits,
             ' shown as "2,441 KB".
@@ -64,7 +64,7 @@ Partial Friend Class frmFTPDownload
                 ' From seven digits on the KB figure is divided again and shown in MB without
                 ' grouping, e.g. 1234567 KB becomes "1206 MB".
                 Case 7, 8, 9, 10, 11, 12, 13, 14
-                    lTemp = CInt(lTemp / CDbl(1024))
+                    lTemp = CInt(lTemp / 1024)
                     sTemp = CStr(lTemp) & " MB"
             End Select
             itemX.SubItems.Add(sTemp)

@@ -62,7 +62,7 @@ Friend Class frmFileDialog
             Else
 
                 For itemp = 0 To UBound(All_Ext)
-                    If Temp.EndsWith(UCase(CStr(All_Ext(itemp)))) Then
+                    If Temp.EndsWith(UCase(All_Ext(itemp))) Then
                         ' Split leaves empty entries, such as the one before the first "*." in
                         ' cboFilter_SelectedIndexChanged. Every name ends with the empty string,
                         ' so those entries must not count as a match.

@@ -54,7 +54,7 @@ Friend Class frmPhrases
                         ' group up.
                         CurrentTemplate = "xsdxdsxdsdxsdxsdxsd"
                     Else
-                        CurrentTemplate = CType(frmxml, Form).Text
+                        CurrentTemplate = frmxml.Text
                         If Len(CurrentTemplate) = 0 Then CurrentTemplate = "xsdxdsxdsdxsdxsdxsd"
                     End If
 
