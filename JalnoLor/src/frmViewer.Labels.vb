@@ -8,7 +8,7 @@ Partial Friend Class frmViewer
 
     Private Sub DrawLabels(ByVal g As Graphics)
 
-        Dim rtfurr As New StringFormat
+        Dim labelFormat As New StringFormat
         Dim oMatrix As New Matrix
         Dim penBlack As New SolidBrush(Color.Black)
         Dim brushWhite As New SolidBrush(Color.White)
@@ -22,10 +22,10 @@ Partial Friend Class frmViewer
             brushGray.Color = Color.DarkGray
         End If
 
-        rtfurr.Alignment = StringAlignment.Near
-        rtfurr.LineAlignment = StringAlignment.Far
-        rtfurr.FormatFlags = StringFormatFlags.NoClip
-        rtfurr.FormatFlags = StringFormatFlags.FitBlackBox
+        labelFormat.Alignment = StringAlignment.Near
+        labelFormat.LineAlignment = StringAlignment.Far
+        labelFormat.FormatFlags = StringFormatFlags.NoClip
+        labelFormat.FormatFlags = StringFormatFlags.FitBlackBox
 
         Dim i As Integer
         Dim j As Integer
@@ -47,11 +47,11 @@ Partial Friend Class frmViewer
                 If aText(i).bDeleted = True Then
                     'do nothing
                 Else
-                    rtfurr.Alignment = aText(i).hAlign
-                    rtfurr.LineAlignment = aText(i).vAlign
+                    labelFormat.Alignment = aText(i).hAlign
+                    labelFormat.LineAlignment = aText(i).vAlign
                     ' Flags are reset for every label so DirectionVertical from a vertical label
                     ' does not carry into the next one.
-                    rtfurr.FormatFlags = StringFormatFlags.FitBlackBox
+                    labelFormat.FormatFlags = StringFormatFlags.FitBlackBox
                     ' Transforms are rebuilt from scratch for each label so one label's scale and
                     ' rotation never build up on the next.
                     g.ResetTransform()
@@ -188,7 +188,7 @@ Partial Friend Class frmViewer
 
 
                         Case eOrientation.Vertical
-                            rtfurr.FormatFlags = StringFormatFlags.DirectionVertical
+                            labelFormat.FormatFlags = StringFormatFlags.DirectionVertical
 
                         Case eOrientation.Upside_down
                             oMatrix.Reset()
@@ -212,25 +212,25 @@ Partial Friend Class frmViewer
 
                         Select Case aText(i).sFontColor
                             Case "ffffff"
-                                g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, brushWhite, aText(i).rect.X, aText(i).rect.Y, rtfurr)
+                                g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, brushWhite, aText(i).rect.X, aText(i).rect.Y, labelFormat)
 
                             Case "969696"
-                                g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, brushGray, aText(i).rect.X, aText(i).rect.Y, rtfurr)
+                                g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, brushGray, aText(i).rect.X, aText(i).rect.Y, labelFormat)
 
                             Case "0", ""
-                                g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, penBlack, aText(i).rect.X, aText(i).rect.Y, rtfurr)
+                                g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, penBlack, aText(i).rect.X, aText(i).rect.Y, labelFormat)
 
                             ' If the colour string cannot become a brush, the label falls back to
                             ' black. If that fails too, it is left undrawn.
                             Case Else
                                 Try
                                     Dim brushLabel As New SolidBrush(Color.FromArgb(255, Color.FromArgb(Convert.ToInt32(aText(i).sFontColor, 16))))
-                                    g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, brushLabel, aText(i).rect.X, aText(i).rect.Y, rtfurr)
+                                    g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, brushLabel, aText(i).rect.X, aText(i).rect.Y, labelFormat)
                                     brushLabel.Dispose()
 
                                 Catch ex As Exception
                                     Try
-                                        g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, penBlack, aText(i).rect.X, aText(i).rect.Y, rtfurr)
+                                        g.DrawString(aText(i).sText, mFont(aText(i).iFontIndex).fFont, penBlack, aText(i).rect.X, aText(i).rect.Y, labelFormat)
                                     Catch ex2 As Exception
                                     End Try
                                 End Try
@@ -245,12 +245,12 @@ Partial Friend Class frmViewer
 
         g.ResetTransform()
 
-        rtfurr.Dispose()
+        labelFormat.Dispose()
         oMatrix.Dispose()
         penBlack.Dispose()
         brushWhite.Dispose()
         brushGray.Dispose()
-        rtfurr = Nothing
+        labelFormat = Nothing
         i = Nothing
         oMatrix = Nothing
     End Sub
