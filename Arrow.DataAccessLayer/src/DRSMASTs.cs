@@ -108,8 +108,8 @@ namespace Arrow.DataAccessLayer
         }
 
         /// <summary>
-        /// operatorType is inserted into the SQL text as given, for example "&lt;" or "LIKE"; only
-        /// the value is passed as a parameter.
+        /// operatorType must be a known operator, for example "&lt;" or "LIKE" (CheckOperator throws
+        /// otherwise); only the value is passed as a parameter.
         /// </summary>
         public static List<DRSMAST> SelectBy(DRSMASTFields fieldName, string operatorType, object value)
         {

@@ -128,9 +128,8 @@ namespace Arrow.DataAccessLayer
 
             using (IDbConnection connection = DataConnection.Connection())
             {
-                // Only the value is parameterised; operatorType is pasted into the SQL as given,
-                // so it must be a valid operator such as "=", "<", ">=" or "LIKE". An empty string
-                // leaves "FIELD @value", which the database rejects.
+                // Only the value is parameterised; CheckOperator lets only a known operator such as
+                // "=", "<", ">=" or "LIKE" into the SQL and throws on any other, an empty string too.
                 string query = "SELECT * FROM " + _tableName +
                                " WHERE " + fieldName.ToString() +
                                " " + CheckOperator(operatorType) + " @value";
