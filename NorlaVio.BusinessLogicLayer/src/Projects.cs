@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Globalization;
 using System.Linq;
 using System.CodeDom.Compiler;
 using System.Reflection;
@@ -337,6 +338,10 @@ namespace NorlaVio.BusinessLogicLayer
                                             }
                                             #endregion
 
+                                            field1 = FormulaPart(field1);
+                                            param = FormulaPart(param);
+                                            FormulaPart(f.Operand, FormulaOperands);
+
                                             if (query.Count() == 1)
                                             {
                                                 strFormula += String.Format("return ({0} {1} {2}); ", field1, f.Operand, param);
@@ -355,7 +360,7 @@ namespace NorlaVio.BusinessLogicLayer
                                                         strFormula += String.Format("{0} return ({1} {2} {3}); ", f.Connector.ToLower(), field1, f.Operand, param);
                                                         break;
                                                     default:
-                                                        strFormula += String.Format("{0} ({1} {2} {3}) ", f.Connector.ToLower(), field1, f.Operand, param);
+                                                        strFormula += String.Format("{0} ({1} {2} {3}) ", FormulaPart(f.Connector, FormulaConnectors).ToLower(), field1, f.Operand, param);
                                                         break;
                                                 }
                                             }
@@ -561,6 +566,25 @@ namespace NorlaVio.BusinessLogicLayer
         private static void ResetFormula()
         {
             formulaCode[0] = @"using System; namespace FormulaNS { public class Formula { public static Double Main() { ";
+        }
+
+        // The operands and connectors that the formula editor offers.
+        private static readonly string[] FormulaOperands = { "*", "+", "-", "/", "=", "\u2260", ">", ">=", "<", "<=" };
+        private static readonly string[] FormulaConnectors = { "", "IF", "AND", "OR", "THEN", "ELSE", "WHERE", "=", "<", ">" };
+
+        /// <summary>
+        /// Stored formula text as it goes into the compiled code: with no list, a number, written in
+        /// invariant culture; with a list, text found in it. Any other text fails as a formula that
+        /// does not compile.
+        /// </summary>
+        private static string FormulaPart(string text, params string[] offered)
+        {
+            decimal number;
+            if (offered.Length == 0 && Decimal.TryParse(text, NumberStyles.Float, CultureInfo.CurrentCulture, out number))
+                return number.ToString(CultureInfo.InvariantCulture);
+            if (offered.Contains(text))
+                return text;
+            throw new InvalidOperationException("Formula does not compile: " + text);
         }
 
         #endregion

@@ -145,6 +145,55 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void ProjectFormulaTakesNumbersAndTheEditorsOperandsOnly()
+        {
+            var project = new Project { ProjectNum = Unique("PR"), Description = "Haul road" };
+            Projects.Save(ref project);
+            var rate = new ProjectChargeRate { ProjectID = project.ID, RateName = Unique("Rate"), ChargeRate = 2.5m };
+            ProjectChargeRates.Save(ref rate);
+            var sheet = new TimeSheet { ProjectID = project.ID };
+            TimeSheets.Save(ref sheet);
+            var activity = new TimeSheetActivity { TimeSheetID = sheet.ID, ActivityID = rate.ID };
+            TimeSheetActivitys.Save(ref activity);
+            var formula = new ProjectFormulae { ProjectID = project.ID, ActivityID = rate.ID, FormulaNum = 1, Field1 = "(ProjectChargeRate.\"" + rate.RateName + "\"", Operand = "*", Parameter = "8)" };
+            ProjectFormulaes.Save(ref formula);
+            ProjectPref prefs = ProjectPrefs.FindByID(1);
+            bool complex = prefs.ComplexCalculations;
+            prefs.ComplexCalculations = true;
+            ProjectPrefs.Save(ref prefs);
+            Func<decimal> total = () =>
+            {
+                decimal other = 0, formulae = 0;
+                var groups = new System.Collections.Generic.Dictionary<int, decimal>();
+                Projects.CalcTotals(project.ID, ref other, ref other, ref other, ref other, ref other, ref other, ref other, ref other, ref other, ref other, ref formulae, ref groups);
+                return formulae;
+            };
+            try
+            {
+                Assert.Equal(20m, total());
+
+                formula.Parameter = "8 + 1)";
+                ProjectFormulaes.Save(ref formula);
+                Assert.Throws<InvalidOperationException>(() => total());
+
+                formula.Parameter = "8)";
+                formula.Operand = "%";
+                ProjectFormulaes.Save(ref formula);
+                Assert.Throws<InvalidOperationException>(() => total());
+            }
+            finally
+            {
+                prefs.ComplexCalculations = complex;
+                ProjectPrefs.Save(ref prefs);
+                ProjectFormulaes.Delete(formula);
+                TimeSheetActivitys.Delete(activity);
+                TimeSheets.Delete(sheet);
+                ProjectChargeRates.Delete(rate);
+                Projects.Delete(project);
+            }
+        }
+
+        [Fact]
         public void EquipmentCostCountsSupplierInvoicesOfItsPurchaseOrders()
         {
             var equipment = new Equipment { PlantID = Unique("P") };
