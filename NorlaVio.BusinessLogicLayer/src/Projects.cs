@@ -284,6 +284,7 @@ namespace NorlaVio.BusinessLogicLayer
 
                                             #region Right side
                                             //Determine tablename (and fieldnames
+                                            tableName = fieldName = String.Empty; // not the left side's, so a plain number stays a number
                                             if (param.Contains(')'))
                                             {
                                                 param = param.Substring(0, param.Length - 1);

@@ -171,6 +171,9 @@ namespace NorlaVio.Tests
             try
             {
                 Assert.Equal(20m, total());
+                formula.Field1 = "(ProjectChargeRates.ChargeRate";
+                ProjectFormulaes.Save(ref formula);
+                Assert.Equal(20m, total());
 
                 formula.Parameter = "8 + 1)";
                 ProjectFormulaes.Save(ref formula);
