@@ -141,9 +141,9 @@ namespace NorlaVio.BusinessLogicLayer
             foreach (Part p in colParts)
             {
                 //if part qty != PO qty then + (part qty - PO qty) 
-                for (int i = 0; i <= intPartsArrayCounter; i++)
+                for (int i = 0; i < intPartsArrayCounter; i++)
                 {
-                    if (arrPartsTally[i, 0] == p.ID)
+                    if (arrPartsTally[i, 0] == p.StockItemID)
                     {
                         if (arrPartsTally[i, 1] != p.Qty)
                         {

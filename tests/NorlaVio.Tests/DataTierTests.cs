@@ -228,6 +228,42 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void JobCostChargesAPartUsedAgainstTheDeliveryOfItsStockItem()
+        {
+            var job = new Job { JobNum = Unique("J"), Descrip = "Pump service" };
+            Jobs.Save(ref job);
+            var stock = new StockItem { StockCode = Unique("S"), ProductCost = 2.5m };
+            StockItems.Save(ref stock);
+            var order = new PurchaseOrder { JobID = job.ID };
+            PurchaseOrders.Save(ref order);
+            var invoice = new SupplierInvoice { PurchaseOrderID = order.ID };
+            SupplierInvoices.Save(ref invoice);
+            var item = new SupplierInvoiceItem { InvoiceID = invoice.ID, StockItemID = stock.ID, QtyDelivered = 4 };
+            SupplierInvoiceItems.Save(ref item);
+            var loose = new Part { JobID = job.ID, Qty = 2, BuyPrice = 7 };
+            Parts.Save(ref loose);
+            var used = new Part { JobID = job.ID, StockItemID = stock.ID, Qty = 5, BuyPrice = 3 };
+            Parts.Save(ref used);
+            try
+            {
+                decimal cost = -1;
+                Jobs.CalcJobTotal(job.ID, ref cost);
+
+                Assert.Equal(13m, cost);
+            }
+            finally
+            {
+                Parts.Delete(loose);
+                Parts.Delete(used);
+                SupplierInvoiceItems.Delete(item);
+                SupplierInvoices.Delete(invoice);
+                PurchaseOrders.Delete(order);
+                StockItems.Delete(stock);
+                Jobs.Delete(job);
+            }
+        }
+
+        [Fact]
         public void AssetDueForServiceRaisesOneJobHoweverOftenItIsSaved()
         {
             var type = new JobType { TypeCode = "PST", Description = Unique("Service ") };
