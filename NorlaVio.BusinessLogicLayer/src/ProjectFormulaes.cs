@@ -94,9 +94,9 @@ namespace NorlaVio.BusinessLogicLayer
                 // ActivityID is looked up as a project charge rate ID, and the rate's name is used
                 // to find the matching rate on the target project.
                 ProjectChargeRate rateorig = ProjectChargeRates.FindByID(formula.ActivityID);
-                List<ProjectChargeRate> ratenew = ProjectChargeRates.FindBy(ProjectChargeRateFields.ProjectID, "=", CopyTo, ProjectChargeRateFields.RateName, "=", rateorig.RateName);
-                // With no rate of that name on the target project, the formula keeps the source
-                // project's ActivityID.
+                List<ProjectChargeRate> ratenew = rateorig == null ? new List<ProjectChargeRate>() : ProjectChargeRates.FindBy(ProjectChargeRateFields.ProjectID, "=", CopyTo, ProjectChargeRateFields.RateName, "=", rateorig.RateName);
+                // With no such rate, or no rate of that name on the target project, the formula
+                // keeps the source project's ActivityID.
                 if (ratenew.Count > 0)
                 {
                     nt.ActivityID = ratenew[0].ID;

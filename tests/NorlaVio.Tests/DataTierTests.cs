@@ -197,6 +197,41 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void CopyFormulaeCopiesAFormulaWithNoChargeRateAndGoesOn()
+        {
+            var from = new Project { ProjectNum = Unique("PR"), Description = "Haul road" };
+            Projects.Save(ref from);
+            var to = new Project { ProjectNum = Unique("PR"), Description = "Haul road 2" };
+            Projects.Save(ref to);
+            string name = Unique("Rate");
+            var rate = new ProjectChargeRate { ProjectID = from.ID, RateName = name };
+            ProjectChargeRates.Save(ref rate);
+            var copied = new ProjectChargeRate { ProjectID = to.ID, RateName = name };
+            ProjectChargeRates.Save(ref copied);
+            var none = new ProjectFormulae { ProjectID = from.ID, FormulaNum = 1, Field1 = "(8", Operand = "*", Parameter = "2)" };
+            ProjectFormulaes.Save(ref none);
+            var rated = new ProjectFormulae { ProjectID = from.ID, ActivityID = rate.ID, FormulaNum = 2, Field1 = "(8", Operand = "*", Parameter = "3)" };
+            ProjectFormulaes.Save(ref rated);
+            try
+            {
+                Assert.True(ProjectFormulaes.CopyFormulae(from.ID, to.ID));
+
+                var copies = ProjectFormulaes.FindBy(ProjectFormulaeFields.ProjectID, to.ID, ProjectFormulaeFields.FormulaNum);
+                Assert.Equal(new[] { 0, copied.ID }, copies.ConvertAll(f => f.ActivityID));
+                copies.ForEach(f => ProjectFormulaes.Delete(f));
+            }
+            finally
+            {
+                ProjectFormulaes.Delete(rated);
+                ProjectFormulaes.Delete(none);
+                ProjectChargeRates.Delete(copied);
+                ProjectChargeRates.Delete(rate);
+                Projects.Delete(to);
+                Projects.Delete(from);
+            }
+        }
+
+        [Fact]
         public void EquipmentCostCountsSupplierInvoicesOfItsPurchaseOrders()
         {
             var equipment = new Equipment { PlantID = Unique("P") };
