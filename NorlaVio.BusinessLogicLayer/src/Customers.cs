@@ -224,16 +224,16 @@ namespace NorlaVio.BusinessLogicLayer
         /// <summary>
         /// Gets a particular field value from the Customer model.
         /// </summary>
+        /// <param name="nID">customer ID</param>
         /// <param name="fieldName">customer field name</param>
         /// <returns>the field value, or null for an unknown field</returns>
-        public static Object GetField(NorlaVio.BusinessEntities.Constants.CustomerFields fieldName)
+        public static Object GetField(int nID, NorlaVio.BusinessEntities.Constants.CustomerFields fieldName)
         {
             // Stays null for any CustomerFields member without a case below.
             Object o = null;
 
-            // Always reads the customer with ID 1, whichever customer the caller has in mind. If
-            // that row is missing, the result is null.
-            NorlaVio.BusinessEntities.Customer aCustomer = Customers.FindByID(1);
+            // Reads the customer with ID nID. If that row is missing, the result is null.
+            NorlaVio.BusinessEntities.Customer aCustomer = Customers.FindByID(nID);
             if (aCustomer == null)
                 return o;
             // Each value is boxed into an object; callers cast back to the property's type, for

@@ -345,5 +345,17 @@ namespace NorlaVio.Tests
             Assert.Equal(Comms_Prefs.FindByID(1).SMTPServer, GlobalVars.gstrSMTPServer);
             Assert.Equal(Convert.ToDecimal(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.GSTRate)), GlobalVars.gdecTaxRate);
         }
+
+        [Fact]
+        public void GetFieldReadsTheRecordAskedFor()
+        {
+            // Two records each, so at least one of them is not the record with ID 1.
+            for (int i = 0; i < 2; i++)
+            {
+                var customer = new Customer { MainName = Unique("Customer ") };
+                Assert.True(Customers.Save(ref customer));
+                Assert.Equal(customer.MainName, Customers.GetField(customer.ID, CustomerFields.MainName));
+            }
+        }
     }
 }
