@@ -114,17 +114,16 @@ namespace NorlaVio.BusinessLogicLayer
     //---------------------------------------------------------------------
 
     //Get the value of a specified QuoteItem field
-    public static object GetField(QuoteItemFields fieldName)
+    public static object GetField(int nID, QuoteItemFields fieldName)
     {
       // The result stays null for any field the switch does not list.
       object retField = null;
       //Get the up-to-date info about this record from the database, then get the value from the record
-      QuoteItem quoteitem = QuoteItems.FindByID(1);
+      QuoteItem quoteitem = QuoteItems.FindByID(nID);
       if (quoteitem == null)
         return retField;
 
-      // The record read is always the one with ID 1, not a chosen line, so this gives a field of
-      // that row only; if no row 1 comes back, the result is null.
+      // If no line with ID nID comes back, the result is null.
       switch (fieldName)
       {
         case QuoteItemFields.ID:

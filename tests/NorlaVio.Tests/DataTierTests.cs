@@ -355,6 +355,9 @@ namespace NorlaVio.Tests
                 var customer = new Customer { MainName = Unique("Customer ") };
                 Assert.True(Customers.Save(ref customer));
                 Assert.Equal(customer.MainName, Customers.GetField(customer.ID, CustomerFields.MainName));
+                var line = new QuoteItem { ItemNotes = Unique("Line ") };
+                Assert.True(QuoteItems.Save(ref line));
+                Assert.Equal(line.ItemNotes, QuoteItems.GetField(line.ID, QuoteItemFields.ItemNotes));
             }
         }
     }
