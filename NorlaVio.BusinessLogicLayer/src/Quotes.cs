@@ -110,17 +110,16 @@ namespace NorlaVio.BusinessLogicLayer
     //---------------------------------------------------------------------
 
     //Get the value of a specified Quote field
-    public static object GetField(QuoteFields fieldName)
+    public static object GetField(int nID, QuoteFields fieldName)
     {
         // Stays null when the requested field has no case below.
         object retField = null;
         //Get the up-to-date info about this record from the database, then get the value from the record
-        Quote quote = Quotes.FindByID(1);
+        Quote quote = Quotes.FindByID(nID);
         if (quote == null)
             return retField;
 
-        // Always reads the quote with ID 1, whatever quote the caller is working on; a missing row
-        // 1 gives null.
+        // Reads the quote with ID nID; a missing row gives null.
         switch (fieldName)
         {
             case QuoteFields.ID:

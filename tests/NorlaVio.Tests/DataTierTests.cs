@@ -358,6 +358,9 @@ namespace NorlaVio.Tests
                 var line = new QuoteItem { ItemNotes = Unique("Line ") };
                 Assert.True(QuoteItems.Save(ref line));
                 Assert.Equal(line.ItemNotes, QuoteItems.GetField(line.ID, QuoteItemFields.ItemNotes));
+                var quote = new Quote { QuoteNum = Unique("Q") };
+                Assert.True(Quotes.Save(ref quote));
+                Assert.Equal(quote.QuoteNum, Quotes.GetField(quote.ID, QuoteFields.QuoteNum));
             }
         }
     }
