@@ -186,15 +186,15 @@ namespace NorlaVio.BusinessLogicLayer
         /// <summary>
         /// Get The value of a field in the SWMS table
         /// </summary>
+        /// <param name="nID">The ID of the record in the swms table</param>
         /// <param name="fieldName">The name of the field in the swms table</param>
         /// <returns>a object of the field value</returns>
-        public static object GetField(NorlaVio.BusinessEntities.Constants.SWMSFields fieldName)
+        public static object GetField(int nID, NorlaVio.BusinessEntities.Constants.SWMSFields fieldName)
         {
             // Stays null for any enum member not handled in the switch below.
             object value = null;
-            // Always reads the record with ID 1, whatever the caller wants. If FindByID(1) returns
-            // null, so does this method.
-            NorlaVio.BusinessEntities.SWMS swms = SWMS.FindByID(1);
+            // Reads the record with ID nID. If FindByID returns null, so does this method.
+            NorlaVio.BusinessEntities.SWMS swms = SWMS.FindByID(nID);
             if (swms == null)
                 return value;
             // Value-type fields such as ID are boxed into the object result, so callers must cast

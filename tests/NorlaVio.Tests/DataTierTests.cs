@@ -361,6 +361,9 @@ namespace NorlaVio.Tests
                 var quote = new Quote { QuoteNum = Unique("Q") };
                 Assert.True(Quotes.Save(ref quote));
                 Assert.Equal(quote.QuoteNum, Quotes.GetField(quote.ID, QuoteFields.QuoteNum));
+                var swms = new NorlaVio.BusinessEntities.SWMS { Comments = Unique("SWMS ") };
+                Assert.True(NorlaVio.BusinessLogicLayer.SWMS.Save(ref swms));
+                Assert.Equal(swms.Comments, NorlaVio.BusinessLogicLayer.SWMS.GetField(swms.ID, SWMSFields.Comments));
             }
         }
     }
