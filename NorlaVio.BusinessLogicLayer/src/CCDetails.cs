@@ -12,8 +12,7 @@ namespace NorlaVio.BusinessLogicLayer
 		/// </summary>
 		public static List<BusinessEntities.CCDetails> Find()
 		{
-			// Returns every stored row; callers reading one value use GetField, which always reads
-			// the row with ID 1.
+			// Returns every stored row; callers reading one value use GetField.
 			return DataAccessLayer.CCDetails.SelectAll();
 		}
 
@@ -123,19 +122,18 @@ namespace NorlaVio.BusinessLogicLayer
 		/// </summary>
 		public static bool DeleteAll()
 		{
-			// Removes every row with no filter; afterwards GetField finds no record with ID 1.
+			// Removes every row with no filter; afterwards GetField finds no record.
 			return DataAccessLayer.CCDetails.DeleteAll();
 		}
 
 		/// <summary>
 		/// Gets the value of a specific CC detail.
 		/// </summary>
-		public static object GetField(BusinessEntities.Constants.CCDetailsFields fieldName)
+		public static object GetField(int nID, BusinessEntities.Constants.CCDetailsFields fieldName)
 		{
 			object output = null;
-			// Always reads the record with ID 1, no matter which rows exist. If that lookup
-			// returns null, so does this method.
-			BusinessEntities.CCDetails ccDetail = FindByID(1);
+			// Reads the record with ID nID. If that lookup returns null, so does this method.
+			BusinessEntities.CCDetails ccDetail = FindByID(nID);
 			if (ccDetail == null)
 				return output;
 			switch (fieldName)

@@ -141,13 +141,12 @@ namespace NorlaVio.BusinessLogicLayer
 		/// <summary>
 		/// Get a value by fieldName
 		/// </summary>
-		public static object GetField(NorlaVio.BusinessEntities.Constants.CorrectiveActionTypeFields fieldName)
+		public static object GetField(int nID, NorlaVio.BusinessEntities.Constants.CorrectiveActionTypeFields fieldName)
 		{
 		    object ret = null;
 		    
-		    // GetField always reads the record with ID 1, whatever the caller wants, so its
-		    // results only make sense when that record exists. When it is missing, null is returned.
-		    NorlaVio.BusinessEntities.CorrectiveActionType correctiveactiontype = FindByID(1);  //need to provde one ID to load this object
+		    // GetField reads the record with ID nID. When it is missing, null is returned.
+		    NorlaVio.BusinessEntities.CorrectiveActionType correctiveactiontype = FindByID(nID);  //need to provde one ID to load this object
 		    if (correctiveactiontype == null)
 		    {
 		        return ret;

@@ -139,13 +139,13 @@ namespace NorlaVio.BusinessLogicLayer
 		/// <summary>
 		/// Get a value by fieldName
 		/// </summary>
-		public static object GetField(NorlaVio.BusinessEntities.Constants.CustomerCategoryFields fieldName)
+		public static object GetField(int nID, NorlaVio.BusinessEntities.Constants.CustomerCategoryFields fieldName)
 		{
 		    object ret = null;
 		    
-		    // GetField always loads the record with ID 1, whatever the caller needs. When that
-		    // record does not exist, the result is null.
-		    NorlaVio.BusinessEntities.CustomerCategory customercategory = FindByID(1);  //need to provde one ID to load this object
+		    // GetField loads the record with ID nID. When that record does not exist, the result
+		    // is null.
+		    NorlaVio.BusinessEntities.CustomerCategory customercategory = FindByID(nID);  //need to provde one ID to load this object
 		    if (customercategory == null)
 		    {
 		        return ret;

@@ -138,13 +138,13 @@ namespace NorlaVio.BusinessLogicLayer
 		/// <summary>
 		/// Get a value by fieldName
 		/// </summary>
-		public static object GetField(NorlaVio.BusinessEntities.Constants.CustomerSiteConditionFields fieldName)
+		public static object GetField(int nID, NorlaVio.BusinessEntities.Constants.CustomerSiteConditionFields fieldName)
 		{
 		    object ret = null;
 		    
-		    // GetField always reads the record with ID 1 and returns null if that record does
-		    // not exist.
-		    NorlaVio.BusinessEntities.CustomerSiteCondition customersitecondition = FindByID(1);  //need to provde one ID to load this object
+		    // GetField reads the record with ID nID and returns null if that record does not
+		    // exist.
+		    NorlaVio.BusinessEntities.CustomerSiteCondition customersitecondition = FindByID(nID);  //need to provde one ID to load this object
 		    if (customersitecondition == null)
 		    {
 		        return ret;

@@ -182,7 +182,7 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static bool DeleteAll()
         {
-            // Clears the whole table, including row 1 that GetField depends on.
+            // Clears the whole table.
             return NorlaVio.DataAccessLayer.DamageResponses.DeleteAll();
         }
 
@@ -191,14 +191,15 @@ namespace NorlaVio.BusinessLogicLayer
         /// <summary>
         /// Gets a specific column from the DamageResponses table.
         /// </summary>
+        /// <param name="nID">The ID of the record</param>
         /// <param name="fieldName">A member of the Constants.DamageResponseFields enumeration</param>
-        public static object GetField(NorlaVio.BusinessEntities.Constants.DamageResponseFields fieldName)
+        public static object GetField(int nID, NorlaVio.BusinessEntities.Constants.DamageResponseFields fieldName)
         {
             // Create a value to return
             object returnValue = null;
 
             // Get the object associated with the field passed in
-            NorlaVio.BusinessEntities.DamageResponse record = NorlaVio.BusinessLogicLayer.DamageResponses.FindByID(1);
+            NorlaVio.BusinessEntities.DamageResponse record = NorlaVio.BusinessLogicLayer.DamageResponses.FindByID(nID);
             if (record == null)
                 return returnValue;
 
@@ -209,7 +210,7 @@ namespace NorlaVio.BusinessLogicLayer
                 // Values are boxed to object; callers cast back to the property type.
                 case NorlaVio.BusinessEntities.Constants.DamageResponseFields.ID:
       
-                    // record is the row with ID 1; a missing row gives null.
+                    // record is the row with ID nID; a missing row gives null.
                     returnValue = record.ID;
                     break;
       

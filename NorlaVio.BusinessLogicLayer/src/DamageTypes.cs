@@ -179,7 +179,7 @@ namespace NorlaVio.BusinessLogicLayer
         /// </summary>
         public static bool DeleteAll()
         {
-            // Empties the table, including row 1 used by GetField.
+            // Empties the table.
             return NorlaVio.DataAccessLayer.DamageTypes.DeleteAll();
         }
 
@@ -188,14 +188,15 @@ namespace NorlaVio.BusinessLogicLayer
         /// <summary>
         /// Gets a specific column from the DamageTypes table.
         /// </summary>
+        /// <param name="nID">The ID of the record</param>
         /// <param name="fieldName">A member of the Constants.DamageTypeFields enumeration</param>
-        public static object GetField(NorlaVio.BusinessEntities.Constants.DamageTypeFields fieldName)
+        public static object GetField(int nID, NorlaVio.BusinessEntities.Constants.DamageTypeFields fieldName)
         {
             // Create a value to return
             object returnValue = null;
 
             // Get the object associated with the field passed in
-            NorlaVio.BusinessEntities.DamageType record = NorlaVio.BusinessLogicLayer.DamageTypes.FindByID(1);
+            NorlaVio.BusinessEntities.DamageType record = NorlaVio.BusinessLogicLayer.DamageTypes.FindByID(nID);
             if(record == null)
             {
                 return returnValue;
@@ -208,7 +209,7 @@ namespace NorlaVio.BusinessLogicLayer
                 // Boxed to object; callers must cast.
                 case NorlaVio.BusinessEntities.Constants.DamageTypeFields.ID:
       
-                    // Reads from row ID 1; gives null if that row is missing.
+                    // Reads from row ID nID; gives null if that row is missing.
                     returnValue = record.ID;
                     break;
       

@@ -9,7 +9,7 @@ namespace NorlaVio.BusinessLogicLayer
 {
 	/// <summary>
 	/// Business-layer entry point for incident categories, adding GetField for reading one value
-	/// from the record with ID 1.
+	/// from the record with a given ID.
 	/// </summary>
 	public class IncidentCategories
 	{
@@ -135,12 +135,11 @@ namespace NorlaVio.BusinessLogicLayer
 		/// <summary>
 		/// Method to return any field from Incident Categories
 		/// </summary>
-		public static object GetField(IncidentCategoryFields fieldName)
+		public static object GetField(int nID, IncidentCategoryFields fieldName)
 		{
 			object ret = null;
-			// Always reads the record with ID 1, whatever field is asked for. If FindByID returns
-			// null, so does this method.
-			IncidentCategory incidentcategory = IncidentCategories.FindByID(1);
+			// Reads the record with ID nID. If FindByID returns null, so does this method.
+			IncidentCategory incidentcategory = IncidentCategories.FindByID(nID);
 			if (incidentcategory == null)
 				return ret;
 

@@ -10,7 +10,7 @@ namespace NorlaVio.BusinessLogicLayer
 {
 	/// <summary>
 	/// Business-layer entry point for incident statuses, passing every call to
-	/// DataAccessLayer.IncidentStatuses, plus GetField over the record with ID 1.
+	/// DataAccessLayer.IncidentStatuses, plus GetField over the record with a given ID.
 	/// </summary>
 	public class IncidentStatuses
 	{
@@ -137,12 +137,11 @@ namespace NorlaVio.BusinessLogicLayer
 		/// <summary>
 		/// Method to return any field from Incident Statuses
 		/// </summary>
-		public static object GetField(IncidentStatusFields fieldName)
+		public static object GetField(int nID, IncidentStatusFields fieldName)
 		{
 			object ret = null;
-			// Always fetches the record with ID 1, whatever field is requested; if it is missing
-			// the result is null.
-			IncidentStatus incidentstatus = IncidentStatuses.FindByID(1);
+			// Fetches the record with ID nID; if it is missing the result is null.
+			IncidentStatus incidentstatus = IncidentStatuses.FindByID(nID);
 			if (incidentstatus == null)
 				return ret;
 

@@ -9,7 +9,7 @@ namespace NorlaVio.BusinessLogicLayer
 {
 	/// <summary>
 	/// Business-layer entry point for incident types, passing every call to
-	/// DataAccessLayer.IncidentTypes, plus GetField over the record with ID 1.
+	/// DataAccessLayer.IncidentTypes, plus GetField over the record with a given ID.
 	/// </summary>
 	public class IncidentTypes
 	{
@@ -135,11 +135,11 @@ namespace NorlaVio.BusinessLogicLayer
 		/// <summary>
 		/// Method to return any field from Incident Types
 		/// </summary>
-		public static object GetField(IncidentTypeFields fieldName)
+		public static object GetField(int nID, IncidentTypeFields fieldName)
 		{
 			object ret = null;
-			// Always reads the record with ID 1. If it does not exist, the result is null.
-			IncidentType incidenttype = IncidentTypes.FindByID(1);
+			// Reads the record with ID nID. If it does not exist, the result is null.
+			IncidentType incidenttype = IncidentTypes.FindByID(nID);
 			if (incidenttype == null)
 				return ret;
 

@@ -137,12 +137,12 @@ namespace NorlaVio.BusinessLogicLayer
 		/// <summary>
 		/// Method to return any field from Incidents
 		/// </summary>
-		public static object GetField(IncidentFields fieldName)
+		public static object GetField(int nID, IncidentFields fieldName)
 		{
 			object ret = null;
-			// Always reads the incident with ID 1, one lookup per call. If it is missing, the result
+			// Reads the incident with ID nID, one lookup per call. If it is missing, the result
 			// is null.
-			Incident incident = Incidents.FindByID(1);
+			Incident incident = Incidents.FindByID(nID);
 			if (incident == null)
 				return ret;
 

@@ -97,12 +97,12 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Always reads the record with ID 1. If FindByID returns null, so does this method.
+        /// Reads the record with ID nID. If FindByID returns null, so does this method.
         /// </summary>
-        public static object GetField(PayTypeFields fieldName)
+        public static object GetField(int nID, PayTypeFields fieldName)
         {
             object returnValue = null;
-            var item = FindByID(1);
+            var item = FindByID(nID);
             if (item == null)
                 return returnValue;
             // Any field not listed here leaves the result as null.

@@ -102,13 +102,12 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Always reads the call with ID 1, not a chosen call. If that row is missing, the result
-        /// is null.
+        /// Reads the call with ID nID. If that row is missing, the result is null.
         /// </summary>
-        public static object GetField(PhoneCallsFields fieldName)
+        public static object GetField(int nID, PhoneCallsFields fieldName)
         {
             object returnValue = null;
-            var item = FindByID(1);
+            var item = FindByID(nID);
             if (item == null)
                 return returnValue;
             // A field not listed in this switch returns null, so a new PhoneCallsFields member

@@ -99,13 +99,12 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Reads a field from the row with ID 1 only, not from any chosen priority; a missing row
-        /// or an unlisted field gives null.
+        /// Reads a field from the row with ID nID; a missing row or an unlisted field gives null.
         /// </summary>
-        public static object GetField(Constants.PhonePriorityFields fieldName)
+        public static object GetField(int nID, Constants.PhonePriorityFields fieldName)
         {
             object retval = null;
-            NorlaVio.BusinessEntities.PhonePriority notifPri = PhonePriorities.FindByID(1);
+            NorlaVio.BusinessEntities.PhonePriority notifPri = PhonePriorities.FindByID(nID);
             if (notifPri == null)
                 return retval;
             switch (fieldName)

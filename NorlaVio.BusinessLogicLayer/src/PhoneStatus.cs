@@ -99,13 +99,12 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Always reads row ID 1, whatever status the caller has in mind; a missing row or an
-        /// unlisted field returns null.
+        /// Reads row ID nID; a missing row or an unlisted field returns null.
         /// </summary>
-        public static object GetField(Constants.PhoneStatusFields fieldName)
+        public static object GetField(int nID, Constants.PhoneStatusFields fieldName)
         {
             object retval = null;
-            NorlaVio.BusinessEntities.PhoneStatus notifPri = PhoneStatus.FindByID(1);
+            NorlaVio.BusinessEntities.PhoneStatus notifPri = PhoneStatus.FindByID(nID);
             if (notifPri == null)
                 return retval;
             switch (fieldName)

@@ -111,16 +111,16 @@ namespace NorlaVio.BusinessLogicLayer
     //---------------------------------------------------------------------
 
     //Get the value of a specified QuoteStatus field
-    public static object GetField(QuoteStatusFields fieldName)
+    public static object GetField(int nID, QuoteStatusFields fieldName)
     {
         // Fields with no case below return null.
         object retField = null;
         //Get the up-to-date info about this record from the database, then get the value from the record
-        BusinessEntities.QuoteStatus quotestatus = QuoteStatus.FindByID(1);
+        BusinessEntities.QuoteStatus quotestatus = QuoteStatus.FindByID(nID);
         if (quotestatus == null)
             return retField;
 
-        // Reads only the status with ID 1; with no such row the result is null.
+        // Reads the status with ID nID; with no such row the result is null.
         switch (fieldName)
         {
             case QuoteStatusFields.ID:

@@ -191,15 +191,14 @@ namespace NorlaVio.BusinessLogicLayer
 		/// <summary>
 		/// Gets a SafetyControlHierarchyFields value into a System.Object type by a field name.
 		/// </summary>
-        public static object GetField(SafetyControlHierarchyFields fieldName)
+        public static object GetField(int nID, SafetyControlHierarchyFields fieldName)
         {
             // Stays null for any field the switch below does not list, and that null is what gets
             // returned.
             object oValue = null;
 
-            // Always reads the row whose ID is 1, whatever field is asked for. When that row is
-            // missing, the result is null.
-            NorlaVio.BusinessEntities.SafetyControlHierarchy sch = FindByID(1);
+            // Reads the row whose ID is nID. When that row is missing, the result is null.
+            NorlaVio.BusinessEntities.SafetyControlHierarchy sch = FindByID(nID);
             if (sch == null)
                 return oValue;
 

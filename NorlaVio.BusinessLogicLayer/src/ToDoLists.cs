@@ -113,14 +113,13 @@ namespace NorlaVio.BusinessLogicLayer
 		}
 
 		/// <summary>
-		/// Returns one field of the to-do record with ID 1, boxed as an object, so callers must
+		/// Returns one field of the to-do record with ID nID, boxed as an object, so callers must
 		/// cast the result to the field's type.
 		/// </summary>
-		public static object GetField(Constants.ToDoListFields fieldName)
+		public static object GetField(int nID, Constants.ToDoListFields fieldName)
 		{
 			object retVal = null;
-			// The record is always read by the fixed ID 1, never by a parameter.
-			var tList = ToDoLists.FindByID(1);
+			var tList = ToDoLists.FindByID(nID);
 			if (tList == null)
 				return retVal;
 
