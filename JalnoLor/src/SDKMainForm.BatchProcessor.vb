@@ -101,12 +101,14 @@ Partial Public Class SDKMainForm
 
     Public Sub BuildPatientChart()
         Dim sArchiveName As String
+        Dim sPassword As String = InputBox("Password for the encrypted copy:", "Encrypt Document")
+        If sPassword = "" Then Exit Sub
         Dim zipper As nsoftware.IPWorksZip.Zip
         zipper = New nsoftware.IPWorksZip.Zip
 
         zipper.EncryptionAlgorithm = nsoftware.IPWorksZip.ZipEncryptionAlgorithms.eaAES128
         zipper.ArchiveFile = sArchiveName
-        zipper.Password = "YOUR_ZIP_PASSWORD"
+        zipper.Password = sPassword
         zipper.RecurseSubdirectories = True
         Try
             zipper.Compress()
