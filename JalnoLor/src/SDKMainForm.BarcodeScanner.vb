@@ -634,7 +634,7 @@ Partial Public Class SDKMainForm
         End Set
     End Property
 
-    Private Shared Function ProtectSetting(ByVal sValue As String) As String
+    Friend Shared Function ProtectSetting(ByVal sValue As String) As String
         ' Empty or Nothing passes through unencrypted.
         If String.IsNullOrEmpty(sValue) Then
             Return sValue
@@ -646,10 +646,10 @@ Partial Public Class SDKMainForm
 
     ''' <summary>
     ''' Returns the stored text unchanged when it is not Base64 or cannot be decrypted for the
-    ''' current Windows user, such as another account or machine. The getter then passes that raw
-    ''' text on as the password.
+    ''' current Windows user, such as another account or machine. The caller then uses that raw
+    ''' text as the password.
     ''' </summary>
-    Private Shared Function UnprotectSetting(ByVal sStored As String) As String
+    Friend Shared Function UnprotectSetting(ByVal sStored As String) As String
         If String.IsNullOrEmpty(sStored) Then
             Return sStored
         End If

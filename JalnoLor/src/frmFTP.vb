@@ -19,14 +19,14 @@ Partial Friend Class frmFTP
     Private Sub frmFTP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtFTPSite.Text = GetSetting("JalnoLor", "Upload", "FTPSite", "")
         txtUserName.Text = GetSetting("JalnoLor", "Upload", "UserName", "")
-        txtPassword.Text = GetSetting("JalnoLor", "Upload", "Password", "")
+        txtPassword.Text = SDKMainForm.UnprotectSetting(GetSetting("JalnoLor", "Upload", "Password", ""))
         txtSubDirectory.Text = GetSetting("JalnoLor", "Upload", "SubDir", "")
         lblNetworkDir.Text = GetSetting("JalnoLor", "Upload", "NetworkDirectory", "")
     End Sub
     Private Sub btnUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpload.Click
         SaveSetting("JalnoLor", "Upload", "FTPSite", txtFTPSite.Text)
         SaveSetting("JalnoLor", "Upload", "UserName", txtUserName.Text)
-        SaveSetting("JalnoLor", "Upload", "Password", txtPassword.Text)
+        SaveSetting("JalnoLor", "Upload", "Password", SDKMainForm.ProtectSetting(txtPassword.Text))
         SaveSetting("JalnoLor", "Upload", "SubDir", txtSubDirectory.Text)
 
 

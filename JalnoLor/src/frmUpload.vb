@@ -11,7 +11,7 @@ Friend Class frmUpload
         SaveSetting("JalnoLor", "Upload", "Type", "FTP")
         SaveSetting("JalnoLor", "Upload", "FTPSite", txtFTPSite.Text)
         SaveSetting("JalnoLor", "Upload", "UserName", txtUserName.Text)
-        SaveSetting("JalnoLor", "Upload", "Password", txtPassword.Text)
+        SaveSetting("JalnoLor", "Upload", "Password", SDKMainForm.ProtectSetting(txtPassword.Text))
         SaveSetting("JalnoLor", "Upload", "SubDir", txtSubDirectory.Text)
         'Upload Files
         Me.Cursor = Cursors.WaitCursor
@@ -182,12 +182,12 @@ Check:
     Private Sub frmUpload_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtFTPSite.Text = GetSetting("JalnoLor", "Upload", "FTPSite", "")
         txtUserName.Text = GetSetting("JalnoLor", "Upload", "UserName", "")
-        txtPassword.Text = GetSetting("JalnoLor", "Upload", "Password", "")
+        txtPassword.Text = SDKMainForm.UnprotectSetting(GetSetting("JalnoLor", "Upload", "Password", ""))
         txtSubDirectory.Text = GetSetting("JalnoLor", "Upload", "SubDir", "")
         'Web 
         txtWebSite.Text = GetSetting("JalnoLor", "Upload", "WebSite", "")
         txtUserNameWeb.Text = GetSetting("JalnoLor", "Upload", "UserNameWeb", "")
-        txtPasswordWeb.Text = GetSetting("JalnoLor", "Upload", "PasswordWeb", "")
+        txtPasswordWeb.Text = SDKMainForm.UnprotectSetting(GetSetting("JalnoLor", "Upload", "PasswordWeb", ""))
         Dim sLast As String
         sLast = GetSetting("JalnoLor", "Upload", "Type", "")
         If sLast = "Web" Then
@@ -207,7 +207,7 @@ Check:
 
         SaveSetting("JalnoLor", "Upload", "WebSite", txtWebSite.Text)
         SaveSetting("JalnoLor", "Upload", "UserNameWeb", txtUserNameWeb.Text)
-        SaveSetting("JalnoLor", "Upload", "PasswordWeb", txtPasswordWeb.Text)
+        SaveSetting("JalnoLor", "Upload", "PasswordWeb", SDKMainForm.ProtectSetting(txtPasswordWeb.Text))
         'Open the web page
         Me.Cursor = Cursors.WaitCursor
         Button1.Enabled = False

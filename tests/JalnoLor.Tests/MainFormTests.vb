@@ -264,6 +264,29 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub UploadRemembersThePasswordWithoutStoringItAsTyped()
+        Dim up As New frmUpload
+        up.Show()
+        up.txtPassword.Text = "secret"
+        ' No FTP site is entered, so the upload stops at its message, which is answered.
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+                               If box IsNot Nothing Then box.DialogResult = DialogResult.OK
+                           End Sub
+        t.Start()
+        up.btnUpload.PerformClick()
+        t.Stop()
+        up.Close()
+
+        Assert.DoesNotContain("secret", GetSetting("JalnoLor", "Upload", "Password", ""))
+        Dim again As New frmUpload
+        again.Show()
+        Assert.Equal("secret", again.txtPassword.Text)
+        again.Close()
+    End Sub
+
+    <Fact>
     Public Sub DeletingAPointWhoseCheckpointStaysStopsAfterOneMessage()
         Dim point As TreeNode = frm.tvInspection.Nodes.Add("Floor 1").Nodes.Add("Room 1").Nodes.Add("Point 1")
         point.ImageIndex = 2
