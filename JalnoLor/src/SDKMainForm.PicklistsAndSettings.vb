@@ -501,10 +501,11 @@ Partial Public Class SDKMainForm
         End Get
         Set(ByVal Value As String)
             FieldName = UCase(FieldName)
-            ' A set made before the element exists only triggers LoadGlobalValues; Value is
-            ' written only when ioDataElem was already non-null on entry.
+            ' A set made before the element exists loads it first; when loading still yields no
+            ' element, the value is not stored.
             If ioDataElem Is Nothing Then
                 LoadGlobalValues()
+                If Not ioDataElem Is Nothing Then ioDataElem.SetAttribute(FieldName, Value)
             Else
                 ioDataElem.SetAttribute(FieldName, Value)
             End If

@@ -61,6 +61,15 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub GlobalValueSetBeforeAnyLoadIsKept()
+        Directory.CreateDirectory(dir)
+        sdk.SetFolderDirectory(dir)
+        sdk.GlobalValue("Site") = "North"
+
+        Assert.Equal("North", sdk.GlobalValue("Site"))
+    End Sub
+
+    <Fact>
     Public Sub ChangingTheFolderClosesEveryOpenDocument()
         Directory.CreateDirectory(dir)
         SaveSetting("JalnoLor", "Options", "PatientPath", dir)
