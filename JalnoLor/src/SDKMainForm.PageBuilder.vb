@@ -155,7 +155,7 @@ NEXTPRINTCHECK:
         Loop
         If BatchPrinting = True Then
             ' An empty oSCH (UBound -1) prints no records.
-            For i = 0 To UBound(oSCH)
+            For i = iBatchRecord To UBound(oSCH)
                 MYfrmxml.AddSchoolHouseData(oSCH(i).Address1, "ADDRESS1")
                 MYfrmxml.AddSchoolHouseData(oSCH(i).State, "STATE")
                 MYfrmxml.AddSchoolHouseData(oSCH(i).City, "CITY")
@@ -208,6 +208,8 @@ NEXTPRINTCHECK:
                 ' into the next.
                 MYfrmxml.ClearForm(False)
                 If i = UBound(oSCH) Then e.HasMorePages = False Else e.HasMorePages = True
+                iBatchRecord = If(e.HasMorePages, i + 1, 0)
+                Exit For
             Next
         Else
             e.HasMorePages = False

@@ -97,6 +97,8 @@ Partial Public Class SDKMainForm
     Public ExpandBoxColor As Color
     Public AfterColonColor As Color
     Public PrintHasMorePages As Boolean
+    ''' <summary>The household that the next page of a batch print takes (oSCH index).</summary>
+    Private iBatchRecord As Integer
     Public LogitechXOffset As Integer
     Public LogitechYOffset As Integer
     Public iTitleText As Integer
