@@ -51,12 +51,13 @@ Partial Class frmHover
                         wordlist = New Microsoft.Ink.WordList
                         TopChar = ""
                         Startat = Me.DropBox.FindString(LastString)
-                        ' The scan starts one entry before the first match of LastString.
-                        ' Narrowing runs only when Startat stays above zero.
-                        Startat = Startat - 1
+                        ' The scan starts one entry before the first match of LastString, or at
+                        ' the first entry when that is the match. Narrowing runs only when
+                        ' LastString is found.
+                        If Startat > 0 Then Startat = Startat - 1
                         lastchar = ""
                         lookat = Len(ComboString)
-                        If Startat > 0 Then
+                        If Startat >= 0 Then
                             '' check the rest of the string...
                             For LoopCounter = Startat To Me.DropBox.Items.Count - 1
                                 If InStr(CStr(DropBox.Items.Item(LoopCounter)), LastString, CompareMethod.Text) = 1 Then
