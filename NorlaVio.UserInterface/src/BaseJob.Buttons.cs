@@ -427,7 +427,7 @@ namespace NorlaVio.UserInterface
 
                             if (NorlaVio.BusinessLogicLayer.DocManagement.Save(ref dm)) Utils.UpdateAudit("SAVE Document: " + dm.DocTitle);
 
-                            // The local file is deleted when the KeepLocal preference is true. The
+                            // The local file is deleted when the DeleteFileFromFolder preference is true. The
                             // stored blob remains the copy.
                             if (Convert.ToBoolean(Doc_Prefs.GetField(Constants.Doc_PrefsFields.DeleteFileFromFolder)))
                             {
