@@ -312,7 +312,7 @@ namespace NorlaVio.UserInterface
             AddLookup("EmployeeID", "Employee", BLL.Employees.Find(), "AKA");
             AddField("TimeStart");
             AddField("TimeEnd");
-            AddLookup("ActivityID", "Activity", BLL.ActivityTypes.Find(), "Description");
+            AddLookup("ActivityID", "Activity", BLL.ProjectChargeRates.Find(), "RateName");
             AddField("ActivityDescription", "Description");
             AddLookup("Site", "Site", BLL.Sites.Find(), "Description");
             AddLookup("EquipmentID", "Equipment", BLL.Equipments.Find(), "PlantID");

@@ -269,6 +269,20 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void TimesheetActivityIsPickedFromTheChargeRatesThatTheProjectCostsReadIt()
+        {
+            var rate = new ProjectChargeRate { RateName = "Slinger " + Guid.NewGuid().ToString("N").Substring(0, 8), ChargeRate = 25 };
+            Assert.True(ProjectChargeRates.Save(ref rate));
+            using (CRUDTimeSheetActivity editor = new CRUDTimeSheetActivity(0, 0, 0))
+            {
+                editor.Show();
+                LookUpEdit activity = Screens.Find<LookUpEdit>(editor, "edtActivityID");
+                activity.EditValue = rate.ID;
+                Assert.Equal(rate.RateName, activity.Text);
+            }
+        }
+
+        [Fact]
         public void PurchaseOrderForAStockItemStartsWithItsLineAndTotalsIt()
         {
             Supplier supplier = new Supplier { SupplierName = "Parts Co", Active = true };
