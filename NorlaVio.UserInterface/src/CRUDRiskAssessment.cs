@@ -169,6 +169,7 @@ namespace NorlaVio.UserInterface
             xcbJobs.EditValue = RiskAssessment.JobID;
             xcbAssets.EditValue = RiskAssessment.AssetID;
             xcbAssessors.EditValue = RiskAssessment.AssessorID;
+            spinRiskRating.EditValue = RiskAssessment.RiskScore;
 
             base.BindDataToControls();
         }
@@ -183,6 +184,7 @@ namespace NorlaVio.UserInterface
             RiskAssessment.JobID = Convert.ToInt32(xcbJobs.EditValue);
             RiskAssessment.AssetID = Convert.ToInt32(xcbAssets.EditValue);
             RiskAssessment.AssessorID = Convert.ToInt32(xcbAssessors.EditValue);
+            RiskAssessment.RiskScore = Convert.ToDecimal(spinRiskRating.EditValue);
 
             base.GetDataFromControls();
         }

@@ -283,6 +283,23 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void RiskAssessmentShowsItsRatingAndSavesTheEditedOne()
+        {
+            var assessment = new RiskAssessment { AssessmentDate = DateTime.Today, RiskScore = 12 };
+            Assert.True(RiskAssessments.Save(ref assessment));
+            using (CRUDRiskAssessment editor = new CRUDRiskAssessment(assessment.ID))
+            {
+                editor.Show();
+                SpinEdit rating = Screens.Find<SpinEdit>(editor, "spinRiskRating");
+                Assert.Equal(12m, rating.Value);
+                Screens.Field<BarItem>(editor, "btnEdit").PerformClick();
+                rating.EditValue = 16m;
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+            }
+            Assert.Equal(16m, RiskAssessments.FindByID(assessment.ID).RiskScore);
+        }
+
+        [Fact]
         public void PurchaseOrderForAStockItemStartsWithItsLineAndTotalsIt()
         {
             Supplier supplier = new Supplier { SupplierName = "Parts Co", Active = true };
