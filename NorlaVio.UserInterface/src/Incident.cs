@@ -12,8 +12,8 @@ namespace NorlaVio.UserInterface
         /// </summary>
         private CRUDIncident oCallingForm;
         /// <summary>
-        /// The working copy of the body-location list. It starts as the caller's text and grows by
-        /// one "; Name" entry per CheckedChanged event.
+        /// The working copy of the body-location list. It starts as the caller's text; ticking a
+        /// region adds its "; Name" entry and unticking it takes the entry out.
         /// </summary>
         private string strBodyParts;
 
@@ -200,45 +200,46 @@ namespace NorlaVio.UserInterface
         #endregion
 
         /// <summary>
-        /// Each region handler appends its name with a "; " prefix. That format is what the Load
+        /// Each region handler appends its name with a "; " prefix when ticked and removes that
+        /// entry when unticked. That format is what the Load
         /// parser splits on, so the separator and names must match the strings searched for in
         /// Incident_Load.
         /// </summary>
         private void chkCranialFront_CheckedChanged(object sender, EventArgs e)
         {
-            // CheckedChanged fires on both ticking and unticking, and either one appends the name.
-            // Nothing is ever removed from strBodyParts while the dialog is open.
-            strBodyParts = strBodyParts + "; Cranial Front";
+            // CheckedChanged fires on both ticking and unticking: ticking appends the name,
+            // unticking removes it from strBodyParts.
+            strBodyParts = chkCranialFront.Checked ? strBodyParts + "; Cranial Front" : strBodyParts.Replace("; Cranial Front", "");
         }
 
         private void chkCranialRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Cranial Rear";
+            strBodyParts = chkCranialRear.Checked ? strBodyParts + "; Cranial Rear" : strBodyParts.Replace("; Cranial Rear", "");
         }
 
         private void chkFacial_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Facial";
+            strBodyParts = chkFacial.Checked ? strBodyParts + "; Facial" : strBodyParts.Replace("; Facial", "");
         }
 
         private void chkCervicalFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Cervical Front";
+            strBodyParts = chkCervicalFront.Checked ? strBodyParts + "; Cervical Front" : strBodyParts.Replace("; Cervical Front", "");
         }
 
         private void chkCervicalRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Cervical Rear";
+            strBodyParts = chkCervicalRear.Checked ? strBodyParts + "; Cervical Rear" : strBodyParts.Replace("; Cervical Rear", "");
         }
 
         private void chkNucal_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Nucal";
+            strBodyParts = chkNucal.Checked ? strBodyParts + "; Nucal" : strBodyParts.Replace("; Nucal", "");
         }
 
         private void chkPectoral_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Pectoral";
+            strBodyParts = chkPectoral.Checked ? strBodyParts + "; Pectoral" : strBodyParts.Replace("; Pectoral", "");
         }
 
         /// <summary>
@@ -248,191 +249,191 @@ namespace NorlaVio.UserInterface
         /// </summary>
         private void chkAcromialFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Acromial Front";
+            strBodyParts = chkAcromialFront.Checked ? strBodyParts + "; Acromial Front" : strBodyParts.Replace("; Acromial Front", "");
         }
 
         private void chkAcromialRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Acromial Rear";
+            strBodyParts = chkAcromialRear.Checked ? strBodyParts + "; Acromial Rear" : strBodyParts.Replace("; Acromial Rear", "");
         }
 
         private void chkScapular_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Scapular";
+            strBodyParts = chkScapular.Checked ? strBodyParts + "; Scapular" : strBodyParts.Replace("; Scapular", "");
         }
 
         private void chkInterscapular_CheckedChanged(object sender, EventArgs e)
         {
             // "Interscapular" contains "Scapular", so when Incident_Load reads this entry back,
             // its substring test for "Scapular" also matches.
-            strBodyParts = strBodyParts + "; Interscapular";
+            strBodyParts = chkInterscapular.Checked ? strBodyParts + "; Interscapular" : strBodyParts.Replace("; Interscapular", "");
         }
 
         private void chkVertebral_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Vertebral";
+            strBodyParts = chkVertebral.Checked ? strBodyParts + "; Vertebral" : strBodyParts.Replace("; Vertebral", "");
         }
 
         private void chkLumbar_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Lumbar";
+            strBodyParts = chkLumbar.Checked ? strBodyParts + "; Lumbar" : strBodyParts.Replace("; Lumbar", "");
         }
 
         private void chkSacral_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Sacral";
+            strBodyParts = chkSacral.Checked ? strBodyParts + "; Sacral" : strBodyParts.Replace("; Sacral", "");
         }
 
         private void chkGluteal_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Gluteal";
+            strBodyParts = chkGluteal.Checked ? strBodyParts + "; Gluteal" : strBodyParts.Replace("; Gluteal", "");
         }
 
         private void chkDorsumHand_CheckedChanged(object sender, EventArgs e)
         {
             // This must remain distinct from "Dorsum (Foot)" in chkDorsum_CheckedChanged. The Load
             // parser relies on the bracketed suffix to choose between chkDorsumHand and chkDorsum.
-            strBodyParts = strBodyParts + "; Dorsum (Hand)";
+            strBodyParts = chkDorsumHand.Checked ? strBodyParts + "; Dorsum (Hand)" : strBodyParts.Replace("; Dorsum (Hand)", "");
         }
 
         private void chkPerineal_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Perineal";
+            strBodyParts = chkPerineal.Checked ? strBodyParts + "; Perineal" : strBodyParts.Replace("; Perineal", "");
         }
 
         private void chkPopliteal_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Popliteal";
+            strBodyParts = chkPopliteal.Checked ? strBodyParts + "; Popliteal" : strBodyParts.Replace("; Popliteal", "");
         }
 
         private void chkCalcaneal_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Calcaneal";
+            strBodyParts = chkCalcaneal.Checked ? strBodyParts + "; Calcaneal" : strBodyParts.Replace("; Calcaneal", "");
         }
 
         private void chkBrachialFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Brachial Front";
+            strBodyParts = chkBrachialFront.Checked ? strBodyParts + "; Brachial Front" : strBodyParts.Replace("; Brachial Front", "");
         }
 
         private void chkBrachialRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Brachial Rear";
+            strBodyParts = chkBrachialRear.Checked ? strBodyParts + "; Brachial Rear" : strBodyParts.Replace("; Brachial Rear", "");
         }
 
         private void chkThoracicFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Thoracic Front";
+            strBodyParts = chkThoracicFront.Checked ? strBodyParts + "; Thoracic Front" : strBodyParts.Replace("; Thoracic Front", "");
         }
 
         private void chkThoracicRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Thoracic Rear";
+            strBodyParts = chkThoracicRear.Checked ? strBodyParts + "; Thoracic Rear" : strBodyParts.Replace("; Thoracic Rear", "");
         }
 
         private void chkCubitalFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Cubital Front";
+            strBodyParts = chkCubitalFront.Checked ? strBodyParts + "; Cubital Front" : strBodyParts.Replace("; Cubital Front", "");
         }
 
         private void chkCubitalRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Cubital Rear";
+            strBodyParts = chkCubitalRear.Checked ? strBodyParts + "; Cubital Rear" : strBodyParts.Replace("; Cubital Rear", "");
         }
 
         private void chkAntibrachialFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Antibrachial Front";
+            strBodyParts = chkAntibrachialFront.Checked ? strBodyParts + "; Antibrachial Front" : strBodyParts.Replace("; Antibrachial Front", "");
         }
 
         private void chkAntibrachialRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Antibrachial Rear";
+            strBodyParts = chkAntibrachialRear.Checked ? strBodyParts + "; Antibrachial Rear" : strBodyParts.Replace("; Antibrachial Rear", "");
         }
 
         private void chkCoxalFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Coxal Front";
+            strBodyParts = chkCoxalFront.Checked ? strBodyParts + "; Coxal Front" : strBodyParts.Replace("; Coxal Front", "");
         }
 
         private void chkCoxalRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Coxal Rear";
+            strBodyParts = chkCoxalRear.Checked ? strBodyParts + "; Coxal Rear" : strBodyParts.Replace("; Coxal Rear", "");
         }
 
         private void chkCarpalFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Carpal Front";
+            strBodyParts = chkCarpalFront.Checked ? strBodyParts + "; Carpal Front" : strBodyParts.Replace("; Carpal Front", "");
         }
 
         private void chkCarpalRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Carpal Rear";
+            strBodyParts = chkCarpalRear.Checked ? strBodyParts + "; Carpal Rear" : strBodyParts.Replace("; Carpal Rear", "");
         }
 
         private void chkFemoralFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Femoral Front";
+            strBodyParts = chkFemoralFront.Checked ? strBodyParts + "; Femoral Front" : strBodyParts.Replace("; Femoral Front", "");
         }
 
         private void chkFemoralRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Femoral Rear";
+            strBodyParts = chkFemoralRear.Checked ? strBodyParts + "; Femoral Rear" : strBodyParts.Replace("; Femoral Rear", "");
         }
 
         private void chkCruralFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Crural Front";
+            strBodyParts = chkCruralFront.Checked ? strBodyParts + "; Crural Front" : strBodyParts.Replace("; Crural Front", "");
         }
 
         private void chkCruralRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Crural Rear";
+            strBodyParts = chkCruralRear.Checked ? strBodyParts + "; Crural Rear" : strBodyParts.Replace("; Crural Rear", "");
         }
 
         private void chkTarsalFront_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Tarsal Front";
+            strBodyParts = chkTarsalFront.Checked ? strBodyParts + "; Tarsal Front" : strBodyParts.Replace("; Tarsal Front", "");
         }
 
         private void chkTarsalRear_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Tarsal Rear";
+            strBodyParts = chkTarsalRear.Checked ? strBodyParts + "; Tarsal Rear" : strBodyParts.Replace("; Tarsal Rear", "");
         }
 
         private void chkSternum_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Sternum";
+            strBodyParts = chkSternum.Checked ? strBodyParts + "; Sternum" : strBodyParts.Replace("; Sternum", "");
         }
 
         private void chkAbdominal_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Abdominal";
+            strBodyParts = chkAbdominal.Checked ? strBodyParts + "; Abdominal" : strBodyParts.Replace("; Abdominal", "");
         }
 
         private void chkUmbilical_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Umbilical";
+            strBodyParts = chkUmbilical.Checked ? strBodyParts + "; Umbilical" : strBodyParts.Replace("; Umbilical", "");
         }
 
         private void chkInguinal_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Inguinal";
+            strBodyParts = chkInguinal.Checked ? strBodyParts + "; Inguinal" : strBodyParts.Replace("; Inguinal", "");
         }
 
         private void chkPalmar_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Palmar";
+            strBodyParts = chkPalmar.Checked ? strBodyParts + "; Palmar" : strBodyParts.Replace("; Palmar", "");
         }
 
         private void chkPubic_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Pubic";
+            strBodyParts = chkPubic.Checked ? strBodyParts + "; Pubic" : strBodyParts.Replace("; Pubic", "");
         }
 
         private void chkPatella_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Patella";
+            strBodyParts = chkPatella.Checked ? strBodyParts + "; Patella" : strBodyParts.Replace("; Patella", "");
         }
 
         /// <summary>
@@ -441,7 +442,7 @@ namespace NorlaVio.UserInterface
         /// </summary>
         private void chkDorsum_CheckedChanged(object sender, EventArgs e)
         {
-            strBodyParts = strBodyParts + "; Dorsum (Foot)";
+            strBodyParts = chkDorsum.Checked ? strBodyParts + "; Dorsum (Foot)" : strBodyParts.Replace("; Dorsum (Foot)", "");
         }
     }
 }

@@ -300,6 +300,23 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void BodyLocationDropsARegionUntickedAgain()
+        {
+            using (CRUDIncident incident = new CRUDIncident(0))
+            {
+                incident.txtBodyLocation.Text = "; Facial; Sternum";
+                using (var regions = new NorlaVio.UserInterface.Incident(incident))
+                {
+                    regions.Show();
+                    Screens.Field<CheckEdit>(regions, "chkFacial").Checked = false;
+                    Screens.Field<CheckEdit>(regions, "chkPectoral").Checked = true;
+                    regions.Close();
+                }
+                Assert.Equal("; Sternum; Pectoral", incident.txtBodyLocation.Text);
+            }
+        }
+
+        [Fact]
         public void PurchaseOrderForAStockItemStartsWithItsLineAndTotalsIt()
         {
             Supplier supplier = new Supplier { SupplierName = "Parts Co", Active = true };
