@@ -54,6 +54,12 @@ namespace NorlaVio.UserInterface
                 if (strBodyPart.IndexOf("Pectoral") > 0)
                     chkPectoral.Checked = true;
 
+                if (strBodyPart.IndexOf("Acromial Front") > 0)
+                    chkAcromialFront.Checked = true;
+
+                if (strBodyPart.IndexOf("Acromial Rear") > 0)
+                    chkAcromialRear.Checked = true;
+
                 if (strBodyPart.IndexOf("Sternum") > 0)
                     chkSternum.Checked = true;
 
@@ -242,11 +248,6 @@ namespace NorlaVio.UserInterface
             strBodyParts = chkPectoral.Checked ? strBodyParts + "; Pectoral" : strBodyParts.Replace("; Pectoral", "");
         }
 
-        /// <summary>
-        /// The Acromial regions are appended here and in chkAcromialRear_CheckedChanged, but
-        /// Incident_Load has no test for them, so they are never pre-ticked from an existing
-        /// record.
-        /// </summary>
         private void chkAcromialFront_CheckedChanged(object sender, EventArgs e)
         {
             strBodyParts = chkAcromialFront.Checked ? strBodyParts + "; Acromial Front" : strBodyParts.Replace("; Acromial Front", "");

@@ -304,15 +304,16 @@ namespace NorlaVio.Tests
         {
             using (CRUDIncident incident = new CRUDIncident(0))
             {
-                incident.txtBodyLocation.Text = "; Facial; Sternum";
+                incident.txtBodyLocation.Text = "; Facial; Acromial Front";
                 using (var regions = new NorlaVio.UserInterface.Incident(incident))
                 {
                     regions.Show();
+                    Assert.True(Screens.Field<CheckEdit>(regions, "chkAcromialFront").Checked);
                     Screens.Field<CheckEdit>(regions, "chkFacial").Checked = false;
                     Screens.Field<CheckEdit>(regions, "chkPectoral").Checked = true;
                     regions.Close();
                 }
-                Assert.Equal("; Sternum; Pectoral", incident.txtBodyLocation.Text);
+                Assert.Equal("; Acromial Front; Pectoral", incident.txtBodyLocation.Text);
             }
         }
 
