@@ -70,6 +70,7 @@ namespace NorlaVio.UserInterface
             bsCustomers.DataSource = customers;
             bsJobs.DataSource = jobs;
             bsEquips.DataSource = equipments;
+            bsActivityType.DataSource = ActivityTypes.Find();
 
         }
 
@@ -349,6 +350,8 @@ namespace NorlaVio.UserInterface
             this.xcbActivityTypes.Name = "xcbActivityTypes";
             this.xcbActivityTypes.Properties.Buttons.AddRange(new DevExpress.XtraEditors.Controls.EditorButton[] {
             new DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)});
+            this.xcbActivityTypes.Properties.DataSource = this.bsActivityType;
+            this.xcbActivityTypes.Properties.DisplayMember = "Description";
             this.xcbActivityTypes.Properties.NullText = "";
             this.xcbActivityTypes.Properties.ReadOnly = true;
             this.xcbActivityTypes.Properties.ValueMember = "ID";

@@ -283,6 +283,20 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void ActivityTypeIsPickedFromTheActivityTypes()
+        {
+            var type = new ActivityType { Description = "Site visit " + Guid.NewGuid().ToString("N").Substring(0, 8) };
+            Assert.True(ActivityTypes.Save(ref type));
+            using (CRUDActivity editor = new CRUDActivity(0))
+            {
+                editor.Show();
+                LookUpEdit types = Screens.Find<LookUpEdit>(editor, "xcbActivityTypes");
+                types.EditValue = type.ID;
+                Assert.Equal(type.Description, types.Text);
+            }
+        }
+
+        [Fact]
         public void RiskAssessmentShowsItsRatingAndSavesTheEditedOne()
         {
             var assessment = new RiskAssessment { AssessmentDate = DateTime.Today, RiskScore = 12 };
