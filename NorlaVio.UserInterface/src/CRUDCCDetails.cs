@@ -44,7 +44,7 @@ namespace NorlaVio.UserInterface
         public override void RefreshData()
         {
           CCDetails = BusinessLogicLayer.CCDetails.FindByID(this.intID);
-          customers = BusinessLogicLayer.Customers.FindBy(CustomerFields.Active,false);
+          customers = BusinessLogicLayer.Customers.FindBy(CustomerFields.Active,true);
           this.bsCCDetails.DataSource = CCDetails;
           this.bsCustomers.DataSource = customers;
         }

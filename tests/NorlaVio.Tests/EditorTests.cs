@@ -297,6 +297,18 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void CardDetailsOfferTheActiveCustomers()
+        {
+            var customer = new Customer { MainName = "Card holder " + Guid.NewGuid().ToString("N").Substring(0, 6), Active = true };
+            Assert.True(Customers.Save(ref customer));
+            using (CRUDCCDetails editor = new CRUDCCDetails(0))
+            {
+                editor.Show();
+                Assert.Contains(customer.ID, Screens.Field<BindingSource>(editor, "bsCustomers").List.Cast<Customer>().Select(c => c.ID));
+            }
+        }
+
+        [Fact]
         public void RiskAssessmentShowsItsRatingAndSavesTheEditedOne()
         {
             var assessment = new RiskAssessment { AssessmentDate = DateTime.Today, RiskScore = 12 };
