@@ -25,7 +25,7 @@ namespace NorlaVio
         {
             //Refresh local variables
             Employee = Employees.FindByID(u);
-            // Training is filtered on TrainingFields.INVENTORYID using the employee id u.
+            // Training is filtered on TrainingFields.EmpID using the employee id u.
             Training = Trainings.FindBy(TrainingFields.EmpID, u);
             Licenses = NorlaVio.BusinessLogicLayer.Licenses.FindBy(LicensesFields.EmpID, u);
             certifications = Certifications.FindBy(CertificationFields.EmployeeID, Employee.ID);
