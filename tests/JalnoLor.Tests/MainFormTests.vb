@@ -314,4 +314,41 @@ Public Class MainFormTests
         Assert.NotNull(point.Parent)
     End Sub
 
+    ''' <summary>Runs run while each dialog that opens is closed unanswered; cut runs at the third, so that a
+    ''' loop that keeps opening them fails instead of hanging. Gives the number of dialogs.</summary>
+    Private Shared Function CountDialogs(ByVal run As Action, ByVal cut As Action) As Integer
+        Dim iDialogs As Integer = 0
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+                               If box Is Nothing Then Exit Sub
+                               iDialogs += 1
+                               If iDialogs = 3 Then cut()
+                               box.DialogResult = DialogResult.Cancel
+                           End Sub
+        t.Start()
+        run()
+        t.Stop()
+        Return iDialogs
+    End Function
+
+    <Fact>
+    Public Sub DeletingAFloorWhosePointStaysStopsAfterOneMessage()
+        Dim floor As TreeNode = frm.tvInspection.Nodes.Add("Floor 1")
+        floor.ImageIndex = 0
+        floor.Tag = "1"
+        Dim region As TreeNode = floor.Nodes.Add("Room 1")
+        region.ImageIndex = 1
+        Dim point As TreeNode = region.Nodes.Add("Point 1")
+        point.ImageIndex = 2
+        point.Tag = "3"
+        ' No database is connected, so the point's update reports no row.
+        Assert.Equal(1, CountDialogs(Sub() frm.DeleteNode(floor), Sub()
+                                                                       region.Nodes.Clear()
+                                                                       floor.Nodes.Clear()
+                                                                   End Sub))
+        Assert.Same(point, region.FirstNode)
+        Assert.Same(region, floor.FirstNode)
+    End Sub
+
 End Class
