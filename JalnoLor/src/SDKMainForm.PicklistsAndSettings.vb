@@ -164,12 +164,12 @@ Partial Public Class SDKMainForm
         Get
             Dim sTMP As String
             Dim oc As mnuOfficeEmail
-            ' The getter does not return until a non-empty value is stored in the local machine
-            ' settings; each empty read opens the mnuOfficeEmail dialog again, so cancelling that
-            ' dialog keeps the loop going.
+            ' An empty read opens the mnuOfficeEmail dialog once and reads the local machine
+            ' settings again; when that dialog stored no value, "" is returned.
             Do While sTMP = ""
                 sTMP = GetLocalmachineRegistrySetting("JalnoLor", "Options", "OfficeEmail", "")
                 If sTMP = "" Then
+                    If oc IsNot Nothing Then Exit Do
                     oc = New mnuOfficeEmail
                     oc.ShowDialog()
                 End If

@@ -351,4 +351,15 @@ Public Class MainFormTests
         Assert.Same(region, floor.FirstNode)
     End Sub
 
+    <Fact>
+    Public Sub OfficeEmailWithNoneStoredAndTheDialogClosedIsEmpty()
+        Dim sEmail As String = Nothing
+        Try
+            Assert.Equal(1, CountDialogs(Sub() sEmail = frm.OfficeEmail, Sub() SaveLocalmachineRegistrySetting("JalnoLor", "Options", "OfficeEmail", "cut@example.com")))
+            Assert.Equal("", sEmail)
+        Finally
+            Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\JalnoLor\Options", True)?.DeleteValue("OfficeEmail", False)
+        End Try
+    End Sub
+
 End Class
