@@ -283,8 +283,8 @@ namespace NorlaVio.BusinessLogicLayer
         }
 
         /// <summary>
-        /// Starts the send on a background worker and returns at once, so the result is read before
-        /// the worker sets it and is always false; callers cannot learn whether the send succeeded.
+        /// Runs the send on a background worker and waits for it, so the result tells callers
+        /// whether the send succeeded.
         /// </summary>
         public static bool SendEmail(Notification email, string subject, System.Net.Mail.Attachment attach)
         {
@@ -294,12 +294,22 @@ namespace NorlaVio.BusinessLogicLayer
             {
                 BackgroundWorker sendEmail = new BackgroundWorker();
                 sendEmail.WorkerReportsProgress = true;
+                System.Threading.ManualResetEvent done = new System.Threading.ManualResetEvent(false);
                 sendEmail.DoWork += (o, args) =>
                 {
-                    result = SendEmailOnThread(email, subject, attach);
+                    try
+                    {
+                        result = SendEmailOnThread(email, subject, attach);
+                    }
+                    finally
+                    {
+                        done.Set();
+                    }
                 };
-                // Exceptions thrown inside DoWork are captured by the worker, not rethrown here.
-                sendEmail.RunWorkerAsync(); //this will kick off the operation what ever it is, will always run in a new thread meaning it won't block the main thread
+                // Exceptions thrown inside DoWork are captured by the worker, not rethrown here,
+                // so a send that throws returns false.
+                sendEmail.RunWorkerAsync(); //this will kick off the operation what ever it is, it runs in a new thread
+                done.WaitOne(); //the result is read only once the worker has set it
             }
             return result;
         }

@@ -1,5 +1,9 @@
 using System;
 using System.Drawing;
+using System.IO;
+using System.Net;
+using System.Net.Sockets;
+using System.Threading.Tasks;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessEntities.Constants;
 using NorlaVio.BusinessLogicLayer;
@@ -344,6 +348,49 @@ namespace NorlaVio.Tests
 
             Assert.Equal(Comms_Prefs.FindByID(1).SMTPServer, GlobalVars.gstrSMTPServer);
             Assert.Equal(Convert.ToDecimal(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.GSTRate)), GlobalVars.gdecTaxRate);
+        }
+
+        [Fact]
+        public void SendEmailOnAWorkerReportsTheSendTheServerTook()
+        {
+            // The tests' App.config sends mail to port 2525; a loopback address of the test's own keeps runs apart.
+            var address = new IPAddress(new byte[] { 127, 0, 25, (byte)new Random().Next(2, 255) });
+            var server = new TcpListener(address, 2525);
+            server.Start();
+            server.AcceptTcpClientAsync().ContinueWith(accepted =>
+            {
+                using (TcpClient client = accepted.Result)
+                using (var reader = new StreamReader(client.GetStream()))
+                using (var writer = new StreamWriter(client.GetStream()) { AutoFlush = true, NewLine = "\r\n" })
+                {
+                    writer.WriteLine("220 ready");
+                    for (string line; (line = reader.ReadLine()) != null && !line.StartsWith("QUIT"); )
+                    {
+                        if (line.StartsWith("DATA")) { writer.WriteLine("354 go on"); while (reader.ReadLine() != ".") { } }
+                        writer.WriteLine("250 ok");
+                    }
+                    writer.WriteLine("221 bye");
+                }
+            });
+            Comms_Pref prefs = Comms_Prefs.FindByID(1);
+            string smtp = prefs.SMTPServer, sender = prefs.SenderEmail;
+            prefs.SMTPServer = address.ToString();
+            prefs.SenderEmail = "office@example.com";
+            Comms_Prefs.Save(ref prefs);
+            var email = new Notification { NotificationType = "EMAIL", NotificationAddress = "ann@example.com", Message = "Job done" };
+            try
+            {
+                Assert.True(Notifications.SendEmail(email, "Job done", null));
+                Assert.NotNull(Notifications.FindByID(email.ID));
+            }
+            finally
+            {
+                server.Stop();
+                prefs.SMTPServer = smtp;
+                prefs.SenderEmail = sender;
+                Comms_Prefs.Save(ref prefs);
+                Notifications.Delete(email);
+            }
         }
 
         [Fact]
