@@ -299,8 +299,7 @@ namespace NorlaVio.DataAccessLayer
             return total;
         }
         /// <summary>
-        /// Unlike the other selects, this returns partly filled objects. Only the header fields and
-        /// one copied column are set.
+        /// Returns the rows whose fieldName equals value, each with all of its month columns.
         /// </summary>
         public static List<BudgetForecast> GetTotals(Constants.BudgetForecastFields fieldName, object value)
         {
@@ -319,11 +318,8 @@ namespace NorlaVio.DataAccessLayer
 
                 while (reader.Read())
                 {
-                    // The filter column is passed on as the column to copy. Whatever value
-                    // fieldName holds in each row ends up in January, and the other eleven months
-                    // keep the entity's defaults. Example: filtering on March with value 500 gives
-                    // objects whose January is 500.
-                    budgetforecasts.Add(ToObject(reader, fieldName.ToString()));
+                    // Each month is read from its own column; the filter column is no month.
+                    budgetforecasts.Add(ToObject(reader));
                 }
             }
             // These objects are returned directly and are not passed through LoadObjects.
@@ -615,7 +611,6 @@ namespace NorlaVio.DataAccessLayer
         }
 
         /// <summary>
-        /// Helper method which is used by the GetTotals method.
         /// This method takes the results from the database and populates a BudgetForecast object with the data,
         /// putting the value of the given month column into January
         /// </summary>

@@ -351,6 +351,25 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void BudgetTotalsKeepEachMonthInItsOwnColumn()
+        {
+            int year = new Random().Next(3000, 9000);
+            var forecast = new BudgetForecast { BudgetYear = year, Department = 3, January = 100, March = 300 };
+            BudgetForecasts.Save(ref forecast);
+            try
+            {
+                BudgetForecast total = Assert.Single(BudgetForecasts.GetTotals(BudgetForecastFields.BudgetYear, year));
+
+                Assert.Equal(100m, total.January);
+                Assert.Equal(300m, total.March);
+            }
+            finally
+            {
+                BudgetForecasts.Delete(forecast);
+            }
+        }
+
+        [Fact]
         public void SendEmailOnAWorkerReportsTheSendTheServerTook()
         {
             // The tests' App.config sends mail to port 2525; a loopback address of the test's own keeps runs apart.
