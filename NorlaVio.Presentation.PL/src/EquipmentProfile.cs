@@ -201,8 +201,8 @@ namespace NorlaVio.Presentation.PL
         }
 
         /// <summary>
-        /// Only the equipment filter is passed on, and fieldName2, operatorType2 and value2 do not
-        /// affect the results.
+        /// Equipment matching the equipment filter is kept only when at least one of its
+        /// timesheets meets the timesheet filter given by fieldName2, operatorType2 and value2.
         /// </summary>
         public static List<NorlaVio.Presentation.PE.EquipmentProfile> FindBy(EquipmentFields fieldName1, string operatorType1, object value1,
                                                                                  TimeSheetFields fieldName2, string operatorType2, object value2)
@@ -212,6 +212,8 @@ namespace NorlaVio.Presentation.PL
             List<NorlaVio.BusinessEntities.Equipment> Items = NorlaVio.BusinessLogicLayer.Equipments.FindBy(fieldName1, operatorType1, value1);
             foreach (NorlaVio.BusinessEntities.Equipment objItem in Items)
             {
+                if (NorlaVio.BusinessLogicLayer.TimeSheets.FindBy(TimeSheetFields.EquipmentUsedID, "=", objItem.ID, "AND", fieldName2, operatorType2, value2).Count == 0)
+                    continue;
                 NorlaVio.Presentation.PE.EquipmentProfile profile = FindByID(objItem.ID);
                 objProfile.Add(profile);
             }

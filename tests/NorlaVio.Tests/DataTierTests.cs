@@ -267,6 +267,30 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void EquipmentProfilesKeepOnlyEquipmentWithATimesheetMeetingTheTimesheetFilter()
+        {
+            string descrip = Unique("Loader ");
+            var used = new Equipment { PlantID = Unique("P"), Descrip = descrip };
+            Equipments.Save(ref used);
+            var idle = new Equipment { PlantID = Unique("P"), Descrip = descrip };
+            Equipments.Save(ref idle);
+            var sheet = new TimeSheet { EquipmentUsedID = used.ID, HoursWorked = 6 };
+            TimeSheets.Save(ref sheet);
+            try
+            {
+                var profiles = NorlaVio.Presentation.PL.EquipmentProfile.FindBy(EquipmentFields.Descrip, "=", descrip, TimeSheetFields.HoursWorked, ">", 5);
+
+                Assert.Equal(used.ID, Assert.Single(profiles).Equipment.ID);
+            }
+            finally
+            {
+                TimeSheets.Delete(sheet);
+                Equipments.Delete(idle);
+                Equipments.Delete(used);
+            }
+        }
+
+        [Fact]
         public void JobCostChargesAPartUsedAgainstTheDeliveryOfItsStockItem()
         {
             var job = new Job { JobNum = Unique("J"), Descrip = "Pump service" };
