@@ -86,7 +86,7 @@ namespace NorlaVio.Presentation.PL
 
         /// <summary>
         /// Same as FindByID(int), but timesheets are limited to FormDate from startDate to endDate
-        /// inclusive, and pre-starts to PreStartDate on or after startDate.
+        /// inclusive, and pre-starts to PreStartDate from startDate to endDate inclusive.
         /// </summary>
         public static NorlaVio.Presentation.PE.EquipmentProfile FindByID(int nID,DateTime startDate,DateTime endDate)
         {
@@ -118,10 +118,9 @@ namespace NorlaVio.Presentation.PL
                 List<NorlaVio.BusinessEntities.Job> Jobs = NorlaVio.BusinessLogicLayer.Jobs.FindBy(JobFields.SerialNum, objItem.ID);
                 objProfile.equipJobs = Jobs;
 
-                // Pre-starts have no upper date bound, so records after endDate are still
-                // included.
+                // Pre-starts after endDate are then dropped from the list.
                 List<NorlaVio.BusinessEntities.PreStart> PreStarts = NorlaVio.BusinessLogicLayer.PreStarts.FindBy(PreStartFields.EquipmentID,"=",objItem.ID,
-                    "AND",PreStartFields.PreStartDate,">=",startDate);
+                    "AND",PreStartFields.PreStartDate,">=",startDate).FindAll(p => p.PreStartDate <= endDate);
                 objProfile.preStarts = PreStarts;
 
                 List<NorlaVio.BusinessEntities.TimeSheet> Timesheets = NorlaVio.BusinessLogicLayer.TimeSheets.FindBy(TimeSheetFields.EquipmentUsedID,"=",objItem.ID,"AND",

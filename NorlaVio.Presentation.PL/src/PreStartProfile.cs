@@ -34,8 +34,8 @@ namespace NorlaVio.Presentation.PL
 
 
         /// <summary>
-        /// The start and end dates are not applied, so every check for the equipment is returned.
-        /// An unknown equipment ID gives an empty list.
+        /// Only checks with PreStartDate from dteStart to dteEnd inclusive are returned. An unknown
+        /// equipment ID gives an empty list.
         /// </summary>
         public static List<PE.PreStartProfile> Find(int equipID,DateTime dteStart,DateTime dteEnd)
         {
@@ -44,7 +44,7 @@ namespace NorlaVio.Presentation.PL
             Equipment equip = BusinessLogicLayer.Equipments.FindByID(equipID);
             if (equip != null)
             {
-               List<PreStart> pres = BusinessLogicLayer.PreStarts.FindBy(Constants.PreStartFields.EquipmentID, equipID);
+               List<PreStart> pres = BusinessLogicLayer.PreStarts.FindBy(Constants.PreStartFields.EquipmentID, equipID).FindAll(p => p.PreStartDate >= dteStart && p.PreStartDate <= dteEnd);
                foreach (PreStart pre in pres)
                {
                    // Each check is reloaded by ID to attach its related lists.

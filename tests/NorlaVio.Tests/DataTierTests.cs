@@ -291,6 +291,29 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void ProfilesForAPeriodKeepOnlyThePreStartsOfThePeriod()
+        {
+            var equipment = new Equipment { PlantID = Unique("P") };
+            Equipments.Save(ref equipment);
+            var inside = new PreStart { EquipmentID = equipment.ID, PreStartDate = new DateTime(2024, 3, 10) };
+            PreStarts.Save(ref inside);
+            var after = new PreStart { EquipmentID = equipment.ID, PreStartDate = new DateTime(2024, 5, 10) };
+            PreStarts.Save(ref after);
+            DateTime start = new DateTime(2024, 3, 1), end = new DateTime(2024, 3, 31);
+            try
+            {
+                Assert.Equal(inside.ID, Assert.Single(NorlaVio.Presentation.PL.EquipmentProfile.FindByID(equipment.ID, start, end).preStarts).ID);
+                Assert.Equal(inside.ID, Assert.Single(NorlaVio.Presentation.PL.PreStartProfile.Find(equipment.ID, start, end)).PreStart.ID);
+            }
+            finally
+            {
+                PreStarts.Delete(after);
+                PreStarts.Delete(inside);
+                Equipments.Delete(equipment);
+            }
+        }
+
+        [Fact]
         public void JobCostChargesAPartUsedAgainstTheDeliveryOfItsStockItem()
         {
             var job = new Job { JobNum = Unique("J"), Descrip = "Pump service" };
