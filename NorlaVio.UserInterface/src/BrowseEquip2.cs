@@ -141,9 +141,12 @@ namespace NorlaVio.UserInterface
                 // Button2 makes No the default, so pressing Enter cancels.
                 if (XtraMessageBox.Show("Are you sure you want to delete this item?", "Are you sure", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) == DialogResult.Yes)
                 {
-                    // Only the focused row's ID is stored before the reload; with no focused row
-                    // the cell value is null and Convert gives 0.
+                    // The focused row's asset is deleted; with no focused row the cell value is
+                    // null, Convert gives 0 and no asset is found.
                     intID = Convert.ToInt32(gvw.GetFocusedRowCellValue("ID"));
+                    Equipment objEquip = Equipments.FindByID(intID);
+                    if (objEquip != null)
+                        Equipments.Delete(objEquip);
                     RefreshData();
                 }
 

@@ -47,6 +47,23 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void AssetListDeletesTheFocusedAssetAfterAsking()
+        {
+            Equipment rig = new Equipment { PlantID = "D" + Guid.NewGuid().ToString("N").Substring(0, 8) };
+            Assert.True(Equipments.Save(ref rig));
+
+            using (BrowseEquip2 list = new BrowseEquip2("EQUIP"))
+            {
+                list.Show();
+                GridView view = Screens.Field<GridView>(list, "gvw");
+                view.FocusedRowHandle = RowOf(view, rig.ID);
+                MethodInfo delete = typeof(BrowseEquip2).GetMethod("btnDelete_ItemClick", BindingFlags.NonPublic | BindingFlags.Instance);
+                Screens.AnsweringYes(list, () => delete.Invoke(list, new object[] { null, null }));
+            }
+            Assert.Null(Equipments.FindByID(rig.ID));
+        }
+
+        [Fact]
         public void TaskListShowsJobTasksOrProjectTasks()
         {
             Task jobTask = new Task { JobID = 7001, Details = "job task" };

@@ -62,6 +62,12 @@ namespace NorlaVio.Tests
         /// <summary>Clicks a toolbar button; the confirmation box it raises is answered Yes.</summary>
         public static void ClickAnsweringYes(Form form, string button)
         {
+            AnsweringYes(form, () => Field<BarItem>(form, button).PerformClick());
+        }
+
+        /// <summary>Runs the action of the form; the confirmation box it raises is answered Yes.</summary>
+        public static void AnsweringYes(Form form, Action action)
+        {
             var timer = new Timer { Interval = 200 };
             timer.Tick += (s, e) =>
             {
@@ -72,7 +78,7 @@ namespace NorlaVio.Tests
                 }
             };
             timer.Start();
-            Field<BarItem>(form, button).PerformClick();
+            action();
             Application.DoEvents();
             timer.Stop();
             timer.Dispose();
