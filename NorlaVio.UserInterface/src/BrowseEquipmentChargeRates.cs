@@ -215,6 +215,12 @@ namespace NorlaVio.UserInterface
                         break;
                 }
 
+                // Each equipment record is then saved once, with all the slots set above.
+                for (int i = 0; i < EqArray.Count; i++)
+                {
+                    Equipment objEquip = EqArray[i];
+                    BusinessLogicLayer.Equipments.Save(ref objEquip);
+                }
             }
         }
 

@@ -64,6 +64,25 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void SettingAllChargeRatesStoresTheListedRatesOnEachAsset()
+        {
+            EquipmentChargeRate rate = new EquipmentChargeRate { ChargeName = "Wet hire " + Guid.NewGuid().ToString("N"), ChargingRate = 95.5m };
+            Assert.True(EquipmentChargeRates.Save(ref rate));
+            Equipment rig = new Equipment { PlantID = "R" + Guid.NewGuid().ToString("N").Substring(0, 8), ChargeRate1 = -1 };
+            Assert.True(Equipments.Save(ref rig));
+
+            using (BrowseEquipmentChargeRates list = new BrowseEquipmentChargeRates())
+            {
+                list.Show();
+                Screens.ClickAnsweringYes(list, "btnSetRates");
+            }
+            var rates = EquipmentChargeRates.Find().Take(8).Select(r => r.ChargingRate).ToList();
+            Equipment saved = Equipments.FindByID(rig.ID);
+            decimal[] slots = { saved.ChargeRate1, saved.ChargeRate2, saved.ChargeRate3, saved.ChargeRate4, saved.ChargeRate5, saved.ChargeRate6, saved.ChargeRate7, saved.ChargeRate8 };
+            Assert.Equal(rates, slots.Take(rates.Count));
+        }
+
+        [Fact]
         public void TaskListShowsJobTasksOrProjectTasks()
         {
             Task jobTask = new Task { JobID = 7001, Details = "job task" };
