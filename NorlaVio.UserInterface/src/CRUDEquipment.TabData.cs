@@ -60,7 +60,7 @@ namespace NorlaVio.UserInterface
 
                 // These conditions are added only once, because the boolServices guard keeps this
                 // block from running again.
-                gvwCertifications.FormatConditions.AddRange(new DevExpress.XtraGrid.StyleFormatCondition[] { serviceFormatCondition1, serviceFormatCondition2, serviceFormatCondition3 });
+                gvwService.FormatConditions.AddRange(new DevExpress.XtraGrid.StyleFormatCondition[] { serviceFormatCondition1, serviceFormatCondition2, serviceFormatCondition3 });
 
             }
         }

@@ -193,6 +193,25 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void AssetServicesShadeTheServiceHoursPastTheDueHours()
+        {
+            var rig = new Equipment { PlantID = "S" + Guid.NewGuid().ToString("N").Substring(0, 8), LastServicedHours = 1000, MaintIntervalHours = 250 };
+            Assert.True(Equipments.Save(ref rig));
+            var service = new EquipmentService { EquipID = rig.ID, ServiceName = "Oil change", ServiceHours = 1300 };
+            Assert.True(EquipmentServices.Save(ref service));
+            using (CRUDEquipment editor = new CRUDEquipment(rig.ID))
+            {
+                editor.Show();
+                Screens.Field<DevExpress.XtraTab.XtraTabControl>(editor, "xtabEquipment").SelectedTabPage = Screens.Field<DevExpress.XtraTab.XtraTabPage>(editor, "xtabServicing");
+                DataGridView cells = Screens.All(Screens.Field<GridControl>(editor, "xdgService")).OfType<DataGridView>().Single();
+                int hours = cells.Columns.Cast<DataGridViewColumn>().Single(c => ((DevExpress.XtraGrid.Columns.GridColumn)c.Tag).FieldName == "ServiceHours").Index;
+                var cell = new DataGridViewCellFormattingEventArgs(hours, 0, 1300, typeof(string), new DataGridViewCellStyle());
+                typeof(DataGridView).GetMethod("OnCellFormatting", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(cells, new object[] { cell });
+                Assert.Equal(System.Drawing.Color.Crimson, cell.CellStyle.BackColor);
+            }
+        }
+
+        [Fact]
         public void PersonEditorShowsTheHoursWorkedReport()
         {
             var person = new Employee { EmpCode = "H" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Hours", Surname = "Worker", Active = true };
