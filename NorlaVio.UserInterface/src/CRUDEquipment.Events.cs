@@ -61,10 +61,10 @@ namespace NorlaVio.UserInterface
                     var intCommaPos = strLatLong.IndexOf(",");
                     txtLat.Text = strLatLong.Substring(0, intCommaPos);
                     txtLong.Text = strLatLong.Substring(intCommaPos + 1);
-                    var aCust = Customer;
-                    aCust.Latitude = txtLat.Text;
-                    aCust.Longtitude = txtLong.Text;
-                    Customers.Save(ref aCust);
+                    var anEquipment = Equipment;
+                    anEquipment.Latitude = txtLat.Text;
+                    anEquipment.Longtitude = txtLong.Text;
+                    Equipments.Save(ref anEquipment);
                 }
             }
             else
