@@ -283,6 +283,9 @@ namespace NorlaVio.UserInterface
                 {
                     SaveService();
                 }
+                // Still set when mandatory data is missing: the form stays open for editing.
+                if (boolNew)
+                    return;
 
                 xcbTemplates.Visible = false;
                 lblTemplates.Visible = false;
@@ -414,32 +417,34 @@ namespace NorlaVio.UserInterface
             }
 
             /// <summary>
-            /// Shows a message and focuses the first empty required field. It returns nothing to
-            /// its caller.
+            /// Shows a message and focuses the first empty required field, and then returns false.
             /// </summary>
-            private void CheckMandatory()
+            private bool CheckMandatory()
             {
                 if(string.IsNullOrWhiteSpace(xcbEquipments.Text))
                 {
                     XtraMessageBox.Show("Please select an equipment item for this service to be based upon", "Small problem");
                     xcbEquipments.Focus();
-                    return;
+                    return false;
                 }
 
                 if(string.IsNullOrWhiteSpace(txtServiceName.Text))
                 {
                     XtraMessageBox.Show("Please enter a name for this service.","Small problem");
                     txtServiceName.Focus();
-                    return;
+                    return false;
                 }
+                return true;
             }
             /// <summary>
             /// Saves the record, then copies the new ID into EquipmentService, equipServiceID and u
-            /// so that later child rows and reloads use it.
+            /// so that later child rows and reloads use it. With mandatory data missing nothing is
+            /// saved and boolNew stays set.
             /// </summary>
             private void SaveService()
             {
-                CheckMandatory();
+                if (!CheckMandatory())
+                    return;
                 GetDataFromControls();
 
                 EquipmentService e = EquipmentService;
@@ -522,6 +527,9 @@ namespace NorlaVio.UserInterface
                                 if (EquipmentService.ID == 0)
                                 {
                                     SaveService();
+                                    // Not saved for missing mandatory data, so no part is copied.
+                                    if (EquipmentService.ID == 0)
+                                        return;
                                 }
 
                                 equipItem.ServiceID = EquipmentService.ID;
@@ -669,6 +677,9 @@ namespace NorlaVio.UserInterface
             {
                 SaveService();
             }
+            // Not saved for missing mandatory data, so no part can point at it yet.
+            if (EquipmentService.ID == 0)
+                return;
 
             xtabControl.SelectedTabPage = xtabParts;
             using (BrowseStockItems form = new BrowseStockItems(this))

@@ -212,6 +212,27 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void AssetServiceIsSavedOnlyOnceItsAssetIsChosen()
+        {
+            var rig = new Equipment { PlantID = "V" + Guid.NewGuid().ToString("N").Substring(0, 8), Descrip = "Loader", Active = true };
+            Assert.True(Equipments.Save(ref rig));
+            string name = "Grease " + Guid.NewGuid().ToString("N");
+            using (CRUDEquipmentService editor = new CRUDEquipmentService(0))
+            {
+                editor.Show();
+                Screens.Find<TextEdit>(editor, "txtServiceName").EditValue = name;
+                Screens.Find<SpinEdit>(editor, "spinServiceHours").EditValue = 250;
+                Assert.Equal(new[] { "Small problem: Please select an equipment item for this service to be based upon" },
+                    Screens.Closing(() => Screens.Field<BarItem>(editor, "btnSave").PerformClick()));
+                Assert.DoesNotContain(EquipmentServices.Find(), s => s.ServiceName == name);
+
+                Screens.Find<LookUpEdit>(editor, "xcbEquipments").EditValue = rig.ID;
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+            }
+            Assert.Equal(rig.ID, EquipmentServices.Find().Single(s => s.ServiceName == name).EquipID);
+        }
+
+        [Fact]
         public void PersonEditorShowsTheHoursWorkedReport()
         {
             var person = new Employee { EmpCode = "H" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Hours", Surname = "Worker", Active = true };
