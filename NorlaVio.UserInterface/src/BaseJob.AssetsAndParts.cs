@@ -69,6 +69,7 @@ namespace NorlaVio.UserInterface
                 {
                     xcbCustomer.EditValue = Equipment.CustomerID;
                     GetCustomerDetails(Equipment.CustomerID);
+                    if (IsDisposed) return;     // closed for a client on credit hold
                 }
                 // Raises the prompt after every load of equipment details, including each time the
                 // equipment combo closes. Button2 makes No the default answer.

@@ -704,6 +704,7 @@ namespace NorlaVio.UserInterface
             {
                 CustID = Convert.ToInt32(this.xcbCustomer.EditValue);
                 GetCustomerDetails(CustID);
+                if (IsDisposed) return;     // closed for a client on credit hold
 
                 // Equipment is looked up only when none is chosen. A single match is selected
                 // automatically. When there are no matches, the list falls back to all equipment.
@@ -758,17 +759,18 @@ namespace NorlaVio.UserInterface
                 if (Client != null)
                 {
                     // The credit hold warning is shown only for new jobs. When the override
-                    // preference is true, the form is cleared and closed with Cancel.
+                    // preference is false, the form is cleared and closed with Cancel.
                     if (Client.AccountOnHold && boolNew)
                     {
                         XtraMessageBox.Show(string.Format("This client is on Credit Hold!{0}The account should be brought into line with terms and conditions prior to raising a new job", Environment.NewLine), "WARNING !");
 
-                        if (Convert.ToBoolean(Invoice_Prefs.GetField(Invoice_PrefFields.AllowOpenCreditOverride)) == true)
+                        if (Convert.ToBoolean(Invoice_Prefs.GetField(Invoice_PrefFields.AllowOpenCreditOverride)) == false)
                         {
                             ClearObject();
                             this.DialogResult = DialogResult.Cancel;
                             this.Close();
                             this.Dispose(true);
+                            return;
                         }
                     }
                     this.xcbClients.EditValue = clientID;

@@ -247,6 +247,7 @@ namespace NorlaVio.UserInterface
                 {
                     xcbCustomer.EditValue = CustID;
                     GetCustomerDetails(CustID);
+                    if (IsDisposed) return;     // closed for a client on credit hold
                     ClientID = Customer.ClientID;
                     xcbClients.EditValue = ClientID;
                     GetClientDetails(ClientID);
@@ -271,6 +272,7 @@ namespace NorlaVio.UserInterface
                     Equipment = Equipments.FindByID(EquipID);
                     xcbEquipment.EditValue = EquipID;
                     GetEquipmentDetails(EquipID);
+                    if (IsDisposed) return;     // closed for a client on credit hold
                     CustID = Equipment.CustomerID;
                     if (CustID > 0)
                     {

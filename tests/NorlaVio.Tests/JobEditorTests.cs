@@ -102,6 +102,40 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void CustomerWithAClientOnCreditHoldClosesANewJobUnlessTheOverridePreferenceIsOn()
+        {
+            var client = new Customer { MainName = "Held " + Guid.NewGuid().ToString("N"), AccountCode = "HOLD1", AccountOnHold = true };
+            Assert.True(Customers.Save(ref client));
+            var customer = new Customer { MainName = "Site " + Guid.NewGuid().ToString("N"), ClientID = client.ID };
+            Assert.True(Customers.Save(ref customer));
+            Invoice_Pref prefs = Invoice_Prefs.FindByID(1);
+            bool allow = prefs.AllowOpenCreditOverride;
+            try
+            {
+                foreach (bool overrideOn in new[] { true, false })
+                {
+                    prefs.AllowOpenCreditOverride = overrideOn;
+                    Assert.True(Invoice_Prefs.Save(ref prefs));
+                    var editor = new CRUD1Job(0);
+                    editor.Show();
+                    Field<LookUpEdit>(editor, "xcbCustomer").EditValue = customer.ID;
+                    Assert.Equal(new[] { "WARNING !" }, Screens.Closing(() => typeof(BaseJob).GetMethod("xcbCustomer_Closed", BindingFlags.NonPublic | BindingFlags.Instance)
+                        .Invoke(editor, new object[] { null, null })).Select(m => m.Split(':')[0]));
+                    Assert.Equal(!overrideOn, editor.IsDisposed);
+                    if (overrideOn) Assert.Equal("HOLD1", Field<TextEdit>(editor, "txtDebtorCode").Text);
+                    editor.Dispose();
+                }
+            }
+            finally
+            {
+                prefs.AllowOpenCreditOverride = allow;
+                Invoice_Prefs.Save(ref prefs);
+                Customers.Delete(customer);
+                Customers.Delete(client);
+            }
+        }
+
+        [Fact]
         public void ReportsMenuShowsPartsAvailabilityHistoryAndServicesList()
         {
             var job = new Job { JobNum = "R" + Guid.NewGuid().ToString("N").Substring(0, 8), Descrip = "Pump service" };
