@@ -478,16 +478,17 @@ namespace NorlaVio.UserInterface
             GetDataFromControls();
             var f = Doc;
 
-            if (BusinessLogicLayer.DocManagement.Save(ref f))
+            bool saved = BusinessLogicLayer.DocManagement.Save(ref f);
+            if (saved)
             {
                 BusinessLogicLayer.Utils.UpdateAudit("SAVE Document: " + Doc.DocTitle);
             }
             Save();
         
         // When the document preference for deleting files is on, the file last chosen in the open
-        // dialog is removed from its folder after saving. Its bytes remain only in the database
-        // copy, if one was stored.
-        if (Convert.ToBoolean(BusinessLogicLayer.Doc_Prefs.GetField(BusinessEntities.Constants.Doc_PrefsFields.DeleteFileFromFolder)))
+        // dialog is removed from its folder after a save that stored its bytes in the database
+        // copy. Without a stored copy (SQL Express, or a failed save) the file is kept.
+        if (saved && Doc.DocBlob != null && Convert.ToBoolean(BusinessLogicLayer.Doc_Prefs.GetField(BusinessEntities.Constants.Doc_PrefsFields.DeleteFileFromFolder)))
         {
             File.Delete(ofdDocs.FileName);
             BusinessLogicLayer.Utils.UpdateAudit(String.Format("DELETED file {0} from folder", ofdDocs.FileName));

@@ -569,5 +569,42 @@ namespace NorlaVio.Tests
                 Assert.Equal(1m, StockItems.FindByID(b.ID).OnOrderQty);
             }
         }
+
+        [Fact]
+        public void DocumentFileIsDeletedFromItsFolderOnlyOnceTheDatabaseHoldsACopy()
+        {
+            NorlaVio.BusinessEntities.Doc_Prefs prefs = NorlaVio.BusinessLogicLayer.Doc_Prefs.FindByID(1);
+            bool delete = prefs.DeleteFileFromFolder, express = GlobalVars.gboolSQLExpress;
+            prefs.DeleteFileFromFolder = true;
+            NorlaVio.BusinessLogicLayer.Doc_Prefs.Save(ref prefs);
+            try
+            {
+                foreach (bool sqlExpress in new[] { true, false })
+                {
+                    GlobalVars.gboolSQLExpress = sqlExpress;
+                    string file = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "Manual " + Guid.NewGuid().ToString("N") + ".txt");
+                    System.IO.File.WriteAllText(file, "Pump manual");
+                    using (CRUDDoc editor = new CRUDDoc(0))
+                    {
+                        editor.Show();
+                        Screens.Field<OpenFileDialog>(editor, "ofdDocs").FileName = file;
+                        Screens.Field<ButtonEdit>(editor, "btnDocPath").Text = file;
+                        Screens.Field<TextEdit>(editor, "txtTitle").Text = System.IO.Path.GetFileName(file);
+                        Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+                    }
+                    var saved = NorlaVio.BusinessLogicLayer.DocManagement.FindBy(DocManagementFields.DocTitle, System.IO.Path.GetFileName(file)).Single();
+                    // On SQL Express the database keeps no copy, so the file is the only one.
+                    Assert.Equal(sqlExpress, System.IO.File.Exists(file));
+                    Assert.Equal(sqlExpress, saved.DocBlob == null);
+                    System.IO.File.Delete(file);
+                }
+            }
+            finally
+            {
+                GlobalVars.gboolSQLExpress = express;
+                prefs.DeleteFileFromFolder = delete;
+                NorlaVio.BusinessLogicLayer.Doc_Prefs.Save(ref prefs);
+            }
+        }
     }
 }
