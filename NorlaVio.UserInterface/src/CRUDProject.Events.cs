@@ -194,10 +194,6 @@ namespace NorlaVio.UserInterface
                             }
                         }
                     }
-                    // Project is cleared after the tasks are scheduled. Any later use of Project
-                    // on this form, such as printing or notifications, depends on it being set
-                    // again.
-                    Project = null;
                     XtraMessageBox.Show("Tasks have been successfully scheduled!");
                 }
             } else {

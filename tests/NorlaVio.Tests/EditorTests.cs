@@ -315,6 +315,26 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void ProjectScheduledWithItsTasksKeepsItsIdAndNumberOnTheForm()
+        {
+            string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
+            var boss = new Employee { EmpCode = "B" + tag, AKA = "Boss " + tag, Surname = "Boss", Active = true };
+            Assert.True(Employees.Save(ref boss));
+            var client = new Customer { MainName = "Client " + tag };
+            Assert.True(Customers.Save(ref client));
+            var project = new Project { ProjectNum = "P" + tag, Description = "Road works", ClientID = client.ID, Supervisor = boss.ID, PODate = DateTime.Today, TargetCompletion = DateTime.Today.AddMonths(1) };
+            Assert.True(Projects.Save(ref project));
+
+            using (CRUDProject editor = new CRUDProject(project.ID))
+            {
+                editor.Show();
+                Screens.ClickAnsweringYes(editor, "btnSchedule");
+                Assert.Equal(project.ID, editor.Project.ID);
+                Assert.Equal(project.ProjectNum, editor.Project.ProjectNum);
+            }
+        }
+
+        [Fact]
         public void TimesheetActivityIsPickedFromTheChargeRatesThatTheProjectCostsReadIt()
         {
             var rate = new ProjectChargeRate { RateName = "Slinger " + Guid.NewGuid().ToString("N").Substring(0, 8), ChargeRate = 25 };
