@@ -64,11 +64,11 @@ namespace NorlaVio.UserInterface
                 // offered. Otherwise every user's layouts for the form are offered.
                 if(Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                 {
-                    layouts = Layouts.FindBy(Constants.LayoutFields.LayoutName,"=",this.Name.ToUpper(),Constants.LayoutFields.EmpID,"=",GlobalVars.gintUserID);
+                    layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType,"=",this.Name.ToUpper(),Constants.LayoutFields.EmpID,"=",GlobalVars.gintUserID);
                 }
                 else
                 {
-                    layouts = Layouts.FindBy(Constants.LayoutFields.LayoutName,"=",this.Name.ToUpper());
+                    layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType,"=",this.Name.ToUpper());
                 }
 
                 this.bsLayouts.DataSource = layouts;
@@ -369,13 +369,13 @@ namespace NorlaVio.UserInterface
                 {
                     if (Convert.ToBoolean(NorlaVio_Prefs.GetField(Constants.NorlaVio_PrefFields.UserLayouts)))
                     {
-                        layouts = Layouts.FindBy(Constants.LayoutFields.LayoutName, "=", this.Name.ToUpper(), Constants.LayoutFields.EmpID, "=", GlobalVars.gintUserID);
+                        layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper(), Constants.LayoutFields.EmpID, "=", GlobalVars.gintUserID);
                     }
                     else
                     {
-                        layouts = Layouts.FindBy(Constants.LayoutFields.LayoutName, "=", this.Name.ToUpper());
+                        layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper());
                     }
-
+                    this.bsLayouts.DataSource = layouts;
                 }
             }
         }

@@ -373,9 +373,11 @@ namespace NorlaVio.UserInterface
                     if (Convert.ToBoolean(NorlaVio_Prefs.GetField(NorlaVio_PrefFields.UserLayouts)))
                     {
                         layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper(), LayoutFields.EmpID, "=", GlobalVars.gintUserID);
+                        bsLayouts.DataSource = layouts;
                         return;
                     }
                     layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper());
+                    bsLayouts.DataSource = layouts;
                 }
             }
         }

@@ -215,6 +215,7 @@ namespace NorlaVio.UserInterface
                     {
                         this.layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType, "=", base.Name.ToUpper());
                     }
+                    this.bsLayouts.DataSource = this.layouts;
                 }
             }
         }

@@ -316,6 +316,7 @@ namespace NorlaVio.UserInterface
                     {
                         layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", this.Name.ToUpper());
                     }
+                    bsLayouts.DataSource = layouts;
                 }
             }
         }

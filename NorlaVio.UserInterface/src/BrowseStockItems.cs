@@ -930,7 +930,7 @@ namespace NorlaVio.UserInterface
                     {
                         layouts = Layouts.FindBy(LayoutFields.LayoutType, "=", Name.ToUpper());
                     }
-
+                    bsLayouts.DataSource = layouts;
                 }
             }
         }

@@ -268,6 +268,7 @@ namespace NorlaVio.UserInterface
                     else
                         this.layouts = Layouts.FindBy(Constants.LayoutFields.LayoutType,
                         "=", this.Name.ToUpper());
+                    this.bsLayouts.DataSource = this.layouts;
                 }
             }
         }
@@ -449,6 +450,7 @@ namespace NorlaVio.UserInterface
             this.barFilterMgr.Name = "barFilterMgr";
             this.barFilterMgr.NullText = "";
             this.barFilterMgr.ValueMember = "ID";
+            this.barFilterMgr.ButtonClick += new DevExpress.XtraEditors.Controls.ButtonPressedEventHandler(this.barFilterMgr_ButtonClick);
             // 
             // bsLayouts
             // 

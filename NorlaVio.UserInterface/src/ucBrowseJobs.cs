@@ -598,6 +598,7 @@ namespace NorlaVio.UserInterface
                         layouts = Layouts.FindBy(
                             Constants.LayoutFields.LayoutType, "=", this.Name.ToUpper());
                     }
+                    bsLayouts.DataSource = layouts;
                 }
             }
         }

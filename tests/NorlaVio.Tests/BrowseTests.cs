@@ -1,5 +1,6 @@
 using System;
 using System.Collections;
+using System.Collections.Generic;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
@@ -220,6 +221,44 @@ namespace NorlaVio.Tests
             {
                 Assert.Equal(job.JobNum, Screens.Field<TextEdit>(editor, "txtJobNum").Text);
                 Assert.Equal(job.Descrip, Screens.Field<MemoEdit>(editor, "memoDescription").Text);
+            }
+        }
+
+        /// <summary>
+        /// Types a name in the window's layout picker (its list box is made to take new text, as the real one does)
+        /// and presses its save button; returns the names the picker then lists.
+        /// </summary>
+        private static List<string> SaveLayoutAs(Form form, string name)
+        {
+            LookUpEdit picker = Screens.All(form).OfType<ToolStrip>().SelectMany(s => s.Items.OfType<ToolStripControlHost>())
+                .SelectMany(h => new[] { h.Control }.Concat(Screens.All(h.Control))).OfType<LookUpEdit>().Single();
+            ComboBox box = Screens.All(picker).OfType<ComboBox>().Single();
+            box.DropDownStyle = ComboBoxStyle.DropDown;
+            box.Text = name;
+            Screens.All(picker).OfType<Button>().Single().PerformClick();
+            return ((BindingSource)picker.Properties.DataSource).List.Cast<Layout>().Select(l => l.LayoutName).ToList();
+        }
+
+        [Fact]
+        public void LayoutSavedWithTheLayoutPickersSaveButtonIsListedInThePickerAtOnce()
+        {
+            bool saveLayouts = GlobalVars.gboolSaveLayouts;
+            GlobalVars.gboolSaveLayouts = true;
+            try
+            {
+                foreach (Form form in new Form[] { new BrowseDocManagements(), new BrowseTimeSheetActivitys(), new BrowseJobs2(), new BrowseAssets(), new BrowsePreStarts(), new BrowseProjects(), new BrowseStockItems() })
+                {
+                    using (form)
+                    {
+                        form.Show();
+                        string name = "Wide " + Guid.NewGuid().ToString("N").Substring(0, 6);
+                        Assert.True(SaveLayoutAs(form, name).Contains(name), form.GetType().Name);
+                    }
+                }
+            }
+            finally
+            {
+                GlobalVars.gboolSaveLayouts = saveLayouts;
             }
         }
 
