@@ -611,51 +611,6 @@ namespace NorlaVio.DataAccessLayer
         }
 
         /// <summary>
-        /// This method takes the results from the database and populates a BudgetForecast object with the data,
-        /// putting the value of the given month column into January
-        /// </summary>
-        /// <param name="reader">The IDataReader object returned from the database</param>
-        /// <returns>The populated BudgetForecast object</returns>
-        private static BudgetForecast ToObject(IDataReader reader, string month)
-        {
-            BudgetForecast budgetforecast = new BudgetForecast();
-
-            budgetforecast.ID = Int32.Parse(reader[_ID].ToString());
-            if (reader[_BudgetYear] != DBNull.Value)
-            {
-                budgetforecast.BudgetYear = Int32.Parse(reader[_BudgetYear].ToString());
-            }
-            if (reader[_DateCommenced] != DBNull.Value)
-            {
-                budgetforecast.DateCommenced = DateTime.Parse(reader[_DateCommenced].ToString());
-            }
-            if (reader[_Activity] != DBNull.Value)
-            {
-                budgetforecast.Activity = reader[_Activity].ToString();
-            }
-            if (reader[_Department] != DBNull.Value)
-            {
-                budgetforecast.Department = Int32.Parse(reader[_Department].ToString());
-            }
-            if (reader[_BudgetItem] != DBNull.Value)
-            {
-                budgetforecast.BudgetItem = reader[_BudgetItem].ToString();
-            }
-            if (reader[_OpeningBalance] != DBNull.Value)
-            {
-                budgetforecast.OpeningBalance = Decimal.Parse(reader[_OpeningBalance].ToString());
-            }
-            // month is used as a column name in the reader. It must name a column in SELECT *, or
-            // the indexer throws.
-            if (reader[month] != DBNull.Value)
-            {
-                // The chosen column is always stored in January, whichever month it came from.
-                budgetforecast.January = Decimal.Parse(reader[month].ToString());
-            }
-            return budgetforecast;
-        }
-
-        /// <summary>
         /// This method takes a BudgetForecast object and sets and creates any objects that this objects requires
         /// </summary>
         /// <param name="budgetforecast">The BudgetForecast object to load</param>
