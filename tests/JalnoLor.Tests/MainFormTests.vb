@@ -294,22 +294,8 @@ Public Class MainFormTests
         Dim checkpoint As TreeNode = point.Nodes.Add("Checkpoint 1")
         checkpoint.ImageIndex = 3
         checkpoint.Tag = "2"
-        ' No database is connected, so no update reports a row. Each message is answered; a loop that keeps
-        ' failing is cut after three so that it fails here instead of hanging.
-        Dim iMessages As Integer = 0
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               Dim box As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
-                               If box Is Nothing Then Exit Sub
-                               iMessages += 1
-                               If iMessages = 3 Then point.Nodes.Clear()
-                               box.DialogResult = DialogResult.OK
-                           End Sub
-        t.Start()
-        frm.DeleteNode(point)
-        t.Stop()
-
-        Assert.Equal(1, iMessages)
+        ' No database is connected, so no update reports a row.
+        Assert.Equal(1, CountDialogs(Sub() frm.DeleteNode(point), Sub() point.Nodes.Clear()))
         Assert.Same(checkpoint, point.FirstNode)
         Assert.NotNull(point.Parent)
     End Sub
