@@ -210,8 +210,10 @@ namespace UpdateTablets
             foreach (ProjectEquipment itm in lstProjectEquip)
             {
                 // The full equipment record is read through the link's EquipID, and all inserted
-                // values come from this record rather than from the link row.
+                // values come from this record rather than from the link row. A link to equipment
+                // no longer on the server returns null and is skipped, as SetupEmployees does.
                 Equipment Equip = Equipments.FindByID(itm.EquipID);
+                if (Equip == null) { continue; }
                 sSQL = "INSERT INTO Equipment ([ID],[ParentID],[PlantID],[SerialNum],[CustomerID],[ClientID],[Descrip],[Brand],[Model],[EquipStatus],[EquipType],[EquipCategory],[Location],[Department],[GLCode],[Active],[IsVehicle],[NextContact],[InspectionDate],[CertificationDate],[InsuranceDate],[TestDate],[Longtitude],[Latitude],[Notes],[VIN],[EngineNum],[RegoDate],[PermitDate],[RegoNum],[CurrentHours],[CurrentKlms],[MaintIntervalHours],[MaintIntervalKlms],[LastServicedHours],[LastServicedKlms],[Address],[Suburb],[State],[PostCode],[ChargeRate1],[ChargeRate2],[ChargeRate3],[ChargeRate4],[ChargeRate5],[ChargeRate6],[ChargeRate7],[ChargeRate8],[InstallCheckList]) VALUES (@ID, @ParentID, @PlantID, @SerialNum, @CustomerID, @ClientID,@Descrip, @Brand, @Model, @EquipStatus, @EquipType, @EquipCategory, @Location, @Department, @GLCode, @Active, @IsVehicle, @NextContact, @InspectionDate, @CertificationDate, @InsuranceDate, @TestDate, @Longtitude, @Latitude, @Notes, @VIN, @EngineNum, @RegoDate, @PermitDate, @RegoNum, @CurrentHours, @CurrentKlms, @MaintIntervalHours, @MaintIntervalKlms, @LastServicedHours, @LastServicedKlms, @Address, @Suburb, @State, @PostCode, @ChargeRate1, @ChargeRate2, @ChargeRate3, @ChargeRate4, @ChargeRate5, @ChargeRate6, @ChargeRate7, @ChargeRate8, @InstallCheckList)";
                 command = new SqlCeCommand(sSQL, connCETablet);
                 DataAccessObject.AddParameter(command, "ID", Equip.ID);

@@ -50,6 +50,11 @@ namespace NorlaVio.Tests
             Assert.True(Equipments.Save(ref elsewhere));
             var link = new ProjectEquipment { ProjectID = project.ID, EquipID = onSite.ID };
             Assert.True(ProjectEquipments.Save(ref link));
+            // A link to equipment since deleted from the server is passed over.
+            var gone = new Equipment { PlantID = "T" + Guid.NewGuid().ToString("N").Substring(0, 8), Descrip = "Scrapped" };
+            Assert.True(Equipments.Save(ref gone));
+            var stale = new ProjectEquipment { ProjectID = project.ID, EquipID = gone.ID };
+            Assert.True(ProjectEquipments.Save(ref stale) && Equipments.Delete(gone));
             // The first user the schema script creates is on the project too.
             var first = new ProjectEmployee { ProjectID = project.ID, EmpID = Employees.GetIDByEmpCode("admin") };
             Assert.True(ProjectEmployees.Save(ref first));
