@@ -231,6 +231,10 @@ namespace NorlaVio.Import
                     // The split is a plain comma split with no quote handling. A quoted field that
                     // contains a comma shifts every later column index.
                     string[] lines = strTextLine.Split(new[] { ',' });
+                    // Rows with fewer than 28 fields or no company are skipped, as GetCustomerData
+                    // skips its short rows and rows with no company.
+                    if (lines.Length < 28 || lines[2].Trim() == string.Empty)
+                        continue;
 
                     cDebtorID = lines[0];
                     cCompany = lines[2];
@@ -240,8 +244,8 @@ namespace NorlaVio.Import
                     id = Convert.ToInt32(cDebtorID);
                     var cust = new Customer();
                     cust.AccountCode = cDebtorID;
-                    // Spaces are removed before the first character is taken. Substring(0, 1)
-                    // throws if the company column is empty.
+                    // Spaces are removed before the first character is taken; the company column
+                    // is not empty here.
                     string custCode = BrideRa.BusinessTier.BusinessLogicLayer.Utils.RemoveSpaces(lines[2].Trim());
                     // The customer code is the first character of the company plus the numeric
                     // account. For example, company "Acme Ltd" with account "0042" gives id 42 and

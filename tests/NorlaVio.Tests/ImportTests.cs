@@ -85,7 +85,8 @@ namespace NorlaVio.Tests
             for (int i = 0; i < columns.Length; i++) columns[i] = "";
             columns[0] = "42"; columns[2] = company; columns[3] = "Smith"; columns[4] = "0299998888";
             columns[6] = "1 Main St"; columns[8] = "Newtown"; columns[9] = "NSW"; columns[10] = "2042"; columns[27] = "Australia";
-            string file = Csv("Account,x,Company", string.Join(",", columns));
+            // A row with no company and a row with too few fields come first and are passed over.
+            string file = Csv("Account,x,Company", "43" + new string(',', 27), "44,x,Short Pty", string.Join(",", columns));
 
             using (var form = new ImportCSV())
             {
