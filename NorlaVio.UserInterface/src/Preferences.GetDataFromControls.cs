@@ -18,8 +18,8 @@ namespace NorlaVio.UserInterface
 
         /// <summary>
         /// Copies every control on the form into the shared settings objects. Nothing is saved
-        /// here, and nothing is checked before it is assigned. Several conversions below throw on
-        /// bad input, which can leave the settings partly updated.
+        /// here. Only the last invoice date and number, typed as text, are checked: text that does
+        /// not convert keeps their stored values.
         /// </summary>
         void GetDataFromControls()
         {
@@ -377,12 +377,9 @@ namespace NorlaVio.UserInterface
             invPrefs.DefaultGLAccount = Convert.ToInt32(xcbInvGL.EditValue);
             invPrefs.DefaultInvNote = memoInvNote.Text.Trim();
             invPrefs.InvoiceLimit = spinInvLimit.Value;
-            // Convert.ToDateTime throws FormatException when the text is empty or is not a date.
-            // Unlike the date editors above, this field has no fallback.
-            invPrefs.LastInvoiceDate = Convert.ToDateTime(txtLastInvDate.Text);
-            // Convert.ToInt32 throws FormatException on empty or non-numeric text, and
-            // OverflowException above Int32.MaxValue.
-            invPrefs.LastInvoiceNum = Convert.ToInt32(txtLastInvoiceNum.Text);
+            // Text that is empty or not a date, or not a whole number, keeps the stored value.
+            if (DateTime.TryParse(txtLastInvDate.Text, out DateTime lastInvDate)) invPrefs.LastInvoiceDate = lastInvDate;
+            if (int.TryParse(txtLastInvoiceNum.Text, out int lastInvNum)) invPrefs.LastInvoiceNum = lastInvNum;
             invPrefs.InvoiceDisclaimer = memoInvDisclaimer.Text.Trim();
             invPrefs.ReceiptMessage = memoReceiptNote.Text.Trim();
 

@@ -204,6 +204,27 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void PreferencesWithAnEmptyLastInvoiceDateAndNumberStillSave()
+        {
+            Screens.LogInAsAdmin();
+            var inv = NorlaVio.BusinessLogicLayer.Invoice_Prefs.FindByID(1);
+            string note = "Receipt " + Guid.NewGuid().ToString("N").Substring(0, 6);
+            using (var prefs = new Preferences())
+            {
+                prefs.Show();
+                FindBarItem(prefs, "btnEdit").PerformClick();
+                FindControl(prefs, "txtLastInvDate").Text = "";
+                FindControl(prefs, "txtLastInvoiceNum").Text = "not a number";
+                FindControl(prefs, "memoReceiptNote").Text = note;
+                FindBarItem(prefs, "btnSave").PerformClick();
+            }
+            var saved = NorlaVio.BusinessLogicLayer.Invoice_Prefs.FindByID(1);
+            Assert.Equal(note, saved.ReceiptMessage);
+            Assert.Equal(inv.LastInvoiceNum, saved.LastInvoiceNum);
+            Assert.Equal(inv.LastInvoiceDate, saved.LastInvoiceDate);
+        }
+
+        [Fact]
         public void RegistrationCodeTypedInEditModeIsRefusedWithItsMessage()
         {
             using (var prefs = new Preferences())
