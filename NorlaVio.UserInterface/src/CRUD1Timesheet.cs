@@ -22,6 +22,7 @@ namespace NorlaVio.UserInterface {
 		private bool boolIsCertified;
 		private string formNumber;
 		private bool isCopy;
+		private bool isSaved;
 
 		public bool hasActivities;
 		public decimal decTotalHours;
@@ -242,7 +243,7 @@ namespace NorlaVio.UserInterface {
 
 		/// <summary>
 		/// All hour checks run before the form closes, so the user sees the warnings first. They
-		/// run only when compliance addresses are configured.
+		/// run only when the timesheet was saved on this form and compliance addresses are configured.
 		/// </summary>
 		protected override void btnClose_ItemClick(object sender, DevExpress.XtraBars.ItemClickEventArgs e) {
 
@@ -250,7 +251,7 @@ namespace NorlaVio.UserInterface {
 
 			//*** Send emails for compliance reasons ***//
 			NorlaVio.BusinessEntities.WAP_Sys rWap = NorlaVio.BusinessLogicLayer.WAP_Sys.FindByID(1);// Get compliance emails  
-			if (!string.IsNullOrEmpty(rWap.ComplianceEmails.Trim())) {
+			if (isSaved && !string.IsNullOrEmpty(rWap.ComplianceEmails.Trim())) {
 
 				//*** Check hours worked versus Shift Hours ***//
 				if (Timesheet.HoursWorked < System.Convert.ToDecimal(Operations_Prefs.GetField(Operations_PrefsFields.ShiftHours))) {
@@ -444,6 +445,7 @@ namespace NorlaVio.UserInterface {
 				EmpID = newTs.EmployeeID;
 				Utils.UpdateAudit("Save Timesheet: " + newTs.EmpCode + " " + newTs.FormDate);
 				decTotalHours = newTs.HoursWorked;
+				isSaved = true;
 				// The linked job and the meter update only run on the first save of a new
 				// timesheet. Saving again after an edit never repeats them.
 				if (boolNew) {

@@ -626,5 +626,31 @@ namespace NorlaVio.Tests
                 NorlaVio.BusinessLogicLayer.Doc_Prefs.Save(ref prefs);
             }
         }
+
+        [Fact]
+        public void TimesheetClosedUnsavedRaisesNoShiftHoursWarning()
+        {
+            var wap = NorlaVio.BusinessLogicLayer.WAP_Sys.FindByID(1);
+            var ops = NorlaVio.BusinessLogicLayer.Operations_Prefs.FindByID(1);
+            string compliance = wap.ComplianceEmails;
+            decimal shift = ops.ShiftHours;
+            wap.ComplianceEmails = "safety@example.com";
+            ops.ShiftHours = 8;
+            NorlaVio.BusinessLogicLayer.WAP_Sys.Save(ref wap);
+            NorlaVio.BusinessLogicLayer.Operations_Prefs.Save(ref ops);
+            try
+            {
+                CRUD1Timesheet editor = new CRUD1Timesheet(0);
+                editor.Show();
+                Assert.Empty(Screens.Closing(() => Screens.Field<BarItem>(editor, "btnClose").PerformClick()));
+            }
+            finally
+            {
+                wap.ComplianceEmails = compliance;
+                ops.ShiftHours = shift;
+                NorlaVio.BusinessLogicLayer.WAP_Sys.Save(ref wap);
+                NorlaVio.BusinessLogicLayer.Operations_Prefs.Save(ref ops);
+            }
+        }
     }
 }
