@@ -515,14 +515,12 @@ namespace NorlaVio.UserInterface
                 btnDocPath.Text = ofdDocs.FileName.Trim();
 
                 // The file type keeps the leading dot and takes only the last extension. For
-                // example, "C:\Docs\Report.v2.pdf" gives ".pdf".
-                int result = ofdDocs.FileName.LastIndexOf(".");
-                txtFileType.Text = ofdDocs.FileName.Substring(result);
+                // example, "C:\Docs\Report.v2.pdf" gives ".pdf"; a file with no extension gives "".
+                txtFileType.Text = Path.GetExtension(ofdDocs.FileName);
 
                 // The title is the file name without its path or last extension. For
                 // "Report.v2.pdf" that gives "Report.v2".
-                result = ofdDocs.SafeFileName.LastIndexOf(".");
-                txtTitle.Text = ofdDocs.SafeFileName.Substring(0, result);
+                txtTitle.Text = Path.GetFileNameWithoutExtension(ofdDocs.SafeFileName);
 
                 // Both the issue date and the approved date start as the file's last write time.
                 dteDateIn.DateTime = File.GetLastWriteTime(ofdDocs.FileName);
@@ -740,8 +738,8 @@ namespace NorlaVio.UserInterface
         }
 
         /// <summary>
-        /// The attachment is built straight from Doc.DocBlob, so this path expects stored bytes to
-        /// be present. The audit entry and confirmation appear only when SendEmail reports success.
+        /// The attachment is built from Doc.DocBlob; without stored bytes (SQL Express) the email
+        /// goes with no attachment. The audit entry and confirmation appear only when SendEmail reports success.
         /// </summary>
         private void EmailPerson(BusinessEntities.Employee emp)
         {
@@ -752,8 +750,9 @@ namespace NorlaVio.UserInterface
             notification.NotificationTo = emp.AKA;
             notification.Message = notification.Message + "Document attached: " + Doc.DocTitle;
 
-            MemoryStream stream = new MemoryStream(Doc.DocBlob);
-            Attachment docAttachment = new Attachment(stream, Doc.DocTitle);
+            Attachment docAttachment = null;
+            if (Doc.DocBlob != null)
+                docAttachment = new Attachment(new MemoryStream(Doc.DocBlob), Doc.DocTitle);
 
             bool emailSent = BusinessLogicLayer.Notifications.SendEmail(notification, "Document attached from " + BusinessLogicLayer.GlobalVars.gstrTradingAs, docAttachment);
             if (emailSent)
@@ -764,7 +763,7 @@ namespace NorlaVio.UserInterface
         }
 
         /// <summary>
-        /// Like EmailPerson, this attaches the stored bytes. The customer's comments are updated
+        /// Like EmailPerson, this attaches the stored bytes when there are any. The customer's comments are updated
         /// and saved only when the send succeeds.
         /// </summary>
         private void EmailCustomer(BusinessEntities.Customer cust)
@@ -776,8 +775,9 @@ namespace NorlaVio.UserInterface
             notification.NotificationTo = cust.MainName;
             notification.Message = notification.Message + "Document attached: " + Doc.DocTitle;
 
-            MemoryStream stream = new MemoryStream(Doc.DocBlob);
-            Attachment docAttachment = new Attachment(stream, Doc.DocTitle);
+            Attachment docAttachment = null;
+            if (Doc.DocBlob != null)
+                docAttachment = new Attachment(new MemoryStream(Doc.DocBlob), Doc.DocTitle);
 
             bool emailSent = BusinessLogicLayer.Notifications.SendEmail(notification, "Document attached from " + BusinessLogicLayer.GlobalVars.gstrTradingAs, docAttachment);
             if (emailSent)

@@ -628,6 +628,46 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void DocumentFileWithNoExtensionGivesItsWholeNameAsTheTitle()
+        {
+            string file = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "Manual" + Guid.NewGuid().ToString("N"));
+            System.IO.File.WriteAllText(file, "Pump manual");
+            using (CRUDDoc editor = new CRUDDoc(0))
+            {
+                editor.Show();
+                Screens.Field<OpenFileDialog>(editor, "ofdDocs").FileName = file;
+                // The file dialog opens on the file; its Open button picks it.
+                using (var timer = new Timer { Interval = 200 })
+                {
+                    timer.Tick += (s, e) =>
+                    {
+                        foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Modal && f.Visible).ToList())
+                            Screens.All(f).OfType<Button>().First(b => b.Text.Replace("&", "") == "Open").PerformClick();
+                    };
+                    timer.Start();
+                    typeof(Control).GetMethod("OnClick", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(Screens.Field<ButtonEdit>(editor, "btnDocPath"), new object[] { EventArgs.Empty });
+                }
+                Assert.Equal(System.IO.Path.GetFileName(file), Screens.Field<TextEdit>(editor, "txtTitle").Text);
+                Assert.Equal("", Screens.Field<TextEdit>(editor, "txtFileType").Text);
+            }
+            System.IO.File.Delete(file);
+        }
+
+        [Fact]
+        public void DocumentWithNoStoredCopyIsEmailedToItsPersonWithoutFailing()
+        {
+            var person = new Employee { EmpCode = "D" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Reader", Surname = "Reader", Active = true };
+            Assert.True(Employees.Save(ref person));
+            var doc = new NorlaVio.BusinessEntities.DocManagement { DocTitle = "Policy", EmployeeID = person.ID, DocUsed = true };
+            Assert.True(NorlaVio.BusinessLogicLayer.DocManagement.Save(ref doc));
+            using (CRUDDoc editor = new CRUDDoc(doc.ID))
+            {
+                editor.Show();
+                Assert.Empty(Screens.Closing(() => Screens.Field<BarItem>(editor, "btnEmailAll").PerformClick()));
+            }
+        }
+
+        [Fact]
         public void TimesheetClosedUnsavedRaisesNoShiftHoursWarning()
         {
             var wap = NorlaVio.BusinessLogicLayer.WAP_Sys.FindByID(1);
