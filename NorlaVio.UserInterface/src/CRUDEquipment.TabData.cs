@@ -129,7 +129,7 @@ namespace NorlaVio.UserInterface
 		private void GetActivityData()
 		{
 			// Unlike the other loaders, this one has no guard and re-queries on every call.
-			activities = Activitys.FindBy(Constants.ActivityFields.JobID, intID);
+			activities = Activitys.FindBy(Constants.ActivityFields.EquipID, intID);
 			bsActivities.DataSource=activities;
 		}
 

@@ -212,6 +212,21 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void AssetActivitiesTabListsTheActivitiesOfTheAsset()
+        {
+            var rig = new Equipment { PlantID = "A" + Guid.NewGuid().ToString("N").Substring(0, 8), Active = true };
+            Assert.True(Equipments.Save(ref rig));
+            var activity = new Activity { ActivityDate = DateTime.Now, EquipID = rig.ID, Details = "Moved to site" };
+            Assert.True(Activitys.Save(ref activity));
+            using (CRUDEquipment editor = new CRUDEquipment(rig.ID))
+            {
+                editor.Show();
+                Screens.Field<DevExpress.XtraTab.XtraTabControl>(editor, "xtabEquipment").SelectedTabPage = Screens.Field<DevExpress.XtraTab.XtraTabPage>(editor, "xtabActivities");
+                Assert.Equal(activity.ID, Assert.IsType<Activity>(Assert.Single(Screens.Field<BindingSource>(editor, "bsActivities").List)).ID);
+            }
+        }
+
+        [Fact]
         public void AssetServiceIsSavedOnlyOnceItsAssetIsChosen()
         {
             var rig = new Equipment { PlantID = "V" + Guid.NewGuid().ToString("N").Substring(0, 8), Descrip = "Loader", Active = true };
