@@ -632,6 +632,9 @@ namespace NorlaVio.UserInterface
 
                     EquipmentService es = EquipmentService;
                    EquipmentServices.Save(ref es);
+                   // The job box looks the new job up in bsJobs, so it is loaded again first.
+                   job = Jobs.FindByID(EquipmentService.JobID);
+                   bsJobs.DataSource = job;
                    BindDataToControls();
                }
                else

@@ -265,6 +265,37 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void AssetServiceShowsTheJobItsJobButtonCreated()
+        {
+            var owner = new Customer { MainName = "Owner", Active = true };
+            Assert.True(Customers.Save(ref owner));
+            var rig = new Equipment { PlantID = "J" + Guid.NewGuid().ToString("N").Substring(0, 8), CustomerID = owner.ID, Active = true };
+            Assert.True(Equipments.Save(ref rig));
+            var service = new EquipmentService { EquipID = rig.ID, ServiceName = "Filter change" };
+            Assert.True(EquipmentServices.Save(ref service));
+            var made = new Job { JobNum = "S" + Guid.NewGuid().ToString("N").Substring(0, 8), Descrip = "Filter change" };
+            Assert.True(Jobs.Save(ref made));
+            // The job editor the button opens is left with the job saved in it.
+            var timer = new Timer { Interval = 200 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (BaseJob job in Application.OpenForms.OfType<BaseJob>().Where(f => f.Visible).ToList())
+                {
+                    job.Job = made;
+                    job.Close();
+                }
+            };
+            using (CRUDEquipmentService editor = new CRUDEquipmentService(service.ID))
+            {
+                editor.Show();
+                timer.Start();
+                Screens.Field<SimpleButton>(editor, "btnJob").PerformClick();
+                timer.Dispose();
+                Assert.Equal(made.JobNum, Screens.Find<LookUpEdit>(editor, "xcbJobNum").Text);
+            }
+        }
+
+        [Fact]
         public void PersonEditorShowsTheHoursWorkedReport()
         {
             var person = new Employee { EmpCode = "H" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Hours", Surname = "Worker", Active = true };
