@@ -73,11 +73,10 @@ namespace NorlaVio.UserInterface
 
         private void BuildDataCollection()
         {
-            // The period is fixed to one calendar month. WriteXLS repeats these dates for the
+            // The period is the current calendar month. WriteXLS repeats these dates for the
             // header and must stay in step with them.
-            DateTime fromDate = new DateTime(2012, 07, 01);
-            // Last day of the month: 2012-07-01 plus one month is 2012-08-01, minus one day is
-            // 2012-07-31.
+            DateTime fromDate = new DateTime(DateTime.Today.Year, DateTime.Today.Month, 1);
+            // Last day of the month: the first of the month plus one month, minus one day.
             DateTime toDate = fromDate.AddMonths(1).AddDays(-1);
             int days = fromDate.Subtract(toDate).Days;
 
@@ -173,7 +172,7 @@ namespace NorlaVio.UserInterface
             // write the header
             nRow = 1;
             nCol = 3;
-            DateTime fromDate = new DateTime(2012, 07, 01);
+            DateTime fromDate = new DateTime(DateTime.Today.Year, DateTime.Today.Month, 1);
             DateTime toDate = fromDate.AddMonths(1).AddDays(-1);
             // Writes two header cells per timesheet, in the same order as BuildDataCollection,
             // starting at column C. For 31 timesheets that fills columns 3 to 64, which is C to BL.

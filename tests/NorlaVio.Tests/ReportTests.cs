@@ -220,6 +220,22 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void ProjectChargesListTheTimesheetsOfThisMonth()
+        {
+            var project = new Project { ProjectNum = Unique("PC"), Description = "Drilling" };
+            Assert.True(Projects.Save(ref project));
+            var today = new TimeSheet { ProjectID = project.ID, FormDate = DateTime.Today, TimeSheetNum = Unique("T") };
+            Assert.True(TimeSheets.Save(ref today));
+
+            using (var charges = new NorlaVio.UserInterface.ProjectCharging(project.ID))
+            {
+                charges.Show();
+                ArrayList figures = (ArrayList)typeof(NorlaVio.UserInterface.ProjectCharging).GetField("projectFigures", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(charges);
+                Assert.Contains(today.TimeSheetNum, ((ArrayList)figures[1]).Cast<object>());
+            }
+        }
+
+        [Fact]
         public void MealsByCrewListsEachDayOfABooking()
         {
             var crew = new Crew { Name = Unique("Crew ") };
