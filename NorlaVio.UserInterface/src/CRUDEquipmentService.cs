@@ -219,8 +219,8 @@ namespace NorlaVio.UserInterface
             if (u > 0)
             {
                 Equipment					= Equipments.FindByID(EquipmentService.EquipID);
-                // Finds documents that match either the asset's type or the asset itself, as
-                // GetDocs does.
+                // Finds documents that match either the asset's type or the asset itself. GetDocs
+                // uses a narrower single-field query.
                 docs                        = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipTypeID,"=",Equipment.EquipType,"OR",Constants.DocManagementFields.EquipID,"=",EquipID);
             }
 
@@ -824,13 +824,13 @@ namespace NorlaVio.UserInterface
         }
 
         /// <summary>
-        /// Loads the documents of the asset EquipID or of its equipment type. The Docs tab is
+        /// Loads the documents of the equipment type of the asset EquipID. The Docs tab is
         /// shown when any are found but is never hidden again.
         /// </summary>
         private void GetDocs()
         {
             intEquipTypeID  = Equipments.FindByID(EquipID).EquipType;
-            docs            = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipTypeID,"=",intEquipTypeID,"OR",Constants.DocManagementFields.EquipID,"=",EquipID);
+            docs            = BusinessLogicLayer.DocManagement.FindBy(Constants.DocManagementFields.EquipTypeID, intEquipTypeID);
 
             bsDocs.DataSource = docs;
 

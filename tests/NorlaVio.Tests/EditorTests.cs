@@ -248,19 +248,18 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
-        public void AssetServiceListsTheDocumentsOfItsAssetAndTheAssetsType()
+        public void AssetServiceListsTheDocumentsOfTheAssetsType()
         {
             var type = new EquipmentType { Description = "Pump " + Guid.NewGuid().ToString("N").Substring(0, 8) };
             Assert.True(EquipmentTypes.Save(ref type));
             var rig = new Equipment { PlantID = "D" + Guid.NewGuid().ToString("N").Substring(0, 8), EquipType = type.ID, Active = true };
             Assert.True(Equipments.Save(ref rig));
-            var ofAsset = new NorlaVio.BusinessEntities.DocManagement { DocTitle = "Asset manual", EquipID = rig.ID };
             var ofType = new NorlaVio.BusinessEntities.DocManagement { DocTitle = "Type manual", EquipTypeID = type.ID };
-            Assert.True(NorlaVio.BusinessLogicLayer.DocManagement.Save(ref ofAsset) && NorlaVio.BusinessLogicLayer.DocManagement.Save(ref ofType));
+            Assert.True(NorlaVio.BusinessLogicLayer.DocManagement.Save(ref ofType));
             using (CRUDEquipmentService editor = new CRUDEquipmentService(0, rig.ID))
             {
                 editor.Show();
-                Assert.Equal(new[] { ofAsset.ID, ofType.ID }, Screens.Field<BindingSource>(editor, "bsDocs").List.Cast<NorlaVio.BusinessEntities.DocManagement>().Select(d => d.ID).OrderBy(i => i));
+                Assert.Equal(ofType.ID, Assert.Single(Screens.Field<BindingSource>(editor, "bsDocs").List.Cast<NorlaVio.BusinessEntities.DocManagement>()).ID);
             }
         }
 
