@@ -531,7 +531,7 @@ namespace NorlaVio.UserInterface
             this.cbResources.Name = "cbResources";
             this.cbResources.Properties.Buttons.AddRange(new EditorButton[] {
             new EditorButton(ButtonPredefines.Combo)});
-            this.cbResources.SchedulerControl = this.schedulerBookings;
+            this.cbResources.SchedulerControl = this.schedulerControl;
             this.cbResources.Size = new Size(182, 20);
             this.cbResources.TabIndex = 3;
             // 
@@ -540,7 +540,7 @@ namespace NorlaVio.UserInterface
             this.lbResources.Anchor = AnchorStyles.Top | AnchorStyles.Right;
             this.lbResources.Location = new Point(830, 343);
             this.lbResources.Name = "lbResources";
-            this.lbResources.SchedulerControl = this.schedulerBookings;
+            this.lbResources.SchedulerControl = this.schedulerControl;
             this.lbResources.Size = new Size(182, 238);
             this.lbResources.TabIndex = 4;
             // 

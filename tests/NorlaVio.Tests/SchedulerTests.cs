@@ -275,5 +275,18 @@ namespace NorlaVio.Tests
                     Assert.False(offered, form.Text + " offered to enter or change a booking");
                 }
         }
+
+        [Fact]
+        public void WorkScheduleResourceFiltersWorkOnTheScheduleShown()
+        {
+            using (var form = new Scheduler())
+            {
+                form.Show();
+                Application.DoEvents();
+                SchedulerControl shown = All(form).OfType<SchedulerControl>().Single();
+                Assert.Same(shown, All(form).OfType<ResourcesComboBoxControl>().Single().SchedulerControl);
+                Assert.Same(shown, All(form).OfType<ResourcesCheckedListBoxControl>().Single().SchedulerControl);
+            }
+        }
     }
 }
