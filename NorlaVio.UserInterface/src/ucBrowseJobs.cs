@@ -523,7 +523,7 @@ namespace NorlaVio.UserInterface
             // same names.
             this.gvwJobs.ExportToText(string.Format("{0}\\Jobs {1}{2}{3}.csv",
                 Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData),
-                DateTime.Today.Year, DateTime.Today.Month, DateTime.Today.Day), ",'");
+                DateTime.Today.Year, DateTime.Today.Month, DateTime.Today.Day), ",");
 
             this.gvwJobs.ExportToXlsx(string.Format("{0}\\Jobs {1}{2}{3}.xlsx",
                 Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData),

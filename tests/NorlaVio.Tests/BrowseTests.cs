@@ -1,6 +1,7 @@
 using System;
 using System.Collections;
 using System.Collections.Generic;
+using System.IO;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
@@ -281,6 +282,19 @@ namespace NorlaVio.Tests
                     Assert.Contains("-33.90,151.25", points.Items.Cast<string>());
                 }
             }
+        }
+
+        [Fact]
+        public void JobListExportsACsvOfCommaSeparatedFields()
+        {
+            Job job = NewJob(0);
+            using (BrowseJobs2 list = new BrowseJobs2())
+            {
+                list.Show();
+                Assert.Equal(new[] { "Export completed !" }, Screens.Closing(() => list.ucBrowseJobs.btnExport_ItemClick(null, null)).Select(m => m.Split(':')[0]));
+            }
+            string csv = string.Format("{0}\\Jobs {1}{2}{3}.csv", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), DateTime.Today.Year, DateTime.Today.Month, DateTime.Today.Day);
+            Assert.Contains(job.Descrip, File.ReadAllLines(csv).Single(l => l.Contains(job.JobNum)).Split(','));
         }
     }
 }
