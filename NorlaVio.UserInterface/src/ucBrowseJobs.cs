@@ -485,14 +485,17 @@ namespace NorlaVio.UserInterface
                     frmCRUD = new CRUD5Job(intID);
                     break;
             }
-            // Show returns at once without waiting for the editor to close. The refresh below
-            // therefore runs as the editor opens, not after it saves.
+            // Show returns at once without waiting for the editor to close, so the refresh runs
+            // when the editor closes, after it has saved.
             frmCRUD.Show();
             
-            if (Convert.ToBoolean(barReturnRefresh.EditValue))
+            frmCRUD.FormClosed += delegate
             {
-                this.RefreshData();
-            }
+                if (!IsDisposed && Convert.ToBoolean(barReturnRefresh.EditValue))
+                {
+                    this.RefreshData();
+                }
+            };
         }
 
 

@@ -296,5 +296,24 @@ namespace NorlaVio.Tests
             string csv = string.Format("{0}\\Jobs {1}{2}{3}.csv", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), DateTime.Today.Year, DateTime.Today.Month, DateTime.Today.Day);
             Assert.Contains(job.Descrip, File.ReadAllLines(csv).Single(l => l.Contains(job.JobNum)).Split(','));
         }
+
+        [Fact]
+        public void RefreshOnReturnShowsTheJobAsSavedWhenItsEditorCloses()
+        {
+            Job job = NewJob(0);
+            using (BrowseJobs2 list = new BrowseJobs2())
+            {
+                list.Show();
+                GridView view = Screens.Field<GridView>(list.ucBrowseJobs, "gvwJobs");
+                view.FocusedRowHandle = RowOf(view, job.ID);
+                typeof(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic | BindingFlags.Instance)
+                    .Invoke(Screens.All(list).OfType<DataGridView>().First(), new object[] { EventArgs.Empty });
+                // The job is saved while its editor is open, as the editor's Save does.
+                job.Descrip = "Seals replaced " + job.JobNum;
+                Assert.True(Jobs.Save(ref job));
+                Application.OpenForms.OfType<BaseJob>().Last().Close();
+                Assert.Equal(job.Descrip, view.GetRowCellValue(RowOf(view, job.ID), "Descrip"));
+            }
+        }
     }
 }
