@@ -554,15 +554,14 @@ namespace NorlaVio.UserInterface
 
                 // The e-mail is sent before the activity is logged, so a failed send throws into
                 // the catch block and nothing is recorded.
-                NorlaVio.BusinessLogicLayer.Notifications.SendEmail(email, subject, null);
+                if (!NorlaVio.BusinessLogicLayer.Notifications.SendEmail(email, subject, null))
+                    throw new Exception("The message to " + name + " could not be sent.");
 
                 NorlaVio.BusinessLogicLayer.ActivityTypes.FindBy(NorlaVio.BusinessEntities.Constants.ActivityTypeFields.Description, "EMAIL");
                 UpdateActivity(true, "Sent email to " + name);
                 this.Cursor = Cursors.Default;
                 XtraMessageBox.Show("Your message was sent successfully.", "Message Sent", MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
                 email = null;
-                // After a successful send, the whole job screen is closed.
-                this.Close();
             }
             catch (Exception ex)
             {
@@ -615,26 +614,28 @@ namespace NorlaVio.UserInterface
             }
             else SendEmail(Customer.Email, Customer.MainName);
 
-            // The supervisor and both technicians are e-mailed only when their field was null and
-            // the lookup then found a record. Recipients that were already loaded are not
-            // e-mailed. Any record found is kept in its field.
+            // The supervisor and both technicians are e-mailed the same way: already loaded, or
+            // looked up from their combo when null. Any record found is kept in its field.
             if (Supervisor == null)
             {
                 Supervisor = Employees.FindByID(Convert.ToInt32(xcbSupervisor.EditValue));
                 if (Supervisor != null) SendEmail(Supervisor.Email, Supervisor.AKA);
             }
+            else SendEmail(Supervisor.Email, Supervisor.AKA);
 
             if (Tech1 == null)
             {
                 Tech1 = Employees.FindByID(Convert.ToInt32(xcbAllocated.EditValue));
                 if (Tech1 != null) SendEmail(Tech1.Email, Tech1.AKA);
             }
+            else SendEmail(Tech1.Email, Tech1.AKA);
 
             if (Tech2 == null)
             {
                 Tech2 = Employees.FindByID(Convert.ToInt32(xcb2ndTech.EditValue));
                 if (Tech2 != null) SendEmail(Tech2.Email, Tech2.AKA);
             }
+            else SendEmail(Tech2.Email, Tech2.AKA);
         }
 
         private void CheckSocialMedia()

@@ -1,5 +1,8 @@
 using System;
+using System.IO;
 using System.Linq;
+using System.Net;
+using System.Net.Sockets;
 using System.Reflection;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
@@ -149,6 +152,86 @@ namespace NorlaVio.Tests
                 }
             }
             Assert.True(Jobs.Delete(job));
+        }
+
+        [Fact]
+        public void AutoEmailOnSaveMailsTheLoadedSupervisorAndKeepsTheJobOpen()
+        {
+            string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
+            var status = new NorlaVio.BusinessEntities.JobStatuses { ID = new Random().Next(100000, 1000000), StatusCode = "OPN", JobStatus = "Open " + tag, BackColor1 = "White", BackColor2 = "White", ForeColor = "Black", Font = "Tahoma" };
+            Assert.True(NorlaVio.BusinessLogicLayer.JobStatuses.Save(ref status));
+            var type = new JobType { TypeCode = "J" + tag.Substring(0, 4), Description = "Pump service " + tag };
+            Assert.True(JobTypes.Save(ref type));
+            var customer = new Customer { MainName = "Customer " + tag, Email = "site" + tag + "@example.com" };
+            Assert.True(Customers.Save(ref customer));
+            // The supervisor has an address; the technician has none, so that send fails.
+            var boss = new Employee { Surname = "Boss", AKA = "Boss " + tag, EmpCode = "B" + tag, Active = true };
+            var tech = new Employee { Surname = "Tech", AKA = "Tech " + tag, EmpCode = "T" + tag, Active = true };
+            foreach (Employee e in new[] { boss, tech })
+            {
+                e.Email = e.Mobile = e.Home = e.Address = e.Suburb = e.PostCode = e.Allergies = e.Medications = "";
+                Employee saved = e;
+                Assert.True(Employees.Save(ref saved));
+            }
+            boss.Email = "boss" + tag + "@example.com";
+            Assert.True(Employees.Save(ref boss));
+            var job = new Job { JobNum = "M" + tag, JobStatus = status.ID, JobType = type.ID, CustomerID = customer.ID, TakenBy = boss.ID, Supervisor = boss.ID, AllocatedTo = tech.ID, Descrip = "Replace the seals" };
+            Assert.True(Jobs.Save(ref job));
+
+            // A mail server taking every message, on a loopback address of the test's own at the App.config's port.
+            var server = new TcpListener(new IPAddress(new byte[] { 127, 0, 26, (byte)new Random().Next(2, 255) }), 2525);
+            server.Start();
+            System.Threading.Tasks.Task.Run(() =>
+            {
+                try
+                {
+                    while (true)
+                        using (TcpClient client = server.AcceptTcpClient())
+                        using (var reader = new StreamReader(client.GetStream()))
+                        using (var writer = new StreamWriter(client.GetStream()) { AutoFlush = true, NewLine = "\r\n" })
+                        {
+                            writer.WriteLine("220 ready");
+                            for (string line; (line = reader.ReadLine()) != null && !line.StartsWith("QUIT"); )
+                            {
+                                if (line.StartsWith("DATA")) { writer.WriteLine("354 go on"); while (reader.ReadLine() != ".") { } }
+                                writer.WriteLine("250 ok");
+                            }
+                            writer.WriteLine("221 bye");
+                        }
+                }
+                catch (Exception) { }   // the server stopped
+            });
+            Comms_Pref comms = Comms_Prefs.FindByID(1);
+            Job_Pref prefs = Job_Prefs.FindByID(1);
+            string smtp = comms.SMTPServer, sender = comms.SenderEmail, globalSmtp = GlobalVars.gstrSMTPServer;
+            bool autoEmail = prefs.AutoEmail, everyChange = prefs.EveryChange;
+            comms.SMTPServer = GlobalVars.gstrSMTPServer = ((IPEndPoint)server.LocalEndpoint).Address.ToString();
+            comms.SenderEmail = "office@example.com";
+            prefs.AutoEmail = prefs.EveryChange = true;
+            Assert.True(Comms_Prefs.Save(ref comms) && Job_Prefs.Save(ref prefs));
+            try
+            {
+                using (var editor = new CRUD1Job(job.ID))
+                {
+                    editor.Show();
+                    Field<DevExpress.XtraBars.BarItem>(editor, "btnEdit").PerformClick();
+                    var shown = Screens.Closing(() => Field<DevExpress.XtraBars.BarItem>(editor, "btnSave").PerformClick());
+                    Assert.Equal(new[] { "Message Sent", "Message Sent", "Small Problem", "Email Error" }, shown.Select(m => m.Split(':')[0]));
+                    Assert.False(editor.IsDisposed);
+                }
+                Assert.NotEmpty(Notifications.FindBy(NotificationFields.NotificationAddress, boss.Email));
+            }
+            finally
+            {
+                server.Stop();
+                comms.SMTPServer = smtp;
+                comms.SenderEmail = sender;
+                GlobalVars.gstrSMTPServer = globalSmtp;
+                prefs.AutoEmail = autoEmail;
+                prefs.EveryChange = everyChange;
+                Comms_Prefs.Save(ref comms);
+                Job_Prefs.Save(ref prefs);
+            }
         }
     }
 }
