@@ -486,7 +486,7 @@ namespace NorlaVio.UserInterface
                     aiFormName = Convert.ToString(JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormName));   //get the required form
                 else aiFormName = jobType.AIForm1;
             }
-            else aiFormName = xcbJobType.GetColumnValue("AIForm1").ToString();
+            else aiFormName = Convert.ToString(xcbJobType.GetColumnValue("AIForm1"));
 
             // The folder and the file name are joined directly, so the folder setting has to end
             // with a path separator.
@@ -497,7 +497,7 @@ namespace NorlaVio.UserInterface
             }
             AI.LoadForm((JalnoLor_Sys.GetField(JalnoLor_SyFields.AIFormPath)).ToString() + aiFormName, "");  // folder and then form
 
-            if (Convert.ToBoolean(JobTypes.GetField(jobType.ID, JobTypeFields.FillAIFormWithInspectionIssues)))
+            if (Convert.ToBoolean(JobTypes.GetField(jobType != null ? jobType.ID : Convert.ToInt32(xcbJobType.EditValue), JobTypeFields.FillAIFormWithInspectionIssues)))
             {
                 int nEquipType = Convert.ToInt32(xcbEquipType.EditValue);
                 List<PreStartIssue> issues = PreStartIssues.FindBy(PreStartIssueFields.AssetTypeID, "=", nEquipType, PreStartIssueFields.Active, "=", true);
@@ -568,7 +568,7 @@ namespace NorlaVio.UserInterface
                 AI.SetElementValue("Client", Client.MainName);
             }
 
-            AI.SetElementValue("JobType", jobType.Description);
+            AI.SetElementValue("JobType", jobType != null ? jobType.Description : xcbJobType.Text);
 
             if (Equipment != null)
             {
@@ -608,7 +608,7 @@ namespace NorlaVio.UserInterface
             // The form name is stored without its extension, for example "Service.aif" becomes
             // "Service". This needs the name to contain a dot.
             int nPos = aiFormName.IndexOf(".");
-            AI.SetElementValue("formName", jobType.Description);
+            AI.SetElementValue("formName", jobType != null ? jobType.Description : xcbJobType.Text);
             AI.PageForm.set_EFromPage(2, 27, aiFormName.Substring(0, nPos));
 
             if (GlobalVars.gboolDashboard)

@@ -180,5 +180,38 @@ namespace NorlaVio.Tests
                 Assert.Equal(type.Description, Value("JobType"));
             }
         }
+
+        [Fact]
+        public void JobButtonOfAJobWithNoJobTypeLoadedTakesTheTypeChosenInTheBox()
+        {
+            Template("Field.ActFrm", "JobNum", "JobType", "formName");
+            string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
+            var type = new JobType { TypeCode = "J" + tag.Substring(0, 4), Description = "Pump service " + tag, AIForm1 = "Field.ActFrm" };
+            Assert.True(JobTypes.Save(ref type));
+            var customer = new Customer { MainName = "Customer " + tag };
+            Assert.True(Customers.Save(ref customer));
+            var tech = new Employee { Surname = "Tech", AKA = "Tech " + tag, EmpCode = "T" + tag, Email = "tech@example.com", Active = true };
+            tech.Mobile = tech.Home = tech.Address = tech.Suburb = tech.PostCode = tech.Allergies = tech.Medications = "";
+            Assert.True(Employees.Save(ref tech));
+            // Saved with no job type, so the screen opens with none loaded.
+            var job = new Job { JobNum = "J" + tag, CustomerID = customer.ID, AllocatedTo = tech.ID, DueDate = DateTime.Today.AddDays(2), Descrip = "Replace the seals" };
+            Assert.True(Jobs.Save(ref job));
+
+            using (var screen = new BaseJob(job.ID))
+            {
+                screen.Show();
+                // The button shows, as it does with JalnoLor SDK.dll beside the program, and the screen gets its client.
+                Field<SimpleButton>(screen, "btnAI").Visible = true;
+                typeof(BaseJob).GetField("AI", BindingFlags.Instance | BindingFlags.NonPublic).SetValue(screen, new JalnoLor.ClientAssembly());
+                Field<DevExpress.XtraBars.BarItem>(screen, "btnEdit").PerformClick();
+                // Chosen in the box without opening its list, which alone loads the job type.
+                Field<LookUpEdit>(screen, "xcbJobType").EditValue = type.ID;
+                Press(() => Field<SimpleButton>(screen, "btnAI").PerformClick());
+                Assert.Empty(messages);
+                Assert.Equal(job.JobNum, Value("JobNum"));
+                Assert.Equal(type.Description, Value("JobType"));
+                Assert.Equal(type.Description, Value("formName"));
+            }
+        }
     }
 }
