@@ -434,14 +434,16 @@ namespace NorlaVio.UserInterface
                 int id = Convert.ToInt32(this.gvw.GetFocusedRowCellValue("ID"));
 
                 CRUDEquipment frm = new CRUDEquipment(id);
-                // Show does not wait, so this refresh runs at once rather than after the editor
-                // closes.
+                // Show does not wait, so the refresh runs when the editor closes, after it has saved.
                 frm.Show();
 
-                if (Convert.ToBoolean(this.barReturnRefresh.EditValue))
+                frm.FormClosed += delegate
                 {
-                    this.RefreshData();
-                }
+                    if (!IsDisposed && Convert.ToBoolean(this.barReturnRefresh.EditValue))
+                    {
+                        this.RefreshData();
+                    }
+                };
             }
         }
 

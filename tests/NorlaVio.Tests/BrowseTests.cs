@@ -315,5 +315,25 @@ namespace NorlaVio.Tests
                 Assert.Equal(job.Descrip, view.GetRowCellValue(RowOf(view, job.ID), "Descrip"));
             }
         }
+
+        [Fact]
+        public void AssetListRefreshOnReturnShowsTheAssetAsSavedWhenItsEditorCloses()
+        {
+            Equipment rig = new Equipment { PlantID = "R" + Guid.NewGuid().ToString("N").Substring(0, 8), Descrip = "Loader", Active = true };
+            Assert.True(Equipments.Save(ref rig));
+            using (BrowseAssets list = new BrowseAssets())
+            {
+                list.Show();
+                Screens.Field<DevExpress.XtraBars.BarEditItem>(list, "barReturnRefresh").EditValue = true;
+                GridView view = Screens.Field<GridView>(list, "gvw");
+                view.FocusedRowHandle = RowOf(view, rig.ID);
+                typeof(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic | BindingFlags.Instance)
+                    .Invoke(Screens.All(list).OfType<DataGridView>().First(), new object[] { EventArgs.Empty });
+                rig.Descrip = "Loader serviced";
+                Assert.True(Equipments.Save(ref rig));
+                Application.OpenForms.OfType<CRUDEquipment>().Last().Close();
+                Assert.Equal(rig.Descrip, view.GetRowCellValue(RowOf(view, rig.ID), "Descrip"));
+            }
+        }
     }
 }
