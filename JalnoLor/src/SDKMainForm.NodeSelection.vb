@@ -645,6 +645,8 @@ err_handler:
 
                     MYfrmxml.ReadXMLT(xString, False, True)
                     MYfrmxml.Text = xNode.Text
+                Else
+                    Exit Sub
                 End If
                 ' Unlike normal pages, this query does not filter on PageNumber.
                 sSQL = "Select XMLString, BinderID from Page where Active = 1 and PageID = " & NI.PK.ToString

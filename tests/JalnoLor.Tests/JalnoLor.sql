@@ -1,4 +1,5 @@
--- The JalnoLor tables the tests use, as DBReplication.CreateDatabase declares them.
+-- The JalnoLor tables the tests use, as DBReplication.CreateDatabase declares them (Page with the PageNumber
+-- column that the page queries read).
 CREATE TABLE [NextKey] (
 	[TableName] [varchar] (50) NOT NULL ,
 	[CurrentKey] [float] NULL
@@ -30,5 +31,22 @@ CREATE TABLE [FolderAutoNumber] (
 	[FolderCounterFill] [varchar] (1) NULL ,
 	[TodayFormat] [varchar] (50) NULL ,
 	[TodayPosition] [int] NULL
+)
+GO
+CREATE TABLE [Page] (
+	[PageID] [float] NOT NULL ,
+	[Active] [int] NOT NULL ,
+	[XMLString] [text] NULL ,
+	[BinderID] [float] NULL ,
+	[PageTypeID] [float] NULL ,
+	[PageName] [varchar] (50) NULL ,
+	[PageNumber] [int] NULL
+)
+GO
+CREATE TABLE [PageType] (
+	[PageTypeID] [float] NOT NULL ,
+	[Active] [int] NOT NULL ,
+	[XMLString] [text] NULL ,
+	[PageName] [varchar] (50) NULL
 )
 GO

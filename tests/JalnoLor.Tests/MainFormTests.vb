@@ -338,6 +338,31 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub OpeningAPageWhosePageTypeIsInactiveLeavesTheOpenDocumentAlone()
+        Dim sOldConnection As String = DBLink.ConnectionString
+        Dim bOldDoNotConnect As Boolean = DBLink.DoNotConnect
+        StandInDatabase.Start()
+        DBLink.ConnectionString = StandInDatabase.ConnectionString
+        DBLink.DoNotConnect = False
+        Try
+            Dim dID As Double = DBLink.NextPK("Page")
+            DBLink.InsertData("Insert into PageType (PageTypeID, Active, XMLString, PageName) Values (" & dID & ", 0, '<axml/>', 'Retired')")
+            DBLink.InsertData("Insert into Page (PageID, Active, PageTypeID, PageName, BinderID, PageNumber) Values (" & dID & ", 1, " & dID & ", 'Visit', 3, 1)")
+            Dim doc As xmlForm = frm.MYfrmxml
+            Dim sPageID As String = doc.PageID
+            frm.OpenPage(New TreeNode("Ann") With {.Tag = New NodeInfo With {.NodeType = ClientAssembly.NodeType.oPerson, .PK = dID, .IDType = dID}})
+            frm.OpenPage(CSng(dID))
+            OpenCasePage(dID, dID, "2")
+            OpenBinderPage(dID, dID, "2", "3")
+            Assert.Same(doc, frm.MYfrmxml)
+            Assert.Equal(sPageID, doc.PageID)
+        Finally
+            DBLink.ConnectionString = sOldConnection
+            DBLink.DoNotConnect = bOldDoNotConnect
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OfficeEmailWithNoneStoredAndTheDialogClosedIsEmpty()
         Dim sEmail As String = Nothing
         Try
