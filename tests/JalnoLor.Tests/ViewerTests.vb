@@ -84,6 +84,29 @@ Public Class ViewerTests
         Assert.Equal(1.5F, viewer.iDenominator)
     End Sub
 
+    <Fact>
+    Public Sub ExportSkipsAFileThatIsNoFormAndSavesTheRest()
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(Path.Combine(dir, "notes.ActInk"), "<notes/>")
+        File.WriteAllText(Path.Combine(dir, "broken.ActInk"), "<axml")
+        SaveSetting("JalnoLor", "RecentDirs", "Dir1", dir)
+        sdk.MDIFormVisible = True
+        sdk.MainForm.mnuFileViewer.PerformClick()
+        Dim viewer As frmViewer = frmjpg
+        For Each it As ListViewItem In viewer.ListView1.Items
+            it.Selected = True
+        Next
+        Dim sOut As String = Path.Combine(dir, "export.XML")
+        XmlFormTests.WhenADialogOpens(Sub(dlg)
+                                          dlg.ActiveControl.Text = sOut
+                                          dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                      End Sub)
+        viewer.BtnExport.PerformClick()
+
+        Assert.True(File.Exists(sOut))
+        Assert.Equal(Cursors.Default, viewer.Cursor)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If frmjpg IsNot Nothing Then frmjpg.Close()
         SaveSetting("JalnoLor", "RecentDirs", "Dir1", sRecentDir)

@@ -148,7 +148,7 @@ Public Class XmlFormTests
     End Sub
 
     ''' <summary>Hands the modal window that the next step opens to answer.</summary>
-    Private Shared Sub WhenADialogOpens(ByVal answer As Action(Of System.Windows.Forms.Form))
+    Friend Shared Sub WhenADialogOpens(ByVal answer As Action(Of System.Windows.Forms.Form))
         Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                t.Stop()
