@@ -338,6 +338,23 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub RenamingAFolderMovesThePathsOfTheNodesInIt()
+        Directory.CreateDirectory(dir & "\Case 1")
+        Dim folder As TreeNode = frm.tvFolders.Nodes.Add("Case 1")
+        folder.Tag = dir & "\Case 1"
+        folder.ImageIndex = 0
+        Dim doc As TreeNode = folder.Nodes.Add("note")
+        doc.Tag = dir & "\Case 1\note.ActInk"
+        frm.tvFolders.SelectedNode = folder
+        XmlFormTests.WhenADialogOpens(Sub(box)
+                                          box.ActiveControl.Text = "Case 2"
+                                          box.DialogResult = DialogResult.OK
+                                      End Sub)
+        frm.mnuRename2.PerformClick()
+        Assert.Equal(dir & "\Case 2\note.ActInk", doc.Tag)
+    End Sub
+
+    <Fact>
     Public Sub OpeningAPageWhosePageTypeIsInactiveLeavesTheOpenDocumentAlone()
         Dim sOldConnection As String = DBLink.ConnectionString
         Dim bOldDoNotConnect As Boolean = DBLink.DoNotConnect
