@@ -269,14 +269,8 @@ Public Class MainFormTests
         up.Show()
         up.txtPassword.Text = "secret"
         ' No FTP site is entered, so the upload stops at its message, which is answered.
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               Dim box As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
-                               If box IsNot Nothing Then box.DialogResult = DialogResult.OK
-                           End Sub
-        t.Start()
+        XmlFormTests.WhenADialogOpens(Sub(box) box.DialogResult = DialogResult.OK)
         up.btnUpload.PerformClick()
-        t.Stop()
         up.Close()
 
         Assert.DoesNotContain("secret", GetSetting("JalnoLor", "Upload", "Password", ""))

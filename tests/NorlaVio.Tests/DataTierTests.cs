@@ -3,7 +3,6 @@ using System.Drawing;
 using System.IO;
 using System.Net;
 using System.Net.Sockets;
-using System.Threading.Tasks;
 using NorlaVio.BusinessEntities;
 using NorlaVio.BusinessEntities.Constants;
 using NorlaVio.BusinessLogicLayer;
@@ -416,31 +415,44 @@ namespace NorlaVio.Tests
             }
         }
 
+        /// <summary>
+        /// A mail server taking every message, at the port the tests' App.config sends mail to, on a loopback
+        /// address of its own so that runs keep apart; the caller stops it.
+        /// </summary>
+        internal static TcpListener MailServer()
+        {
+            var server = new TcpListener(new IPAddress(new byte[] { 127, 0, 25, (byte)new Random().Next(2, 255) }), 2525);
+            server.Start();
+            System.Threading.Tasks.Task.Run(() =>
+            {
+                try
+                {
+                    while (true)
+                        using (TcpClient client = server.AcceptTcpClient())
+                        using (var reader = new StreamReader(client.GetStream()))
+                        using (var writer = new StreamWriter(client.GetStream()) { AutoFlush = true, NewLine = "\r\n" })
+                        {
+                            writer.WriteLine("220 ready");
+                            for (string line; (line = reader.ReadLine()) != null && !line.StartsWith("QUIT"); )
+                            {
+                                if (line.StartsWith("DATA")) { writer.WriteLine("354 go on"); while (reader.ReadLine() != ".") { } }
+                                writer.WriteLine("250 ok");
+                            }
+                            writer.WriteLine("221 bye");
+                        }
+                }
+                catch (Exception) { }   // the server stopped
+            });
+            return server;
+        }
+
         [Fact]
         public void SendEmailOnAWorkerReportsTheSendTheServerTook()
         {
-            // The tests' App.config sends mail to port 2525; a loopback address of the test's own keeps runs apart.
-            var address = new IPAddress(new byte[] { 127, 0, 25, (byte)new Random().Next(2, 255) });
-            var server = new TcpListener(address, 2525);
-            server.Start();
-            server.AcceptTcpClientAsync().ContinueWith(accepted =>
-            {
-                using (TcpClient client = accepted.Result)
-                using (var reader = new StreamReader(client.GetStream()))
-                using (var writer = new StreamWriter(client.GetStream()) { AutoFlush = true, NewLine = "\r\n" })
-                {
-                    writer.WriteLine("220 ready");
-                    for (string line; (line = reader.ReadLine()) != null && !line.StartsWith("QUIT"); )
-                    {
-                        if (line.StartsWith("DATA")) { writer.WriteLine("354 go on"); while (reader.ReadLine() != ".") { } }
-                        writer.WriteLine("250 ok");
-                    }
-                    writer.WriteLine("221 bye");
-                }
-            });
+            TcpListener server = MailServer();
             Comms_Pref prefs = Comms_Prefs.FindByID(1);
             string smtp = prefs.SMTPServer, sender = prefs.SenderEmail;
-            prefs.SMTPServer = address.ToString();
+            prefs.SMTPServer = ((IPEndPoint)server.LocalEndpoint).Address.ToString();
             prefs.SenderEmail = "office@example.com";
             Comms_Prefs.Save(ref prefs);
             var email = new Notification { NotificationType = "EMAIL", NotificationAddress = "ann@example.com", Message = "Job done" };

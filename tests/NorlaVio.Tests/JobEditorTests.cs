@@ -1,5 +1,4 @@
 using System;
-using System.IO;
 using System.Linq;
 using System.Net;
 using System.Net.Sockets;
@@ -178,29 +177,7 @@ namespace NorlaVio.Tests
             var job = new Job { JobNum = "M" + tag, JobStatus = status.ID, JobType = type.ID, CustomerID = customer.ID, TakenBy = boss.ID, Supervisor = boss.ID, AllocatedTo = tech.ID, Descrip = "Replace the seals" };
             Assert.True(Jobs.Save(ref job));
 
-            // A mail server taking every message, on a loopback address of the test's own at the App.config's port.
-            var server = new TcpListener(new IPAddress(new byte[] { 127, 0, 26, (byte)new Random().Next(2, 255) }), 2525);
-            server.Start();
-            System.Threading.Tasks.Task.Run(() =>
-            {
-                try
-                {
-                    while (true)
-                        using (TcpClient client = server.AcceptTcpClient())
-                        using (var reader = new StreamReader(client.GetStream()))
-                        using (var writer = new StreamWriter(client.GetStream()) { AutoFlush = true, NewLine = "\r\n" })
-                        {
-                            writer.WriteLine("220 ready");
-                            for (string line; (line = reader.ReadLine()) != null && !line.StartsWith("QUIT"); )
-                            {
-                                if (line.StartsWith("DATA")) { writer.WriteLine("354 go on"); while (reader.ReadLine() != ".") { } }
-                                writer.WriteLine("250 ok");
-                            }
-                            writer.WriteLine("221 bye");
-                        }
-                }
-                catch (Exception) { }   // the server stopped
-            });
+            TcpListener server = DataTierTests.MailServer();
             Comms_Pref comms = Comms_Prefs.FindByID(1);
             Job_Pref prefs = Job_Prefs.FindByID(1);
             string smtp = comms.SMTPServer, sender = comms.SenderEmail, globalSmtp = GlobalVars.gstrSMTPServer;
