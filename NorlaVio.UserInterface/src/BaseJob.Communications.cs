@@ -304,11 +304,11 @@ namespace NorlaVio.UserInterface
                 if (DevExpress.XtraEditors.XtraMessageBox.Show("Do you want to attach the highlighted document to this email?", "Attach Document", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) == DialogResult.Yes)
                 {
                     // This uses the focused row of the document grid. The document is attached
-                    // under its title, and only when it holds a blob.
+                    // under its title, and only when it is found and holds a blob.
                     int nDocID = Convert.ToInt32(gvwJobDocs.GetFocusedRowCellValue("ID"));
                     NorlaVio.BusinessEntities.DocManagement doc = NorlaVio.BusinessLogicLayer.DocManagement.FindByID(nDocID);
 
-                    if (doc.DocBlob != null)
+                    if (doc != null && doc.DocBlob != null)
                     {
                         MemoryStream memoryStream = new MemoryStream(doc.DocBlob);
                         attachment = new Attachment(memoryStream, doc.DocTitle);

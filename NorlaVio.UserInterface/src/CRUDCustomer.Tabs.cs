@@ -101,7 +101,8 @@ namespace NorlaVio.UserInterface
             string mailSubject = string.Empty;
             Attachment mainAttachment = null;
             // Attaching is offered only when the Docs tab is in front, and the highlighted
-            // document is used. A document with no blob sends the email without an attachment.
+            // document is used. No document found, or one with no blob, sends the email without
+            // an attachment.
             if (this.xTabCustomers.SelectedTabPage.Name == "xtabDocs")
             {
                 if (XtraMessageBox.Show("Do you want to attach the highlighted document to this email?", "Attach Document", 
@@ -109,7 +110,7 @@ namespace NorlaVio.UserInterface
                 {
                     int intDocRow = Convert.ToInt32(gvwDocs.GetFocusedRowCellValue("ID"));
                     BusinessEntities.DocManagement doc = BusinessLogicLayer.DocManagement.FindByID(intDocRow);
-                    if (doc.DocBlob != null)
+                    if (doc != null && doc.DocBlob != null)
                     {
                         // The stream is left open because the attachment reads from it when the
                         // dialog sends the mail.

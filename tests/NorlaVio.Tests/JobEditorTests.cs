@@ -154,6 +154,23 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void EmailFromAnEmptyDocumentsTabAnsweredYesGoesOnWithoutAnAttachment()
+        {
+            var customer = new Customer { MainName = "Customer " + Guid.NewGuid().ToString("N").Substring(0, 8), Email = "site@example.com" };
+            Assert.True(Customers.Save(ref customer));
+            var job = new Job { JobNum = "E" + Guid.NewGuid().ToString("N").Substring(0, 8), CustomerID = customer.ID, Descrip = "Pump service" };
+            Assert.True(Jobs.Save(ref job));
+            using (var editor = new CRUD1Job(job.ID))
+            {
+                editor.Show();
+                Field<DevExpress.XtraTab.XtraTabControl>(editor, "xtraTabJobs").SelectedTabPage = Field<DevExpress.XtraTab.XtraTabPage>(editor, "xTabJobsDocs");
+                Screens.AnsweringYes(editor, () => typeof(BaseJob).GetMethod("btnEmail_Click", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(editor, new object[] { null, null }));
+            }
+            Assert.Contains(JobHistorys.FindBy(JobHistoryFields.JobID, job.ID), h => h.Details == "Sent email to " + customer.MainName);
+            Assert.True(Jobs.Delete(job));
+        }
+
+        [Fact]
         public void AutoEmailOnSaveMailsTheLoadedSupervisorAndKeepsTheJobOpen()
         {
             string tag = Guid.NewGuid().ToString("N").Substring(0, 8);
