@@ -562,9 +562,9 @@ namespace NorlaVio.Import
                         if (chkOverWrite.Checked)
                         {
                             // The first mapping's value is used as the lookup key for overwriting.
-                            // For assets it is matched against CustomerID, so the order of
-                            // mappings decides which record gets replaced.
-                            var foundEquips = Equipments.FindBy(Constants.EquipmentFields.CustomerID, wiMappings[0].CSVData);
+                            // For assets it is matched against PlantID, so PlantID is mapped
+                            // first (auto-mapping puts it first).
+                            var foundEquips = Equipments.FindBy(Constants.EquipmentFields.PlantID, wiMappings[0].CSVData);
                             if (foundEquips.Count > 0)
                             {
                                 Equipment = foundEquips[0];

@@ -216,8 +216,8 @@ namespace NorlaVio.Tests
             Assert.Equal("Imported comment", job.JobComments);
         }
 
-        /// <summary>The wizard stepped to its mapping page for a CSV (with a header line) onto Suppliers: welcome (file), table, mapping.</summary>
-        private static ImportWiz WizardMappingSuppliers(string file)
+        /// <summary>The wizard stepped to its mapping page for a CSV (with a header line) onto Suppliers (or the table given): welcome (file), table, mapping.</summary>
+        private static ImportWiz WizardMappingSuppliers(string file, string table = "S")
         {
             GlobalVars.gstrDatabaseName = "NorlaVio";
             GlobalVars.gstrDatabaseUserID = "sa";
@@ -228,7 +228,7 @@ namespace NorlaVio.Tests
             Field<DevExpress.XtraEditors.ButtonEdit>(wizard, "btnImportFile").Text = file;
             Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkHeader").Checked = true;
             pages.PerformNext();
-            Field<DevExpress.XtraEditors.RadioGroup>(wizard, "rgImportTables").EditValue = "S";
+            Field<DevExpress.XtraEditors.RadioGroup>(wizard, "rgImportTables").EditValue = table;
             pages.PerformNext();
             return wizard;
         }
@@ -291,6 +291,24 @@ namespace NorlaVio.Tests
                 DataGridView mapped = Field<DevExpress.XtraGrid.GridControl>(wizard, "xdgMap").Controls.OfType<DataGridView>().Single();
                 Assert.Equal(new[] { "SupplierName -> SupplierName", "Suburb -> Suburb" }, mapped.Rows.Cast<DataGridViewRow>().Select(r => r.Cells[0].FormattedValue));
             }
+        }
+
+        [Fact]
+        public void WizardOverwritesTheAssetWithTheSamePlantID()
+        {
+            var existing = new Equipment { PlantID = Unique("P").ToUpper(), Descrip = "Old", CustomerID = 1, ClientID = 1 };
+            Assert.True(Equipments.Save(ref existing));
+            using (var wizard = WizardMappingSuppliers(Csv("PlantID,Descrip", existing.PlantID + ",Grader 12H"), "A"))
+            {
+                var pages = Field<DevExpress.XtraWizard.WizardControl>(wizard, "wizardControl");
+                Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkAutoMap").Checked = true;
+                Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkOverWrite").Checked = true;
+                pages.PerformNext();
+                pages.PerformNext();
+                Answering(DialogResult.OK, () => pages.PerformNext());
+            }
+
+            Assert.Equal("Grader 12H", Assert.Single(Equipments.FindBy(Constants.EquipmentFields.PlantID, existing.PlantID)).Descrip);
         }
 
         [Fact]
