@@ -94,7 +94,7 @@ namespace NorlaVio.Import
                         newContact.Addr3 = String.Empty;
                         newContact.ContactType = String.Empty;
                         newContact.Country = "Australia";
-                        newContact.CustomerID = Convert.ToInt32(parts[5]);
+                        newContact.CustomerID = int.TryParse(parts[5], out int customerID) ? customerID : 0;
                         newContact.Department = String.Empty;
                         newContact.Email = String.Empty;
                         newContact.Facebook = String.Empty;
@@ -138,10 +138,10 @@ namespace NorlaVio.Import
                             newProj.DateRaised = Convert.ToDateTime(null);
                         }
                         newProj.Description = parts[3].Trim();
-                        // Convert.ToInt32 throws on an empty or non-numeric field. That stops the
-                        // whole import part way, with earlier rows already saved.
-                        newProj.Status = Convert.ToInt32(parts[4]);
-                        newProj.ClientID = Convert.ToInt32(parts[5]);
+                        // An empty or non-numeric status, client or supervisor field gives 0, as
+                        // an empty PO value does, and the import goes on.
+                        newProj.Status = int.TryParse(parts[4], out int status) ? status : 0;
+                        newProj.ClientID = int.TryParse(parts[5], out int clientID) ? clientID : 0;
                         newProj.ContactName = newContact.ID;
 
                         // The row must have at least 17 comma-separated fields, since parts[16] is
@@ -164,7 +164,7 @@ namespace NorlaVio.Import
                         {
                             newProj.PODate = Convert.ToDateTime(null);
                         }
-                        newProj.Supervisor = Convert.ToInt32(parts[11]);
+                        newProj.Supervisor = int.TryParse(parts[11], out int supervisor) ? supervisor : 0;
 
                         if (DateTime.TryParse(parts[12], out dateVal))
                         {

@@ -178,10 +178,13 @@ namespace NorlaVio.Tests
         {
             var existing = new Project { ProjectNum = Unique("PR"), Description = "Kept" };
             Assert.True(Projects.Save(ref existing));
-            string added = Unique("PR");
+            string added = Unique("PR"), blank = Unique("PR");
             Func<string, string, string> line = (num, desc) =>
                 num + ",2024-02-01,," + desc + ",2,7,Jo,0400,PO-1,1500.50,2024-02-02,3,2024-06-30,,,,Night shift";
-            RunImporter("GetProjectData", Csv(line(existing.ProjectNum, "Changed"), line(added, "Haul road")));
+            // A row with empty status, client and supervisor is added with 0 in each and the import goes on.
+            RunImporter("GetProjectData", Csv(line(existing.ProjectNum, "Changed"), blank + ",2024-02-01,,Spare,,,Jo,,,,,,,,,,", line(added, "Haul road")));
+            Project spare = Assert.Single(Projects.FindBy(Constants.ProjectFields.ProjectNum, blank));
+            Assert.Equal(new[] { 0, 0, 0 }, new[] { spare.Status, spare.ClientID, spare.Supervisor });
 
             Assert.Equal("Kept", Projects.FindByID(existing.ID).Description);
             Project project = Assert.Single(Projects.FindBy(Constants.ProjectFields.ProjectNum, added));
