@@ -449,17 +449,18 @@ namespace NorlaVio.UserInterface
             }
             else
             {
-                // A new document with no stored bytes reads the file at DocPath without asking.
-                // Any other save asks whether to replace the stored copy, and declining keeps the
-                // existing bytes.
+                // A new document with no stored bytes reads the file at DocPath without asking;
+                // with no file chosen it reads none and, as on SQL Express, the blob stays null.
+                // Any other save with a DocPath asks whether to replace the stored copy, and
+                // declining, or having no DocPath, keeps the existing bytes.
                 if (Doc.DocBlob == null && boolNewDoc)
                 {
-                    byteDoc = File.ReadAllBytes(Doc.DocPath);
+                    byteDoc = string.IsNullOrWhiteSpace(Doc.DocPath) ? null : File.ReadAllBytes(Doc.DocPath);
                     Doc.DocBlob = byteDoc;
                 }
                 else
                 {
-                    if (XtraMessageBox.Show("Are you sure you want to replace this document?", "Replace Document",
+                    if (!string.IsNullOrWhiteSpace(Doc.DocPath) && XtraMessageBox.Show("Are you sure you want to replace this document?", "Replace Document",
                         MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) == DialogResult.Yes)
                     {
                         byteDoc = File.ReadAllBytes(Doc.DocPath);

@@ -730,6 +730,19 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
+        public void NewDocumentSavedWithNoFileChosenIsSavedWithNoStoredCopy()
+        {
+            string title = "Note " + Guid.NewGuid().ToString("N");
+            using (CRUDDoc editor = new CRUDDoc(0))
+            {
+                editor.Show();
+                Screens.Field<TextEdit>(editor, "txtTitle").Text = title;
+                Screens.Field<BarItem>(editor, "btnSave").PerformClick();
+            }
+            Assert.Null(NorlaVio.BusinessLogicLayer.DocManagement.FindBy(DocManagementFields.DocTitle, title).Single().DocBlob);
+        }
+
+        [Fact]
         public void TimesheetClosedUnsavedRaisesNoShiftHoursWarning()
         {
             var wap = NorlaVio.BusinessLogicLayer.WAP_Sys.FindByID(1);
