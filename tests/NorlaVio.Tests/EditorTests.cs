@@ -716,11 +716,13 @@ namespace NorlaVio.Tests
         }
 
         [Fact]
-        public void DocumentWithNoStoredCopyIsEmailedToItsPersonWithoutFailing()
+        public void DocumentWithNoStoredCopyIsEmailedToItsPersonAndCustomerWithoutFailing()
         {
             var person = new Employee { EmpCode = "D" + Guid.NewGuid().ToString("N").Substring(0, 8), AKA = "Reader", Surname = "Reader", Active = true };
             Assert.True(Employees.Save(ref person));
-            var doc = new NorlaVio.BusinessEntities.DocManagement { DocTitle = "Policy", EmployeeID = person.ID, DocUsed = true };
+            var customer = new Customer { MainName = "Reader Pty Ltd", Active = true };
+            Assert.True(Customers.Save(ref customer));
+            var doc = new NorlaVio.BusinessEntities.DocManagement { DocTitle = "Policy", EmployeeID = person.ID, CustomerID = customer.ID, DocUsed = true };
             Assert.True(NorlaVio.BusinessLogicLayer.DocManagement.Save(ref doc));
             using (CRUDDoc editor = new CRUDDoc(doc.ID))
             {
