@@ -380,7 +380,7 @@ Partial Public Class SDKMainForm
                 Case 1
                     For iCnt = 0 To RowCount
                         allPicklists(idx).Displaytext(iCnt) = data.Rows(iCnt).Item(0) & ""
-                        allPicklists(idx).Code1(iCnt) = data.Rows(iCnt).Item(1)
+                        allPicklists(idx).Code1(iCnt) = data.Rows(iCnt).Item(1) & ""
                     Next
                 Case 2
                     For iCnt = 0 To RowCount

@@ -384,4 +384,14 @@ Public Class MainFormTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PicklistWithAnEmptyCodeIsBuiltWhole()
+        Dim dt As New System.Data.DataTable
+        dt.Columns.Add("t") : dt.Columns.Add("c1")
+        dt.Rows.Add("Red", DBNull.Value)
+        dt.Rows.Add("Blue", "B")
+        Assert.Equal(0, CountDialogs(Sub() frm.CreatePicklist("Shades", dt), Sub() Exit Sub))
+        Assert.Equal({"Red", "Blue"}, frm.allPicklists.First(Function(p) p.Name = "Shades").Displaytext.Take(2))
+    End Sub
+
 End Class
