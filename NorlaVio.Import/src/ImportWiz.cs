@@ -587,12 +587,12 @@ namespace NorlaVio.Import
                             Equipment.PlantID = NorlaVio.BusinessLogicLayer.Equipment_Prefs.GetNextPlantID();
                         }
                         // Zero or negative IDs count as unset and are tied to the first customer
-                        // in the list loaded before the import.
-                        if (Equipment.CustomerID <= 0)
+                        // in the list loaded before the import, when there is one.
+                        if (Equipment.CustomerID <= 0 && customers.Count > 0)
                         {
                             Equipment.CustomerID = customers[0].ID;
                         }
-                        if (Equipment.ClientID <= 0)
+                        if (Equipment.ClientID <= 0 && customers.Count > 0)
                         {
                             Equipment.ClientID = customers[0].ID;
                         }
