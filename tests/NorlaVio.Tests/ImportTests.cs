@@ -219,8 +219,8 @@ namespace NorlaVio.Tests
             Assert.Equal("Imported comment", job.JobComments);
         }
 
-        /// <summary>The wizard stepped to its mapping page for a CSV (with a header line) onto Suppliers (or the table given): welcome (file), table, mapping.</summary>
-        private static ImportWiz WizardMappingSuppliers(string file, string table = "S")
+        /// <summary>The wizard stepped to its mapping page for a CSV (with a header line) onto the table given (its letter): welcome (file), table, mapping.</summary>
+        private static ImportWiz WizardMapping(string file, string table)
         {
             GlobalVars.gstrDatabaseName = "NorlaVio";
             GlobalVars.gstrDatabaseUserID = "sa";
@@ -242,7 +242,7 @@ namespace NorlaVio.Tests
         /// </summary>
         private static List<string> ImportSuppliers(string file, params string[] csvToSql)
         {
-            using (var wizard = WizardMappingSuppliers(file))
+            using (var wizard = WizardMapping(file, "S"))
             {
                 var pages = Field<DevExpress.XtraWizard.WizardControl>(wizard, "wizardControl");
                 Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkAutoMap").Checked = csvToSql.Length == 0;
@@ -286,7 +286,7 @@ namespace NorlaVio.Tests
         [Fact]
         public void WizardListsTheAutoMappedFieldsByTheirText()
         {
-            using (var wizard = WizardMappingSuppliers(Csv("SupplierName,Suburb", "Tip Top,Orange")))
+            using (var wizard = WizardMapping(Csv("SupplierName,Suburb", "Tip Top,Orange"), "S"))
             {
                 wizard.Show();
                 Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkAutoMap").Checked = true;
@@ -301,7 +301,7 @@ namespace NorlaVio.Tests
         {
             var existing = new Equipment { PlantID = Unique("P").ToUpper(), Descrip = "Old", CustomerID = 1, ClientID = 1 };
             Assert.True(Equipments.Save(ref existing));
-            using (var wizard = WizardMappingSuppliers(Csv("PlantID,Descrip", existing.PlantID + ",Grader 12H"), "A"))
+            using (var wizard = WizardMapping(Csv("PlantID,Descrip", existing.PlantID + ",Grader 12H"), "A"))
             {
                 var pages = Field<DevExpress.XtraWizard.WizardControl>(wizard, "wizardControl");
                 Field<DevExpress.XtraEditors.CheckEdit>(wizard, "chkAutoMap").Checked = true;
